@@ -1,0 +1,52 @@
+Partial Class FrmCierrePrin
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents TxtObser As System.Windows.Forms.TextBox
+    Friend WithEvents BtnSalir As System.Windows.Forms.Button
+    Friend WithEvents TxtCierre As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents PctTotalusr1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PctTotalusr3 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtFUsr3 As System.Windows.Forms.TextBox
+    Friend WithEvents PctTotalusr2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtFUsr2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFUsr1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTUsr3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTUsr2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTUsr1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCUsr3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCUsr2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCUsr1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtEUsr3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtEUsr2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtEUsr1 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkUsr3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkUsr2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkUsr1 As System.Windows.Forms.CheckBox
+    Friend WithEvents LblFinal As System.Windows.Forms.Label
+    Friend WithEvents LblFinUsr3 As System.Windows.Forms.Label
+    Friend WithEvents LblFinUsr2 As System.Windows.Forms.Label
+    Friend WithEvents LblFinUsr1 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TxtTotalCierre As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotalusr3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotalusr2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotalusr1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents TxtConcilia As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTtra As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTtrj As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTchq As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTefe As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents PctTrausr1 As System.Windows.Forms.PictureBox
+End Class

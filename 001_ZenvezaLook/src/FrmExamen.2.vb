@@ -1,0 +1,146 @@
+Imports System.Data.SqlClient
+Imports Microsoft.VisualBasic.FileIO
+Imports System.Data.OleDb
+Imports RestSharp
+Imports LibreriaFacturacionElectronica
+Imports System.Drawing.Printing
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+
+Partial Public Class FrmExamen
+    Inherits System.Windows.Forms.Form
+
+#Region "Cargar"
+
+    Private Sub FrmExamen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Text = Titulos() & Titulodos()
+        BackgroundImage = Image.FromFile(Base())
+        Me.Icon = My.Resources.logo
+        PictureBox22.BackgroundImage = Image.FromFile(Logotipo())
+        PictureBox13.BackgroundImage = Image.FromFile(Logotipo())
+        ' These shared values are reset each time the form opens, so no earlier exam carries over.
+        longinum = 0
+        opcionimg = "NO SOLICITA"
+        opcitime = "-"
+        numhistory = String.Empty
+        tipmedi = String.Empty
+        tablero.SelectTab(0)
+        DtpFecha.Value = Now
+        alerta = String.Empty
+
+        TxtLenOdx.Visible = True
+        TxtLenOix.Visible = True
+        TxtAnterior.Visible = False
+
+        With TxtBuscapaci
+            .AutoCompleteCustomSource = Autocompletar()
+            .AutoCompleteMode = AutoCompleteMode.Suggest
+            .AutoCompleteSource = AutoCompleteSource.CustomSource
+            .Visible = True
+        End With
+    End Sub
+
+
+#End Region
+
+#Region "Acceso"
+
+    Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) Then
+            e.Handled = True
+            ' The box now holds the encrypted text, and the user lookup is made with that value,
+            ' not the typed one.
+            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
+            capcode = String.Empty
+            capcode = Keyuser(TxtPass.Text.Trim)
+            If capcode.Trim <> String.Empty Then
+                LblUsuario.Text = capcode.Trim
+                BtnBuscli.Enabled = True
+                If TxtBuscapaci.Text.Trim <> String.Empty Then
+                    BtnBuscli.Focus()
+                Else
+                    TxtBuscapaci.Focus()
+                End If
+            ElseIf capcode.Trim Is String.Empty Then
+                ' On a failed match both buttons are disabled and the password is cleared for a
+                ' new attempt.
+                Noempleado()
+                BtnBuscar.Enabled = False
+                BtnBuscli.Enabled = False
+                TxtPass.Clear()
+                TxtPass.Focus()
+            End If
+        End If
+    End Sub
+
+#End Region
+
+#Region "Buscador"
+
+    Private Sub TxtBuscapaci_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBuscapaci.KeyPress
+        ' Only typed characters are uppercased; pasted text keeps its case.
+        e.KeyChar = UCase(e.KeyChar)
+    End Sub
+
+    Private Sub TxtBuscapaci_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscapaci.TextChanged
+        ' This only checks that the password box holds text, not that a user was matched.
+        If TxtBuscapaci.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty Then
+            BtnBuscli.Enabled = True
+        Else
+            BtnBuscli.Enabled = False
+        End If
+    End Sub
+
+    Private Sub BtnBuscli_Click(sender As Object, e As EventArgs) Handles BtnBuscli.Click
+        ' Disabled so the dialog is not opened twice; editing the search text enables the button
+        ' again.
+        BtnBuscli.Enabled = False
+        codipacy = String.Empty
+        codipacy = TxtBuscapaci.Text.Trim
+        ' Only the last 8 characters are kept as the patient code, e.g. "ANA RUIZ 00012345" gives
+        ' "00012345"; shorter text is kept whole.
+        codipacy = Microsoft.VisualBasic.Right(codipacy, 8)
+        TxtPaciente.Clear()
+        ' Setting the text raises TxtPaciente_TextChanged, which enables BtnBuscar if the password
+        ' box is not empty.
+        TxtPaciente.Text = codipacy.Trim
+        codepacyglobal = String.Empty
+        codepacyglobal = codipacy.Trim
+        FrmExapactua.ShowDialog()
+    End Sub
+
+#End Region
+
+#Region "Paciente"
+
+    Private Sub TxtPaciente_GotFocus(sender As Object, e As EventArgs) Handles TxtPaciente.GotFocus, TxtPaciente.Click
+        ' Selecting the whole code lets a new code typed in replace it.
+        TxtPaciente.SelectionStart = 0
+        TxtPaciente.SelectionLength = TxtPaciente.TextLength
+    End Sub
+
+    Private Sub TxtPaciente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPaciente.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        If e.KeyChar = Chr(Keys.Enter) Then
+            e.Handled = True
+            BtnBuscar.Focus()
+        End If
+    End Sub
+
+    Private Sub TxtPaciente_TextChanged(sender As Object, e As EventArgs) Handles TxtPaciente.TextChanged
+        If TxtPaciente.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty Then
+            BtnBuscar.Enabled = True
+        Else
+            BtnBuscar.Enabled = False
+        End If
+    End Sub
+
+    Private Sub BtnBuscar_Click(sender As Object, e As EventArgs) Handles BtnBuscar.Click
+        ' Stays disabled until the patient code text changes.
+        BtnBuscar.Enabled = False
+        Busquedapaciente()
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmExamen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TxtHistoria As TextBox
+    Friend WithEvents Label52 As Label
+    Friend WithEvents tablero As TabControl
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents KeroiCyl As TextBox
+    Friend WithEvents KeroiEje As TextBox
+    Friend WithEvents KeroiVerti As TextBox
+    Friend WithEvents KeroiHori As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents KerodCyl As TextBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents KerodEje As TextBox
+    Friend WithEvents KerodVerti As TextBox
+    Friend WithEvents KerodHori As TextBox
+    Friend WithEvents grpRxpa As GroupBox
+    Friend WithEvents RxpoiAv As TextBox
+    Friend WithEvents RxpodAv As TextBox
+    Friend WithEvents PictureBox21 As PictureBox
+    Friend WithEvents RxpAdd As TextBox
+    Friend WithEvents RxpAlt As TextBox
+    Friend WithEvents RxpDp As TextBox
+    Friend WithEvents Label107 As Label
+    Friend WithEvents Label109 As Label
+    Friend WithEvents Label110 As Label
+    Friend WithEvents Label111 As Label
+    Friend WithEvents Label112 As Label
+    Friend WithEvents Label113 As Label
+    Friend WithEvents Label114 As Label
+    Friend WithEvents Label115 As Label
+    Friend WithEvents RxpoiEje As TextBox
+    Friend WithEvents RxpoiCyl As TextBox
+    Friend WithEvents RxpoiEsf As TextBox
+    Friend WithEvents RxpodEje As TextBox
+    Friend WithEvents RxpodCyl As TextBox
+    Friend WithEvents RxpodEsf As TextBox
+    Friend WithEvents grpRxto As GroupBox
+    Friend WithEvents RxtoiAv As TextBox
+    Friend WithEvents RxtodAv As TextBox
+    Friend WithEvents PictureBox20 As PictureBox
+    Friend WithEvents RxtAdd As TextBox
+    Friend WithEvents RxtAlt As TextBox
+    Friend WithEvents RxtDp As TextBox
+    Friend WithEvents Label98 As Label
+    Friend WithEvents Label100 As Label
+    Friend WithEvents Label101 As Label
+    Friend WithEvents Label102 As Label
+End Class

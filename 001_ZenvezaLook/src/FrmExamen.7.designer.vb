@@ -1,0 +1,50 @@
+Partial Class FrmExamen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents RxtoiEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxtoiCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxtoiEsf As System.Windows.Forms.TextBox
+    Friend WithEvents RxtodEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxtodCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxtodEsf As System.Windows.Forms.TextBox
+    Friend WithEvents grpRxFi As System.Windows.Forms.GroupBox
+    Friend WithEvents RxfoiAv As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodAv As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+    Friend WithEvents RxfAdd As System.Windows.Forms.TextBox
+    Friend WithEvents RxfAlt As System.Windows.Forms.TextBox
+    Friend WithEvents RxfDp As System.Windows.Forms.TextBox
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents RxfoiEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxfoiCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxfoiEsf As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodEsf As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents AutoiEje As System.Windows.Forms.TextBox
+    Friend WithEvents AutoiCyl As System.Windows.Forms.TextBox
+    Friend WithEvents AutoiEsf As System.Windows.Forms.TextBox
+    Friend WithEvents AutodEje As System.Windows.Forms.TextBox
+    Friend WithEvents AutodCyl As System.Windows.Forms.TextBox
+    Friend WithEvents AutodEsf As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents AgdOi As System.Windows.Forms.TextBox
+    Friend WithEvents AgdOd As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents grpRxan As System.Windows.Forms.GroupBox
+End Class

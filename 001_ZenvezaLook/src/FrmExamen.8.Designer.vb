@@ -1,0 +1,57 @@
+Partial Class FrmExamen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RxaoiAv As System.Windows.Forms.TextBox
+    Friend WithEvents RxaodAv As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox18 As System.Windows.Forms.PictureBox
+    Friend WithEvents RxaAdd As System.Windows.Forms.TextBox
+    Friend WithEvents RxaAlt As System.Windows.Forms.TextBox
+    Friend WithEvents RxaDp As System.Windows.Forms.TextBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents RxaoiEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxaoiCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxaoiEsf As System.Windows.Forms.TextBox
+    Friend WithEvents RxaodEje As System.Windows.Forms.TextBox
+    Friend WithEvents RxaodCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxaodEsf As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents BtnRegistrar As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Calendario As System.Windows.Forms.MonthCalendar
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtProxima As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents OptDoce As System.Windows.Forms.RadioButton
+    Friend WithEvents OptNueve As System.Windows.Forms.RadioButton
+    Friend WithEvents OptSeis As System.Windows.Forms.RadioButton
+    Friend WithEvents OptTres As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents OptImgno As System.Windows.Forms.RadioButton
+    Friend WithEvents OptImgsi As System.Windows.Forms.RadioButton
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents TxtTrata As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMotil As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents TxtOftal As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents TxtObser As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TxtPpc As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TxtExamen As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents TxtKtmrdi3i As System.Windows.Forms.TextBox
+End Class

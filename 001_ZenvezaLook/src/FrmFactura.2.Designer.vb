@@ -1,0 +1,65 @@
+Partial Class FrmFactura
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents LblEmployer As Label
+    Friend WithEvents TxtPass As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents lblFecha As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TxtFacturar As TextBox
+    Friend WithEvents LblCabFactura As Label
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents BtnOrden As Button
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents TxtOrden As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents BtnPaciente As Button
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents TxtPaciente As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtDtotal As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TxtDabo As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents PictureBox6 As PictureBox
+    Friend WithEvents TxtDodt As TextBox
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents PictureBox8 As PictureBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents DtgvDetalle As DataGridView
+    Friend WithEvents Label6 As Label
+    Friend WithEvents TxtAusr As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TxtAfecha As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents txtAodt As TextBox
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents DtgvLista As DataGridView
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TxtNombres As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents PictureBox10 As PictureBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents PictureBox11 As PictureBox
+    Friend WithEvents TxtRuc As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents PictureBox12 As PictureBox
+    Friend WithEvents TxtTelef As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents PictureBox13 As PictureBox
+    Friend WithEvents TxtFecha As TextBox
+    Friend WithEvents BtnSalir As Button
+    Friend WithEvents BtnVenta As Button
+    Friend WithEvents TxtVenta As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents PictureBox14 As PictureBox
+    Friend WithEvents TxtDire As TextBox
+    Friend WithEvents lblCondi As Label
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmOrdenCcaja
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LblFecha As System.Windows.Forms.Label
+    Friend WithEvents LblNumorden As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblEmployer As System.Windows.Forms.Label
+    Friend WithEvents TxtPass As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtLote As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox33 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents OptDifiere As System.Windows.Forms.CheckBox
+    Friend WithEvents OptCorriente As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtBancos As System.Windows.Forms.TextBox
+    Friend WithEvents BtnPagos As System.Windows.Forms.Button
+    Friend WithEvents TxtPagos As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox32 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox27 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtDifiere As System.Windows.Forms.TextBox
+    Friend WithEvents OptData As System.Windows.Forms.RadioButton
+    Friend WithEvents OptMedia As System.Windows.Forms.RadioButton
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtVoucher As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox25 As System.Windows.Forms.PictureBox
+    Friend WithEvents TxtNcheque As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents ChkTarDeb As System.Windows.Forms.RadioButton
+    Friend WithEvents ChkEfectivo As System.Windows.Forms.RadioButton
+    Friend WithEvents ChkTarCred As System.Windows.Forms.RadioButton
+    Friend WithEvents CmbTransfer As System.Windows.Forms.ComboBox
+    Friend WithEvents ChkCheque As System.Windows.Forms.RadioButton
+    Friend WithEvents PictureBox36 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnElimTransfer As System.Windows.Forms.Button
+    Friend WithEvents TxtTransfer As System.Windows.Forms.TextBox
+    Friend WithEvents BtnElimefec As System.Windows.Forms.Button
+    Friend WithEvents BtnElimtardeb As System.Windows.Forms.Button
+    Friend WithEvents BtnElimTarcred As System.Windows.Forms.Button
+    Friend WithEvents BtnElimche As System.Windows.Forms.Button
+    Friend WithEvents LblNches As System.Windows.Forms.Label
+    Friend WithEvents PictureBox31 As Windows.Forms.PictureBox
+    Friend WithEvents PictureBox30 As Windows.Forms.PictureBox
+    Friend WithEvents PictureBox29 As Windows.Forms.PictureBox
+End Class

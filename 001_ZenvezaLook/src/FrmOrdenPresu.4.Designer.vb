@@ -1,0 +1,55 @@
+Partial Class FrmOrdenPresu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents RxfodEsf As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodCyl As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents RxfodEje As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents RxfAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents RxfoiEsf As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents RxfoiCyl As System.Windows.Forms.TextBox
+    Friend WithEvents RxfoiEje As System.Windows.Forms.TextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnDiame As System.Windows.Forms.Button
+    Friend WithEvents CmbDiame As System.Windows.Forms.ComboBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents TxtoiAlt As System.Windows.Forms.TextBox
+    Friend WithEvents TxtObserva As System.Windows.Forms.TextBox
+    Friend WithEvents TxtodAlt As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents CmbAltu As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbAltus As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents BtnAltura As System.Windows.Forms.Button
+    Friend WithEvents CmbAdicion2 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents BtnNombre As Button
+    Friend WithEvents Label5 As Label
+    Friend WithEvents CmbNombre As ComboBox
+    Friend WithEvents BtnMarca As Button
+    Friend WithEvents BtnAdicion As Button
+    Friend WithEvents Label6 As Label
+    Friend WithEvents CmbMarca As ComboBox
+    Friend WithEvents BtnIndice As Button
+    Friend WithEvents CmbAdicion As ComboBox
+    Friend WithEvents CmbIndice As ComboBox
+    Friend WithEvents BtnProve As Button
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents CmbProve As ComboBox
+    Friend WithEvents BtnClase As Button
+    Friend WithEvents BtnTipo As Button
+    Friend WithEvents CmbClase As ComboBox
+    Friend WithEvents CmbTipo As ComboBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents CmbCon As ComboBox
+End Class

@@ -1,0 +1,67 @@
+Partial Class FrmOrdenTrabajo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnCambi As Button
+    Friend WithEvents TxtTotacambi As TextBox
+    Friend WithEvents TxtDestocambi As TextBox
+    Friend WithEvents TxtPreucambi As TextBox
+    Friend WithEvents TxtCodecambi As TextBox
+    Friend WithEvents TxtPreuor As TextBox
+    Friend WithEvents TxtPremeno As TextBox
+    Friend WithEvents TxtCangrilla As TextBox
+    Friend WithEvents OptVca As CheckBox
+    Friend WithEvents OptVla As CheckBox
+    Friend WithEvents OptMla As CheckBox
+    Friend WithEvents TxtLenrecizqc As TextBox
+    Friend WithEvents TxtLenrecderc As TextBox
+    Friend WithEvents OptRepa As RadioButton
+    Friend WithEvents OptExam As RadioButton
+    Friend WithEvents TxtFechaexa As TextBox
+    Friend WithEvents Label72 As Label
+    Friend WithEvents TxtHistoria As TextBox
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents TxtLender As TextBox
+    Friend WithEvents TxtLenIzq As TextBox
+    Friend WithEvents LblPrecio As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents GroupBox16 As GroupBox
+    Friend WithEvents TxtLCoime2 As TextBox
+    Friend WithEvents Label76 As Label
+    Friend WithEvents TxtLCoimh2 As TextBox
+    Friend WithEvents TxtLCoimg2 As TextBox
+    Friend WithEvents TxtLCoimf2 As TextBox
+    Friend WithEvents TxtLCoimd2 As TextBox
+    Friend WithEvents TxtLCoimc2 As TextBox
+    Friend WithEvents TxtLCoimb2 As TextBox
+    Friend WithEvents TxtLCoima2 As TextBox
+    Friend WithEvents TxtLCodme2 As TextBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents TxtLCodmh2 As TextBox
+    Friend WithEvents TxtLCodmg2 As TextBox
+    Friend WithEvents TxtLCodmf2 As TextBox
+    Friend WithEvents TxtLCodmd2 As TextBox
+    Friend WithEvents TxtLCodmc2 As TextBox
+    Friend WithEvents TxtLCodmb2 As TextBox
+    Friend WithEvents TxtLCodma2 As TextBox
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label79 As Label
+    Friend WithEvents TxtNtrans As TextBox
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label107 As Label
+    Friend WithEvents TxtInterce As TextBox
+    Friend WithEvents Label108 As Label
+    Friend WithEvents Label109 As Label
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmOrdenTrabajo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents OptVenta As RadioButton
+    Friend WithEvents OptCredito As RadioButton
+    Friend WithEvents OptOrden As RadioButton
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents LblEmployer As Label
+    Friend WithEvents TxtPass As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents tablero As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents grpRxFi As GroupBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents RxfoiAv As TextBox
+    Friend WithEvents RxfodAv As TextBox
+    Friend WithEvents RxfAdd As TextBox
+    Friend WithEvents RxfAlt As TextBox
+    Friend WithEvents RxfDp As TextBox
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents RxfoiEje As TextBox
+    Friend WithEvents RxfoiCyl As TextBox
+    Friend WithEvents RxfoiEsf As TextBox
+    Friend WithEvents RxfodEje As TextBox
+    Friend WithEvents RxfodCyl As TextBox
+    Friend WithEvents RxfodEsf As TextBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents DtpOptica As DateTimePicker
+    Friend WithEvents PictureBox15 As PictureBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents BtnOptica As Button
+    Friend WithEvents PictureBox14 As PictureBox
+    Friend WithEvents TxtOptica As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents CmbEmprevin As ComboBox
+    Friend WithEvents BtnVinculo As Button
+    Friend WithEvents ChkVinculo As CheckBox
+    Friend WithEvents TxtNomvinc As TextBox
+    Friend WithEvents TxtProfe As TextBox
+    Friend WithEvents TxtOcupa As TextBox
+    Friend WithEvents TxtLutraba As TextBox
+End Class

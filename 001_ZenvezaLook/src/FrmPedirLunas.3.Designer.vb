@@ -1,0 +1,4 @@
+Partial Class FrmPedirLunas
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmProdLenMody
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CmbProA As ComboBox
+    Friend WithEvents CmbSubdise As ComboBox
+    Friend WithEvents CmbDise As ComboBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents DtgvTipos As DataGridView
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents TxtDiam As TextBox
+    Friend WithEvents TxtAltu As TextBox
+    Friend WithEvents TxtColorc As TextBox
+    Friend WithEvents TxtCondi As TextBox
+    Friend WithEvents TxtProve As TextBox
+    Friend WithEvents TxtMark As TextBox
+    Friend WithEvents TxtNombre As TextBox
+    Friend WithEvents TxtProtb As TextBox
+    Friend WithEvents TxtColorb As TextBox
+    Friend WithEvents TxtClase As TextBox
+    Friend WithEvents TxtSubdi As TextBox
+    Friend WithEvents TxtTipo As TextBox
+    Friend WithEvents TxtIndice As TextBox
+    Friend WithEvents TxtProta As TextBox
+    Friend WithEvents TxtColora As TextBox
+    Friend WithEvents TxtMater As TextBox
+    Friend WithEvents TxtDise As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents grpEsfera As GroupBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents TxtEsflmi As TextBox
+    Friend WithEvents TxtEsflma As TextBox
+End Class

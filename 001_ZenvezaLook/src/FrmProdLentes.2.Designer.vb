@@ -1,0 +1,53 @@
+Partial Class FrmProdLentes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents BtnSalir As Button
+    Friend WithEvents BtnAceptar As Button
+    Friend WithEvents PictureBox31 As PictureBox
+    Friend WithEvents TxtNombre As TextBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents PictureBox37 As PictureBox
+    Friend WithEvents TxtVenta As TextBox
+    Friend WithEvents TxtIndice As TextBox
+    Friend WithEvents TxtAltu As TextBox
+    Friend WithEvents Label44 As Label
+    Friend WithEvents PictureBox36 As PictureBox
+    Friend WithEvents TxtCode As TextBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents TxtColorA As TextBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents BtnDiseno As Button
+    Friend WithEvents CmbDiseno As ComboBox
+    Friend WithEvents BtnMaterial As Button
+    Friend WithEvents CmbMaterial As ComboBox
+    Friend WithEvents PictureBox29 As PictureBox
+    Friend WithEvents txtMaterial As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents PictureBox25 As PictureBox
+    Friend WithEvents TxtDiseno As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents LblTitulo As Label
+    Friend WithEvents TxtMini As TextBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents TxtDias As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents grpAdd As GroupBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TxtAddlmi As TextBox
+    Friend WithEvents TxtAddlma As TextBox
+    Friend WithEvents grpEsfCyl As GroupBox
+    Friend WithEvents TxtCylmi As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents TxtCylma As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TxtEscylmi As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents TxtEscylma As TextBox
+    Friend WithEvents grpEsfera As GroupBox
+    Friend WithEvents Label3 As Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmProdLentes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TxtEsflmi As TextBox
+    Friend WithEvents TxtEsflma As TextBox
+    Friend WithEvents grpAltu As GroupBox
+    Friend WithEvents grpIndice As GroupBox
+    Friend WithEvents grpCostos As GroupBox
+    Friend WithEvents grpTalla As GroupBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TxtTlmi As TextBox
+    Friend WithEvents TxtTlma As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents grpPrisma As GroupBox
+    Friend WithEvents TxtPrisma As TextBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents CmbIndice As ComboBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents CmbProve As ComboBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents BtnTipo As Button
+    Friend WithEvents CmbTipo As ComboBox
+    Friend WithEvents TxtTipo As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents BtnSubdise As Button
+    Friend WithEvents CmbSubdise As ComboBox
+    Friend WithEvents TxtSubdise As TextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents CmbProtexB As ComboBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents BtnProtexA As Button
+    Friend WithEvents CmbProtexA As ComboBox
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents TxtProtexA As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents BtnColorC As Button
+    Friend WithEvents CmbColorC As ComboBox
+    Friend WithEvents TxtColorC As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents BtnColorB As Button
+    Friend WithEvents CmbColorB As ComboBox
+    Friend WithEvents TxtColorB As TextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents BtnColorA As Button
+    Friend WithEvents CmbColorA As ComboBox
+    Friend WithEvents TxtDiame As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents BtnMarcaA As Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmOrdenPresu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ftextdiame As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextaltus As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextaltu As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextcondi As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextmarca As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextnombre As System.Windows.Forms.TextBox
+    Friend WithEvents Ftexttipo As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextcolorc As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextclase As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextcolorb As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextprotb As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextprove As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextindice As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextsubdise As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextdise As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextmater As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextcolora As System.Windows.Forms.TextBox
+    Friend WithEvents Ftextprota As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBuscar As System.Windows.Forms.TextBox
+    Friend WithEvents LblLentes As System.Windows.Forms.Label
+    Friend WithEvents TxtSalir As System.Windows.Forms.TextBox
+    Friend WithEvents BtnSalir As System.Windows.Forms.Button
+    Friend WithEvents TxtUsrp As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents grpOjoDer As System.Windows.Forms.GroupBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents RxfoiValp As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAdiizq As System.Windows.Forms.TextBox
+    Friend WithEvents TxtProt2izq As System.Windows.Forms.TextBox
+    Friend WithEvents TxtProt1izq As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAdider As System.Windows.Forms.TextBox
+    Friend WithEvents RxfodValp As System.Windows.Forms.TextBox
+    Friend WithEvents TxtProt2der As System.Windows.Forms.TextBox
+    Friend WithEvents TxtProt1der As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents grpVisLejosDer As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnNolenizq As System.Windows.Forms.Button
+    Friend WithEvents BtnLenteDer As System.Windows.Forms.Button
+    Friend WithEvents BtnSelIzq As System.Windows.Forms.Button
+    Friend WithEvents BtnLenteIzq As System.Windows.Forms.Button
+    Friend WithEvents BtnSelDer As System.Windows.Forms.Button
+    Friend WithEvents BtnNolender As System.Windows.Forms.Button
+    Friend WithEvents TxtLenIzqN As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLenderN As System.Windows.Forms.TextBox
+    Friend WithEvents RxfAdd As System.Windows.Forms.TextBox
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,8 @@
+using System.Windows;
+
+namespace HelpMe
+{
+    public partial class App : Application
+    {
+    }
+}

@@ -1,0 +1,10 @@
+using System.Windows;
+using System.Windows.Controls;
+using JalviRen;
+
+namespace Autorize
+{
+    public class App : Application
+    {
+    }
+}
