@@ -1,0 +1,21 @@
+#!/usr/bin/env bash
+# Installs what a clean machine lacks, builds the solution and runs every test project under Mono.
+set -euo pipefail
+cd "$(dirname "$0")"
+
+need=()
+command -v mono >/dev/null || need+=(mono-devel)
+command -v xvfb-run >/dev/null || need+=(xvfb xauth)
+command -v locale-gen >/dev/null || need+=(locales)
+if [ ${#need[@]} -gt 0 ]; then
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null
+fi
+for l in es_EC es_ES; do
+  grep -q "^$l.UTF-8" /etc/locale.gen 2>/dev/null || echo "$l.UTF-8 UTF-8" >> /etc/locale.gen
+done
+locale -a 2>/dev/null | grep -qi '^es_EC.utf8' && locale -a | grep -qi '^es_ES.utf8' || locale-gen >/dev/null
+
+export MONO_IOMAP=all
+dotnet build EnterpriseApplications.sln -nologo -v q
+xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo
