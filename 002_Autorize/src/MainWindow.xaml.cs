@@ -642,7 +642,7 @@ namespace Autorize
                             this.Opacity = 0.2;
                             JalviRen.GB.MsgError = "¿SEGURO QUE DESEA ELIMINAR LA FICHA?";
                             JalviRen.GB.MsgError2 = "Se borrarán todos los datos de la ficha seleccionada";
-                            Autorice.Msg load = new Autorice.Msg();
+                            WebUsuario.Msg load = new WebUsuario.Msg();
                             load.ShowDialog();
                             this.Opacity = 1;
                             if (JalviRen.GB.MsgAnswer == 1)

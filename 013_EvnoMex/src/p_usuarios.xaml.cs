@@ -8,7 +8,7 @@ using JalviRen;
 using EvnoMex.Windows;
 
 using WelraNex;
-using NSNData;
+using WebUsuario;
 using NSGUTIL;
 
 namespace EvnoMex
@@ -229,7 +229,7 @@ namespace EvnoMex
 
             //encode
             string cl = clClave.Password.Trim();
-            var cl_encode = GBbas.ConvertToPassword(cl,true);  
+            var cl_encode = GBbas.PasstoPass(cl);  
             //Campos
             fichero.Fields["usuario"] = clUsuario.Text.Trim();
             fichero.Fields["clave"] = cl_encode;
@@ -443,7 +443,7 @@ namespace EvnoMex
                 }
 
                 string clave = Strings.Trim(fichero.Fields["clave"]);
-                var claveDecode = GBbas.ConvertToPassword(clave, false);
+                var claveDecode = GBbas.PassToText(clave);
                   clClave.Password = claveDecode;
 
             }//fin de if Records
@@ -656,7 +656,7 @@ namespace EvnoMex
                     Visualiza usuarios =  new Visualiza();
                     usuarios.WindowStartupLocation = WindowStartupLocation.CenterScreen;
                     usuarios.ShowDialog();
-                    clUsuario.Text = JalviRen.GBpr.resultVisualiza;
+                    clUsuario.Text = JalviRen.GBPR.ResultVisualiza;
                     string usuario = clUsuario.Text;
                     Consultar(usuario);
 

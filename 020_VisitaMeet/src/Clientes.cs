@@ -7,6 +7,7 @@ using WelraNex;
 using NSGUTIL;
 using JalviRen;
 using Microsoft.VisualBasic;
+using WebUsuario;
 
 namespace VisitaMeet
 {
@@ -70,11 +71,11 @@ namespace VisitaMeet
             string st = "";
             while (!miFic.Eof)
             {
-                if (Strings.InStr(st, Strings.Trim(miFic.Fields("codigo pais iso2")) + ".") <= 0)
+                if (Strings.InStr(st, Strings.Trim(miFic.Fields["codigo pais iso2"]) + ".") <= 0)
                 {
                     countesp = countesp + 1;
-                    resp[countesp, 0] = miFic.Fields("codigo pais iso2").Trim();
-                    resp[countesp, 1] = miFic.Fields("pais").Trim();
+                    resp[countesp, 0] = miFic.Fields["codigo pais iso2"].Trim();
+                    resp[countesp, 1] = miFic.Fields["pais"].Trim();
                     st = st + Strings.Trim(resp[countesp, 0]) + ".";
                 }
                 miFic.MoveNext();
@@ -101,7 +102,7 @@ namespace VisitaMeet
             miFic.Filter("codigo pais iso2 = " + resul);
             if (miFic.RecordCount > 0)
             {
-                clPais.Text = Strings.Trim(miFic.Fields("pais"));
+                clPais.Text = Strings.Trim(miFic.Fields["pais"]);
             }
             miFic.CloseDB();
         }
@@ -125,11 +126,11 @@ namespace VisitaMeet
             string st = "";
             while (!miFic.Eof)
             {
-                if (Strings.InStr(st, Strings.Trim(miFic.Fields("codigo provincia")) + ".") <= 0)
+                if (Strings.InStr(st, Strings.Trim(miFic.Fields["codigo provincia"]) + ".") <= 0)
                 {
                     countesp = countesp + 1;
-                    resp[countesp, 0] = miFic.Fields("codigo provincia").Trim();
-                    resp[countesp, 1] = miFic.Fields("provincia").Trim();
+                    resp[countesp, 0] = miFic.Fields["codigo provincia"].Trim();
+                    resp[countesp, 1] = miFic.Fields["provincia"].Trim();
                     st = st + Strings.Trim(resp[countesp, 0]) + ".";
                 }
                 miFic.MoveNext();
@@ -148,10 +149,10 @@ namespace VisitaMeet
                 miFic.Filter("codigo provincia = " + resul);
                 if (miFic.RecordCount > 0)
                 {
-                    clCodPai.Text = Strings.Trim(miFic.Fields("codigo pais iso2"));
-                    clCodPro.Text = Strings.Trim(miFic.Fields("codigo provincia"));
-                    clProvincia.Text = Strings.Trim(miFic.Fields("provincia"));
-                    clPais.Text = Strings.Trim(miFic.Fields("pais"));
+                    clCodPai.Text = Strings.Trim(miFic.Fields["codigo pais iso2"]);
+                    clCodPro.Text = Strings.Trim(miFic.Fields["codigo provincia"]);
+                    clProvincia.Text = Strings.Trim(miFic.Fields["provincia"]);
+                    clPais.Text = Strings.Trim(miFic.Fields["pais"]);
                 }
             }
             miFic.CloseDB();
@@ -192,9 +193,9 @@ namespace VisitaMeet
             while (!miFic.Eof)
             {
                 countesp = countesp + 1;
-                resp[countesp, 0] = Strings.Trim(miFic.Fields("codigo provincia")) + "." + Strings.Trim(miFic.Fields("codigo municipio"));
-                resp[countesp, 1] = Strings.Trim(miFic.Fields("provincia"));
-                resp[countesp, 2] = Strings.Trim(miFic.Fields("municipio"));
+                resp[countesp, 0] = Strings.Trim(miFic.Fields["codigo provincia"]) + "." + Strings.Trim(miFic.Fields["codigo municipio"]);
+                resp[countesp, 1] = Strings.Trim(miFic.Fields["provincia"]);
+                resp[countesp, 2] = Strings.Trim(miFic.Fields["municipio"]);
 
                 miFic.MoveNext();
             }
@@ -221,15 +222,142 @@ namespace VisitaMeet
                 miFic.Filter("codigo pais iso2='ES' and codigo provincia = " + av[0] + " and codigo municipio = " + av[1]);
                 if (miFic.RecordCount > 0)
                 {
-                    clPais.Text = Strings.Trim(miFic.Fields("pais"));
-                    clPoblacion.Text = Strings.Trim(miFic.Fields("municipio"));
-                    clProvincia.Text = Strings.Trim(miFic.Fields("provincia"));
+                    clPais.Text = Strings.Trim(miFic.Fields["pais"]);
+                    clPoblacion.Text = Strings.Trim(miFic.Fields["municipio"]);
+                    clProvincia.Text = Strings.Trim(miFic.Fields["provincia"]);
                 }
 
 
             }
             miFic.CloseDB();
         }
+        /// <summary>
+        /// The client record lives in the company accounts file ges10, keyed by "codigo".
+        /// </summary>
+        private string FicheroClientes()
+        {
+            return JalviRen.GB.Direc + "\\ges10" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
+        }
+
+        private void LeerCliente()
+        {
+            NSFile miFic = new NSFile();
+            miFic.OpenFile(FicheroClientes(), JalviRen.GB.Direc);
+            miFic.Filter("codigo = " + clCodigo.Text.Trim());
+            if (miFic.RecordCount > 0)
+            {
+                clNombre.Text = Strings.Trim(miFic.Fields["nombre"]);
+                clNif.Text = Strings.Trim(miFic.Fields["nif"]);
+                clAgente.Text = Strings.Trim(miFic.Fields["agente"]);
+                clZona.Text = Strings.Trim(miFic.Fields["zona"]);
+                clDireccion.Text = Strings.Trim(miFic.Fields["direccion"]);
+                clPoblacion.Text = Strings.Trim(miFic.Fields["poblacion"]);
+                clProvincia.Text = Strings.Trim(miFic.Fields["provincia"]);
+                clPais.Text = Strings.Trim(miFic.Fields["pais"]);
+                clCPostal.Text = Strings.Trim(miFic.Fields["c.postal"]);
+                clTelefonos.Text = Strings.Trim(miFic.Fields["telefonos"]);
+                clEmail.Text = Strings.Trim(miFic.Fields["email"]);
+                clObs.Text = Strings.Trim(miFic.Fields["observaciones"]);
+                clCodPai.Text = Strings.Trim(miFic.Fields["codigo pais"]);
+                clCodPro.Text = Strings.Trim(miFic.Fields["codigo provincia"]);
+                clCodPob.Text = Strings.Trim(miFic.Fields["codigo poblacion"]);
+            }
+            miFic.CloseDB();
+        }
+
+        private void GrabarCliente()
+        {
+            NSFile miFic = new NSFile();
+            miFic.OpenFile(FicheroClientes(), JalviRen.GB.Direc);
+            miFic.Filter("codigo = " + clCodigo.Text.Trim());
+            if (miFic.RecordCount > 0)
+            {
+                miFic.Edit();
+            }
+            else
+            {
+                miFic.AddNew();
+            }
+            miFic.Fields["codigo"] = clCodigo.Text.Trim();
+            miFic.Fields["nombre"] = clNombre.Text;
+            miFic.Fields["nif"] = clNif.Text;
+            miFic.Fields["agente"] = clAgente.Text;
+            miFic.Fields["zona"] = clZona.Text;
+            miFic.Fields["direccion"] = clDireccion.Text;
+            miFic.Fields["poblacion"] = clPoblacion.Text;
+            miFic.Fields["provincia"] = clProvincia.Text;
+            miFic.Fields["pais"] = clPais.Text;
+            miFic.Fields["c.postal"] = clCPostal.Text;
+            miFic.Fields["telefonos"] = clTelefonos.Text;
+            miFic.Fields["email"] = clEmail.Text;
+            miFic.Fields["observaciones"] = clObs.Text;
+            miFic.Fields["codigo pais"] = clCodPai.Text;
+            miFic.Fields["codigo provincia"] = clCodPro.Text;
+            miFic.Fields["codigo poblacion"] = clCodPob.Text;
+            miFic.Update();
+            miFic.CloseDB();
+        }
+
+        private void BorrarCliente()
+        {
+            NSFile miFic = new NSFile();
+            miFic.OpenFile(FicheroClientes(), JalviRen.GB.Direc);
+            miFic.Filter("codigo = " + clCodigo.Text.Trim());
+            if (miFic.RecordCount > 0)
+            {
+                miFic.Delete(-1);
+            }
+            miFic.CloseDB();
+        }
+
+        /// <summary>
+        /// Picker over the client accounts (codes 43...), sorted by name; loads the chosen one.
+        /// </summary>
+        private void VisuClientes()
+        {
+            NSFile miFic = new NSFile();
+            miFic.OpenFile(FicheroClientes(), JalviRen.GB.Direc);
+            miFic.Filter("codigo like 43*");
+            miFic.Sort("nombre");
+            miFic.MoveFirst();
+            string[,] resp = new string[miFic.RecordCount + 1, 2];
+            int countesp = 0;
+            while (!miFic.Eof)
+            {
+                countesp = countesp + 1;
+                resp[countesp, 0] = Strings.Trim(miFic.Fields["codigo"]);
+                resp[countesp, 1] = Strings.Trim(miFic.Fields["nombre"]);
+                miFic.MoveNext();
+            }
+            miFic.CloseDB();
+
+            NSGUTIL.Util util = new NSGUTIL.Util();
+            string salida = "";
+            System.Array matriz = resp;
+            string resul = util.WindowsMatrix(ref matriz, ref salida);
+            if (resul.Length > 0)
+            {
+                clCodigo.Text = resul;
+                LeerCliente();
+            }
+        }
+
+        /// <summary>
+        /// Picker over a concepts file (agentes.con, zona.con); returns the chosen code, or the
+        /// current one when nothing is chosen.
+        /// </summary>
+        private string VisuConceptos(string fichero, string actual)
+        {
+            NSGUTIL.Util util = new NSGUTIL.Util();
+            string descripcion = "";
+            string resul = util.OpenConceptos(JalviRen.GB.Direc + "\\" + fichero, actual, 2, false, ref descripcion, true, "", true, false);
+            if (string.IsNullOrEmpty(resul))
+            {
+                return actual;
+            }
+            return resul;
+        }
+
         /// <summary>
         /// Any exception while writing is swallowed. Callers get no sign that the code was not
         /// written.
@@ -321,6 +449,7 @@ namespace VisitaMeet
             switch (CurrentControl.Name.ToLower())
             {
                 case "clcodigo":
+                    LeerCliente();
                     break;
 
                 default:
@@ -471,7 +600,11 @@ namespace VisitaMeet
             {
                 case "botgrabar":
                     {
-
+                        if (clCodigo.Text.Trim().Length > 0)
+                        {
+                            GrabarCliente();
+                            LimpiarFichas();
+                        }
                         break;
                     }
                 case "botborrar":
@@ -492,10 +625,11 @@ namespace VisitaMeet
                                 Msg mmsg = new Msg();
                                 mmsg.ShowDialog();
                                 this.Opacity = 1;
-                                // An answer of 1 confirms. Confirming only clears the fields on
-                                // screen.
+                                // An answer of 1 confirms: the record is deleted and the fields
+                                // cleared.
                                 if (GB.MsgAnswer == 1)
                                 {
+                                    BorrarCliente();
                                     LimpiarFichas();
                                 }
                             }
@@ -520,7 +654,17 @@ namespace VisitaMeet
                     }
                 case "botbuscarcodigo":
                     {
-
+                        VisuClientes();
+                        break;
+                    }
+                case "botagente":
+                    {
+                        clAgente.Text = VisuConceptos("agentes.con", clAgente.Text);
+                        break;
+                    }
+                case "botzona":
+                    {
+                        clZona.Text = VisuConceptos("zona.con", clZona.Text);
                         break;
                     }
                 case "botcodpai":

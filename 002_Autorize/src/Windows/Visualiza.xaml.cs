@@ -32,7 +32,7 @@ namespace Autorize.Windows
             mtable.Columns.Add("nif");
             mtable.Columns.Add("telefonos");
             mtable.Columns.Add("observaciones");
-            NSFile minstapi = (NSFile)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("242E2B4E-1A41-4DE1-9809-E37D9B444E08")));
+            NSFile minstapi = new NSFile();
             NSFile mapi = minstapi;
             string mfichero = JalviRen.GB.Direc + "\\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             string mdirectorio = JalviRen.GB.Direc;

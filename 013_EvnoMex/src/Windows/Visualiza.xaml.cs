@@ -21,7 +21,7 @@ namespace EvnoMex.Windows
         {
             // Cleared on every load so that closing with Escape or with no row selected leaves an
             // empty result, meaning no user was chosen.
-            JalviRen.GBpr.resultVisualiza = "";
+            JalviRen.GBPR.ResultVisualiza = "";
             Clgrid.ItemsSource = null;
             DataGrid lgrid = new DataGrid();
             System.Data.DataTable Datos = new System.Data.DataTable();
@@ -49,7 +49,7 @@ namespace EvnoMex.Windows
             {
                 // Only the first selected row is used; the grid allows a single selection, and
                 // with none selected the result stays empty.
-                JalviRen.GBpr.resultVisualiza = fila.Row["usuario"].ToString();
+                JalviRen.GBPR.ResultVisualiza = fila.Row["usuario"].ToString();
                 break;
             }
  

@@ -103,9 +103,9 @@ namespace PubliWeb {
         
         public string namempb = "";
         
-        public WelraNex.NSFile webAR = (WelraNex.NSFile)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("242E2B4E-1A41-4DE1-9809-E37D9B444E08")));
+        public WelraNex.NSFile webAR = new WelraNex.NSFile();
         
-        public WelraNex.NSFile ArtiC = (WelraNex.NSFile)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("242E2B4E-1A41-4DE1-9809-E37D9B444E08")));
+        public WelraNex.NSFile ArtiC = new WelraNex.NSFile();
         
         private static string direc1 = "";
         
@@ -116,7 +116,7 @@ namespace PubliWeb {
         public static string comun = "";
         
         public void LeerEmpresa() {
-            NSGUTIL.Util util = (NSGUTIL.Util)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("4CFE81FB-3862-48A4-9B91-269208247499")));
+            NSGUTIL.Util util = new NSGUTIL.Util();
             short opcion = 0;
             util.LocalizaEMpresa(ref opcion, ref direc1, ref direx, ref comun, ref namem1);
             global::RepartosNet.GB.Direc = direc1;

@@ -14,10 +14,10 @@ namespace RegistroAPP;
 /// </summary>
 public partial class MainWindow {
 
-    private readonly string DbHost = "licencias-db.example";
-    private readonly string DbName = "ldroid";
-    private readonly string DbUser = "DB_USER";
-    private readonly string DbPass = "DB_PASSWORD";
+    private readonly string DbHost = Properties.Settings.Default.DbHost;
+    private readonly string DbName = Properties.Settings.Default.DbName;
+    private readonly string DbUser = Properties.Settings.Default.DbUser;
+    private readonly string DbPass = Properties.Settings.Default.DbPass;
     
     private string CodigoCliente = "";
     private string Direc = "";

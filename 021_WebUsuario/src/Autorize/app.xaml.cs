@@ -4,7 +4,7 @@ using JalviRen;
 
 namespace Autorize
 {
-    public class App : Application
+    public partial class App : Application
     {
     }
 }

@@ -1,0 +1,8 @@
+using System.Windows;
+
+namespace EvnoMex
+{
+    public partial class App : Application
+    {
+    }
+}

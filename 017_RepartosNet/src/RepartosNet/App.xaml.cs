@@ -1,0 +1,6 @@
+using System.Windows;
+
+namespace PubliWeb {
+    public partial class App : Application {
+    }
+}

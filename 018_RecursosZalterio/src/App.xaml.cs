@@ -1,0 +1,6 @@
+using System.Windows;
+
+namespace RecursosZalterio {
+    public partial class App : Application {
+    }
+}

@@ -1,0 +1,11 @@
+using System;
+using System.Windows.Controls;
+
+namespace RecursosZalterio.Pages {
+    public partial class Inicio : Page {
+        public Inicio() {
+            InitializeComponent();
+            LblEquipo.Text = "Equipo: " + Environment.MachineName;
+        }
+    }
+}

@@ -1,0 +1,6 @@
+using System.Windows;
+
+namespace RegistroAPP;
+
+public partial class App : Application {
+}

@@ -1,0 +1,8 @@
+using System.Windows;
+
+namespace VisitaMeet
+{
+    public partial class App : Application
+    {
+    }
+}
