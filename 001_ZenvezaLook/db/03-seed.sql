@@ -1,0 +1,58 @@
+-- Rows a first start of 001 needs: the settings row, the company, one administrator, and the one-row tables the forms
+-- read without checking (printer name, reminder texts).
+SET search_path = dbo, public;
+SET client_min_messages = warning;
+
+INSERT INTO dbo.tbdsCadenas DEFAULT VALUES;     -- VAT 15 %, series 001-001, counters at their first values
+INSERT INTO dbo.tbdsCadeDocum (xprinter) VALUES ('-');
+INSERT INTO dbo.tbdsMensajesPer (msjcontrol, msjcumples)
+VALUES ('Le recordamos que tiene pendiente su control visual.', '¡Feliz cumpleaños! Le desea su óptica.');
+
+INSERT INTO dbo.tbdsCompany (empname, emppropi, empruc, empdig8, empdire, empmail, empkey, empcity, emptela, emptelc,
+                             mltchief, mltprise, mltdire, mltfono, empslogan, emptitulo)
+VALUES ('NUEVA MIRADA', 'ADMINISTRADOR DEL SISTEMA', '1600000001001', '-', 'PUYO', 'optica@localhost', '-', 'PUYO', '-', '-',
+        '<p>ADMINISTRADOR DEL SISTEMA</p><p>Gerente General</p>', '<p>NUEVA MIRADA - PUYO</p><br>', '<p>PUYO</p>', '<p>Telf.:- / -</p>',
+        '-', 'ÓPTICA');
+
+-- The administrator: user code ADMIN, key admin2024, stored as 001's Encriptar (mdlRutinas) gives it: 757F4F405E050E7778.
+INSERT INTO dbo.tbdsEmpleados (trbapel, trbnom, trbced, trbusr, trbalis, trbfecna, trbcivil, trbgen, trbdom, trbciu, trbmail, trbconyu,
+                               trbfonoa, trbfonob, trbfoto, trbemer, trbpare, trbfonoea, trbfonoeb)
+VALUES ('DEL SISTEMA', 'ADMINISTRADOR', '1600000001', 'ADMIN', 'ADMINISTRADOR', DATE '1990-01-01', 'Soltero(a)', 'Masculino', 'PUYO',
+        'PUYO', '-', '-', '-', '-', '1600000001.jpg', '-', '-', '-', '-');
+INSERT INTO dbo.tbdsEmpresa (empced, empcrg, empcoel, empctt, empsue, empdcua, empdter, empfon, empcmp, emplog)
+VALUES ('1600000001', 'Administrador', 1, 'Tiempo Completo', 0, 'NO', 'NO', 'NO', 0, 'ADMIN');
+UPDATE dbo.tbdsCadenas SET xfelec = 2;
+INSERT INTO dbo.tbdsUsuarios (usremp, usrswt, usraut) VALUES ('ADMIN', '757F4F405E050E7778', 0);
+
+-- Lists no form fills: mail domains (FrmPacientes; "otros" opens a free-text box), banks (payments by transfer, card, cheque)
+-- and cities with region, province and phone area code (city search, patient/supplier/company forms, mdlRutinas.Telefono).
+INSERT INTO dbo.tbdsMails (domi) VALUES ('@gmail.com'), ('@hotmail.com'), ('@outlook.com'), ('@yahoo.com'), ('otros');
+INSERT INTO dbo.tbdsFinanprise (empbco) VALUES ('BANCO PICHINCHA'), ('BANCO DEL PACIFICO'), ('BANCO GUAYAQUIL'), ('PRODUBANCO');
+INSERT INTO dbo.tbdsFinancieras (bconom) VALUES ('BANCO PICHINCHA'), ('BANCO DEL PACIFICO'), ('BANCO GUAYAQUIL'), ('PRODUBANCO'),
+    ('BANCO INTERNACIONAL'), ('BANCO BOLIVARIANO');
+INSERT INTO dbo.tbdsPais (ecucod, ecureg, ecupro, ecuciu) VALUES
+    ('02', 'SIERRA', 'PICHINCHA', 'QUITO'),
+    ('04', 'COSTA', 'GUAYAS', 'GUAYAQUIL'),
+    ('07', 'SIERRA', 'AZUAY', 'CUENCA'),
+    ('03', 'SIERRA', 'TUNGURAHUA', 'AMBATO'),
+    ('03', 'SIERRA', 'CHIMBORAZO', 'RIOBAMBA'),
+    ('03', 'SIERRA', 'COTOPAXI', 'LATACUNGA'),
+    ('03', 'SIERRA', 'BOLIVAR', 'GUARANDA'),
+    ('06', 'SIERRA', 'IMBABURA', 'IBARRA'),
+    ('06', 'SIERRA', 'CARCHI', 'TULCAN'),
+    ('07', 'SIERRA', 'CAÑAR', 'AZOGUES'),
+    ('07', 'SIERRA', 'LOJA', 'LOJA'),
+    ('03', 'ORIENTE', 'PASTAZA', 'PUYO'),
+    ('06', 'ORIENTE', 'NAPO', 'TENA'),
+    ('06', 'ORIENTE', 'ORELLANA', 'FRANCISCO DE ORELLANA'),
+    ('06', 'ORIENTE', 'SUCUMBIOS', 'NUEVA LOJA'),
+    ('07', 'ORIENTE', 'MORONA SANTIAGO', 'MACAS'),
+    ('07', 'ORIENTE', 'ZAMORA CHINCHIPE', 'ZAMORA'),
+    ('06', 'COSTA', 'ESMERALDAS', 'ESMERALDAS'),
+    ('05', 'COSTA', 'MANABI', 'PORTOVIEJO'),
+    ('05', 'COSTA', 'MANABI', 'MANTA'),
+    ('05', 'COSTA', 'LOS RIOS', 'BABAHOYO'),
+    ('07', 'COSTA', 'EL ORO', 'MACHALA'),
+    ('04', 'COSTA', 'SANTA ELENA', 'SANTA ELENA'),
+    ('02', 'COSTA', 'SANTO DOMINGO DE LOS TSACHILAS', 'SANTO DOMINGO'),
+    ('05', 'INSULAR', 'GALAPAGOS', 'PUERTO BAQUERIZO MORENO');
