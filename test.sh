@@ -18,4 +18,4 @@ locale -a 2>/dev/null | grep -qi '^es_EC.utf8' && locale -a | grep -qi '^es_ES.u
 
 export MONO_IOMAP=all
 dotnet build EnterpriseApplications.sln -nologo -v q
-xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo
+xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1

@@ -141,7 +141,7 @@ Class MainWindow
     End Sub
 
     Private Function S_if_exe_is_open(namefile As String) As Boolean
-        Dim arrayProcess() As Process = Diagnostics.Process.GetProcessesByName(namefile)
+        Dim arrayProcess() As Process = Process.GetProcessesByName(namefile)
         If arrayProcess.Length > 0 Then
             Return True
         Else
@@ -222,7 +222,7 @@ Class MainWindow
         Dim Val_Path As String = Cl_carpeta.Text & "\ForceClose.bat"
         If File.Exists(Cl_carpeta.Text & "\ForceClose.bat") Then
             ' Waiting keeps the next step from starting until the batch file has finished.
-            Dim ProcessID As Integer = Shell(Val_Path, AppWinStyle.NormalFocus, True)
+            Dim ProcessID As Integer = Interaction.Shell(Val_Path, AppWinStyle.NormalFocus, True)
             AuditoriaSave("Ejecutando cierre... Procesando... (forceclose)")
         End If
 
@@ -234,7 +234,7 @@ Class MainWindow
             File.Delete(v_CarpetaDatos & "\tmp\autobackup.log")
         End If
         Dim CmdSave As String = v_CarpetaExe & "\segurnet.exe comun=" & EmptoSave & " folderor=" & v_CarpetaDatos & " folderdt=" & v_CarpetaDatos & "\tmp"
-        Dim ProcessID As Integer = Shell(CmdSave, AppWinStyle.NormalFocus, True)
+        Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         ' Shell waits for the backup to finish, and the log was deleted beforehand, so a log found
         ' now comes from this run and means failure.
         If File.Exists(v_CarpetaDatos & "\tmp\autobackup.log") Then
@@ -245,7 +245,7 @@ Class MainWindow
 
     Public Sub S_ejecutar_auditoria(Emptosave As String)
         Dim CmdSave As String = v_CarpetaExe & "\depurnet.exe comun=" & Emptosave & " folder=" & v_CarpetaDatos
-        Dim ProcessID As Integer = Shell(CmdSave, AppWinStyle.NormalFocus, True)
+        Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         If File.Exists(v_CarpetaDatos & "\autodepur.log") Then
             File.Delete(v_CarpetaDatos & "\autodepur.log")
             v_StopKillEvents = True
@@ -267,7 +267,7 @@ Class MainWindow
             If Val(ArrayRecalc(iii)) > 0 Then
                 Dim CmdSave As String = v_CarpetaExe & "\recalc.exe comun=" & EMptosave & " r/" & Trim(ArrayRecalc(iii)) & " folder=" & v_CarpetaDatos
                 AuditoriaSave("Recalculando .. Recalculando " & ArrayRecalc(iii))
-                Dim ProcessID As Integer = Shell(CmdSave, AppWinStyle.NormalFocus, True)
+                Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
                 ' The log is deleted once before the loop, so its presence after a run marks that
                 ' run as failed and stops the remaining codes.
                 If File.Exists(v_CarpetaDatos & "\autorecal.log") Then

@@ -149,7 +149,7 @@ Public Class PageEditEvent
                 'si escribe una referencia ya existente,borra el contenido del text
                 '//////////////////////////////////////////////////////////////////////////
 
-                If IsOkReference(sender.ToString) Then
+                If IsOkReference(sender.Text) Then
 
                     sender.text = ""
 

@@ -85,7 +85,7 @@ Public Class PageEditNotice
     Private Sub Text_LostFocus(sender As Object, e As RoutedEventArgs)
         Select Case LCase(sender.name)
             Case "textreference"
-                If DatosBasMovil.IsOkReference(sender.ToString) Then
+                If DatosBasMovil.IsOkReference(sender.Text) Then
                     sender.text = ""
                 End If
         End Select

@@ -88,7 +88,7 @@ Partial Public Class PageEditShop
     End Sub
     Private Sub Text_LostFocus(ByVal sender As Object, ByVal e As RoutedEventArgs)
         Select Case LCase(sender.name)
-            Case "textreference" : If DatosBasMovil.IsOkReference(sender.ToString) Then sender.text = ""
+            Case "textreference" : If DatosBasMovil.IsOkReference(sender.Text) Then sender.text = ""
         End Select
     End Sub
     Public Sub DesdeFechaText_keypress(ByVal sender As Object, ByVal e As KeyEventArgs)

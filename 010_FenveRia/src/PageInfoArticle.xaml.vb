@@ -153,6 +153,35 @@ Partial Public Class PageInfoArticle
         End Select
     End Function
 
+    ''' <summary>
+    ''' Adds the article picked in ArticleShortSearch (record NumberReg of the catalogue) to the
+    ''' list of the selected tab.
+    ''' </summary>
+    Public Sub SaveDatos()
+        Dim CodTyP As String = ""
+        Select Case TabControlArticles.SelectedIndex
+            Case 0
+                CodTyP = "TOP"
+            Case 1
+                CodTyP = "OUT"
+        End Select
+
+        Dim consultO As New WelraNex.NSFile
+        consultO.OpenFile(DatosBasmovil.Direc & "\artic" & DatosBasmovil.CoMun & ".nsd", DatosBasmovil.Direc)
+        consultO.Filter("")
+        consultO.BookMark = DatosBasmovil.NumberReg
+        Dim CodArt As String = Trim(consultO.KField(1, 0))
+        consultO.CloseDB()
+
+        Dim consult As New WelraNex.NSFile
+        consult.OpenFile(DatosBasmovil.NameOfMyTable, DatosBasmovil.Direc)
+        consult.AddNew()
+        consult.Fields("codigo articulo") = CodArt
+        consult.Fields("tipo codigo") = CodTyP
+        consult.Update()
+        consult.CloseDB()
+    End Sub
+
     Public Async Sub KillDatos()
         Dim CodTyP As String = ""
         Dim DtGrid As New DataGrid

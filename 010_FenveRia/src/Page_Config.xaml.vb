@@ -121,6 +121,11 @@ Public Class PageConfig
         GrabaConfig()
     End Sub
 
+    Private Sub Bot_Cancel(sender As Object, e As RoutedEventArgs) Handles ButtonCancelConfig.Click
+        ' Leaves the page without saving, back to the page shown before.
+        If Me.NavigationService.CanGoBack Then Me.NavigationService.GoBack()
+    End Sub
+
     Private Sub PageConfig_Initialized(sender As Object, e As EventArgs) Handles MyBase.Initialized
     End Sub
 

@@ -1,4 +1,5 @@
 using JalviRen;
+using WebUsuario;
 using Microsoft.VisualBasic;
 using WelraNex;
 using System;
@@ -432,7 +433,7 @@ namespace TorreVio.Pages
                 var semana = Convert.ToInt32(this.clSemana.Text);
                 if (semana > 0)
                 {
-                    var miFecha = GBpr.GetFechadeSemana(2022, semana);
+                    var miFecha = GBpr.GetFechadeSemana(calendarPVP.DisplayDate.Year, semana);
                     //Establecer fecha calendar:
                     calendarPVP.DisplayDateStart = new DateTime(yearOld, 1, 1);
                     calendarPVP.DisplayDateEnd = new DateTime(yearNew, 12, 31);

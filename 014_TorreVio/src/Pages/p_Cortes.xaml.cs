@@ -1,6 +1,6 @@
 using JalviRen;
+using WebUsuario;
 using LnKUtil12;
-using LogFileControl;
 using Microsoft.VisualBasic;
 using Microsoft.Win32;
 using System;
@@ -251,7 +251,7 @@ namespace TorreVio.Pages
             // EditCorte gets its input through these shared GBpr fields, so they must be set
             // before ShowDialog. The grower is taken from the text box, not from the selected row,
             // so in the general listing it may be empty or belong to another grower.
-            GBpr.codigoCliente = clCosechero.Text;
+            GBPR.CodigoCliente = clCosechero.Text;
             GBpr.NumerodeVale = numeroDeVale;
 
             var ventana = new Windows.EditCorte();
@@ -277,9 +277,9 @@ namespace TorreVio.Pages
             if (clCosechero.Text.Length > 0)
             {
                 string codigo;
-                // Rellena_Codigos pads the entered code to 10 characters. If it returns an empty
+                // SetCompletaCodigo pads the entered code to 10 characters. If it returns an empty
                 // code, the label and the grid are left unchanged.
-                codigo = JalviRen.GBbas.Rellena_Codigos(clCosechero.Text, "44", 10); // rellenamos 0 a la  izquierda para la busqueda
+                codigo = GBpr.SetCompletaCodigo(10, "44", clCosechero.Text); // rellenamos 0 a la  izquierda para la busqueda
                 if (!string.IsNullOrEmpty(codigo))
                 {
                     rutCosecheros.Filter("codigo = " + codigo); // filtramos la consulta
@@ -580,7 +580,7 @@ namespace TorreVio.Pages
 
                         // The result is read only after the modal dialog closes, and it replaces
                         // whatever was in the box.
-                        clCosechero.Text = GBpr.resultVisualiza;
+                        clCosechero.Text = GBPR.ResultVisualiza;
                         string nombreCosechero;
 
                         nombreCosechero = clCosechero.Text;

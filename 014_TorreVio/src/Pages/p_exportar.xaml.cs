@@ -3,6 +3,7 @@ using System.Data;
 using System.Linq;
 
 using System.IO;
+using WebUsuario;
 
 namespace TorreVio.Pages
 {

@@ -3,6 +3,7 @@ using System.Windows;
 using System.Windows.Controls;
 using System.Windows.Input;
 using JalviRen;
+using WebUsuario;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 

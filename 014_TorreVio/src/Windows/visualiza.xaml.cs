@@ -26,7 +26,7 @@ namespace TorreVio.Windows
 		/// </summary>
 		private void CargarDatos()
 		{
-			GBpr.resultVisualiza = "";
+			GBPR.ResultVisualiza = "";
 			Clgrid.ItemsSource = null;
 			var CGrid = new DataGrid();
 			var Datos = new DataTable();
@@ -57,7 +57,7 @@ namespace TorreVio.Windows
 		{
 			foreach(DataRowView R1 in Clgrid.SelectedItems)
 			{
-				GBpr.resultVisualiza=R1.Row["usuario"].ToString();
+				GBPR.ResultVisualiza=R1.Row["usuario"].ToString();
 
 				break;
 			}

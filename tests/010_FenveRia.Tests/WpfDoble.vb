@@ -1,0 +1,197 @@
+' Test double of the WPF and MahApps.Metro types that 010's modules and PageEditClient use (WPF
+' does not load under Mono), and of the part of PageEditClient that the XAML compiler generates:
+' its named controls and their Handles wiring. The Metro dialog notes each message and answers
+' with Respuesta.
+Imports System.Windows.Controls
+
+Namespace Global.System.Windows
+    Public Class RoutedEventArgs
+        Inherits EventArgs
+        Public Property Handled As Boolean
+        Public Property OriginalSource As Object
+    End Class
+
+    Public Delegate Sub RoutedEventHandler(sender As Object, e As RoutedEventArgs)
+
+    Public Class UIElement
+        Public Function MoveFocus(r As Input.TraversalRequest) As Boolean
+            Return True
+        End Function
+    End Class
+
+    Public Class FrameworkElement
+        Inherits UIElement
+        Public Property Name As String = ""
+        Public Property Opacity As Double = 1
+        Public Property IsEnabled As Boolean = True
+        Public Event Loaded As RoutedEventHandler
+        Public Event PreviewKeyDown As Input.KeyEventHandler
+
+        Public Function Focus() As Boolean
+            Return True
+        End Function
+
+        Public Sub Cargar()
+            RaiseEvent Loaded(Me, New RoutedEventArgs)
+        End Sub
+    End Class
+
+    Public Class Window
+        Inherits FrameworkElement
+        Public Shared Function GetWindow(o As Object) As Window
+            Return New MahApps.Metro.Controls.MetroWindow
+        End Function
+    End Class
+End Namespace
+
+Namespace Global.System.Windows.Input
+    Public Enum Key
+        None
+        Enter
+        Escape
+        Down
+        Up
+    End Enum
+
+    Public Enum FocusNavigationDirection
+        [Next]
+        Up
+    End Enum
+
+    Public Class TraversalRequest
+        Public Sub New(d As FocusNavigationDirection)
+        End Sub
+    End Class
+
+    Public Class KeyEventArgs
+        Inherits RoutedEventArgs
+        Public Property Key As Key
+    End Class
+
+    Public Delegate Sub KeyEventHandler(sender As Object, e As KeyEventArgs)
+
+    Public Class KeyConverter
+        Public Function ConvertToString(k As Key) As String
+            Return k.ToString
+        End Function
+    End Class
+End Namespace
+
+Namespace Global.System.Windows.Navigation
+    Public Class NavigationService
+        Public Property Volvio As Boolean
+        Public ReadOnly Property CanGoBack As Boolean = True
+        Public Sub GoBack()
+            Volvio = True
+        End Sub
+    End Class
+End Namespace
+
+Namespace Global.System.Windows.Controls
+    Public Class TextChangedEventArgs
+        Inherits RoutedEventArgs
+    End Class
+
+    Public Class Page
+        Inherits FrameworkElement
+        Public ReadOnly Property NavigationService As New Navigation.NavigationService
+    End Class
+
+    Public Class TextBox
+        Inherits FrameworkElement
+        Public Property Text As String = ""
+        Public Property SelectionStart As Integer
+        Public Event KeyDown As Input.KeyEventHandler
+    End Class
+
+    Public Class PasswordBox
+        Inherits FrameworkElement
+        Public Property Password As String = ""
+    End Class
+
+    Public Class Label
+        Inherits FrameworkElement
+        Public Property Content As Object
+    End Class
+
+    Public Class Button
+        Inherits FrameworkElement
+        Public Event Click As RoutedEventHandler
+        Public Sub PerformClick()
+            RaiseEvent Click(Me, New RoutedEventArgs)
+        End Sub
+    End Class
+End Namespace
+
+Namespace Global.MahApps.Metro.Controls
+    Public Class MetroWindow
+        Inherits System.Windows.Window
+    End Class
+
+    ''' <summary>Setting IsChecked to True raises Checked, as the switch does.</summary>
+    Public Class ToggleSwitch
+        Inherits System.Windows.FrameworkElement
+        Private valor As Boolean?
+        Public Event Checked As RoutedEventHandler
+        Public Property IsChecked As Boolean?
+            Get
+                Return valor
+            End Get
+            Set(value As Boolean?)
+                valor = value
+                If value = True Then RaiseEvent Checked(Me, New RoutedEventArgs)
+            End Set
+        End Property
+    End Class
+End Namespace
+
+Namespace Global.MahApps.Metro.Controls.Dialogs
+    Public Enum MessageDialogStyle
+        Affirmative
+        AffirmativeAndNegative
+    End Enum
+
+    Public Enum MessageDialogResult
+        Negative = 0
+        Affirmative = 1
+    End Enum
+
+    Public Class MetroDialogSettings
+        Public Property AffirmativeButtonText As String
+        Public Property NegativeButtonText As String
+    End Class
+
+    Public Class DialogManager
+        Public Shared ReadOnly Mostrados As New List(Of String)
+        Public Shared Respuesta As MessageDialogResult = MessageDialogResult.Affirmative
+
+        Public Shared Function ShowMessageAsync(w As MetroWindow, titulo As String, mensaje As String, estilo As MessageDialogStyle, ajustes As MetroDialogSettings) As Task(Of MessageDialogResult)
+            Mostrados.Add(mensaje)
+            Return Task.FromResult(Respuesta)
+        End Function
+    End Class
+End Namespace
+
+Partial Public Class PageEditClient
+    Inherits Page
+
+    Friend WithEvents ButtonUpdateClient As New Button
+    Friend WithEvents ButtonCancelClient As New Button
+    Friend WithEvents TextCode As New TextBox With {.Name = "TextCode"}
+    Friend WithEvents EditClient As New Button
+    Friend WithEvents TextName As New TextBox
+    Friend WithEvents TextNif As New TextBox
+    Friend WithEvents TextLastName As New TextBox
+    Friend WithEvents TextDate As New TextBox With {.Name = "TextDate"}
+    Friend WithEvents TextAddress As New TextBox
+    Friend WithEvents TextCP As New TextBox
+    Friend WithEvents TextCity As New TextBox
+    Friend WithEvents TextProvince As New TextBox
+    Friend WithEvents TextCountry As New TextBox
+    Friend WithEvents TextEmail As New TextBox
+    Friend WithEvents Textphone As New TextBox
+    Friend WithEvents TextUser As New TextBox With {.Name = "TextUser"}
+    Friend WithEvents TextPassword As New PasswordBox
+    Friend WithEvents lblclv As New Label
+    Friend WithEvents OptActiveUser As New MahApps.Metro.Controls.ToggleSwitch
+End Class
