@@ -23,6 +23,8 @@ namespace WelraNex
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
         public virtual extern void set_BookMark([In, Out] ref int p0);
+        [IndexerName("FieldLength")]
+        public virtual extern int this[[In] short Number] { [DispId(1745027104), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1745027103)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -75,6 +77,8 @@ namespace WelraNex
         [DispIdAttribute(1610809432)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern int OpenFile([In, Out, MarshalAs(UnmanagedType.BStr)] ref string FileName, [In, Out, MarshalAs(UnmanagedType.BStr), Optional()] ref string TableDirectory);
+        public virtual extern bool Bof { [DispId(1745027099), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+        public virtual extern bool Eof { [DispId(1745027098), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1610809433)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -127,10 +131,13 @@ namespace WelraNex
         [DispIdAttribute(1610809464)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void MoveLast();
+        public virtual extern short LastError { [DispId(1745027096), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1610809465)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void MovePrevious();
+        public virtual extern int RecordCount { [DispId(1745027095), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+        public virtual extern int FieldCount { [DispId(1745027094), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1610809466)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -147,6 +154,8 @@ namespace WelraNex
         [SpecialNameAttribute()]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_FieldName([In, Out] ref short Number);
+        public virtual extern string TableName { [DispId(1745027092), MethodImplAttribute(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+        public virtual extern string TableDescripcion { [DispId(1745027091), MethodImplAttribute(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
         
         /// <summary>
         /// The amount is passed as a double whatever the field type, and the double that comes back
@@ -173,6 +182,8 @@ namespace WelraNex
         [DispIdAttribute(1610809469)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void Delete([In, Out] ref int BookMark);
+        public virtual extern short EditMode { [DispId(1745027090), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+        public virtual extern short Index { [DispId(1745027089), MethodImplAttribute(MethodImplOptions.InternalCall)] get; [param: In] [DispId(1745027089), MethodImplAttribute(MethodImplOptions.InternalCall)] set; }
         
         /// <summary>
         /// This is the only string parameter marshalled [In] only, so changes the component makes
@@ -204,6 +215,7 @@ namespace WelraNex
         [DispIdAttribute(1610809481)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern double Sum([In, Out, MarshalAs(UnmanagedType.Struct)] ref object NField);
+        public virtual extern int GeTLenghtReg { [DispId(1745027207), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1610809565)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -243,6 +255,7 @@ namespace WelraNex
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
         public virtual extern short get_GetFieldNum([In, Out, MarshalAs(UnmanagedType.Struct)] ref object FieldN);
+        public virtual extern int DeletedRecordCount { [DispId(1745027298), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
         
         [DispIdAttribute(1610809625)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -259,5 +272,7 @@ namespace WelraNex
         [DispIdAttribute(1610809674)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void AuditoriaSave([In, Out, MarshalAs(UnmanagedType.Struct)] ref object DatotoSave, [In, Out, Optional(), MarshalAs(UnmanagedType.BStr)] ref string FileToSave);
+
+        public virtual extern event __NSFile_ProgressEventHandler Progress;
     }
 }

@@ -21,6 +21,8 @@ namespace WelraNex
 		/// </summary>
 		[SpecialName, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1745027105)]
 		void set_BookMark([In][Out] ref int p0);
+		[IndexerName("FieldLength")]
+		int this[[In] short Number] { [DispId(1745027104), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[SpecialName, DispId(1745027103), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		int get_FieldType([In][Out] ref short Number);
@@ -63,6 +65,8 @@ namespace WelraNex
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809432)]
 		int OpenFile([In][Out][MarshalAs(UnmanagedType.BStr)] ref string FileName, [MarshalAs(UnmanagedType.BStr), In][Optional][Out] ref string TableDirectory);
+		bool Bof { [DispId(1745027099), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+		bool Eof { [DispId(1745027098), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809433)]
 		void MoveNext();
@@ -102,9 +106,12 @@ namespace WelraNex
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809464)]
 		void MoveLast();
+		short LastError { [DispId(1745027096), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809465)]
 		void MovePrevious();
+		int RecordCount { [DispId(1745027095), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+		int FieldCount { [DispId(1745027094), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809466)]
 		void CloseDB();
@@ -115,6 +122,8 @@ namespace WelraNex
 		[return: MarshalAs(UnmanagedType.BStr)]
 		[DispId(1745027093), SpecialName, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		string get_FieldName([In][Out] ref short Number);
+		string TableName { [DispId(1745027092), MethodImplAttribute(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+		string TableDescripcion { [DispId(1745027091), MethodImplAttribute(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
 
 		[DispId(1610809467), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		double AddToField([MarshalAs(UnmanagedType.Struct), In][Out] ref object FieldN, [In][Out] ref double AddValue);
@@ -134,6 +143,8 @@ namespace WelraNex
 		/// </summary>
 		[DispId(1610809469), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		void Delete([In][Out] ref int BookMark);
+		short EditMode { [DispId(1745027090), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
+		short Index { [DispId(1745027089), MethodImplAttribute(MethodImplOptions.InternalCall)] get; [param: In] [DispId(1745027089), MethodImplAttribute(MethodImplOptions.InternalCall)] set; }
 
 		/// <summary>
 		/// Unlike most members, Parameters is passed in only, not by ref, so the component cannot
@@ -156,6 +167,7 @@ namespace WelraNex
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809481)]
 		double Sum([MarshalAs(UnmanagedType.Struct), In][Out] ref object NField);
+		int GeTLenghtReg { [DispId(1745027207), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1610809565)][return: MarshalAs(UnmanagedType.Struct)]
 		object LinkChild([In][Out][MarshalAs(UnmanagedType.BStr)] ref string Table, [MarshalAs(UnmanagedType.BStr), In][Out] ref string Filter, [MarshalAs(UnmanagedType.Struct), In][Out] ref object FieldN);
@@ -177,6 +189,7 @@ namespace WelraNex
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), DispId(1745027295), SpecialName]
 		short get_GetFieldNum([In][Out][MarshalAs(UnmanagedType.Struct)] ref object FieldN);
+		int DeletedRecordCount { [DispId(1745027298), MethodImplAttribute(MethodImplOptions.InternalCall)] get; }
 
 		[DispId(1610809625), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		void LockFile([In][Out] ref bool OptionLock);
