@@ -18,4 +18,8 @@ locale -a 2>/dev/null | grep -qi '^es_EC.utf8' && locale -a | grep -qi '^es_ES.u
 
 export MONO_IOMAP=all
 dotnet build EnterpriseApplications.sln -nologo -v q
+# services 001's tests talk to: PostgreSQL behind the SQL Server stand-in (fresh seed), ID-card API, SMTP
+bash stubs/SqlServer/serve.sh --reload
+bash stubs/CedulaApi/serve.sh
+bash stubs/Smtp/serve.sh
 xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1

@@ -197,7 +197,7 @@ CREATE TABLE dbo.tbdsEmpConNom (   -- SELECT * read by position: code, id, surna
 
 -- ---------------------------------------------------------------- exams (keyed by patient code + history number)
 CREATE TABLE dbo.tbdsExaGeneral (
-    exacodpaci varchar(10), exanumisto varchar, exausr varchar(15), exafechisto timestamp(0), exaedad varchar,
+    exacodpaci varchar(10), exanumisto varchar, exausr varchar(15), exafechisto date, exaedad varchar,
     exampc varchar, exaante varchar, exasinto varchar, exasignos varchar, exadiagod varchar, exadiagoi varchar,
     exacieod varchar, exacieoi varchar, exatrata varchar, exaexam varchar, exaviscro varchar, examoti varchar,
     exatest varchar, exappc varchar, exaoftal varchar, exaobs varchar, exalenod varchar, exalenoi varchar,
@@ -603,7 +603,8 @@ CREATE TABLE dbo.tbdsCierrePrin (
     cievdtini integer, cievdtfin integer, ciecrtini integer, ciecrtfin integer,
     cieloted varchar, cievloted numeric(12,2), cielotem varchar, cievlotem numeric(12,2), cietlote numeric(12,2),
     cieingre numeric(12,2), cieegre numeric(12,2), cieusr varchar(15),
-    ciedep varchar, ciedepfec varchar, ciedepval numeric(12,2), ciedepobs varchar
+    ciedep varchar, ciedepfec varchar, ciedepval numeric(12,2), ciedepobs varchar,
+    cieloted2 varchar, cievloted2 numeric(12,2)   -- second card batch (FrmCierrePrin TxtLote2/Txtvlote2)
 );
 CREATE TABLE dbo.tbdsCierrePerso (
     ciepnum integer, ciepusr varchar(15), ciepodt numeric(12,2), ciepcmp numeric(12,2), ciepvdt numeric(12,2), ciepcrt numeric(12,2),

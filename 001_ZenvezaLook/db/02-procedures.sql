@@ -1207,19 +1207,22 @@ CREATE FUNCTION dbo.sp_cierreprin(cienum integer DEFAULT NULL, ciefec date DEFAU
     cievdtini varchar DEFAULT NULL, cievdtfin varchar DEFAULT NULL, ciecrtini varchar DEFAULT NULL, ciecrtfin varchar DEFAULT NULL,
     cieloted varchar DEFAULT NULL, cievloted numeric DEFAULT NULL, cielotem varchar DEFAULT NULL, cievlotem numeric DEFAULT NULL,
     cietlote numeric DEFAULT NULL, cieingre numeric DEFAULT NULL, cieegre numeric DEFAULT NULL, cieusr varchar DEFAULT NULL,
-    ciedep varchar DEFAULT NULL, ciedepfec varchar DEFAULT NULL, ciedepval numeric DEFAULT NULL, ciedepobs varchar DEFAULT NULL)
+    ciedep varchar DEFAULT NULL, ciedepfec varchar DEFAULT NULL, ciedepval numeric DEFAULT NULL, ciedepobs varchar DEFAULT NULL,
+    cieloted2 varchar DEFAULT NULL, cievloted2 numeric DEFAULT NULL)
 RETURNS void LANGUAGE plpgsql AS $$
 BEGIN
     -- The ranges arrive as the number after the prefix ("10021"); a whole document number keeps only its digits.
     INSERT INTO dbo.tbdsCierrePrin (cienum, ciefec, ciehora, cieodtini, cieodtfin, ciecmpini, ciecmpfin, cievdtini, cievdtfin, ciecrtini,
-        ciecrtfin, cieloted, cievloted, cielotem, cievlotem, cietlote, cieingre, cieegre, cieusr, ciedep, ciedepfec, ciedepval, ciedepobs)
+        ciecrtfin, cieloted, cievloted, cielotem, cievlotem, cietlote, cieingre, cieegre, cieusr, ciedep, ciedepfec, ciedepval, ciedepobs,
+        cieloted2, cievloted2)
     VALUES (cienum, coalesce(ciefec, current_date), ciehora,
         dbo.fn_int(regexp_replace(cieodtini, '^.*:', '')), dbo.fn_int(regexp_replace(cieodtfin, '^.*:', '')),
         dbo.fn_int(regexp_replace(ciecmpini, '^.*:', '')), dbo.fn_int(regexp_replace(ciecmpfin, '^.*:', '')),
         dbo.fn_int(regexp_replace(cievdtini, '^.*:', '')), dbo.fn_int(regexp_replace(cievdtfin, '^.*:', '')),
         dbo.fn_int(regexp_replace(ciecrtini, '^.*:', '')), dbo.fn_int(regexp_replace(ciecrtfin, '^.*:', '')),
         cieloted, coalesce(cievloted, 0), cielotem, coalesce(cievlotem, 0), coalesce(cietlote, 0), coalesce(cieingre, 0),
-        coalesce(cieegre, 0), cieusr, coalesce(ciedep, '-'), coalesce(ciedepfec, '-'), coalesce(ciedepval, 0), ciedepobs);
+        coalesce(cieegre, 0), cieusr, coalesce(ciedep, '-'), coalesce(ciedepfec, '-'), coalesce(ciedepval, 0), ciedepobs,
+        cieloted2, coalesce(cievloted2, 0));
 END $$;
 
 CREATE FUNCTION dbo.sp_cierreperso(ciepnum integer DEFAULT NULL, ciepusr varchar DEFAULT NULL, ciepodt numeric DEFAULT NULL,

@@ -3,15 +3,15 @@
 SET search_path = dbo, public;
 SET client_min_messages = warning;
 
-INSERT INTO dbo.tbdsCadenas DEFAULT VALUES;     -- VAT 15 %, series 001-001, counters at their first values
+INSERT INTO dbo.tbdsCadenas (xnpem) VALUES ('002');   -- VAT 15 %, invoice series 001-002 (srptFactufechas searches it), counters at their first values
 INSERT INTO dbo.tbdsCadeDocum (xprinter) VALUES ('-');
 INSERT INTO dbo.tbdsMensajesPer (msjcontrol, msjcumples)
 VALUES ('Le recordamos que tiene pendiente su control visual.', '¡Feliz cumpleaños! Le desea su óptica.');
 
 INSERT INTO dbo.tbdsCompany (empname, emppropi, empruc, empdig8, empdire, empmail, empkey, empcity, emptela, emptelc,
                              mltchief, mltprise, mltdire, mltfono, empslogan, emptitulo)
-VALUES ('NUEVA MIRADA', 'ADMINISTRADOR DEL SISTEMA', '1600000001001', '-', 'PUYO', 'optica@localhost', '-', 'PUYO', '-', '-',
-        '<p>ADMINISTRADOR DEL SISTEMA</p><p>Gerente General</p>', '<p>NUEVA MIRADA - PUYO</p><br>', '<p>PUYO</p>', '<p>Telf.:- / -</p>',
+VALUES ('NUEVA MIRADA', 'ADMINISTRADOR DEL SISTEMA', '1600000002001', '-', 'PUYO', 'optica@localhost', '-', 'PUYO', '(03)2885000', '-',
+        '<p>ADMINISTRADOR DEL SISTEMA</p><p>Gerente General</p>', '<p>NUEVA MIRADA - PUYO</p><br>', '<p>PUYO</p>', '<p>Telf.:(03)2885000 / -</p>',
         '-', 'ÓPTICA');
 
 -- The administrator: user code ADMIN, key admin2024, stored as 001's Encriptar (mdlRutinas) gives it: 757F4F405E050E7778.

@@ -363,6 +363,15 @@ Partial Public Class FrmCierrePrin
 
     End Sub
 
+    Private Sub OptChq_Click(sender As Object, e As EventArgs) Handles OptChq.Click
+
+        If OptChq.Checked = True Then
+            tiporepor = "CHQ"
+            Cargardatos()
+        End If
+
+    End Sub
+
     ''' <summary>
     ''' This option is wired to CheckedChanged only.
     ''' </summary>

@@ -54,6 +54,12 @@ Partial Public Class FrmCierrePrin
                                                d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo, d.tdetpgvalor
                                         FROM dbo.tbdsOrdDetPag d
                                         WHERE (d.tdetpgformpag='TAR. DEBITO' OR d.tdetpgformpag='TAR. CREDITO') AND d.tdetpgusr=@usr AND d.tdetpgfecha>=@fecha AND d.tdetpglote=@lote ORDER BY d.tdetpgdocu"
+                    ElseIf tiporepor.Trim = "CHQ" Then
+                        ' Cheques keep the card layout; the cheque number goes in Referencia.
+                        textdetalles = "SELECT d.tdetpgdocu, d.tdetpgbancocta, d.tdetpgusr, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
+                                               d.tdetpgnumche, d.tdetpgtippg, d.tdetpgplazo, d.tdetpgvalor
+                                        FROM dbo.tbdsOrdDetPag d
+                                        WHERE d.tdetpgformpag='CHEQUES' AND d.tdetpgusr=@usr AND d.tdetpgfecha>=@fecha ORDER BY d.tdetpgdocu"
                     ElseIf tiporepor.Trim = "CRT" Then
                         ' Certificates take both 'CRT' and 'EXA' rows rather than @tipo.
                         textdetalles = "SELECT d.tdetpgdocu,  p.pctalia, d.tdetpgusr, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
@@ -108,6 +114,11 @@ Partial Public Class FrmCierrePrin
                                                d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo, d.tdetpgvalor
                                         FROM dbo.tbdsOrdDetPag d
                                         WHERE (d.tdetpgformpag='TAR. DEBITO' OR d.tdetpgformpag='TAR. CREDITO') AND d.tdetpgfecha>=@fecha AND d.tdetpglote=@lote ORDER BY d.tdetpgdocu"
+                    ElseIf tiporepor.Trim = "CHQ" Then
+                        textdetalles = "SELECT d.tdetpgdocu, d.tdetpgbancocta, d.tdetpgusr, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
+                                               d.tdetpgnumche, d.tdetpgtippg, d.tdetpgplazo, d.tdetpgvalor
+                                        FROM dbo.tbdsOrdDetPag d
+                                        WHERE d.tdetpgformpag='CHEQUES' AND d.tdetpgfecha>=@fecha ORDER BY d.tdetpgdocu"
                     ElseIf tiporepor.Trim = "CRT" Then
                         textdetalles = "SELECT d.tdetpgdocu,  p.pctalia, d.tdetpgusr, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
                                            d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo, d.tdetpgvalor

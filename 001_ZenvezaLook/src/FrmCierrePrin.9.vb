@@ -87,6 +87,8 @@ Partial Public Class FrmCierrePrin
                 .AddWithValue("@ciedepfec", "-")
                 .AddWithValue("@ciedepval", 0)
                 .AddWithValue("@ciedepobs", TxtObser.Text.Trim)
+                .AddWithValue("@cieloted2", TxtLote2.Text.Trim)
+                .AddWithValue("@cievloted2", Puntos(Decimal.Parse(Txtvlote2.Text.Trim)))
             End With
             cierrecmd.ExecuteNonQuery()
 

@@ -288,7 +288,7 @@ Public Class FrmEmpConvenio
       End If
    End Sub
    '-----------------------------------------------------------------------------------------------------------------
-   Private Sub TxtArmaLen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArmaLen.GotFocus, TxtArma.Click
+   Private Sub TxtArmaLen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArmaLen.GotFocus, TxtArmaLen.Click
       TxtArmaLen.SelectionStart = 0
       TxtArmaLen.SelectionLength = TxtArmaLen.TextLength
    End Sub

@@ -20,6 +20,7 @@ Public Class FrmEmpleados
     Dim auxi As String
     Dim codelectro As Integer
     Private ReadOnly aliasploy As String
+    ReadOnly cargarfotos As OpenFileDialog = New OpenFileDialog
     Dim salario As Decimal
     Dim aporteseg As Decimal
     Dim decuarto As Decimal
@@ -378,7 +379,7 @@ Public Class FrmEmpleados
                 .AddWithValue("@trbnom", TxtNombres.Text.Trim)
                 .AddWithValue("@trbced", TxtCedula.Text.Trim)
                 .AddWithValue("@trbusr", TxtUsuario.Text.Trim)
-                .AddWithValue("@trbalis ", aliascli.Trim)
+                .AddWithValue("@trbalis", aliascli.Trim)
                 .AddWithValue("@trbfecna", DtpFechaNac.Value)
                 .AddWithValue("@trbcivil", CmbEstado.Text.Trim)
                 .AddWithValue("@trbgen", CmbSexo.Text.Trim)
@@ -399,6 +400,9 @@ Public Class FrmEmpleados
                 .AddWithValue("@trbfonoeb", "-")
             End With
             cmdemploy.ExecuteNonQuery()
+            ' The picture shown (the photo picked in BtnFoto, or the blank one) is saved under the
+            ' trbfoto name in pathfotosemploy, where the other forms read the employee's photo.
+            PtbFoto.Image.Save(pathfotosemploy & TxtCedula.Text.Trim & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()

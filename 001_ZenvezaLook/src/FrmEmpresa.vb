@@ -406,6 +406,7 @@ Public Class FrmEmpresa
     End Sub
     'Boton Registro de Firma
     Private Sub BtnSignature_Click(sender As Object, e As EventArgs) Handles BtnSignature.Click
+        Dim MS As New System.IO.MemoryStream
         Try
             Wikonex()
             PicSignatu.Image.Save(MS, System.Drawing.Imaging.ImageFormat.Jpeg)

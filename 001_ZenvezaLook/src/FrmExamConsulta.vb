@@ -107,7 +107,7 @@ Public Class FrmExamConsulta
         ' The code is the last 8 characters, matching TxtPaciente.MaxLength of 8, so a suggestion
         ' ending in 00001234 yields 00001234. Digits cannot be typed in this box, so a code at the
         ' end can only come from a picked suggestion.
-        codipacy = Right(codipacy, 8)
+        codipacy = Microsoft.VisualBasic.Right(codipacy, 8)
         ' Setting the code fires TxtPaciente_TextChanged, which enables BtnBuscar.
         TxtPaciente.Text = codipacy.Trim()
         Buscar()

@@ -141,6 +141,79 @@ Partial Public Class FrmExamen
         Busquedapaciente()
     End Sub
 
+    ''' <summary>
+    ''' Carga el paciente de TxtPaciente: nombres, nacimiento (la edad sale de TxtFecnac), profesión,
+    ''' el número de la historia que se registrará (tbdsHistonum; la fila se crea con '1' si falta)
+    ''' y sus exámenes anteriores en DtgvHistoria, en el orden de celdas que lee su CellClick.
+    ''' </summary>
+    Public Sub Busquedapaciente()
+        Try
+            Wikonex()
+            textpaciente = "SELECT pctapel, pctnom, pctfena, pctprf FROM dbo.tbdsPacientes WHERE pctcod=@pctcod"
+            cmdpaciente = Nothing
+            cmdpaciente = New SqlCommand(textpaciente, mainframe)
+            cmdpaciente.Parameters.AddWithValue("@pctcod", TxtPaciente.Text.Trim)
+            lectorpaciente = cmdpaciente.ExecuteReader
+            If lectorpaciente.Read = False Then
+                lectorpaciente.Close()
+                Nopaciente()
+                TxtPaciente.Focus()
+                Exit Sub
+            End If
+            TxtApelcli.Text = lectorpaciente("pctapel")
+            TxtNomcli.Text = lectorpaciente("pctnom")
+            TxtFecnac.Text = Format(lectorpaciente("pctfena"), "dd/MM/yyyy")
+            TxtProfe.Text = lectorpaciente("pctprf")
+            lectorpaciente.Close()
+
+            capnumhistogen = String.Empty
+            texthistory = "SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente=@codpaciente"
+            cmdhistory = Nothing
+            cmdhistory = New SqlCommand(texthistory, mainframe)
+            cmdhistory.Parameters.AddWithValue("@codpaciente", TxtPaciente.Text.Trim)
+            lectorhistory = cmdhistory.ExecuteReader
+            While lectorhistory.Read
+                capnumhistogen = lectorhistory("numhistoria")
+            End While
+            lectorhistory.Close()
+            If capnumhistogen.Trim = String.Empty Then
+                capnumhistogen = "1"
+                texthistory = "INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES (@codpaciente,'1')"
+                cmdhistory = Nothing
+                cmdhistory = New SqlCommand(texthistory, mainframe)
+                cmdhistory.Parameters.AddWithValue("@codpaciente", TxtPaciente.Text.Trim)
+                cmdhistory.ExecuteNonQuery()
+            End If
+            ' Mismo formato que FrmExaUnificar: HS:0007, HS:0042, HS:1234.
+            TxtHistoria.Text = "HS:" & Format(CInt(capnumhistogen), "0000")
+
+            texthistorial = "SELECT e.exacodpaci, e.exanumisto, e.exafechisto, e.exaedad, e.exadiagod, e.exadiagoi, e.exacieod, e.exacieoi,
+                                    e.exatrata, e.exaexam, e.exaviscro, e.examoti, e.exatest, e.exappc, e.exaoftal, e.exaobs, e.exatpvis,
+                                    e.exampc, e.exaante, e.exasinto, e.exasignos, e.exafeant,
+                                    r.rxfodesf, r.rxfodcyl, r.rxfodeje, r.rxfodav, r.rxfodavc, r.rxfoiesf, r.rxfoicyl, r.rxfoieje, r.rxfoiav, r.rxfoiavc,
+                                    r.rxfaoav, r.rxfaoavc, r.rxfdp, r.rxfadd, r.rxfodvalp, r.rxfodejep, r.rxfodbasep, r.rxfoivalp, r.rxfoiejep, r.rxfoibasep,
+                                    e.exausr
+                             FROM dbo.tbdsExaGeneral e INNER JOIN dbo.tbdsExaRxFi r ON r.rxfcodpaci=e.exacodpaci AND r.rxfnumisto=e.exanumisto
+                             WHERE e.exacodpaci=@codpaci ORDER BY e.exafechisto DESC"
+            histoadp = Nothing
+            histoset.Clear()
+            histoset.Tables.Clear()
+            histoadp = New SqlDataAdapter(texthistorial, mainframe)
+            histoadp.SelectCommand.Parameters.AddWithValue("@codpaci", TxtPaciente.Text.Trim)
+            histoadp.Fill(histoset)
+            histotable.Table = histoset.Tables(0)
+            DtgvHistoria.DataSource = histotable
+            grpdats.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Wikclose()
+        Finally
+            If IsDBNull(mainframe) = False Then
+                Wikclose()
+            End If
+        End Try
+    End Sub
+
 #End Region
 
 End Class

@@ -13,10 +13,10 @@ Partial Public Class FrmExamen
         ' exam. Nothing in this method enables it again, whether the save succeeds, returns early
         ' or fails.
         BtnRegistrar.Enabled = False
-        ' Saving goes ahead only when ChkDiagnos.CheckAlign is non-zero. Otherwise Nodiagnostico
-        ' is called and the handler returns before Wikonex and outside the Try, so no Finally runs
+        ' Saving goes ahead only when the diagnosis box is checked. Otherwise Nodiagnostico is
+        ' called and the handler returns before Wikonex and outside the Try, so no Finally runs
         ' on this path.
-        If ChkDiagnos.CheckAlign = 0 Then
+        If ChkDiagnos.Checked = False Then
             Call Nodiagnostico()
             Exit Sub
         Else

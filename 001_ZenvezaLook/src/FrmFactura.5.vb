@@ -193,8 +193,8 @@ Partial Public Class FrmFactura
             cmdfactura = New SqlClient.SqlCommand("sp_factura", mainframe)
             cmdfactura.CommandType = CommandType.StoredProcedure
             With cmdfactura.Parameters
-                ' The invoice number is the header label text followed by secuencia.
-                .AddWithValue("@facnum", LblCabFactura.Text & secuencia.Trim)
+                ' The invoice number is secuencia, which already starts with the header label text.
+                .AddWithValue("@facnum", secuencia.Trim)
                 .AddWithValue("@facnumsec", TxtFacturar.Text.Trim)
                 .AddWithValue("@facfecha", TxtFecha.Text.Trim)
                 .AddWithValue("@faccode", capcodepacy.Trim)

@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Public Class FrmFirmasySellos
 
     Dim fotoiden As String
+    ReadOnly ftsinstala As OpenFileDialog = New OpenFileDialog
 
     Private Sub FrmFirmasySellos_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Activated fires each time the form regains focus, not only once, and each time both
@@ -137,6 +138,7 @@ Public Class FrmFirmasySellos
     Dim cmdfirsel As New SqlCommand
     Dim textfirsel As String
     Private Sub BtnRegistrar_Click(sender As Object, e As EventArgs) Handles BtnRegistrar.Click
+        Dim MSfir As New System.IO.MemoryStream, MSsel As New System.IO.MemoryStream
         BtnRegistrar.Enabled = False
         If TxtUsuario.Text.Trim = String.Empty Then
             Blanco() : Exit Sub

@@ -182,25 +182,21 @@ Partial Public Class FrmNCredito
         Try
             Wikonex()
             cmdfactura = Nothing
-            ' The procedure records the current number with its date and user. xfac is then read
-            ' back so the box shows the number the next credit note will use.
-            cmdfactura = New SqlClient.SqlCommand("sp_numerfactu", mainframe) With {.CommandType = CommandType.StoredProcedure}
-            With cmdfactura.Parameters
-                .AddWithValue("@numero", TxtFacturar.Text.Trim)
-                .AddWithValue("@facfecha", TxtFecha.Text.Trim)
-                .AddWithValue("@facusr", capcode.Trim)
-            End With
+            ' The credit-note counter xncred takes the number typed. It is then read back so the
+            ' box shows the number the credit notes go on from.
+            cmdfactura = New SqlClient.SqlCommand("UPDATE dbo.tbdsCadenas SET xncred=@xncred", mainframe)
+            cmdfactura.Parameters.AddWithValue("@xncred", TxtFacturar.Text.Trim)
             cmdfactura.ExecuteNonQuery()
             textfactura = String.Empty
             ' Clearing the box disables BtnFactura through TextChanged. If the read below fails,
             ' the button stays disabled until text is entered again.
             TxtFacturar.Clear()
-            textfactura = "SELECT xfac FROM dbo.tbdsCadenas"
+            textfactura = "SELECT xncred FROM dbo.tbdsCadenas"
             cmdfactura = Nothing
             cmdfactura = New SqlClient.SqlCommand(textfactura, mainframe)
             lectorfactu = cmdfactura.ExecuteReader
             lectorfactu.Read()
-            TxtFacturar.Text = lectorfactu.Item("xfac")
+            TxtFacturar.Text = lectorfactu.Item("xncred")
             lectorfactu.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)

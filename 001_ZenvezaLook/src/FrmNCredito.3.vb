@@ -350,14 +350,14 @@ Partial Public Class FrmNCredito
                                 cmdpaciente.ExecuteNonQuery()
                                 optpacynew = 1
                                 ' loginombres is reused here as a length: the trimmed response
-                                ' length minus 75. For example, 120 characters gives 45 characters
-                                ' read from position 73.
-                                loginombres = Len(capnombres.Trim) - 75
+                                ' length minus 72. For example, 120 characters gives 48 characters
+                                ' read from position 70, where the name starts.
+                                loginombres = Len(capnombres.Trim) - 72
                                 capcodepacy = ""
                                 capcodepacy = "PC:" & Codpaciente(capcodepacy)
                                 ' Mid works on the untrimmed response while the length comes from
                                 ' the trimmed one. Leading spaces would shift the slice.
-                                TxtNombres.Text = Mid(capnombres, 73, loginombres) & " / " & capcodepacy
+                                TxtNombres.Text = Mid(capnombres, 70, loginombres) & " / " & capcodepacy
                                 TxtDire.Clear()
                                 TxtMail.Clear()
                                 TxtTelef.Clear()

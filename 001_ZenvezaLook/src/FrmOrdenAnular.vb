@@ -465,6 +465,7 @@ Public Class FrmOrdenAnular
                                     .AddWithValue("@ltercyli", fodtmedrxfoicylc.Trim())
                                     .AddWithValue("@lterejei", fodtmedrxfoieje.Trim())
                                 End With
+                                cmdauxiliar.ExecuteNonQuery()
                             End If
 
 
@@ -745,6 +746,7 @@ Public Class FrmOrdenAnular
                                     .AddWithValue("@ltercyli", fodtmedrxfoicylc.Trim())
                                     .AddWithValue("@lterejei", fodtmedrxfoieje.Trim())
                                 End With
+                                cmdauxiliar.ExecuteNonQuery()
                             End If
                         End If
 

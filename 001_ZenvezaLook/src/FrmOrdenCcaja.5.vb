@@ -285,7 +285,10 @@ Partial Public Class FrmOrdenCcaja
                     .AddWithValue("@tdetpgfecha", Now)
                 End With
                 cmdordenpgd.ExecuteNonQuery()
+                ' Progressive-lens instructions go first: Mailgarantia disposes the SMTP client.
                 If ymailgarantias = 1 Then
+                    If ymailprogresivos = 1 Then Call Mailprogresivos()
+                    Call Mailgarantia()
                     ymailgarantias = 0
                 End If
                 If ymailprogresivos = 1 Then

@@ -79,12 +79,7 @@ Partial Public Class FrmOrdenCcaja
     Dim totales, recibo, nuevosaldo As Decimal, fpagos As String
     Dim captotis, captotdif As Decimal, valporce As Integer
     Dim ymailgarantias, ymailprogresivos As Integer
-    ''' <summary>
-    ''' Every name from capsaldo through tipolente is a String. The Strings end at the As String
-    ''' after tipolente, then opcfactu is an Integer.
-    ''' </summary>
-    Dim capsaldo, captotal, autoriza, estaodt, condiodt, odtretiro, credusr, credkey,
-  notificar, tipolente As String, opcfactu As Integer, cappass As String
+    Dim capsaldo As String
     Dim newfecharet As Date
     ''' <summary>
     ''' Created once per form, so recipients and attachments added to it stay there until they are

@@ -38,7 +38,7 @@ Partial Public Class FrmPedirLunas
                           "ORDER BY sltnumord"
             cmdcambios = Nothing
             cmdcambios = New System.Data.SqlClient.SqlCommand(textcambios, mainframe)
-            cmdcambios.Parameters.AddWithValue("@fecha", CStr(Now))
+            cmdcambios.Parameters.AddWithValue("@fecha", Today)
             cmdcambios.Parameters.AddWithValue("@esf", TxtBesf.Text.Trim())
             cmdcambios.Parameters.AddWithValue("@cyl", TxtBcyl.Text.Trim())
             lectorcambios = cmdcambios.ExecuteReader

@@ -322,5 +322,6 @@ Public Class FrmProdLenBode
         For i As Integer = 0 To archivosx.Length - 1
             System.IO.File.Delete(archivosx(i))
         Next
+        BtnRepo.Enabled = True
     End Sub
 End Class

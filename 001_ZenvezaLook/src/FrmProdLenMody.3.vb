@@ -265,6 +265,15 @@ Partial Public Class FrmProdLenMody
                 CmbAltu.Items.Add(lectorcondi.Item("lenaltud"))
             Loop
             lectorcondi.Close()
+            CmbAltus.Items.Clear()
+            textcondicion = "SELECT DISTINCT lenaltu FROM dbo.tbdsProduLentes WHERE lenaltu<>'-' ORDER BY lenaltu"
+            cmdcondi = Nothing
+            cmdcondi = New SqlClient.SqlCommand(textcondicion, mainframe)
+            lectorcondi = cmdcondi.ExecuteReader
+            Do While lectorcondi.Read
+                CmbAltus.Items.Add(lectorcondi.Item("lenaltu"))
+            Loop
+            lectorcondi.Close()
             textcondicion = String.Empty
             CmbDiame.Items.Clear()
             ' Values come back in the column's own sort order. If lendiame is text, "100" sorts

@@ -100,6 +100,17 @@ Partial Public Class FrmProdLenMody
     ''' <summary>
     ''' Filtrar información para en una sola búsqueda
     ''' </summary>
+    Private Sub CmbAltus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbAltus.SelectedIndexChanged
+        If Me.CmbAltus.Text.Trim <> String.Empty Then
+            Me.Ftextaltus.Clear()
+            Me.Ftextaltus.Text = "lenaltu=" & "'" & Me.CmbAltus.Text.Trim.Replace("'", "''") & "'"
+            Buscando()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Filtrar información para en una sola búsqueda
+    ''' </summary>
     Private Sub CmbDiame_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbDiame.SelectedIndexChanged
         If Me.CmbDiame.Text.Trim <> String.Empty Then
             Me.Ftextdiame.Clear()
@@ -476,6 +487,8 @@ Partial Public Class FrmProdLenMody
     Private Sub BtnAltura_Click(sender As Object, e As EventArgs) Handles BtnAltura.Click
         Me.CmbAltu.SelectedIndex = -1
         Me.Ftextaltu.Clear()
+        Me.CmbAltus.SelectedIndex = -1
+        Me.Ftextaltus.Clear()
     End Sub
 
     ''' <summary>

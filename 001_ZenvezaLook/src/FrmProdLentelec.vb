@@ -336,7 +336,7 @@ Public Class FrmProdLentelec
         ' The product row is written first and the cost and stock row after it, both under the
         ' same category and code.
         ProductosA("L. LECTURA", "-"c, TxtLenlcode.Text.Trim(), TxtLenldise.Text.Trim, CmbLenlmarca.Text.Trim(), "-", "-", "-", findprove.Trim, "-", CSng(0))
-        Costosystock("L. LECTURA", "-", CChar(CmbLenlmarca.Text.Trim), TxtLenlcode.Text.Trim, "0", "0", "0", "0", "0", preventa.Trim(), prevmini.Trim(), CInt(TxtCantidad.Text.Trim), optlocal.Trim)
+        Costosystock("L. LECTURA", "-", CmbLenlmarca.Text.Trim, TxtLenlcode.Text.Trim, "0", "0", "0", "0", "0", preventa.Trim(), prevmini.Trim(), CInt(TxtCantidad.Text.Trim), optlocal.Trim)
         Ingresos()
         response = MsgBox("¿DESEA INGRESAR OTRO PRODUCTO?", vbYesNo, Titulos() & _
                                   " - PREGUNTA")

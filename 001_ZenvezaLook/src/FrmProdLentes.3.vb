@@ -709,13 +709,13 @@ Partial Public Class FrmProdLentes
             cmdlentes = Nothing
 
             'definimos el objeto comando
-            cmdlentes = New SqlCommand("sp_lencol", mainframe)
+            cmdlentes = New SqlCommand("sp_lencat", mainframe)
             cmdlentes.CommandType = CommandType.StoredProcedure
 
             'definimos la coleccion de parametros
             With cmdlentes.Parameters
-                .AddWithValue("@nomcol", TxtClase.Text.Trim)
-                .AddWithValue("@sglcol", "scclr")
+                .AddWithValue("@lenctg", TxtClase.Text.Trim)
+                .AddWithValue("@sglctg", "clse")
             End With
 
             'ejecutamos

@@ -49,7 +49,7 @@ Partial Public Class FrmProdLentes
             cmdlentes = New SqlClient.SqlCommand("sp_lencol", mainframe) With {.CommandType = CommandType.StoredProcedure}
             With cmdlentes.Parameters
                 .AddWithValue("@nomcol", TxtColorB.Text.Trim)
-                .AddWithValue("@sglcol", "sbclr")
+                .AddWithValue("@sglcol", "seclr")
             End With
             cmdlentes.ExecuteNonQuery()
             TxtColorB.Clear()

@@ -54,6 +54,7 @@ Public Class FrmProveFactus
     '-------------
     Private total As Decimal
     Private capfila As Integer
+    Private filacheque As Integer
     Private sumpago As Decimal
     Private valfactu As Decimal
     '----------------
@@ -713,6 +714,48 @@ Public Class FrmProveFactus
         End Try
         Call Ingresos()
         BtnSalir.Focus()
+    End Sub
+#End Region
+#Region "RUTINA PARA ELIMINAR PAGOS"
+    ''' <summary>
+    ''' Mientras el pago no se registra, una línea de la lista de pagos se puede quitar: sale de
+    ''' tbdsCmpPagosDeta y su valor de la suma pagada, y Pagar espera de nuevo la suma completa.
+    ''' </summary>
+    Private Sub DtgvCheques_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DtgvCheques.CellClick
+        If e.RowIndex > -1 And GroupBox2.Enabled = True Then
+            filacheque = e.RowIndex
+            BtnElimina.Enabled = True
+            BtnElimina.Focus()
+        End If
+    End Sub
+
+    Private Sub BtnElimina_Click(sender As Object, e As EventArgs) Handles BtnElimina.Click
+        BtnElimina.Enabled = False
+        Try
+            Call Wikonex()
+            textdetalles = String.Empty
+            textdetalles = "DELETE FROM dbo.tbdsCmpPagosDeta WHERE pgpprovi=@pgpprovi AND pgptipo=@pgptipo AND pgpdoc=@pgpdoc AND pgpval=@pgpval"
+            cmdpagosfactu = Nothing
+            cmdpagosfactu = New SqlCommand(textdetalles, mainframe)
+            With cmdpagosfactu.Parameters
+                .AddWithValue("@pgpprovi", Me.TxtProvi.Text.Trim)
+                .AddWithValue("@pgptipo", DtgvCheques.Rows(filacheque).Cells(0).Value)
+                .AddWithValue("@pgpdoc", DtgvCheques.Rows(filacheque).Cells(1).Value)
+                .AddWithValue("@pgpval", DtgvCheques.Rows(filacheque).Cells(3).Value)
+            End With
+            cmdpagosfactu.ExecuteNonQuery()
+            sumpago -= Decimal.Parse(DtgvCheques.Rows(filacheque).Cells(3).Value)
+            Call Mostrarpagos()
+            BtnPagar.Enabled = False
+            grpDatos.Enabled = True
+            TxtEfectivo.ReadOnly = False
+            TxtEfectivo.Focus()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Call Wikclose()
+        Finally
+            If Not IsDBNull(mainframe) Then Call Wikclose()
+        End Try
     End Sub
 #End Region
 #Region "RUTINA PARA SALIR DEL MODULO"

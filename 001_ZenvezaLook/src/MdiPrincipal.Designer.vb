@@ -108,6 +108,9 @@ Partial Class MdiPrincipal
         Me.Mnureperson = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuStok = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem32 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem33 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem34 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem35 = New System.Windows.Forms.ToolStripMenuItem()
         Me.AcercaDeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SalirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReiniciarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -256,7 +259,6 @@ Partial Class MdiPrincipal
         Me.MnuBuyemploy.Name = "MnuBuyemploy"
         Me.MnuBuyemploy.Size = New System.Drawing.Size(232, 22)
         Me.MnuBuyemploy.Text = "Compras Empleados"
-        Me.MnuBuyemploy.Visible = False
         '
         'ToolStripMenuItem20
         '
@@ -264,7 +266,6 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
         Me.ToolStripMenuItem20.Size = New System.Drawing.Size(232, 22)
         Me.ToolStripMenuItem20.Text = "Roles de Pago"
-        Me.ToolStripMenuItem20.Visible = False
         '
         'ToolStripSeparator4
         '
@@ -273,7 +274,7 @@ Partial Class MdiPrincipal
         '
         'MnuProvee
         '
-        Me.MnuProvee.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.sbmProveenew, Me.sbmProveelist, Me.ToolStripSeparator19, Me.sbmProvepagar, Me.ToolStripMenuItem13})
+        Me.MnuProvee.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.sbmProveenew, Me.sbmProveelist, Me.ToolStripSeparator19, Me.ToolStripMenuItem34, Me.sbmProvepagar, Me.ToolStripMenuItem13})
         Me.MnuProvee.Image = CType(resources.GetObject("MnuProvee.Image"), System.Drawing.Image)
         Me.MnuProvee.Name = "MnuProvee"
         Me.MnuProvee.ShowShortcutKeys = False
@@ -305,6 +306,12 @@ Partial Class MdiPrincipal
         Me.sbmProvepagar.Name = "sbmProvepagar"
         Me.sbmProvepagar.Size = New System.Drawing.Size(182, 22)
         Me.sbmProvepagar.Text = "Cuentas por Pagar"
+        '
+        'ToolStripMenuItem34
+        '
+        Me.ToolStripMenuItem34.Name = "ToolStripMenuItem34"
+        Me.ToolStripMenuItem34.Size = New System.Drawing.Size(182, 22)
+        Me.ToolStripMenuItem34.Text = "Registrar Factura"
         '
         'ToolStripMenuItem13
         '
@@ -344,7 +351,7 @@ Partial Class MdiPrincipal
         '
         Me.ProductosToolStripMenuItem.Checked = True
         Me.ProductosToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ProductosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuArmazon, Me.MnuLcontacto, Me.MnuLlectura, Me.MnuRepuesto, Me.MnuServicios, Me.mnuVarios, Me.ToolStripSeparator2, Me.ToolStripMenuItem22, Me.ToolStripMenuItem10, Me.ToolStripSeparator26, Me.ToolStripMenuItem23, Me.ToolStripSeparator27, Me.MnuLentes, Me.MnuLenbode})
+        Me.ProductosToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuArmazon, Me.MnuLcontacto, Me.MnuLlectura, Me.MnuRepuesto, Me.MnuServicios, Me.mnuVarios, Me.ToolStripSeparator2, Me.ToolStripMenuItem22, Me.ToolStripMenuItem10, Me.ToolStripSeparator26, Me.ToolStripMenuItem23, Me.ToolStripMenuItem33, Me.ToolStripSeparator27, Me.MnuLentes, Me.MnuLenbode})
         Me.ProductosToolStripMenuItem.Name = "ProductosToolStripMenuItem"
         Me.ProductosToolStripMenuItem.Size = New System.Drawing.Size(73, 20)
         Me.ProductosToolStripMenuItem.Text = "&Productos"
@@ -423,6 +430,12 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem23.Size = New System.Drawing.Size(198, 22)
         Me.ToolStripMenuItem23.Text = "Cambio de Precios"
         Me.ToolStripMenuItem23.Visible = False
+        '
+        'ToolStripMenuItem33
+        '
+        Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Size = New System.Drawing.Size(198, 22)
+        Me.ToolStripMenuItem33.Text = "Cambio de Grupo"
         '
         'ToolStripSeparator27
         '
@@ -691,7 +704,7 @@ Partial Class MdiPrincipal
         '
         'ReportesToolStripMenuItem
         '
-        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnureppaci, Me.Mnureperson, Me.mnuStok, Me.ToolStripMenuItem32})
+        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnureppaci, Me.Mnureperson, Me.mnuStok, Me.ToolStripMenuItem32, Me.ToolStripMenuItem35})
         Me.ReportesToolStripMenuItem.Name = "ReportesToolStripMenuItem"
         Me.ReportesToolStripMenuItem.Size = New System.Drawing.Size(65, 20)
         Me.ReportesToolStripMenuItem.Text = "Reportes"
@@ -723,6 +736,12 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem32.Name = "ToolStripMenuItem32"
         Me.ToolStripMenuItem32.Size = New System.Drawing.Size(200, 22)
         Me.ToolStripMenuItem32.Text = "Kardex Productos"
+        '
+        'ToolStripMenuItem35
+        '
+        Me.ToolStripMenuItem35.Name = "ToolStripMenuItem35"
+        Me.ToolStripMenuItem35.Size = New System.Drawing.Size(200, 22)
+        Me.ToolStripMenuItem35.Text = "Kardex General"
         '
         'AcercaDeToolStripMenuItem
         '
@@ -1201,4 +1220,7 @@ Partial Class MdiPrincipal
     Friend WithEvents ToolStripSeparator30 As ToolStripSeparator
     Friend WithEvents ToolStripMenuItem31 As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem32 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem33 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem34 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem35 As ToolStripMenuItem
 End Class

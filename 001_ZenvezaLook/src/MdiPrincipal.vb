@@ -161,8 +161,9 @@ Public Class MdiPrincipal
     End Sub
 
     Private Sub MdiPrincipal_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing the main window ends the whole application, not just this form.
-        Application.Exit()
+        ' Closing the main window ends the whole application, not just this form. When the close
+        ' already comes from Application.Exit, calling it again would close this form once more.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
     Private Sub NewToolStripButton_Click(sender As Object, e As EventArgs) Handles NewToolStripButton.Click
@@ -487,5 +488,20 @@ Public Class MdiPrincipal
     Private Sub ToolStripMenuItem32_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem32.Click
         FrmKardex.MdiParent = Me
         FrmKardex.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem33_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem33.Click
+        FrmProduCambio.MdiParent = Me
+        FrmProduCambio.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem34_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem34.Click
+        FrmFacturaProve.MdiParent = Me
+        FrmFacturaProve.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem35_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem35.Click
+        srptKardexin.MdiParent = Me
+        srptKardexin.Show()
     End Sub
 End Class

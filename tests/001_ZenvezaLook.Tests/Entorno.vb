@@ -1,0 +1,138 @@
+Imports System.Collections.Concurrent
+Imports System.Data.SqlClient
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports Zenveza.Look
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program as the user runs it: es-EC culture, one UI thread, the working folder of
+''' prepare-run.sh, and three users of the database (one per role) that the tests log in with.
+''' Message boxes are answered with OK and their texts kept in Mensajes.
+''' </summary>
+Public Class Entorno
+    Implements IDisposable
+
+    Public Shared ReadOnly Usuarios As String(,) = {
+        {"PRUEBAADM", "0990000011", "CARLOS", "PRUEBA", "Masculino", "Administrador", "adm2024"},
+        {"PRUEBAOPT", "0990000012", "LAURA", "PRUEBA", "Femenino", "Optómetra", "opt2024"},
+        {"PRUEBAVEN", "0990000013", "JUAN", "PRUEBA", "Masculino", "Vendedor", "ven2024"}}
+    Public Shared ReadOnly Mensajes As New List(Of String)
+    ''' <summary>Button a message box is answered with (OK closes it); EnPantalla resets it to OK.</summary>
+    Public Shared Respuesta As DialogResult = DialogResult.OK
+    Private Shared ReadOnly trabajos As New BlockingCollection(Of Action)
+    Private Shared hilo As Thread
+    Private ReadOnly carpeta As String
+
+    Public Sub New()
+        Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp LIKE 'PRUEBA%'")
+        Sql("DELETE FROM dbo.tbdsEmpresa WHERE emplog LIKE 'PRUEBA%'")
+        Sql("DELETE FROM dbo.tbdsEmpleados WHERE trbusr LIKE 'PRUEBA%'")
+        For u As Integer = 0 To Usuarios.GetUpperBound(0)
+            Sql("INSERT INTO dbo.tbdsEmpleados (trbusr,trbced,trbnom,trbapel,trbgen) VALUES (@a,@b,@c,@d,@e)",
+                Usuarios(u, 0), Usuarios(u, 1), Usuarios(u, 2), Usuarios(u, 3), Usuarios(u, 4))
+            Sql("INSERT INTO dbo.tbdsEmpresa (emplog,empced,empcrg) VALUES (@a,@b,@c)", Usuarios(u, 0), Usuarios(u, 1), Usuarios(u, 5))
+            Sql("INSERT INTO dbo.tbdsUsuarios (usremp,usrswt,usraut) VALUES (@a,@b,0)", Usuarios(u, 0), mdlRutinas.Encriptar(Usuarios(u, 6)))
+        Next
+        carpeta = Path.Combine(Path.GetTempPath(), "zenveza-tests-" & Guid.NewGuid().ToString("N"))
+        Dim dir As New DirectoryInfo(AppContext.BaseDirectory)
+        Do Until File.Exists(Path.Combine(dir.FullName, "001_ZenvezaLook", "src", "prepare-run.sh"))
+            dir = dir.Parent
+        Loop
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(dir.FullName, "001_ZenvezaLook", "src", "prepare-run.sh") & """ """ & carpeta & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        Directory.SetCurrentDirectory(carpeta)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp LIKE 'PRUEBA%'")
+        Sql("DELETE FROM dbo.tbdsEmpresa WHERE emplog LIKE 'PRUEBA%'")
+        Sql("DELETE FROM dbo.tbdsEmpleados WHERE trbusr LIKE 'PRUEBA%'")
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        ' rm, not Directory.Delete: under MONO_IOMAP the names holding "\" are read as paths.
+        Process.Start("rm", "-rf """ & carpeta & """").WaitForExit()
+    End Sub
+
+    ''' <summary>Runs a statement on the program's database, values as @a, @b, @c ...</summary>
+    Public Shared Function Sql(texto As String, ParamArray valores() As Object) As Object
+        Using cn As New SqlConnection(Global.Zenveza.Look.My.MySettings.Default.SyvonoKloud)
+            cn.Open()
+            Using cmd As New SqlCommand(texto, cn)
+                For i As Integer = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@" & ChrW(AscW("a"c) + i), valores(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs the action on the UI thread while a timer closes every message box and modal window it
+    ''' opens (their texts go to Mensajes, cleared first).
+    ''' </summary>
+    Public Shared Sub EnPantalla(accion As Action)
+        If hilo Is Nothing Then
+            hilo = New Thread(Sub()
+                                  For Each trabajo As Action In trabajos.GetConsumingEnumerable()
+                                      trabajo()
+                                  Next
+                              End Sub)
+            hilo.SetApartmentState(ApartmentState.STA)
+            hilo.IsBackground = True
+            hilo.Start()
+        End If
+        Dim fallo As ExceptionDispatchInfo = Nothing
+        Using hecho As New ManualResetEventSlim()
+            trabajos.Add(Sub()
+                             Thread.CurrentThread.CurrentCulture = New CultureInfo("es-EC")
+                             Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
+                             Mensajes.Clear()
+                             Respuesta = DialogResult.OK
+                             Dim reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+                             AddHandler reloj.Tick, AddressOf CerrarMensajes
+                             reloj.Start()
+                             Try
+                                 accion()
+                             Catch ex As Exception
+                                 fallo = ExceptionDispatchInfo.Capture(ex)
+                             Finally
+                                 reloj.Stop()
+                                 reloj.Dispose()
+                                 hecho.Set()
+                             End Try
+                         End Sub)
+            hecho.Wait()
+        End Using
+        If fallo IsNot Nothing Then fallo.Throw()
+    End Sub
+
+    Private Shared Sub CerrarMensajes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim texto As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
+                Dim boton As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = Respuesta)
+                If Respuesta <> DialogResult.OK AndAlso boton IsNot Nothing Then boton.PerformClick() Else f.Close()
+            ElseIf f.Modal Then
+                Mensajes.Add("ventana " & f.Name)
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Raises KeyPress on a box as the keyboard does (Enter = ChrW(13)).</summary>
+    Public Shared Sub Teclear(caja As Control, tecla As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(caja, New Object() {New KeyPressEventArgs(tecla)})
+    End Sub
+End Class
+
+<CollectionDefinition("Programa")>
+Public Class ProgramaCollection
+    Implements ICollectionFixture(Of Entorno)
+End Class

@@ -1,0 +1,327 @@
+Imports Zenveza.Look
+
+''' <summary>
+''' Patients, exams and the waiting queue (issue 10): each job opened from the main window of a
+''' logged-in user, as the program does. Test patients are PC:97xxx.
+''' </summary>
+<Collection("Programa")>
+Public Class PacientesTests
+
+    <Fact>
+    Public Sub QueueHandsThePatientToTheExamAndThenToTheWorkOrder()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97001", "1710034065", "MORA", "LUIS")
+        mdlFunciones.Funturno("PC:97001", "MORA", "LUIS")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton7.PerformClick()
+                                   Dim t As FrmTurnos = p.MdiChildren.OfType(Of FrmTurnos)().Single()
+                                   Clinica.Boton(t.DtgvPacientes, Clinica.FilaDe(t.DtgvPacientes, 2, "PC:97001"))
+                                   Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+                                   Assert.Equal("MORA LUIS / PC:97001", x.TxtBuscapaci.Text)
+                                   Assert.True(t.IsDisposed)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("EN ESPERA", Clinica.Turno("PC:97001"))
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAVEN", "ven2024")
+                               Try
+                                   p.ToolStripButton6.PerformClick()
+                                   Dim a As FrmAtencion = p.MdiChildren.OfType(Of FrmAtencion)().Single()
+                                   Clinica.Boton(a.DtgvPacientes, Clinica.FilaDe(a.DtgvPacientes, 2, "PC:97001"))
+                                   Dim o As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
+                                   Assert.Equal("MORA LUIS / PC:97001", o.TxtPaciente.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("oATENDIDO", Clinica.Turno("PC:97001"))
+    End Sub
+
+    <Fact>
+    Public Sub EmptyQueueOpensWithNoRows()
+        Clinica.Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsTurnos WHERE trnestado='EN TURNO'")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton7.PerformClick()
+                                   Dim t As FrmTurnos = p.MdiChildren.OfType(Of FrmTurnos)().Single()
+                                   Assert.Equal(0, t.DtgvPacientes.Rows.Count)
+                                   Assert.Equal("TURNO Nº", t.DtgvPacientes.Columns(1).HeaderText)
+                                   Assert.Empty(Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControlReminderListsTomorrowsExamsWithTheMessage()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97002", "0601234560", "ROJAS", "ELENA")
+        Clinica.Examen("PC:97002", "HS:0001", Today.AddDays(-180))
+        Entorno.Sql("UPDATE dbo.tbdsExaGeneral SET exafecha=CURRENT_DATE + 1 WHERE exacodpaci='PC:97002'")
+        Dim plantilla As String = CStr(Entorno.Sql("SELECT msjcontrol FROM dbo.tbdsMensajesPer"))
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.MnuRecpaci.PerformClick()
+                                   Dim f As FrmConsultas = p.MdiChildren.OfType(Of FrmConsultas)().Single()
+                                   f.DtpFecha.Value = Today
+                                   f.OptControl.Checked = True
+                                   Ventas.Pulsar(f.OptControl)
+                                   f.BtnCargar.PerformClick()
+                                   Dim fila As Integer = Clinica.FilaDe(f.DtgvPacientes, 1, "PC:97002")
+                                   Ventas.Celda(f.DtgvPacientes, 2, fila)
+                                   Assert.Equal("Sr.(a) ROJAS ELENA, " & plantilla.Trim(), f.TxtMensajes.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AgendaContactIsAddedAndListed()
+        Clinica.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.MnuAgenda.PerformClick()
+                                   Dim f As FrmAgenda = p.MdiChildren.OfType(Of FrmAgenda)().Single()
+                                   f.TabControl1.SelectTab(1)
+                                   f.CmbAgenda.SelectedIndex = 1
+                                   f.TxtEmpresa.Text = "PRUEBA LUNAS"
+                                   f.TxtRepre.Text = "ANA VERA"
+                                   f.TxtCity.Text = "PUYO"
+                                   f.TxtTelec.Text = "0991234567"
+                                   Entorno.Teclear(f.TxtTelec, ChrW(13))
+                                   f.TxtDescri.Text = "PROVEEDOR DE LUNAS"
+                                   f.BtnAgrega.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Dim fila As Integer = Clinica.FilaDe(f.DtgvProductos, 1, "PRUEBA LUNAS")
+                                   Ventas.Celda(f.DtgvProductos, 0, fila)
+                                   Assert.Equal("PROVEEDOR DE LUNAS", f.TxtDescri2.Text)
+                                   Assert.Equal(String.Empty, f.TxtEmpresa.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("LUNAS|ANA VERA|-|PUYO", Ventas.Fila("SELECT agdcate, agdrep, agddir, agdcity FROM dbo.tbdsAgenda WHERE agdemp='PRUEBA LUNAS'"))
+    End Sub
+
+    <Fact>
+    Public Sub PastExamsAreShownConsultedAndPrinted()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97004", "1601234568", "VACA", "PEDRO")
+        Clinica.Examen("PC:97004", "HS:0001", New Date(2025, 3, 10, 9, 0, 0))
+        Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97004', 2)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton4.PerformClick()
+                                   Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+                                   x.TxtPass.Text = "opt2024"
+                                   Entorno.Teclear(x.TxtPass, ChrW(13))
+                                   Assert.Equal("PRUEBAOPT", x.LblUsuario.Text)
+                                   x.TxtPaciente.Text = "PC:97004"
+                                   x.BtnBuscar.PerformClick()
+                                   Assert.Equal("VACA", x.TxtApelcli.Text)
+                                   Assert.Equal("PEDRO", x.TxtNomcli.Text)
+                                   Assert.Equal("14/07/1985", x.TxtFecnac.Text)
+                                   Assert.EndsWith("AÑOS", x.TxtEdad.Text)
+                                   Assert.Equal("HS:0002", x.TxtHistoria.Text)
+                                   Assert.Equal(1, x.DtgvHistoria.Rows.Count)
+                                   Ventas.Celda(x.DtgvHistoria, 0, 0)
+                                   Assert.Equal("-1.25", x.RxfaodEsf.Text)
+                                   Assert.Equal("90°", x.RxfaodEje.Text)
+                                   Assert.Equal("62", x.RxfaDp.Text)
+                                   Assert.Equal("PRUEBAOPT", x.LblAtendio.Text)
+                                   Assert.Equal("10/mar./2025", x.TxtFecExa.Text)
+
+                                   x.BtnModifica.PerformClick()
+                                   Dim c As FrmExamConsulta = p.MdiChildren.OfType(Of FrmExamConsulta)().Single()
+                                   Assert.Equal("VACA PEDRO", c.TxtApelcli.Text)
+                                   Assert.True(c.BtnActualiza.Enabled)
+                                   Ventas.Celda(c.DtgvHistorias, 0, 0)
+                                   Assert.Equal("PENDIENTE", c.TxtImagen.Text)
+                                   c.BtnHistoria.PerformClick()
+                                   Assert.Contains("ventana rptiHistoria", Entorno.Mensajes)
+                                   Dim secciones As List(Of DataTable) = Clinica.Reporte("rptiHistoria")
+                                   Assert.Equal(9, secciones.Count)
+                                   Assert.All(secciones, Sub(t) Assert.Equal("HS:0001", Clinica.Columna(t, "numisto")))
+                                   c.BtnTodohist.PerformClick()
+                                   Dim todo As DataTable = Clinica.Reporte("rptiExaConsulta").Single()
+                                   Assert.Equal("-1.25|MIOPIA|VACA PEDRO", String.Join("|", todo.Rows(0)("rxfodesf"), todo.Rows(0)("exadiagod"), todo.Rows(0)("pctalia")))
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MergeMovesTheRepeatedPatientsExamsInDateOrder()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97005", "1710034065", "TAPIA", "ROSA")
+        Clinica.Paciente("PC:97006", "1710034065", "TAPIA", "ROSA MARIA")
+        Clinica.Examen("PC:97005", "HS:0001", New Date(2024, 1, 15))
+        Clinica.Examen("PC:97005", "HS:0002", New Date(2025, 6, 1))
+        Clinica.Examen("PC:97006", "HS:0001", New Date(2024, 9, 20))
+        Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97005', 3), ('PC:97006', 2)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.ToolStripMenuItem15.PerformClick()
+                                   Dim f As FrmExaUnificar = p.MdiChildren.OfType(Of FrmExaUnificar)().Single()
+                                   f.TxtPaciprin.Text = "TAPIA ROSA / PC:97005"
+                                   f.BtnPrin.PerformClick()
+                                   f.TxtPacisecu.Text = "TAPIA ROSA MARIA / PC:97006"
+                                   f.BtnSecu.PerformClick()
+                                   Assert.Equal("ROSA MARIA", f.TxtNomsecu.Text)
+                                   Clinica.Responder(f, DialogResult.Yes)
+                                   f.BtnUnificar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Null(Entorno.Sql("SELECT pctcod FROM dbo.tbdsPacientes WHERE pctcod='PC:97006'"))
+        Assert.Equal("HS:0001 2024-01-15|HS:0002 2024-09-20|HS:0003 2025-06-01",
+                     Ventas.Fila("SELECT string_agg(exanumisto || ' ' || to_char(exafechisto,'YYYY-MM-DD'), '|' ORDER BY exanumisto) FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97005'"))
+        Assert.Equal("3", Ventas.Fila("SELECT count(*) FROM dbo.tbdsExaRxFi WHERE rxfcodpaci='PC:97005' AND rxfnumisto IN ('HS:0001','HS:0002','HS:0003')"))
+        Assert.Equal("4", Ventas.Fila("SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente='PC:97005'"))
+        Assert.Null(Entorno.Sql("SELECT codpaciente FROM dbo.tbdsHistonum WHERE codpaciente='PC:97006'"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientsReportListsAndPrintsThePatients()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97003", "1804567897", "AAAPRUEBA", "JOSE")
+        Dim total As Integer = CInt(Entorno.Sql("SELECT count(*) FROM dbo.tbdsPacientes"))
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.Mnureppaci.PerformClick()
+                                   Dim f As SrptPacientes = p.MdiChildren.OfType(Of SrptPacientes)().Single()
+                                   Assert.Equal(CStr(total), f.LblTotal.Text)
+                                   Assert.True(Clinica.FilaDe(f.DtgvPacientes, 0, "PC:97003") >= 0)
+                                   f.BtnImprimir.PerformClick()
+                                   Assert.Contains("ventana rptiFichaPacientes", Entorno.Mensajes)
+                                   Dim datos As DataTable = Clinica.Reporte("rptiFichaPacientes").Single()
+                                   Assert.Equal(total, datos.Rows.Count)
+                                   Assert.Contains(datos.Rows.Cast(Of DataRow)(), Function(r) CStr(r("pctcod")) = "PC:97003" AndAlso CStr(r("pctalia")) = "AAAPRUEBA JOSE")
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+End Class
+
+''' <summary>Login, test rows (patients PC:97xxx), grid clicks and report data for the patient tests.</summary>
+Friend Module Clinica
+    ''' <summary>Logs in through MdiInicio and returns the main window the program shows.</summary>
+    Function Entrar(usuario As String, clave As String) As MdiPrincipal
+        Entorno.Sql("UPDATE dbo.tbdsEmpresa SET empcoel = 90 + length(emplog) WHERE emplog LIKE 'PRUEBA%' AND empcoel IS NULL")
+        Dim inicio As New MdiInicio()
+        inicio.Show()
+        inicio.TxtInicio.Text = usuario
+        Entorno.Teclear(inicio.TxtInicio, ChrW(13))
+        inicio.TxtFinal.Text = clave
+        Entorno.Teclear(inicio.TxtFinal, ChrW(13))
+        inicio.BtnSistema.PerformClick()
+        Entorno.Mensajes.Clear()
+        Return Application.OpenForms.OfType(Of MdiPrincipal)().Single()
+    End Function
+
+    ''' <summary>Closes every window of the program.</summary>
+    Sub Salir()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(MdiPrincipal).Assembly).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Sub Limpiar()
+        For Each t As String In {"tbdsPacientes WHERE pctcod", "tbdsHistonum WHERE codpaciente", "tbdsTurnos WHERE trncode",
+                                 "tbdsMensajes WHERE msjcode", "tbdsExaGeneral WHERE exacodpaci", "tbdsExaAgv WHERE agvcodpaci",
+                                 "tbdsExaAutoref WHERE atrcodpaci", "tbdsExaRxFi WHERE rxfcodpaci", "tbdsExaRxAn WHERE rxacodpaci",
+                                 "tbdsExaRxTo WHERE rxtcodpaci", "tbdsExaRxPa WHERE rxpcodpaci", "tbdsExaKerat WHERE kercodpaci",
+                                 "tbdsExaLentecon WHERE ktmcodpaci", "tbdsLenteRecL WHERE ltrlcodepa", "tbdsLenteRecA WHERE ltrlacodepa",
+                                 "tbdsOrdTrabajo WHERE ordcodcli"}
+            Entorno.Sql("DELETE FROM dbo." & t & " LIKE 'PC:97%'")
+        Next
+        Entorno.Sql("DELETE FROM dbo.tbdsAgenda WHERE agdemp LIKE 'PRUEBA%'")
+    End Sub
+
+    Sub Paciente(codigo As String, cedula As String, apellido As String, nombre As String)
+        Entorno.Sql("INSERT INTO dbo.tbdsPacientes (pctid,pctcod,pctced,pctapel,pctnom,pctalia,pctfena,pctciv,pctgen,pctmail,pctdis,pctciu,pctprov,pctreg," &
+                    "pctocp,pctprf,pctdir,pcttela,pcttelc,pctvinc,pctemp,pctregpac,pctestate) VALUES (@a,@b,@c,@d,@e,@f,'1985-07-14','CASAD@','FEMENINO'," &
+                    "'-','NINGUNA','PUYO','PASTAZA','ORIENTE','-','NINGUNA','CALLE 1','-','0999999999','-','-',now(),'NUEVO')",
+                    Mid(codigo, 4), codigo, cedula, apellido, nombre, apellido & " " & nombre)
+    End Sub
+
+    ''' <summary>An exam with every section, as FrmExamen stores it.</summary>
+    Sub Examen(codigo As String, historia As String, fecha As Date)
+        Entorno.Sql("INSERT INTO dbo.tbdsExaGeneral (exacodpaci,exanumisto,exausr,exafechisto,exaedad,exampc,exaante,exasinto,exasignos,exadiagod,exadiagoi," &
+                    "exacieod,exacieoi,exatrata,exaexam,exaviscro,examoti,exatest,exappc,exaoftal,exaobs,exalenod,exalenoi,exalenodl,exalenoil,exatpvis,exaimg," &
+                    "exafeant,exatime,exafecha) VALUES (@a,@b,'PRUEBAOPT',@c,'39 AÑOS','CONTROL','-','-','-','MIOPIA','MIOPIA','H52.1','H52.1','-','Normal'," &
+                    "'Normal','Normal','Normal','10/12','Normal','-','-','-','-','-','Visión Lejana','PENDIENTE',@c,'SEIS MESES',@d)",
+                    codigo, historia, fecha, fecha.AddMonths(6))
+        Entorno.Sql("INSERT INTO dbo.tbdsExaRxFi (rxfcodpaci,rxfnumisto,rxfodesf,rxfodcyl,rxfodeje,rxfodav,rxfodavc,rxfoiesf,rxfoicyl,rxfoieje,rxfoiav," &
+                    "rxfoiavc,rxfaoav,rxfaoavc,rxfdp,rxfalt,rxfadd,rxfodvalp,rxfodejep,rxfodbasep,rxfoivalp,rxfoiejep,rxfoibasep) VALUES (@a,@b,'-1.25','-0.50'," &
+                    "'90°','20/20','-','-1.00','-','-','20/20','-','20/20','-','62','-','-','-','-','-','-','-','-')", codigo, historia)
+        For Each t As String In {"tbdsExaRxAn (rxacodpaci,rxanumisto", "tbdsExaAgv (agvcodpaci,agvnumisto", "tbdsExaAutoref (atrcodpaci,atrnumisto",
+                                 "tbdsExaRxPa (rxpcodpaci,rxpnumisto", "tbdsExaRxTo (rxtcodpaci,rxtnumisto", "tbdsExaKerat (kercodpaci,kernumisto",
+                                 "tbdsExaLentecon (ktmcodpaci,ktmnumisto"}
+            Entorno.Sql("INSERT INTO dbo." & t & ") VALUES (@a,@b)", codigo, historia)
+        Next
+    End Sub
+
+    Function Turno(codigo As String) As String
+        Return CStr(Entorno.Sql("SELECT trnestado FROM dbo.tbdsTurnos WHERE trncode=@a AND trnfecha=CURRENT_DATE", codigo))
+    End Function
+
+    ''' <summary>The index of the first row whose cell holds the text (-1 when none).</summary>
+    Function FilaDe(grilla As DataGridView, columna As Integer, texto As String) As Integer
+        For Each r As DataGridViewRow In grilla.Rows
+            If Convert.ToString(r.Cells(columna).Value).Trim() = texto Then Return r.Index
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Clicks the button cell (column 0) of a row (CellContentClick).</summary>
+    Sub Boton(grilla As DataGridView, fila As Integer)
+        Assert.True(fila >= 0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {New DataGridViewCellEventArgs(0, fila)})
+    End Sub
+
+    ''' <summary>Answers the next message box with the given button, as soon as it shows.</summary>
+    Sub Responder(ventana As Form, respuesta As DialogResult)
+        ventana.BeginInvoke(Sub()
+                                Dim caja As Form = Application.OpenForms.Cast(Of Form)().First(Function(x) x.GetType().Name = "MessageBoxForm")
+                                caja.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = respuesta).PerformClick()
+                            End Sub)
+    End Sub
+
+    ''' <summary>The first row's value of the column whose name ends with the text.</summary>
+    Function Columna(tabla As DataTable, final As String) As String
+        Return CStr(tabla.Rows(0)(tabla.Columns.Cast(Of DataColumn)().First(Function(c) c.ColumnName.EndsWith(final)).ColumnName)).Trim()
+    End Function
+
+    ''' <summary>The tables a report window of the program showed (its viewer's grids), by the window's name.</summary>
+    Function Reporte(nombre As String) As List(Of DataTable)
+        Dim formas As Object = GetType(MdiPrincipal).Assembly.GetType("Zenveza.Look.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim ventana As Form = formas.GetType().GetProperty(nombre).GetValue(formas)
+        Dim tablas As New List(Of DataTable)
+        Dim pila As New Stack(Of Control)({ventana})
+        While pila.Count > 0
+            For Each c As Control In pila.Pop().Controls
+                If TypeOf c Is DataGridView AndAlso TypeOf DirectCast(c, DataGridView).DataSource Is DataTable Then tablas.Add(DirectCast(c, DataGridView).DataSource)
+                pila.Push(c)
+            Next
+        End While
+        Return tablas
+    End Function
+End Module
