@@ -40,7 +40,7 @@ Partial Public Class FrmPacientes
 
     Dim anios, topeanio, espacio As Integer
     Dim mesnumer, textcombos, findcedpacy, capnombres As String
-    Private Sub FrmPacientes_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmPacientes_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try 'METODO DE CONEXION MAESTRA
             Wikonex()
 
@@ -67,7 +67,7 @@ Partial Public Class FrmPacientes
             End If
         End Try
     End Sub
-    Private Sub FrmPacientes_Load(sender As Object, e As EventArgs)
+    Private Sub FrmPacientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = Titulos() & Titulodos()
         BackgroundImage = Image.FromFile(Base())
         Icon = My.Resources.logo
