@@ -22,4 +22,6 @@ dotnet build EnterpriseApplications.sln -nologo -v q
 bash stubs/SqlServer/serve.sh --reload
 bash stubs/CedulaApi/serve.sh
 bash stubs/Smtp/serve.sh
+# 019: MariaDB with its schema
+bash 019_RegistroAPP/db/setup.sh
 xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1
