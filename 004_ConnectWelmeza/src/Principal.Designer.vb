@@ -34,6 +34,8 @@ Partial Class Principal
         Me.ClDfecha = New System.Windows.Forms.MaskedTextBox()
         Me.ClHFEcha = New System.Windows.Forms.MaskedTextBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Opt_Welmeza = New System.Windows.Forms.RadioButton()
+        Me.Opt_Propios = New System.Windows.Forms.RadioButton()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -169,6 +171,34 @@ Partial Class Principal
         Me.PictureBox1.TabIndex = 15
         Me.PictureBox1.TabStop = False
         '
+        'Opt_Welmeza
+        '
+        Me.Opt_Welmeza.AutoSize = True
+        Me.Opt_Welmeza.Checked = True
+        Me.Opt_Welmeza.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Opt_Welmeza.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Opt_Welmeza.ForeColor = System.Drawing.Color.DodgerBlue
+        Me.Opt_Welmeza.Location = New System.Drawing.Point(20, 190)
+        Me.Opt_Welmeza.Name = "Opt_Welmeza"
+        Me.Opt_Welmeza.Size = New System.Drawing.Size(118, 18)
+        Me.Opt_Welmeza.TabIndex = 16
+        Me.Opt_Welmeza.TabStop = True
+        Me.Opt_Welmeza.Text = "Clientes WELMEZA"
+        Me.Opt_Welmeza.UseVisualStyleBackColor = True
+        '
+        'Opt_Propios
+        '
+        Me.Opt_Propios.AutoSize = True
+        Me.Opt_Propios.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Opt_Propios.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Opt_Propios.ForeColor = System.Drawing.Color.DodgerBlue
+        Me.Opt_Propios.Location = New System.Drawing.Point(20, 214)
+        Me.Opt_Propios.Name = "Opt_Propios"
+        Me.Opt_Propios.Size = New System.Drawing.Size(109, 18)
+        Me.Opt_Propios.TabIndex = 17
+        Me.Opt_Propios.Text = "Clientes Propios"
+        Me.Opt_Propios.UseVisualStyleBackColor = True
+        '
         'Principal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -176,6 +206,8 @@ Partial Class Principal
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(590, 326)
         Me.ControlBox = False
+        Me.Controls.Add(Me.Opt_Propios)
+        Me.Controls.Add(Me.Opt_Welmeza)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.ClHFEcha)
         Me.Controls.Add(Me.ClDfecha)
@@ -208,5 +240,7 @@ Partial Class Principal
     Friend WithEvents ClDfecha As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ClHFEcha As System.Windows.Forms.MaskedTextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Opt_Welmeza As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_Propios As System.Windows.Forms.RadioButton
 
 End Class

@@ -151,7 +151,12 @@ Public Class Principal
     ''' </summary>
     Private Sub BotTransFerir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotTransFerir.Click
 
-        EjecutarTraspasofACTURASgbLANCA()
+        If Opt_Welmeza.Checked = True Then
+            EjecutarTraspasofACTURASgbLANCA()
+        End If
+        If Opt_Propios.Checked = True Then
+            ejECUTARtRASPASOSfACTURASpROPIAS()
+        End If
 
         MsgBox("Proceso finalizado", MsgBoxStyle.Information)
 

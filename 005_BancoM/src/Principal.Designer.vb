@@ -637,7 +637,7 @@ Partial Class Principal
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(128, 15)
         Me.TextBox6.TabIndex = 19
-        Me.TextBox6.Tag = "id c58"
+        Me.TextBox6.Tag = "id c32"
         '
         'TextBox7
         '

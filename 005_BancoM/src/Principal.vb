@@ -178,6 +178,18 @@ Public Class Principal
 
     End Sub
 
+    'Intro pasa al campo siguiente, como la flecha abajo
+    Private Sub ClKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim newIndex As Integer
+        If e.KeyChar = ChrW(Keys.Return) And TypeOf Me.ActiveControl Is TextBox Then
+            e.Handled = True
+            newIndex = Me.ActiveControl.TabIndex + 1
+            If newIndex < Cl.Count - 1 Then
+                If Cl(newIndex) IsNot Nothing Then Cl(newIndex).Focus()
+            End If
+        End If
+    End Sub
+
     Private Sub ClGotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_01.GotFocus
         Dim Index As Integer = 0
         ' The slot comes from the active control's TabIndex, so this relies on the Cl(TabIndex)
@@ -188,7 +200,7 @@ Public Class Principal
     End Sub
 
     Private Sub CLLostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-        Select Case Me.ActiveControl.Tag
+        Select Case sender.Tag
             Case "codigo"
                 Call Busca_banCo(0)
         End Select
@@ -233,6 +245,45 @@ Public Class Principal
         Next
         BancM.Update()
         Banc2.Update()
+        BancM.CloseDB()
+        Banc2.CloseDB()
+    End Sub
+
+    ''' <summary>
+    ''' Loads a bank into the boxes, the mirror of Graba_BancoS: record number Registro of bancm
+    ''' (chosen in the list), or with 0 the code typed in the code box. An unknown code leaves the
+    ''' boxes as they are.
+    ''' </summary>
+    Public Sub Busca_banCo(ByVal Registro As Integer)
+        Dim Row As Integer
+        Dim Codigo As String
+        BancM.OpenFile((Direc & "\bancm" & Comun & ".nsd"), Direc)
+        If Registro > 0 Then
+            BancM.BookMark = Registro
+            Codigo = Trim(BancM.Fields("codigo"))
+        Else
+            Codigo = Trim(Format(Val(Cl(0).Text), "00"))
+            BancM.Filter("codigo = " & Codigo)
+            BancM.MoveFirst()
+            If Val(Codigo) <= 0 Or BancM.RecordCount = 0 Then
+                BancM.CloseDB()
+                Exit Sub
+            End If
+        End If
+        Banc2.OpenFile((Direc & "\banc2" & Comun & ".nsd"), Direc)
+        Banc2.Filter("codigo = " & Codigo)
+        Banc2.MoveFirst()
+
+        For Row = 0 To Cl.Count - 1
+            If Cl(Row) Is Nothing = False Then
+                Select Case Cl(Row).Tag
+                    Case "cuaderno 19", "referencia 19", "nif"
+                        If Banc2.RecordCount > 0 Then Cl(Row).Text = Trim(Banc2.Fields(CType(Cl(Row).Tag, Object))) Else Cl(Row).Text = ""
+                    Case Else
+                        Cl(Row).Text = Trim(BancM.Fields(CType(Cl(Row).Tag, Object)))
+                End Select
+            End If
+        Next
         BancM.CloseDB()
         Banc2.CloseDB()
     End Sub

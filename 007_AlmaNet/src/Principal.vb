@@ -133,6 +133,14 @@ Public Class Principal
         End If
     End Sub
 
+    'Intro pasa a la casilla siguiente, como la flecha abajo
+    Private Sub ClKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+        If e.KeyChar = ChrW(Keys.Return) And Val(ActiveControl.Tag) > 0 Then
+            e.Handled = True
+            If Val(ActiveControl.Tag) + 1 <= TpCl Then Cl(Val(ActiveControl.Tag) + 1).Focus()
+        End If
+    End Sub
+
     Private Sub ClGotFocus(sender As Object, e As EventArgs) Handles TextBox_01.GotFocus
         Dim Foco As Integer
         Foco = ActiveControl.Tag
@@ -141,7 +149,7 @@ Public Class Principal
     End Sub
 
     Private Sub CLLostFocus(sender As Object, e As EventArgs) Handles TextBox_03.LostFocus
-        Select Case ActiveControl.Tag
+        Select Case sender.Tag
             Case "1" : Call Busca_Almacen()
         End Select
     End Sub

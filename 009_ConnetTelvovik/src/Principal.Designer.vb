@@ -34,6 +34,8 @@ Partial Class Principal
         Me.ClDfecha = New System.Windows.Forms.MaskedTextBox()
         Me.ClHFEcha = New System.Windows.Forms.MaskedTextBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Opt_Telvovik = New System.Windows.Forms.RadioButton()
+        Me.Opt_Propios = New System.Windows.Forms.RadioButton()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -169,6 +171,34 @@ Partial Class Principal
         Me.PictureBox1.TabIndex = 15
         Me.PictureBox1.TabStop = False
         '
+        'Opt_Telvovik
+        '
+        Me.Opt_Telvovik.AutoSize = True
+        Me.Opt_Telvovik.Checked = True
+        Me.Opt_Telvovik.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Opt_Telvovik.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Opt_Telvovik.ForeColor = System.Drawing.Color.DodgerBlue
+        Me.Opt_Telvovik.Location = New System.Drawing.Point(352, 123)
+        Me.Opt_Telvovik.Name = "Opt_Telvovik"
+        Me.Opt_Telvovik.Size = New System.Drawing.Size(170, 18)
+        Me.Opt_Telvovik.TabIndex = 16
+        Me.Opt_Telvovik.TabStop = True
+        Me.Opt_Telvovik.Text = "Clientes Alimentos Ejemplo"
+        Me.Opt_Telvovik.UseVisualStyleBackColor = True
+        '
+        'Opt_Propios
+        '
+        Me.Opt_Propios.AutoSize = True
+        Me.Opt_Propios.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Opt_Propios.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Opt_Propios.ForeColor = System.Drawing.Color.DodgerBlue
+        Me.Opt_Propios.Location = New System.Drawing.Point(352, 159)
+        Me.Opt_Propios.Name = "Opt_Propios"
+        Me.Opt_Propios.Size = New System.Drawing.Size(109, 18)
+        Me.Opt_Propios.TabIndex = 17
+        Me.Opt_Propios.Text = "Clientes Propios"
+        Me.Opt_Propios.UseVisualStyleBackColor = True
+        '
         'Principal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -176,6 +206,8 @@ Partial Class Principal
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(546, 326)
         Me.ControlBox = False
+        Me.Controls.Add(Me.Opt_Propios)
+        Me.Controls.Add(Me.Opt_Telvovik)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.ClHFEcha)
         Me.Controls.Add(Me.ClDfecha)
@@ -208,5 +240,7 @@ Partial Class Principal
   Friend WithEvents ClDfecha As System.Windows.Forms.MaskedTextBox
   Friend WithEvents ClHFEcha As System.Windows.Forms.MaskedTextBox
   Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+  Friend WithEvents Opt_Telvovik As System.Windows.Forms.RadioButton
+  Friend WithEvents Opt_Propios As System.Windows.Forms.RadioButton
 
 End Class

@@ -133,6 +133,14 @@ Public Class Principal
         End If
     End Sub
 
+    'Intro pasa a la casilla siguiente, como la flecha abajo
+    Private Sub ClKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+        If e.KeyChar = ChrW(Keys.Return) And Val(ActiveControl.Tag) > 0 Then
+            e.Handled = True
+            If Val(ActiveControl.Tag) + 1 <= TpCl Then Cl(Val(ActiveControl.Tag) + 1).Focus()
+        End If
+    End Sub
+
     Private Sub ClGotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_01.GotFocus
         Dim nControl As Integer = Me.ActiveControl.Tag
         With Cl(nControl)
@@ -143,10 +151,25 @@ Public Class Principal
 
     Private Sub CLLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_04.LostFocus
 
-        Select Case Me.ActiveControl.Tag
+        Select Case sender.Tag
             Case "1"
                 Busca_transen()
         End Select
+    End Sub
+
+    'Lupa junto al código: elegir un transportista de la lista
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim Util As New LnKUtil12.Util12
+        Dim Salida As String = ""
+        Salida = Util.VisualizaAV(Direc & "\", "trans", Comun, "codigo|nombre", 2, "", "")
+        If Val(Salida) > 0 Then
+            TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+            TraNS.BookMark = Val(Salida)
+            Cl(1).Text = Trim(TraNS.Fields("codigo"))
+            TraNS.CloseDB()
+            Busca_transen()
+        End If
+        Cl(1).Focus()
     End Sub
 
     Public Sub Busca_transen()
