@@ -242,7 +242,7 @@ CREATE TABLE dbo.tbdsLenteRecL (ltrlcodepa varchar(10), ltrlnhisto varchar, ltrl
 CREATE TABLE dbo.tbdsLenteRecA (ltrlacodepa varchar(10), ltrlanhisto varchar, ltrlavista varchar, ltrlaojo varchar, ltrlacode varchar);
 
 -- ---------------------------------------------------------------- visual therapy
-CREATE TABLE dbo.tbdsTerapias (trpcode varchar, trpterap varchar, trpetapa varchar, trpima varchar, trptiempo varchar);
+CREATE TABLE dbo.tbdsTerapias (trpcode varchar, trpterap varchar, trpetapa varchar, trpima bytea, trptiempo varchar);   -- trpima: the exercise picture (FrmOrdenTerapia reads Byte())
 CREATE TABLE dbo.tbdsTeraEtapa (trecode varchar, treeta varchar);
 CREATE TABLE dbo.tbdsTeraMater (trmcode varchar, trmmater varchar);
 CREATE TABLE dbo.tbdsTeraObje (trocode varchar, troobj varchar);

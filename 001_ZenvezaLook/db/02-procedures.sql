@@ -1202,7 +1202,7 @@ BEGIN
 END $$;
 
 -- ---------------------------------------------------------------- cash closing (FrmCierrePrin.9)
-CREATE FUNCTION dbo.sp_cierreprin(cienum integer DEFAULT NULL, ciefec date DEFAULT NULL, ciehora varchar DEFAULT NULL,
+CREATE FUNCTION dbo.sp_cierreprin(cienum varchar DEFAULT NULL, ciefec date DEFAULT NULL, ciehora varchar DEFAULT NULL,
     cieodtini varchar DEFAULT NULL, cieodtfin varchar DEFAULT NULL, ciecmpini varchar DEFAULT NULL, ciecmpfin varchar DEFAULT NULL,
     cievdtini varchar DEFAULT NULL, cievdtfin varchar DEFAULT NULL, ciecrtini varchar DEFAULT NULL, ciecrtfin varchar DEFAULT NULL,
     cieloted varchar DEFAULT NULL, cievloted numeric DEFAULT NULL, cielotem varchar DEFAULT NULL, cievlotem numeric DEFAULT NULL,
@@ -1215,7 +1215,7 @@ BEGIN
     INSERT INTO dbo.tbdsCierrePrin (cienum, ciefec, ciehora, cieodtini, cieodtfin, ciecmpini, ciecmpfin, cievdtini, cievdtfin, ciecrtini,
         ciecrtfin, cieloted, cievloted, cielotem, cievlotem, cietlote, cieingre, cieegre, cieusr, ciedep, ciedepfec, ciedepval, ciedepobs,
         cieloted2, cievloted2)
-    VALUES (cienum, coalesce(ciefec, current_date), ciehora,
+    VALUES (dbo.fn_int(regexp_replace(cienum, '^.*:', '')), coalesce(ciefec, current_date), ciehora,
         dbo.fn_int(regexp_replace(cieodtini, '^.*:', '')), dbo.fn_int(regexp_replace(cieodtfin, '^.*:', '')),
         dbo.fn_int(regexp_replace(ciecmpini, '^.*:', '')), dbo.fn_int(regexp_replace(ciecmpfin, '^.*:', '')),
         dbo.fn_int(regexp_replace(cievdtini, '^.*:', '')), dbo.fn_int(regexp_replace(cievdtfin, '^.*:', '')),
@@ -1225,23 +1225,23 @@ BEGIN
         cieloted2, coalesce(cievloted2, 0));
 END $$;
 
-CREATE FUNCTION dbo.sp_cierreperso(ciepnum integer DEFAULT NULL, ciepusr varchar DEFAULT NULL, ciepodt numeric DEFAULT NULL,
+CREATE FUNCTION dbo.sp_cierreperso(ciepnum varchar DEFAULT NULL, ciepusr varchar DEFAULT NULL, ciepodt numeric DEFAULT NULL,
     ciepcmp numeric DEFAULT NULL, ciepvdt numeric DEFAULT NULL, ciepcrt numeric DEFAULT NULL, ciepgst numeric DEFAULT NULL,
     ciepadel numeric DEFAULT NULL, ciepfalta numeric DEFAULT NULL, ciepsobra numeric DEFAULT NULL, ciepobs varchar DEFAULT NULL)
 RETURNS void LANGUAGE plpgsql AS $$
 BEGIN
     INSERT INTO dbo.tbdsCierrePerso (ciepnum, ciepusr, ciepodt, ciepcmp, ciepvdt, ciepcrt, ciepgst, ciepadel, ciepfalta, ciepsobra, ciepobs)
-    VALUES (ciepnum, ciepusr, coalesce(ciepodt, 0), coalesce(ciepcmp, 0), coalesce(ciepvdt, 0), coalesce(ciepcrt, 0), coalesce(ciepgst, 0),
+    VALUES (dbo.fn_int(regexp_replace(ciepnum, '^.*:', '')), ciepusr, coalesce(ciepodt, 0), coalesce(ciepcmp, 0), coalesce(ciepvdt, 0), coalesce(ciepcrt, 0), coalesce(ciepgst, 0),
             coalesce(ciepadel, 0), coalesce(ciepfalta, 0), coalesce(ciepsobra, 0), ciepobs);
 END $$;
 
-CREATE FUNCTION dbo.sp_cierreconcil(ciecnum integer DEFAULT NULL, ciecusr varchar DEFAULT NULL, ciecefe numeric DEFAULT NULL,
+CREATE FUNCTION dbo.sp_cierreconcil(ciecnum varchar DEFAULT NULL, ciecusr varchar DEFAULT NULL, ciecefe numeric DEFAULT NULL,
     ciecche numeric DEFAULT NULL, ciectar numeric DEFAULT NULL, ciectra numeric DEFAULT NULL, cieclote varchar DEFAULT NULL,
     cieclotem varchar DEFAULT NULL)
 RETURNS void LANGUAGE plpgsql AS $$
 BEGIN
     INSERT INTO dbo.tbdsCierreConcil (ciecnum, ciecusr, ciecefe, ciecche, ciectar, ciectra, cieclote, cieclotem)
-    VALUES (ciecnum, ciecusr, coalesce(ciecefe, 0), coalesce(ciecche, 0), coalesce(ciectar, 0), coalesce(ciectra, 0), cieclote, cieclotem);
+    VALUES (dbo.fn_int(regexp_replace(ciecnum, '^.*:', '')), ciecusr, coalesce(ciecefe, 0), coalesce(ciecche, 0), coalesce(ciectar, 0), coalesce(ciectra, 0), cieclote, cieclotem);
 END $$;
 
 -- ---------------------------------------------------------------- orders not collected (SrptListaOdt)

@@ -24,6 +24,17 @@ VALUES ('1600000001', 'Administrador', 1, 'Tiempo Completo', 0, 'NO', 'NO', 'NO'
 UPDATE dbo.tbdsCadenas SET xfelec = 2;
 INSERT INTO dbo.tbdsUsuarios (usremp, usrswt, usraut) VALUES ('ADMIN', '757F4F405E050E7778', 0);
 
+-- The cash supervisor: FrmCierrePrin lets only the login MGTORRES1/MGTORRES01 save the daily closing. Key cierre2024
+-- (Encriptar: 7772475B42520C757E67).
+INSERT INTO dbo.tbdsEmpleados (trbapel, trbnom, trbced, trbusr, trbalis, trbfecna, trbcivil, trbgen, trbdom, trbciu, trbmail, trbconyu,
+                               trbfonoa, trbfonob, trbfoto, trbemer, trbpare, trbfonoea, trbfonoeb)
+VALUES ('TORRES', 'MARIA GABRIELA', '1600000019', 'MGTORRES01', 'MGTORRES', DATE '1988-04-12', 'Soltero(a)', 'Femenino', 'PUYO',
+        'PUYO', '-', '-', '-', '-', '1600000019.jpg', '-', '-', '-', '-');
+INSERT INTO dbo.tbdsEmpresa (empced, empcrg, empcoel, empctt, empsue, empdcua, empdter, empfon, empcmp, emplog)
+VALUES ('1600000019', 'Administrador', 2, 'Tiempo Completo', 0, 'NO', 'NO', 'NO', 0, 'MGTORRES01');
+UPDATE dbo.tbdsCadenas SET xfelec = 3;
+INSERT INTO dbo.tbdsUsuarios (usremp, usrswt, usraut) VALUES ('MGTORRES01', '7772475B42520C757E67', 0);
+
 -- Lists no form fills: mail domains (FrmPacientes; "otros" opens a free-text box), banks (payments by transfer, card, cheque)
 -- and cities with region, province and phone area code (city search, patient/supplier/company forms, mdlRutinas.Telefono).
 INSERT INTO dbo.tbdsMails (domi) VALUES ('@gmail.com'), ('@hotmail.com'), ('@outlook.com'), ('@yahoo.com'), ('otros');
@@ -56,3 +67,18 @@ INSERT INTO dbo.tbdsPais (ecucod, ecureg, ecupro, ecuciu) VALUES
     ('04', 'COSTA', 'SANTA ELENA', 'SANTA ELENA'),
     ('02', 'COSTA', 'SANTO DOMINGO DE LOS TSACHILAS', 'SANTO DOMINGO'),
     ('05', 'INSULAR', 'GALAPAGOS', 'PUERTO BAQUERIZO MORENO');
+
+-- Visual-therapy catalogue FrmOrdenTerapia picks from (no form maintains it): exercises with their stage, time and picture,
+-- objectives, materials, demands, and the procedures (7-character codes) with their steps.
+INSERT INTO dbo.tbdsTeraEtapa (trecode, treeta) VALUES ('ET1', 'ETAPA 1: MONOCULAR'), ('ET2', 'ETAPA 2: BINOCULAR');
+INSERT INTO dbo.tbdsTerapias (trpcode, trpterap, trpetapa, trpima, trptiempo) VALUES
+    ('TV001', 'CORDON DE BROCK', 'ET2', decode('iVBORw0KGgoAAAANSUhEUgAAABAAAAAQCAIAAACQkWg2AAAAFElEQVR4nGP4TyJgGNUwqmH4agAAr639H708R/EAAAAASUVORK5CYII=', 'base64'), '10 min.'),
+    ('TV002', 'CARTAS DE HART', 'ET1', decode('iVBORw0KGgoAAAANSUhEUgAAABAAAAAQCAIAAACQkWg2AAAAFElEQVR4nGP4TyJgGNUwqmH4agAAr639H708R/EAAAAASUVORK5CYII=', 'base64'), '5 min.');
+INSERT INTO dbo.tbdsTeraObje (trocode, troobj) VALUES ('TV001', 'MEJORAR LA CONVERGENCIA'), ('TV001', 'ELIMINAR LA SUPRESION'),
+    ('TV002', 'MEJORAR LA ACOMODACION');
+INSERT INTO dbo.tbdsTeraMater (trmcode, trmmater) VALUES ('TV001', 'CORDON CON TRES CUENTAS'), ('TV002', 'CARTAS DE HART'), ('TV002', 'PARCHE');
+INSERT INTO dbo.tbdsTeraDeman (trdcode, trdnom) VALUES ('TV001', 'CONVERGENCIA'), ('TV001', 'FUSION'), ('TV002', 'ACOMODACION');
+INSERT INTO dbo.tbdsTeraTipo (tiptcode, tipdcode, tipdnom) VALUES ('TV001', 'PRC0001', 'CUENTA A 40 CM'), ('TV001', 'PRC0002', 'CUENTA A 1 M'),
+    ('TV002', 'PRC0003', 'LECTURA CERCA-LEJOS');
+INSERT INTO dbo.tbdsTeraTidet (trecode, treter) VALUES ('PRC0001', 'FIJAR LA CUENTA Y VER DOS CORDONES EN X'), ('PRC0002', 'MOVER LA CUENTA HACIA LA NARIZ'),
+    ('PRC0003', 'LEER UNA LINEA CERCA Y UNA LEJOS ALTERNANDO');

@@ -46,7 +46,7 @@ Partial Public Class FrmCierrePrin
             ' newest order number. If they are equal, no order was issued since the last closing.
             ' For example, a closing that ended at 120 and a newest order whose characters 5 to 9
             ' read "00120" take this branch.
-            If Integer.Parse(capodtfin - 1) = Integer.Parse(Mid(capodtfinal.Trim, 5, 5)) Then
+            If Integer.Parse(capodtfin - 1) = Val(Mid(capodtfinal.Trim, 5, 5)) Then
                 RngOdt.Text = String.Empty
                 rgodtini = capodtfinal.Trim
                 rgodtfin = capodtfinal.Trim
@@ -91,13 +91,13 @@ Partial Public Class FrmCierrePrin
             cmdodtfin = Nothing
             cmdodtfin = New SqlCommand(textcapodt, mainframe)
             lectorodtfin = cmdodtfin.ExecuteReader
-            ' If no receipt matches, Integer.Parse throws below. Unlike Rangoorden, rgcmpini and
+            ' With no receipt the newest number reads as 0 below. Unlike Rangoorden, rgcmpini and
             ' rgcmpfin are not cleared first, so they keep any earlier values.
             While lectorodtfin.Read
                 capodtfinal = lectorodtfin.Item("cmpnum")
             End While
             lectorodtfin.Close()
-            If Integer.Parse(capodtfin - 1) = Integer.Parse(Mid(capodtfinal.Trim, 5, 5)) Then
+            If Integer.Parse(capodtfin - 1) = Val(Mid(capodtfinal.Trim, 5, 5)) Then
                 RngCmp.Text = String.Empty
                 rgcmpini = capodtfinal.Trim
                 rgcmpfin = capodtfinal.Trim
@@ -143,7 +143,7 @@ Partial Public Class FrmCierrePrin
                 capodtfinal = lectorodtfin.Item("ordnum")
             End While
             lectorodtfin.Close()
-            If Integer.Parse(capodtfin - 1) = Integer.Parse(Mid(capodtfinal.Trim, 5, 5)) Then
+            If Integer.Parse(capodtfin - 1) = Val(Mid(capodtfinal.Trim, 5, 5)) Then
                 RngVdt.Text = String.Empty
                 rgvdtini = capodtfinal.Trim
                 rgvdtfin = capodtfinal.Trim
@@ -190,7 +190,7 @@ Partial Public Class FrmCierrePrin
             End While
             lectorodtfin.Close()
             ' Certificate numbers are compared on three characters from position 5, not five.
-            If Integer.Parse(capodtfin - 1) = Integer.Parse(Mid(capodtfinal.Trim, 5, 3)) Then
+            If Integer.Parse(capodtfin - 1) = Val(Mid(capodtfinal.Trim, 5, 3)) Then
                 RngCrt.Text = String.Empty
                 rgcrtini = capodtfinal.Trim
                 rgcrtfin = capodtfinal.Trim

@@ -364,7 +364,7 @@ Partial Public Class FrmFactura
                         lectorfactu.Close()
                         ' The public registry is asked only when no local patient has this ID.
                         If TxtNombres.Text.Trim Is String.Empty Then
-                            Dim client As New RestClient("https://webservices.ec/api/cedula/" & capturuc.Trim)
+                            Dim client As New RestClient(My.Settings.ApiCedula & capturuc.Trim)
                             client.Timeout = -1
                             Dim request As New RestRequest(Method.GET)
                             request.AddHeader("Accept", "application/json")

@@ -121,20 +121,14 @@ Partial Public Class FrmFactura
                 .IsBodyHtml = False
                 Dim filepdf() As String
                 filepdf = IO.Directory.GetFiles(ElectronicaMail)
-                ' keysri gets the folder path prepended. Only files whose first 100 path
-                ' characters equal it are attached, so every file sharing that 100-character
-                ' prefix goes out.
-                keysri = ElectronicaMail() & keysri.Trim
+                ' Every file of the folder whose name starts with the access key goes out (the
+                ' PDF and the XML). keysri stays the bare key for Visorpdf.
                 For Each archpdf In filepdf
-                    If Mid(archpdf.Trim, 1, 100) = keysri.Trim Then
+                    If IO.Path.GetFileName(archpdf.Trim).StartsWith(keysri.Trim) Then
                         Dim file As New Attachment(archpdf)
                         e_mail.Attachments.Add(file)
                     End If
                 Next
-                ' Taking 49 characters from position 52 strips a 51-character folder prefix and
-                ' leaves the bare key for Visorpdf. This holds only when the prefix is 51
-                ' characters and the key 49, together the 100 compared above.
-                keysri = Mid(keysri.Trim, 52, 49)
             End With
             ' enviomail runs only after Send returns. A failed send skips it.
             Smtp_Server.Send(e_mail)
@@ -248,8 +242,7 @@ Partial Public Class FrmFactura
         End Try
     End Sub
     Private Sub Visorpdf()
-        ' The viewer receives keysri, so it must hold the bare key, not the folder-prefixed form
-        ' used while attaching.
+        ' The viewer receives keysri, the bare access key.
         FrmFactuVisor.TxtVerfactura.Text = keysri.Trim
         FrmFactuVisor.Show()
     End Sub

@@ -309,7 +309,7 @@ Partial Public Class FrmNCredito
                         lectorfactu.Close()
                         If TxtNombres.Text.Trim Is String.Empty Then
                             '--Recupera datos desde la API--'
-                            Dim clientapaciente = New RestClient("https://webservices.ec/api/cedula/" & capturuc.Trim)
+                            Dim clientapaciente = New RestClient(My.Settings.ApiCedula & capturuc.Trim)
                             clientapaciente.Timeout = -1
                             Dim rqstpaciente = New RestRequest(Method.GET)
                             rqstpaciente.AddHeader("Accept", "application/json")

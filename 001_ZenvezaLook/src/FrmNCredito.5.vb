@@ -124,19 +124,14 @@ Partial Public Class FrmNCredito
                 .IsBodyHtml = False
             End With
             Dim ficheros As String() = Directory.GetFiles(ElectronicaMail)
-            ' keysri is changed in place here, so the trim further down has to run before keysri
-            ' is read again.
-            keysri = ElectronicaMail() & keysri.Trim
             For Each fichero In ficheros
-                ' Directory.GetFiles returns full paths. Only files whose first 100 characters
-                ' equal the folder plus the key are attached.
-                If Mid(fichero.Trim, 1, 100) = keysri.Trim Then
+                ' Directory.GetFiles returns full paths. Only files whose name starts with the
+                ' access key are attached; keysri stays the bare key for Visorpdf.
+                If Path.GetFileName(fichero.Trim).StartsWith(keysri.Trim) Then
                     Dim archivo As New Attachment(fichero)
                     e_mail.Attachments.Add(archivo)
                 End If
             Next
-            ' Keeps characters 52 to 100 of the combined string. Visorpdf later reads this slice.
-            keysri = Mid(keysri.Trim, 52, 49)
             Smtp_Server.Send(e_mail)
             ' Ingresos runs only after Send returns. If Send throws, the exception reaches the
             ' caller's Catch, and the print prompt is skipped.

@@ -214,7 +214,8 @@ Public Class FrmOrdenAnular
     Private Sub DtgvLista_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DtgvLista.CellClick
         If e.RowIndex > -1 Then
             TxtOdt.Text = DtgvLista.Rows(e.RowIndex).Cells(0).Value
-            If TxtOdt.Text.Trim() <> String.Empty Then
+            ' A receipt search (TxtCmp) lists receipts; every other search lists orders.
+            If TxtCmp.Text.Trim() = String.Empty Then
                 tipobuscar = String.Empty
                 ' tipobuscar now holds the selected document number, not the search type. The
                 ' queries below use it as @orden.

@@ -377,13 +377,12 @@ Partial Public Class FrmOrdenPresu
             lectorparam.Close()
             textparametro = String.Empty
             nomprodadp = Nothing
-            nomprodtable.Clear()
             ' The display text joins code and product as "code / product". In SQL Server, a null
             ' adsprod makes the whole text null under the default null concatenation setting.
             textparametro = "SELECT adscode, adscode + ' / '+ adsprod AS datos FROM dbo.tbdsProLenAdi ORDER BY adscode"
             nomprodadp = New SqlDataAdapter(textparametro, mainframe)
-            ' A new table replaces the one cleared just above, so the combo is bound to fresh rows
-            ' on every load.
+            ' A new table, so the combo is bound to fresh rows on every load while the lens grid
+            ' keeps the table Llenarmedidas gave it.
             nomprodtable = New DataTable("dbo.tbdsProLenAdi")
             nomprodadp.Fill(nomprodtable)
             ' CmbAdicion shows "code / product" but its SelectedValue is the bare adscode.

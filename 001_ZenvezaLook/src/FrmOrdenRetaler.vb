@@ -20,12 +20,13 @@ Public Class FrmOrdenRetaler
             Call Wikonex()
             If iniciando = 0 Then
                 textretiron = String.Empty
-                ' Every order marked NOTIFICADO goes back to PENDIENTE, so a mark lasts only until
-                ' this runs again with iniciando equal to 0.
+                ' Every order marked NOTIFICADO goes back to PENDIENTE once per start of the
+                ' program, so a mark lasts for the session.
                 textretiron = "UPDATE dbo.tbdsOrdRetirosC SET retesta='PENDIENTE' WHERE retesta='NOTIFICADO'"
                 cmdretiron = Nothing
                 cmdretiron = New SqlCommand(textretiron, mainframe)
                 cmdretiron.ExecuteNonQuery()
+                iniciando = 1
             End If
             textretiron = String.Empty
             adpretiro = Nothing

@@ -168,6 +168,13 @@ Partial Public Class FrmOrdenTrabajo
                     rptiCertificadoSinMed.Refresh()
                     rptiCertificadoSinMed.CrystalReportViewer1.RefreshReport()
                     rptiCertificadoSinMed.ShowDialog()
+                ElseIf capcodepro.Trim = "EXAN" Then
+                    ' The visual exam without a certificate prints its order of the exam.
+                    rptiOrdenCertificado.Close()
+                    rptiOrdenCertificado.Update()
+                    rptiOrdenCertificado.Refresh()
+                    rptiOrdenCertificado.CrystalReportViewer1.RefreshReport()
+                    rptiOrdenCertificado.ShowDialog()
                 End If
 
             End If

@@ -44,7 +44,7 @@ Partial Public Class FrmOrdenTrabajo
                 TxtLutraba.Text = datapatient(7)
                 TxtOcupa.Text = datapatient(8)
                 TxtProfe.Text = datapatient(9)
-                TxtMail.Text = datapatient(10)
+                TxtMail.Text = datapatient(12)
                 ' The agreement is loaded only for credit and certificate orders.
                 If OptCredito.Checked = True Or OptCertificado.Checked = True Then
                     Cargarconvenio()

@@ -44,7 +44,7 @@ Partial Public Class FrmPacientes
                     If findcedpacy.Trim Is String.Empty Then
                         TxtBuscar.Clear()
                         capnombres = String.Empty
-                        Dim clientx As RestClient = New RestClient("https://webservices.ec/api/cedula/" & TxtBuscCI.Text.Trim)
+                        Dim clientx As RestClient = New RestClient(My.Settings.ApiCedula & TxtBuscCI.Text.Trim)
                         ' -1 removes the client timeout, so the form waits for the registry as
                         ' long as it takes to answer.
                         clientx.Timeout = -1

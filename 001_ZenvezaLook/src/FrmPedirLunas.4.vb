@@ -497,8 +497,8 @@ Partial Public Class FrmPedirLunas
         Sid.Visible = True
         marcar = 1
 
-        ' Only this exact label text re-enables the other eye's button after this request.
-        If LblInvd.Text.Trim = "SOLICITE SOLO UN LENTE" Then
+        ' The other eye's button comes back when its stock check says that lens is to be requested.
+        If LblInvi.Text.Trim = "SOLICITAR LENTE" Then
             BtnSolicitarI.Enabled = True
         End If
     End Sub
@@ -511,7 +511,7 @@ Partial Public Class FrmPedirLunas
         Sil.Visible = True
         marcar = 2
 
-        If LblInvi.Text.Trim = "SOLICITE SOLO UN LENTE" Then
+        If LblInvd.Text.Trim = "SOLICITAR LENTE" Then
             BtnSolicitarD.Enabled = True
         End If
     End Sub

@@ -37,9 +37,9 @@ Public Class FrmProdPrec
             ' Only the first row of tbdsCadenas is read; its xviva value supplies the VAT for
             ' every price on this screen.
             lectoriva.Read()
-            ' The factor is built as text: xviva 21 gives "1.21". xviva must hold only the digits
-            ' after the decimal point, so 5 gives "1.5", not "1.05".
-            valoriva = "1." & lectoriva("xviva")
+            ' The factor is kept as text in the regional form: xviva 15 gives "1,15", which the
+            ' price arithmetic below reads back as 1.15.
+            valoriva = CStr(1 + lectoriva("xviva") / 100)
             lectoriva.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -11,6 +11,10 @@ Public Class MdiPrincipal
         Actualizacion()
         ' The long date uses the format of the current Windows culture.
         ToolStripStatusLabel1.Text = Date.Today.ToLongDateString
+        ' The collection alert of credit orders opens with the main window and closes itself when
+        ' no payment is due.
+        FrmOrdenRetaler.MdiParent = Me
+        FrmOrdenRetaler.Show()
     End Sub
     ''' <summary>
     ''' This reads the pending-update flag and offers to launch the updater. Any failure, such as no

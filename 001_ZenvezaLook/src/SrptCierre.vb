@@ -229,7 +229,7 @@ Public Class SrptCierre
                 Me.LblIngre.Text = Normalizar(lectorcierre.Item("ingresos"))
                 Me.LblEgre.Text = Normalizar(lectorcierre.Item("egresos"))
                 lectorcierre.Close()
-                Me.LblCierre.Text = Normalizar(Decimal.Parse(LblIngre.Text.Trim) + Decimal.Parse(LblEgre.Text.Trim))
+                Me.LblCierre.Text = Normalizar(Decimal.Parse(LblIngre.Text.Trim) - Decimal.Parse(LblEgre.Text.Trim))
             ElseIf Me.OptMes.Checked = True Then
                 textcierre = String.Empty
                 textcierre = "SELECT SUM(cieingre) AS ingresos, SUM(cieegre) AS egresos " &

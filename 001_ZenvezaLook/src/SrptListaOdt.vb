@@ -51,7 +51,8 @@ Public Class SrptListaOdt
 
 
             adplistado = New SqlDataAdapter(textlistado, mainframe)
-            adplistado.SelectCommand.Parameters.AddWithValue("@fecha", Now())
+            ' The date alone: orders dated exactly 45 days before today.
+            adplistado.SelectCommand.Parameters.AddWithValue("@fecha", Today)
             adplistado.Fill(setlistado)
 
             tablelistado.Table = setlistado.Tables(0)

@@ -314,6 +314,48 @@ Public Class SrptProveedor
             TxtTelefb.Focus()
         End If
     End Sub
+    ''' <summary>
+    ''' Quita el proveedor mostrado; uno con facturas registradas (tbdsCmpFac) no se quita.
+    ''' </summary>
+    Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
+        BtnEliminar.Enabled = False
+        Try
+            Wikonex()
+            textprovee = "SELECT cmpcod FROM dbo.tbdsCmpFac WHERE cmpcod=@prvcod"
+            cmdprovee = Nothing
+            cmdprovee = New SqlCommand(textprovee, mainframe)
+            cmdprovee.Parameters.AddWithValue("@prvcod", TxtCodprov.Text.Trim)
+            lectorprovee = cmdprovee.ExecuteReader
+            buscando = String.Empty
+            While lectorprovee.Read
+                buscando = lectorprovee("cmpcod")
+            End While
+            lectorprovee.Close()
+            If buscando <> String.Empty Then
+                Valoresexis()
+                Exit Sub
+            End If
+            textprovee = "DELETE FROM dbo.tbdsProvee WHERE prvcod=@prvcod"
+            cmdprovee = Nothing
+            cmdprovee = New SqlCommand(textprovee, mainframe)
+            cmdprovee.Parameters.AddWithValue("@prvcod", TxtCodprov.Text.Trim)
+            cmdprovee.ExecuteNonQuery()
+            Modificado()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Wikclose()
+        Finally
+            If IsDBNull(mainframe) = False Then
+                Wikclose()
+            End If
+        End Try
+        TxtRuc.Clear()
+        TxtCodprov.Clear()
+        TxtEmpresa.Clear()
+        TxtRepre.Clear()
+        textprovee = "SELECT prvali FROM dbo.tbdsProvee ORDER BY prvali"
+        Buscar()
+    End Sub
     Private Sub BtnModifica_Click(sender As Object, e As EventArgs) Handles BtnModifica.Click
         BtnModifica.Enabled = False
         BtnModifica.Visible = False

@@ -17,7 +17,11 @@ put() { # put WINDOWS-PATH: the literal name and the mapped one
     case "$f" in *.ico) echo "$ico" | base64 -d > "$f" ;; *) echo "$png" | base64 -d > "$f" ;; esac
   done
 }
-folder() { mkdir -p "$1" "${1//\\//}"; }
+folder() { # folder WINDOWS-PATH: the mapped folder, and the literal name as a link to it, so Directory.GetFiles
+  local m=${1//\\//}  # on the Windows name lists the files FileStream wrote (FrmFactura/FrmNCredito attach them)
+  mkdir -p "$m"
+  [ -L "$1" ] || { rmdir "$1" 2>/dev/null || true; [ -e "$1" ] || ln -s "$m" "$1"; }
+}
 b='\'
 look="C:${b}Brirovan Team${b}CalroTec${b}Zenveza.Look"
 box="C:${b}Brirovan Team${b}CalroTec${b}ResourceBox"

@@ -39,6 +39,7 @@ Public Class CajaTests
         Ventas.Paciente("PC:99001", "1710034065", "PEREZ ANA", "ana.perez@localhost")
         Ventas.Orden("ODT:99001", "PC:99001", "1710034065", 120D, 20D, "TERMINADO")
         Ventas.Detalle("ODT:99001", "LENTES", "LT-1", "PROGRESIVO", 1, 100D, "PROGRESIVOS DIGITAL")
+        Ventas.Servicios()
         Dim antes As Integer = Ventas.Correos().Count
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Ventas.Principal()
@@ -75,17 +76,188 @@ Public Class CajaTests
         Assert.Contains("GARANTIA Y CUIDADO DE LENTES Y ARMAZONES", asuntos)
         Assert.Contains("MANUAL DE USO DE LENTE PROGRESIVO", asuntos)
     End Sub
+
+    <Fact>
+    Public Sub PartialPaymentOfACreditOrderLowersItsBalanceMovesItsDueDateAndRefusesOverpayment()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99002", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99002", "PC:99002", "1710034065", 150D, 50D, "ENTREGADO", tipo:="Ord. Crédito")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdRetirosC (retord, retfecp, retesta) VALUES ('ODT:99002', CURRENT_DATE, 'PENDIENTE')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenCaja.PerformClick()
+                               Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtFindOdt.Text = "99002"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+                               f.BtnCargadat.PerformClick()
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "120,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.Contains("LOS VALORES ESTAN INCOHERENTES", Entorno.Mensajes)
+                               Assert.Equal("0,00", f.TxtEfectivo.Text)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "40,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.Equal("-60,00", f.TxtDiferencia.Text)
+                               f.BtnPagar.PerformClick()
+                               Assert.DoesNotContain("¿ DESEA REALIZAR LA FACTURA ?", Entorno.Mensajes)
+                           End Sub)
+        Assert.Equal("90.00|60.00|PENDIENTE", Ventas.Fila("SELECT ordabono, ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99002'"))
+        Assert.Equal(Today.AddDays(30).ToString("yyyy-MM-dd") & "|PENDIENTE", Ventas.Fila("SELECT to_char(retfecp,'YYYY-MM-DD'), retesta FROM dbo.tbdsOrdRetirosC WHERE retord='ODT:99002'"))
+        Assert.Equal("100.00|40.00|60.00", Ventas.Fila("SELECT cmpsaldo, cmpabo, cmptotal FROM dbo.tbdsCmpCaja WHERE cmpodt='ODT:99002'"))
+    End Sub
+
+    ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
+    Private Shared Sub PrepararCierre()
+        Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
+        Entorno.Sql("DELETE FROM dbo.tbdsCierreConcil WHERE ciecnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
+        Entorno.Sql("DELETE FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE")
+    End Sub
+
+    ''' <summary>The slot (1-4) the closing gave the seller PRUEBAVEN.</summary>
+    Private Shared Function Puesto(f As FrmCierrePrin) As Integer
+        Return {f.LblUsr1, f.LblUsr2, f.LblUsr3, f.LblUsr4}.ToList().FindIndex(Function(l) l.Text.Trim = "PRUEBAVEN") + 1
+    End Function
+
+    <Fact>
+    Public Sub DailyClosingCountsSalesExpensesAndBothCardBatches()
+        Ventas.Limpiar()
+        PrepararCierre()
+        Ventas.Paciente("PC:99030", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99030", "PC:99030", "1710034065", 80D, 80D, "SOLICITAR", condicion:="CANCELADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdPagoGen (pgodtacrom,pgodtusr,pgodtnum,pgodtfec,pgforpag,pgtotal) VALUES ('ODT','PRUEBAVEN','ODT:99030',CURRENT_DATE,'EFECTIVO',50), ('ODT','PRUEBAVEN','ODT:99030',CURRENT_DATE,'TAR. CREDITO',30)")
+        Entorno.Sql("INSERT INTO dbo.tbdsGastos (gstdoc,gstusr,gstfecha,gstlocal,gstruc,gsttipo,gstdescrip,gstcanti,gstsub,gstiva,gsttotal,gstsecuency) VALUES ('Nº Sist.: 1','PRUEBAVEN',CURRENT_DATE,'NUEVA MIRADA','-','VARIOS','CAFE',1,10,0,10,1)")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton1.Enabled = True
+                               p.ToolStripButton1.PerformClick()
+                               Dim f As FrmCierrePrin = p.MdiChildren.OfType(Of FrmCierrePrin)().Single()
+                               f.BtnCargadat.PerformClick()
+                               Dim n As Integer = Puesto(f)
+                               Assert.True(n > 0)
+                               Dim caja As Func(Of String, TextBox) = Function(nombre) DirectCast(f.Controls.Find(nombre & n, True).Single(), TextBox)
+                               Assert.Equal("80,00", caja("TxtOdtusr").Text)
+                               Assert.Equal("50,00", caja("TxtEfeUsr").Text)
+                               Assert.Equal("30,00", caja("TxtTrjusr").Text)
+                               Assert.Equal("10,00", caja("TxtGstusr").Text)
+                               Assert.Equal("40,00", caja("TxtTotalusr").Text)
+                               Ventas.Pulsar(f.Controls.Find("ChkUsr" & n, True).Single())
+                               f.TxtB20.Text = "2"
+                               Assert.Equal("0,00", f.Controls.Find("LblFinUsr" & n, True).Single().Text)
+                               f.TxtLote.Text = "101"
+                               Entorno.Teclear(f.TxtLote, ChrW(13))
+                               f.Txtvlote.Text = "20"
+                               Entorno.Teclear(f.Txtvlote, ChrW(13))
+                               f.TxtLote2.Text = "102"
+                               Entorno.Teclear(f.TxtLote2, ChrW(13))
+                               f.Txtvlote2.Text = "10"
+                               Entorno.Teclear(f.Txtvlote2, ChrW(13))
+                               Assert.Equal(f.TxtTtrj.Text, f.TxtValote.Text)
+                               f.TxtObser.Text = "SIN NOVEDAD"
+                               Entorno.Teclear(f.TxtObser, ChrW(13))
+                               f.TxtCierre.Text = "cierre2024"
+                               Entorno.Teclear(f.TxtCierre, ChrW(13))
+                               Assert.True(f.BtnSalir.Enabled)
+                               f.BtnSalir.PerformClick()
+                           End Sub)
+        Assert.Equal("101|20.00|102|10.00|SIN NOVEDAD|MGTORRES01", Ventas.Fila("SELECT cieloted, cievloted, cieloted2, cievloted2, ciedepobs, cieusr FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE"))
+        Assert.Equal("80.00|10.00|COMPLETO", Ventas.Fila("SELECT p.ciepodt, p.ciepgst, p.ciepobs FROM dbo.tbdsCierrePerso p INNER JOIN dbo.tbdsCierrePrin c ON c.cienum=p.ciepnum WHERE c.ciefec=CURRENT_DATE AND p.ciepusr='PRUEBAVEN'"))
+        Assert.Equal("50.00|30.00", Ventas.Fila("SELECT r.ciecefe, r.ciectar FROM dbo.tbdsCierreConcil r INNER JOIN dbo.tbdsCierrePrin c ON c.cienum=r.ciecnum WHERE c.ciefec=CURRENT_DATE AND r.ciecusr='PRUEBAVEN'"))
+    End Sub
+    <Fact>
+    Public Sub ClosingWithNoSalesIsSavedEmptyAndASecondClosingTheSameDayIsRefused()
+        Ventas.Limpiar()
+        PrepararCierre()
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton1.Enabled = True
+                               p.ToolStripButton1.PerformClick()
+                               Dim f As FrmCierrePrin = p.MdiChildren.OfType(Of FrmCierrePrin)().Single()
+                               f.BtnCargadat.PerformClick()
+                               Dim n As Integer = Puesto(f)
+                               Assert.Equal("0,00", f.Controls.Find("TxtTotUsr" & n, True).Single().Text)
+                               Assert.Equal("0,00", f.Controls.Find("TxtTotalusr" & n, True).Single().Text)
+                               f.TxtObser.Text = "SIN VENTAS"
+                               Entorno.Teclear(f.TxtObser, ChrW(13))
+                               f.TxtCierre.Text = "cierre2024"
+                               Entorno.Teclear(f.TxtCierre, ChrW(13))
+                               f.BtnSalir.PerformClick()
+                               p.ToolStripButton1.PerformClick()
+                               f = p.MdiChildren.OfType(Of FrmCierrePrin)().Single()
+                               f.BtnCargadat.PerformClick()
+                               Assert.Contains("LA CAJA YA FUE CERRADA", Entorno.Mensajes)
+                               Assert.False(f.TxtCierre.Enabled)
+                           End Sub)
+        Assert.Equal("1", Ventas.Fila("SELECT count(*) FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE"))
+        Assert.Equal("0.00|0.00|COMPLETO", Ventas.Fila("SELECT p.ciepodt, p.ciepgst, p.ciepobs FROM dbo.tbdsCierrePerso p INNER JOIN dbo.tbdsCierrePrin c ON c.cienum=p.ciepnum WHERE c.ciefec=CURRENT_DATE AND p.ciepusr='PRUEBAVEN'"))
+    End Sub
 End Class
 
 ''' <summary>Main window, test rows (patients PC:99xxx, orders ...:99xxx, users PRUEBA*), clicks and mails for the sales tests.</summary>
 Friend Module Ventas
+    Private arrancados As Boolean
+
+    ''' <summary>Starts the ID-card service and the SMTP server (bash stubs/.../serve.sh, idempotent) once per run.</summary>
+    Sub Servicios()
+        If arrancados Then Return
+        Dim dir As New IO.DirectoryInfo(AppContext.BaseDirectory)
+        Do Until IO.Directory.Exists(IO.Path.Combine(dir.FullName, "stubs", "Smtp"))
+            dir = dir.Parent
+        Loop
+        For Each s As String In {"CedulaApi", "Smtp"}
+            Using pr As Process = Process.Start(New ProcessStartInfo("bash", """" & IO.Path.Combine(dir.FullName, "stubs", s, "serve.sh") & """") With {.UseShellExecute = False})
+                pr.WaitForExit()
+            End Using
+        Next
+        arrancados = True
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread with a main window open, then closes it.</summary>
+    Sub EnPrincipal(accion As Action(Of MdiPrincipal))
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Principal()
+                               Try
+                                   accion(p)
+                               Finally
+                                   IO.File.WriteAllLines("/tmp/t11/msgs.txt", Entorno.Mensajes)
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    ''' <summary>Runs the action, then returns the tables the report window (the program's own form of that name) showed in its viewer, by table name.</summary>
+    Function Informe(nombre As String, accion As Action) As Dictionary(Of String, DataTable)
+        accion()
+        Dim tablas As New Dictionary(Of String, DataTable)
+        Dim pila As New Stack(Of Control)({DirectCast(Ventana(nombre), Control)})
+        While pila.Count > 0
+            For Each c As Control In pila.Pop().Controls
+                If TypeOf c Is DataGridView AndAlso TypeOf DirectCast(c, DataGridView).DataSource Is DataTable Then tablas(c.Name) = DirectCast(c, DataGridView).DataSource
+                pila.Push(c)
+            Next
+        End While
+        Return tablas
+    End Function
+
+    ''' <summary>The program's main window (its default instance, as MdiInicio shows it), shown.</summary>
     Function Principal() As MdiPrincipal
-        Dim p As New MdiPrincipal()
+        Dim p As MdiPrincipal = DirectCast(Ventana("MdiPrincipal"), MdiPrincipal)
         p.Show()
         Return p
     End Function
 
+    ''' <summary>The program's default instance of a form (My.Forms), by name.</summary>
+    Function Ventana(nombre As String) As Form
+        Dim formas As Object = GetType(MdiPrincipal).Assembly.GetType("Zenveza.Look.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Return DirectCast(formas.GetType().GetProperty(nombre).GetValue(formas), Form)
+    End Function
+
     Sub Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsFactura WHERE facorden LIKE '%:99%'")
+        Entorno.Sql("DELETE FROM dbo.tbdsElectroDocs WHERE doccode LIKE '%:99%'")
+        Entorno.Sql("DELETE FROM dbo.tbdsNotaCredito WHERE ncrorden LIKE '%:99%'")
         For Each t As String In {"DELETE FROM dbo.tbdsOrdPagoGen WHERE pgodtusr LIKE 'PRUEBA%'",
                                  "DELETE FROM dbo.tbdsGastos WHERE gstusr LIKE 'PRUEBA%'",
                                  "DELETE FROM dbo.tbdsOrdDetPag WHERE tdetpgusr LIKE 'PRUEBA%'",
@@ -93,7 +265,14 @@ Friend Module Ventas
                                  "DELETE FROM dbo.tbdsOrdRetirosC WHERE retord LIKE '%:99%'",
                                  "DELETE FROM dbo.tbdsOrdDetalle WHERE odtdetord LIKE '%:99%'",
                                  "DELETE FROM dbo.tbdsOrdTrabajo WHERE ordcodcli LIKE 'PC:99%'",
-                                 "DELETE FROM dbo.tbdsPacientes WHERE pctcod LIKE 'PC:99%'"}
+                                 "DELETE FROM dbo.tbdsPacientes WHERE pctcod LIKE 'PC:99%'",
+                                 "DELETE FROM dbo.tbdsKardex WHERE krdcode LIKE 'Z99%'",
+                                 "DELETE FROM dbo.tbdsProdStock WHERE prdscode LIKE 'Z99%'",
+                                 "DELETE FROM dbo.tbdsProductos WHERE prdcode LIKE 'Z99%'",
+                                 "DELETE FROM dbo.tbdsProdCostos WHERE prdvcode LIKE 'Z99%'",
+                                 "DELETE FROM dbo.tbdsGarantias WHERE grtodt LIKE '%:99%'",
+                                 "DELETE FROM dbo.tbdsProduLentes WHERE lencode LIKE 'ZL99%'", "DELETE FROM dbo.tbdsProLenMed WHERE medcode LIKE 'ZL99%'",
+                                 "DELETE FROM dbo.tbdsProLenValo WHERE valcode LIKE 'ZL99%'"}
             Entorno.Sql(t)
         Next
         Entorno.Sql("UPDATE dbo.tbdsEmpresa SET empcoel = 90 + length(emplog) WHERE emplog LIKE 'PRUEBA%' AND empcoel IS NULL")
@@ -107,13 +286,13 @@ Friend Module Ventas
 
     ''' <summary>An order of today with the given total and deposit (VAT 15 % inside the total).</summary>
     Sub Orden(numero As String, paciente As String, cedula As String, total As Decimal, abono As Decimal, estado As String,
-              Optional condicion As String = "PENDIENTE", Optional usuario As String = "PRUEBAVEN")
+              Optional condicion As String = "PENDIENTE", Optional usuario As String = "PRUEBAVEN", Optional tipo As String = "Ord. Trabajo")
         Dim base As Decimal = Math.Round(total / 1.15D, 2)
         Entorno.Sql("INSERT INTO dbo.tbdsOrdTrabajo (ordnum,ordtip,ordusr,ordfec,ordhora,ordhistory,ordcodcli,ordcedcli,ordvin,ordprise,ordcedvin,ordopt,ordfecex," &
                     "ordestado,ordautoriza,ordcondi,ordtrabajo,ordsnarma,ordbarra,ordnodt,ordnusr,ordnfec,ordnhor,ordfecent,ordsubto,orddesc,ordbase,ordiva,ordtotal," &
-                    "ordabono,ordsaldo,ordobser,ordfpago,ordlocal) VALUES (@a,'Ord. Trabajo',@b,CURRENT_DATE,'10:00:00','1',@c,@d,'-','-','-','-',CURRENT_DATE," &
-                    "@e,'-',@f,'POR ENTREGAR','-','-','-','-','-','-',CURRENT_DATE + 3,@g,0,@g,@h,@i,@j,@k,'-','01','Principal')",
-                    numero, usuario, paciente, cedula, estado, condicion, base, total - base, total, abono, total - abono)
+                    "ordabono,ordsaldo,ordobser,ordfpago,ordlocal) VALUES (@a,@l,@b,CURRENT_DATE,'10:00:00','1',@c,@d,'-','-','-','-',CURRENT_DATE," &
+                    "@e,'-',@f,'POR ENTREGAR','-',@m,'-','-','-','-',CURRENT_DATE + 3,@g,0,@g,@h,@i,@j,@k,'-','01','Principal')",
+                    numero, usuario, paciente, cedula, estado, condicion, base, total - base, total, abono, total - abono, tipo, "*" & Mid(numero, 5) & "*")
     End Sub
 
     Sub Detalle(orden As String, categoria As String, codigo As String, nombre As String, cantidad As Integer, precio As Decimal, descripcion As String)
@@ -137,6 +316,56 @@ Friend Module Ventas
         End Using
     End Function
 
+    ''' <summary>A one-page PDF showing the text (as a stored RIDE would).</summary>
+    Function Pdf(texto As String) As Byte()
+        Dim contenido As String = "BT /F1 12 Tf 72 720 Td (" & texto & ") Tj ET"
+        Dim objetos As String() = {"<< /Type /Catalog /Pages 2 0 R >>", "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
+            "<< /Length " & contenido.Length & " >>" & vbLf & "stream" & vbLf & contenido & vbLf & "endstream",
+            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
+        Dim doc As New Text.StringBuilder("%PDF-1.4" & vbLf)
+        Dim posiciones As New List(Of Integer)
+        For i As Integer = 0 To objetos.Length - 1
+            posiciones.Add(doc.Length)
+            doc.Append((i + 1) & " 0 obj" & vbLf & objetos(i) & vbLf & "endobj" & vbLf)
+        Next
+        Dim xref As Integer = doc.Length
+        doc.Append("xref" & vbLf & "0 " & (objetos.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+        For Each posicion As Integer In posiciones
+            doc.Append(posicion.ToString("0000000000") & " 00000 n " & vbLf)
+        Next
+        doc.Append("trailer" & vbLf & "<< /Size " & (objetos.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF")
+        Return Text.Encoding.ASCII.GetBytes(doc.ToString())
+    End Function
+
+    ''' <summary>Brings the tab pages holding the button to the front, as the user does, then clicks it.</summary>
+    Sub Presionar(boton As Button)
+        Dim c As Control = boton
+        While c.Parent IsNot Nothing
+            If TypeOf c.Parent Is TabPage Then DirectCast(c.Parent.Parent, TabControl).SelectedTab = DirectCast(c.Parent, TabPage)
+            c = c.Parent
+        End While
+        Assert.True(boton.CanSelect, boton.Name & " can not be clicked (enabled " & boton.Enabled & ", visible " & boton.Visible & ")")
+        boton.PerformClick()
+    End Sub
+
+    ''' <summary>Acts in the next modal window of that name as soon as it shows (before the test's timer closes it).</summary>
+    Sub EnDialogo(desde As Control, nombre As String, accion As Action(Of Form))
+        desde.BeginInvoke(Sub() accion(Application.OpenForms.Cast(Of Form)().First(Function(x) x.Name = nombre)))
+    End Sub
+
+    ''' <summary>Presses the button of the next message box (OK of an OK-only box, which the test's timer would close with Cancel).</summary>
+    Sub Responder(desde As Control, respuesta As DialogResult, Optional intentos As Integer = 500)
+        desde.BeginInvoke(Sub()
+                              Dim caja As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                              If caja IsNot Nothing Then
+                                  caja.DialogResult = respuesta
+                              ElseIf intentos > 0 Then
+                                  Responder(desde, respuesta, intentos - 1)
+                              End If
+                          End Sub)
+    End Sub
+
     ''' <summary>Clicks a check box or option as the mouse does (it toggles, then Click runs).</summary>
     Sub Pulsar(control As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
@@ -147,14 +376,14 @@ Friend Module Ventas
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {New DataGridViewCellEventArgs(columna, fila)})
     End Sub
 
-    ''' <summary>Subjects and recipients of the mails the SMTP server received, oldest first.</summary>
-    Function Correos() As List(Of Tuple(Of String, String))
+    ''' <summary>Subject, recipient and number of attachments of each mail the SMTP server received, oldest first.</summary>
+    Function Correos() As List(Of Tuple(Of String, String, Integer))
         Using w As New Net.WebClient()
             w.Encoding = Text.Encoding.UTF8
             Dim json As String = w.DownloadString("http://127.0.0.1:5081/api/messages?pageSize=500")
-            Dim lista As New List(Of Tuple(Of String, String))
-            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(json, """to"":\[""([^""]*)""[^}]*?""subject"":""([^""]*)""")
-                lista.Add(Tuple.Create(Text.RegularExpressions.Regex.Unescape(m.Groups(2).Value), m.Groups(1).Value))
+            Dim lista As New List(Of Tuple(Of String, String, Integer))
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(json, """to"":\[""([^""]*)""[^}]*?""subject"":""([^""]*)"",""attachmentCount"":(\d+)")
+                lista.Add(Tuple.Create(Text.RegularExpressions.Regex.Unescape(m.Groups(2).Value), m.Groups(1).Value, CInt(m.Groups(3).Value)))
             Next
             lista.Reverse()
             Return lista

@@ -24,6 +24,8 @@ Public Class Entorno
     Public Shared ReadOnly Mensajes As New List(Of String)
     ''' <summary>Button a message box is answered with (OK closes it); EnPantalla resets it to OK.</summary>
     Public Shared Respuesta As DialogResult = DialogResult.OK
+    ''' <summary>When set, the next open-file dialog gets this file (full path) and Open is pressed; then it is cleared.</summary>
+    Public Shared Archivo As String
     Private Shared ReadOnly trabajos As New BlockingCollection(Of Action)
     Private Shared hilo As Thread
     Private ReadOnly carpeta As String
@@ -93,6 +95,7 @@ Public Class Entorno
                              Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
                              Mensajes.Clear()
                              Respuesta = DialogResult.OK
+                             Archivo = Nothing
                              Dim reloj As New System.Windows.Forms.Timer With {.Interval = 50}
                              AddHandler reloj.Tick, AddressOf CerrarMensajes
                              reloj.Start()
@@ -116,8 +119,12 @@ Public Class Entorno
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim texto As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                Dim boton As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = Respuesta)
+                Dim boton As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = Respuesta OrElse b.Text = Respuesta.ToString())
                 If Respuesta <> DialogResult.OK AndAlso boton IsNot Nothing Then boton.PerformClick() Else f.Close()
+            ElseIf f.Modal AndAlso Archivo IsNot Nothing AndAlso f.Controls.OfType(Of Button)().Any(Function(b) b.Text = "Open") Then
+                f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Archivo
+                Archivo = Nothing
+                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
             ElseIf f.Modal Then
                 Mensajes.Add("ventana " & f.Name)
                 f.Close()

@@ -181,7 +181,7 @@ Public Class PacientesTests
                                    f.TxtPacisecu.Text = "TAPIA ROSA MARIA / PC:97006"
                                    f.BtnSecu.PerformClick()
                                    Assert.Equal("ROSA MARIA", f.TxtNomsecu.Text)
-                                   Clinica.Responder(f, DialogResult.Yes)
+                                   Entorno.Respuesta = DialogResult.Yes
                                    f.BtnUnificar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
                                Finally
@@ -295,14 +295,6 @@ Friend Module Clinica
     Sub Boton(grilla As DataGridView, fila As Integer)
         Assert.True(fila >= 0)
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {New DataGridViewCellEventArgs(0, fila)})
-    End Sub
-
-    ''' <summary>Answers the next message box with the given button, as soon as it shows.</summary>
-    Sub Responder(ventana As Form, respuesta As DialogResult)
-        ventana.BeginInvoke(Sub()
-                                Dim caja As Form = Application.OpenForms.Cast(Of Form)().First(Function(x) x.GetType().Name = "MessageBoxForm")
-                                caja.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = respuesta).PerformClick()
-                            End Sub)
     End Sub
 
     ''' <summary>The first row's value of the column whose name ends with the text.</summary>

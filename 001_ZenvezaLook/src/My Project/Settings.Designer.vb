@@ -55,7 +55,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>
+         Global.System.Configuration.DefaultSettingValueAttribute("localhost")>
         Public ReadOnly Property dominiomail() As String
             Get
                 Return CType(Me("dominiomail"), String)
@@ -64,7 +64,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("25")>
+         Global.System.Configuration.DefaultSettingValueAttribute("2525")>
         Public ReadOnly Property puertomail() As Integer
             Get
                 Return CType(Me("puertomail"), Integer)
@@ -77,6 +77,15 @@ Namespace My
         Public ReadOnly Property iconosi() As String
             Get
                 Return CType(Me("iconosi"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:5080/api/cedula/")>
+        Public ReadOnly Property ApiCedula() As String
+            Get
+                Return CType(Me("ApiCedula"), String)
             End Get
         End Property
     End Class

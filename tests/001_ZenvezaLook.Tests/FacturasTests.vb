@@ -1,0 +1,121 @@
+Imports Zenveza.Look
+
+''' <summary>
+''' Electronic invoice of a paid order (FrmFactura, FrmFactuMody, FrmFactuVisor), its credit
+''' note (FrmNCredito) and the invoice listings, through the e-invoicing and SMTP stand-ins.
+''' </summary>
+<Collection("Programa")>
+Public Class FacturasTests
+
+    ''' <summary>A paid order of 115,00 (frame 69,00 + lenses 46,00, VAT 15 % inside).</summary>
+    Private Shared Sub OrdenPagada(numero As String, paciente As String, correo As String)
+        Ventas.Paciente(paciente, "1710034065", "PEREZ ANA", correo)
+        Ventas.Orden(numero, paciente, "1710034065", 115D, 115D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle(numero, "ARMAZONES", "Z9940", "ARMAZON PRUEBA", 1, 69D, "ARMAZON")
+        Ventas.Detalle(numero, "LENTES", "Z9941", "LENTE PRUEBA", 1, 46D, "MONOFOCAL")
+    End Sub
+
+    Private Shared Function Facturar(p As MdiPrincipal, orden As String) As FrmFactura
+        p.ToolStripMenuItem5.PerformClick()
+        Dim f As FrmFactura = p.MdiChildren.OfType(Of FrmFactura)().Single()
+        f.TxtPass.Text = "ven2024"
+        Entorno.Teclear(f.TxtPass, ChrW(13))
+        f.TxtOrden.Text = orden
+        f.BtnOrden.PerformClick()
+        Ventas.Celda(f.DtgvLista, 0, 0)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PaidOrderIsInvoicedMailedStoredAndItsPdfShown()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        OrdenPagada("ODT:99040", "PC:99040", "ana.factura@localhost")
+        Dim antes As Integer = Ventas.Correos().Count
+        Dim visor As String = Nothing
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmFactura = Facturar(p, "99040")
+                               Assert.Equal("60,00", CStr(f.DtgvDetalle.Rows(0).Cells(6).Value))
+                               Assert.True(f.BtnFacElec.Enabled)
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               Dim v As FrmFactuVisor = Application.OpenForms.OfType(Of FrmFactuVisor)().Single()
+                               visor = v.VisorPdf.Controls(0).Text
+                               v.Dispose()
+                           End Sub)
+        Dim factura As String = Ventas.Fila("SELECT facnum, facorden, facced FROM dbo.tbdsFactura WHERE facorden='ODT:99040'")
+        Assert.Matches("^001-002-\d{9}\|ODT:99040\|1710034065$", factura)
+        Dim clave As String = Ventas.Fila("SELECT docfile FROM dbo.tbdsElectroDocs WHERE doccode='ODT:99040'")
+        Assert.Equal(49, clave.Length)
+        Assert.Contains(clave, visor)
+        Dim correo = Ventas.Correos().Skip(antes).Single(Function(c) c.Item2 = "ana.factura@localhost")
+        Assert.Equal("NUEVA MIRADA - COMPROBANTES ELECTRONICOS FACTURA Nº " & factura.Split("|"c)(0), correo.Item1)
+        Assert.Equal(2, correo.Item3)
+    End Sub
+    <Fact>
+    Public Sub InvoiceLinesEditedBeforeIssuingChangeItsTotal()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        OrdenPagada("ODT:99041", "PC:99041", "-")
+        Dim mes As Decimal = CDec(Entorno.Sql("SELECT xmesfactu FROM dbo.tbdsCadenas"))
+        Dim visor As String = Nothing
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmFactura = Facturar(p, "99041")
+                               f.BtnModificar.PerformClick()
+                               Dim m As FrmFactuMody = p.MdiChildren.OfType(Of FrmFactuMody)().Single()
+                               Assert.Equal(2, m.DtgvDetalleM.Rows.Count)
+                               Dim lente As Integer = m.DtgvDetalleM.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = "LENTES").Index
+                               m.DtgvDetalleM.CurrentCell = m.DtgvDetalleM.Rows(lente).Cells(3)
+                               Ventas.Celda(m.DtgvDetalleM, 3, lente)
+                               m.BtnElim.PerformClick()
+                               m.BtnModificar.PerformClick()
+                               Assert.Equal(1, f.DtgvDetalle.Rows.Count)
+                               Assert.Equal("60,00", CStr(f.DtgvDetalle.Rows(0).Cells(6).Value))
+                               Assert.Equal("69,00", f.TxtDodt.Text)
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Dim v As FrmFactuVisor = Application.OpenForms.OfType(Of FrmFactuVisor)().Single()
+                               visor = v.VisorPdf.Controls(0).Text
+                               v.Dispose()
+                           End Sub)
+        IO.File.WriteAllText("/tmp/t11/visor.txt", visor)
+        Assert.Equal(mes + 69D, CDec(Entorno.Sql("SELECT xmesfactu FROM dbo.tbdsCadenas")))
+        Assert.Contains("ARMAZON PRUEBA", visor)
+        Assert.DoesNotContain("LENTE PRUEBA", visor)
+    End Sub
+    <Fact>
+    Public Sub CreditNoteOnAnInvoicedOrderIsAuthorizedMailedAndNumberedOnItsOwnCounter()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        OrdenPagada("ODT:99042", "PC:99042", "ana.nota@localhost")
+        Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
+                    "VALUES ('001-002-000099042',99042,CURRENT_DATE,'PC:99042','ODT:99042','PEREZ ANA / PC:99042','1710034065','CALLE 1','0999999999','ana.nota@localhost','EFECTIVO','PRUEBAVEN','-','-','-','-','-','-')")
+        Dim factura As Integer = CInt(Entorno.Sql("SELECT xfac FROM dbo.tbdsCadenas"))
+        Dim nota As Integer = CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas"))
+        Dim antes As Integer = Ventas.Correos().Count
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem30.PerformClick()
+                               Dim f As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99042"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Assert.Equal("FACTURADO EN: 001-002-000099042", f.lblCondi.Text)
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        Assert.Equal(factura, CInt(Entorno.Sql("SELECT xfac FROM dbo.tbdsCadenas")))
+        Assert.Equal(nota + 1, CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas")))
+        Assert.Equal("001-002-" & (nota + 1) & "|PEREZ ANA / PC:99042|1710034065", Ventas.Fila("SELECT ncrnum, ncrnom, ncrced FROM dbo.tbdsNotaCredito WHERE ncrorden='ODT:99042'"))
+        Assert.Equal(49, Ventas.Fila("SELECT docfile FROM dbo.tbdsElectroDocs WHERE doccode='ODT:99042'").Length)
+        Dim correo = Ventas.Correos().Skip(antes).Single(Function(c) c.Item2 = "ana.nota@localhost")
+        Assert.StartsWith("NUEVA MIRADA - COMPROBANTES ELECTRONICOS NOTA DE CREDITO Nº 001-002-", correo.Item1)
+        Assert.Equal(2, correo.Item3)
+    End Sub
+End Class

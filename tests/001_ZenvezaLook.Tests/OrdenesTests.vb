@@ -1,0 +1,216 @@
+Imports Zenveza.Look
+
+''' <summary>
+''' After-sale jobs on work orders: finished lenses, delivery, credit orders and their collection
+''' alert, voiding an order or a receipt, the order consult and the receipt reprint.
+''' </summary>
+<Collection("Programa")>
+Public Class OrdenesTests
+
+    <Fact>
+    Public Sub FinishedLensesAreMarkedAndThePatientIsMailed()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        Ventas.Paciente("PC:99011", "1710034065", "PEREZ ANA", "ana.labor@localhost")
+        Ventas.Orden("ODT:99011", "PC:99011", "1710034065", 80D, 80D, "LLEGADO")
+        Dim antes As Integer = Ventas.Correos().Count
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton13.PerformClick()
+                               Dim f As FrmOrdenLabor = p.MdiChildren.OfType(Of FrmOrdenLabor)().Single()
+                               f.TxtOrden.Text = "99011"
+                               Assert.Equal("POR ENTREGAR", f.TxtEstado.Text)
+                               f.BtnCambiar.PerformClick()
+                           End Sub)
+        Assert.Equal("TERMINADO", Ventas.Fila("SELECT ordestado FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99011'"))
+        Assert.Contains(Tuple.Create("Notificación de Lente Terminado", "ana.labor@localhost", 0), Ventas.Correos().Skip(antes))
+    End Sub
+
+    <Fact>
+    Public Sub BarcodeDeliversAPaidOrderAndRefusesOneWithBalance()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99012", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99012", "PC:99012", "1710034065", 80D, 80D, "TERMINADO")
+        Ventas.Orden("ODT:99013", "PC:99012", "1710034065", 80D, 30D, "TERMINADO")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton12.PerformClick()
+                               Dim f As FrmOrdenBarra = p.MdiChildren.OfType(Of FrmOrdenBarra)().Single()
+                               f.TxtBarra.Text = "*99013*"
+                               Entorno.Teclear(f.TxtBarra, ChrW(13))
+                               Assert.Contains("SE HA DETECTADO QUE NO SE HA INGRESADO EL COBRO" & vbCrLf & "POR FAVOR REALICE EL REGISTRO DEL COBRO", Entorno.Mensajes)
+                               Assert.False(f.BtnEntregar.Enabled)
+                               f.TxtBarra.Text = "99012"
+                               Entorno.Teclear(f.TxtBarra, ChrW(13))
+                               Assert.Equal("PEREZ ANA / PC:99012", f.TxtPacy.Text)
+                               f.BtnEntregar.PerformClick()
+                               f.TxtBarra.Text = "99012"
+                               Entorno.Teclear(f.TxtBarra, ChrW(13))
+                               Assert.Contains("LA ORDEN DE TRABAJO NO TIENE SALDO PENDIENTE Y YA FUE ENTREGADO", Entorno.Mensajes)
+                           End Sub)
+        Assert.Equal("ENTREGADO|ENTREGADO", Ventas.Fila("SELECT ordtrabajo, ordestado FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99012'"))
+        Assert.Equal("POR ENTREGAR", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99013'"))
+    End Sub
+
+    <Fact>
+    Public Sub CreditOrderIsWithdrawnWithItsPaymentDateAndAPaidOneIsRefused()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99014", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99014", "PC:99014", "1710034065", 150D, 50D, "TERMINADO", tipo:="Ord. Crédito")
+        Ventas.Orden("ODT:99015", "PC:99014", "1710034065", 150D, 150D, "TERMINADO", tipo:="Ord. Crédito")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem18.PerformClick()
+                               Dim f As FrmOrdenRetCred = p.MdiChildren.OfType(Of FrmOrdenRetCred)().Single()
+                               f.TxtOrden.Text = "99015"
+                               Entorno.Teclear(f.TxtOrden, ChrW(13))
+                               Assert.Contains("ERROR:" & vbCrLf & vbCrLf & "LA ORDEN DE TRABAJO NO TIENE SALDO PENDIENTE", Entorno.Mensajes)
+                               Assert.False(f.BtnRetirar.Enabled)
+                               f.TxtOrden.Text = "99014"
+                               Entorno.Teclear(f.TxtOrden, ChrW(13))
+                               Assert.Equal("100,00", f.TxtSaldo.Text)
+                               Assert.Equal(Format(Now.AddDays(30), "yyyy/MM/dd"), f.TxtFecpago.Text)
+                               f.BtnRetirar.PerformClick()
+                           End Sub)
+        Assert.Equal("ENTREGADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99014'"))
+        Assert.Equal(Now.AddDays(30).ToString("yyyy-MM-dd") & "|PENDIENTE", Ventas.Fila("SELECT to_char(retfecp,'YYYY-MM-DD'), retesta FROM dbo.tbdsOrdRetirosC WHERE retord='ODT:99014'"))
+    End Sub
+
+    <Fact>
+    Public Sub CollectionAlertOpensWithTheMainWindowMailsAndMarksTheDueOrder()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        Ventas.Paciente("PC:99016", "1710034065", "PEREZ ANA", "ana.cobro@localhost")
+        Ventas.Orden("ODT:99016", "PC:99016", "1710034065", 150D, 50D, "ENTREGADO", tipo:="Ord. Crédito")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdRetirosC (retord, retfecp, retesta) VALUES ('ODT:99016', CURRENT_DATE, 'NOTIFICADO')")
+        Dim antes As Integer = Ventas.Correos().Count
+        mdlVariables.iniciando = 0
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenRetaler = p.MdiChildren.OfType(Of FrmOrdenRetaler)().Single()
+                               Application.DoEvents()
+                               Dim fila As Integer = f.DtgvOrden.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "ODT:99016").Index
+                               Ventas.Celda(f.DtgvOrden, 0, fila)
+                               Assert.Equal("NOTIFICAR EL PAGO PARA HOY", f.LblNotificar.Text)
+                               Assert.Equal("PEREZ ANA", f.TxtPaciente.Text)
+                               f.BtnMail.PerformClick()
+                               f.BtnNotificar.PerformClick()
+                           End Sub)
+        Assert.Equal("NOTIFICADO", Ventas.Fila("SELECT retesta FROM dbo.tbdsOrdRetirosC WHERE retord='ODT:99016'"))
+        Assert.Contains(Tuple.Create("Notificación de Cuota Pendiente", "ana.cobro@localhost", 0), Ventas.Correos().Skip(antes))
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdRetirosC WHERE retord='ODT:99016'")
+    End Sub
+
+    <Fact>
+    Public Sub VoidingAnOrderReturnsItsFrameToStock()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99017", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99017", "PC:99017", "1710034065", 60D, 60D, "SOLICITAR")
+        Ventas.Detalle("ODT:99017", "ARMAZONES", "Z9901", "ARMAZON PRUEBA", 1, 60D, "ARMAZON")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdStock (prdscate,prdsmarca,prdsgrupo,prdscode,prdscanti,prdslocal) VALUES ('ARMAZONES','ZMARCA','Z','Z9901',4,'Principal')")
+        Entorno.Sql("INSERT INTO dbo.tbdsKardex (krdfec,krdlocal,krddocu,krdmarca,krdgrupo,krdcode,krding,krdegr,krdtotal) VALUES (LOCALTIMESTAMP,'Principal','ODT:99017','ZMARCA','Z','Z9901',0,1,4)")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenAnula.PerformClick()
+                               Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
+                               Ventas.Pulsar(f.OptAnular)
+                               f.TxtOdt.Text = "99017"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Assert.Equal("SOLICITAR", f.TxtCondicion.Text)
+                               f.BtnAnular.PerformClick()
+                               f.TxtAutor.Text = "adm2024"
+                               f.BtnAutor.PerformClick()
+                               Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                           End Sub)
+        Assert.Equal("ANULADO|PRUEBAADM", Ventas.Fila("SELECT ordtrabajo, ordnusr FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99017'"))
+        Assert.Equal("5", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9901'"))
+        Assert.Equal("1|5", Ventas.Fila("SELECT krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu='ANUL - ODT:99017'"))
+    End Sub
+
+    <Fact>
+    Public Sub VoidingTodaysReceiptGivesTheAmountBackToTheOrder()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99018", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99018", "PC:99018", "1710034065", 100D, 100D, "SOLICITAR", condicion:="CANCELADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsCmpCaja (cmpnum,cmptip,cmpusr,cmpfec,cmphora,cmpodt,cmpcodcli,cmpcedcli,cmpsaldo,cmpabo,cmptotal) " &
+                    "VALUES ('CMP:99018','Compr. Caja','PRUEBAVEN',CURRENT_DATE,'10:00','ODT:99018','PC:99018','1710034065',40,40,40)")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenAnula.PerformClick()
+                               Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
+                               Ventas.Pulsar(f.OptTraspaso)
+                               f.TxtCmp.Text = "99018"
+                               f.BtnCmp.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Assert.Equal("ODT:99018", f.TxtAodt.Text)
+                               f.BtnAnular.PerformClick()
+                               f.TxtAutor.Text = "adm2024"
+                               f.BtnAutor.PerformClick()
+                               Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                           End Sub)
+        Assert.Equal("ANULADO", Ventas.Fila("SELECT cmptip FROM dbo.tbdsCmpCaja WHERE cmpnum='CMP:99018'"))
+        Assert.Equal("60.00|40.00|PENDIENTE", Ventas.Fila("SELECT ordabono, ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99018'"))
+    End Sub
+
+    <Fact>
+    Public Sub ConsultDeliversAPaidFinishedOrder()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99019", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99019", "PC:99019", "1710034065", 70D, 70D, "TERMINADO")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnurptOdt.PerformClick()
+                               Dim f As FrmOrdenConsul = p.MdiChildren.OfType(Of FrmOrdenConsul)().Single()
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99019"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               Assert.True(f.BtnEntrega.Enabled)
+                               f.BtnEntrega.PerformClick()
+                           End Sub)
+        Assert.Equal("ENTREGADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99019'"))
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptReprintShowsTheReceiptAndItsPayments()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99020", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99020", "PC:99020", "1710034065", 100D, 40D, "SOLICITAR")
+        Entorno.Sql("INSERT INTO dbo.tbdsCmpCaja (cmpnum,cmptip,cmpusr,cmpfec,cmphora,cmpodt,cmpcodcli,cmpcedcli,cmpsaldo,cmpabo,cmptotal) " &
+                    "VALUES ('CMP:99020','Compr. Caja','PRUEBAVEN',CURRENT_DATE,'10:00','ODT:99020','PC:99020','1710034065',100,40,100)")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdDetPag (tdetacrom,tdetpgtipo,tdetpgdocu,tdetpgusr,tdetpgfecha,tdetpgformpag,tdetpgvalor) VALUES ('CMP','CMP:99020','CMP:99020','PRUEBAVEN',CURRENT_DATE,'EFECTIVO',40)")
+        Dim tablas As Dictionary(Of String, DataTable) = Nothing
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem25.PerformClick()
+                               Dim f As FrmReimpricmp = p.MdiChildren.OfType(Of FrmReimpricmp)().Single()
+                               f.TxtOrden.Text = "99020"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 2, 0)
+                               tablas = Ventas.Informe("rptiComprobanteCaja", Sub() f.BtnPrinter.PerformClick())
+                           End Sub)
+        Assert.Equal("CMP:99020", CStr(tablas("dbo.tbdsCmpCaja").Rows(0)("cmpnum")))
+        Assert.Equal("EFECTIVO", CStr(tablas("dbo.tbdsCmpCaja1").Rows(0)("tdetpgformpag")))
+        Assert.Equal("ODT:99020", CStr(tablas("dbo.tbdsCmpCaja3").Rows(0)("ordnum")))
+    End Sub
+    <Fact>
+    Public Sub FrameWarrantyIsRecordedAndTheNewFrameLeavesStock()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99060", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99060", "PC:99060", "1710034065", 60D, 60D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle("ODT:99060", "ARMAZONES", "Z9960", "ARMAZON VIEJO", 1, 60D, "ARMAZON")
+        Entorno.Sql("INSERT INTO dbo.tbdsKardex (krdfec,krdlocal,krddocu,krdmarca,krdgrupo,krdcode,krding,krdegr,krdtotal) VALUES (LOCALTIMESTAMP,'Principal','ODT:99060','ZMARCA','Z','Z9960',0,1,2)")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdStock (prdscate,prdsmarca,prdsgrupo,prdscode,prdscanti,prdslocal) VALUES ('ARMAZONES','ZMARCA','Z','Z9960',2,'Principal'), ('ARMAZONES','ZMARCA','Z','Z9961',3,'Principal')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProductos (prdcate,prdgrupo,prdcode,prdnomdis,prdmar) VALUES ('ARMAZONES','Z','Z9961','ARMAZON NUEVO','ZMARCA')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem10.PerformClick()
+                               Dim f As FrmGarantia = p.MdiChildren.OfType(Of FrmGarantia)().Single()
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99060"
+                               f.BtnBuscar.PerformClick()
+                               Ventas.Celda(f.DtgvOdt, 0, 0)
+                               f.TxtCodigo.Text = "Z9961"
+                               Entorno.Teclear(f.TxtCodigo, ChrW(13))
+                               Assert.Equal("ZMARCA", f.TxtMarca.Text)
+                               f.CmbMotivo.SelectedIndex = 1
+                               f.BtnAceptar.PerformClick()
+                               Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                           End Sub)
+        Assert.StartsWith("Se entregó la garantía del armazón por «Quebrado», de la Orden de Trabajo ODT:99060, código del armazón Z9961",
+                          Ventas.Fila("SELECT grtobs FROM dbo.tbdsGarantias WHERE grtodt='ODT:99060'"))
+        Assert.Equal("2", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9961'"))
+        Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GAREGR- ODT:99060'"))
+        Assert.Equal("0|2", Ventas.Fila("SELECT krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GARING- ODT:99060'"))
+    End Sub
+End Class
