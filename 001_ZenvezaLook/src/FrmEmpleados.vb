@@ -401,8 +401,11 @@ Public Class FrmEmpleados
             End With
             cmdemploy.ExecuteNonQuery()
             ' The picture shown (the photo picked in BtnFoto, or the blank one) is saved under the
-            ' trbfoto name in pathfotosemploy, where the other forms read the employee's photo.
-            PtbFoto.Image.Save(pathfotosemploy & TxtCedula.Text.Trim & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            ' trbfoto name in pathfotosemploy, where the other forms read the employee's photo; a
+            ' photo picked there under that name already is.
+            If cargarfotos.FileName <> pathfotosemploy & TxtCedula.Text.Trim & ".jpg" Then
+                PtbFoto.Image.Save(pathfotosemploy & TxtCedula.Text.Trim & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()

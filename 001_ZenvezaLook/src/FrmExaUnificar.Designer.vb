@@ -394,6 +394,7 @@ Partial Class FrmExaUnificar
         '
         'dtgvDatos
         '
+        Me.dtgvDatos.AllowUserToAddRows = False
         Me.dtgvDatos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dtgvDatos.Location = New System.Drawing.Point(500, 365)
         Me.dtgvDatos.Name = "dtgvDatos"

@@ -229,7 +229,7 @@ Public Class FrmExaUnificar
                     numsecu += 1
                 Next
                 'ACTUALIZA EL SECUENCIAL DE LOS DATOS DEL PACIENTE PRINCIPAL
-                numsecu += 1
+                ' After the loop numsecu is one past the last history, the number the next exam takes.
                 textunificar = String.Empty
                 textunificar = "UPDATE dbo.tbdsHistonum SET numhistoria='" & numsecu & "' WHERE codpaciente=@codpaci"
                 cmdunificar = Nothing

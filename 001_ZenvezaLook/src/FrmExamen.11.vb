@@ -371,8 +371,8 @@ Partial Public Class FrmExamen
     End Sub
 
     ''' <summary>
-    ''' Abre la consulta de historias del paciente con Actualizar Historia habilitado (habilitar = 2):
-    ''' allí se carga la imagen de un examen pendiente y se imprime su historia.
+    ''' Opens the patient's history lookup with Actualizar Historia enabled (habilitar = 2): there the
+    ''' image of a pending exam is attached and the history is printed.
     ''' </summary>
     Private Sub BtnModifica_Click(sender As System.Object, e As System.EventArgs) Handles BtnModifica.Click
         habilitar = 2
@@ -385,8 +385,8 @@ Partial Public Class FrmExamen
     End Sub
 
     ''' <summary>
-    ''' Las medidas del examen anterior admiten las mismas teclas que las del Rx final (RxfodEsf a
-    ''' RxfodAvc); Enter recorre OD y luego OI.
+    ''' The past exam's Rx boxes take the same keys as the final Rx boxes (RxfodEsf to RxfodAvc);
+    ''' Enter moves through OD, then OI.
     ''' </summary>
     Private Sub RxfaEsf_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodEsf.KeyPress, RxfaoiEsf.KeyPress
         Dim caja As TextBox = sender

@@ -142,9 +142,10 @@ Partial Public Class FrmExamen
     End Sub
 
     ''' <summary>
-    ''' Carga el paciente de TxtPaciente: nombres, nacimiento (la edad sale de TxtFecnac), profesión,
-    ''' el número de la historia que se registrará (tbdsHistonum; la fila se crea con '1' si falta)
-    ''' y sus exámenes anteriores en DtgvHistoria, en el orden de celdas que lee su CellClick.
+    ''' Loads the patient in TxtPaciente: names, birth date (TxtFecnac gives the age), profession,
+    ''' the history number the exam will be saved under (tbdsHistonum; a missing row is created
+    ''' with '1', as FrmPacientes does) and the past exams into DtgvHistoria, in the cell order its
+    ''' CellClick reads.
     ''' </summary>
     Public Sub Busquedapaciente()
         Try
@@ -184,7 +185,7 @@ Partial Public Class FrmExamen
                 cmdhistory.Parameters.AddWithValue("@codpaciente", TxtPaciente.Text.Trim)
                 cmdhistory.ExecuteNonQuery()
             End If
-            ' Mismo formato que FrmExaUnificar: HS:0007, HS:0042, HS:1234.
+            ' Same format as FrmExaUnificar: HS:0007, HS:0042, HS:1234.
             TxtHistoria.Text = "HS:" & Format(CInt(capnumhistogen), "0000")
 
             texthistorial = "SELECT e.exacodpaci, e.exanumisto, e.exafechisto, e.exaedad, e.exadiagod, e.exadiagoi, e.exacieod, e.exacieoi,

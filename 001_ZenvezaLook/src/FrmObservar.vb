@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Nota del paciente (dbo.tbdsMensajes). FrmExamen la abre para escribirla: LblCode = código,
-''' LblDatos = paciente, TxtMensaje = nota. FrmOrdenTrabajo la abre para mostrarla en lblMensaje.
+''' Patient note (dbo.tbdsMensajes). FrmExamen opens it to write one: LblCode = code, LblDatos =
+''' patient, TxtMensaje = note. FrmOrdenTrabajo opens it to show the note in lblMensaje.
 ''' </summary>
 Public Class FrmObservar
 

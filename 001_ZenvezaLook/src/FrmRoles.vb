@@ -266,7 +266,7 @@ Public Class FrmRoles
                 rangomes2 = CStr(Year(Now)) & "/01/31"
             Case "FEBRERO"
                 rangomes1 = CStr(Year(Now)) & "/02/01"
-                rangomes2 = CStr(Year(Now)) & "/02/28"
+                rangomes2 = CStr(Year(Now)) & "/02/" & ndias
             Case "MARZO"
                 rangomes1 = CStr(Year(Now)) & "/03/01"
                 rangomes2 = CStr(Year(Now)) & "/03/31"

@@ -192,6 +192,7 @@ Public Class MdiInicio
                     .ReiniciarToolStripMenuItem.Visible = False
                     .ToolStripMenuItem21.Visible = False
                     .ToolStripMenuItem23.Visible = False
+                    .ToolStripMenuItem33.Visible = False
 
                 End With
             End If
@@ -245,6 +246,7 @@ Public Class MdiInicio
                     .ReiniciarToolStripMenuItem.Visible = False
                     .ToolStripMenuItem21.Visible = False
                     .ToolStripMenuItem23.Visible = False
+                    .ToolStripMenuItem33.Visible = False
                     .ToolStripButton14.Visible = False
                 End With
             End If

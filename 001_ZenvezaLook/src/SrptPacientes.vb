@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 Imports System.IO
 
 ''' <summary>
-''' Reporte de pacientes (Reportes > Pacientes): la lista de dbo.tbdsPacientes y su impresión con
-''' rptiFichaPacientes, que lee fichapaciente.xml.
+''' Patients report (Reportes > Pacientes): the list of dbo.tbdsPacientes, printed through
+''' rptiFichaPacientes, which reads fichapaciente.xml.
 ''' </summary>
 Public Class SrptPacientes
     Private textpacientes As String

@@ -45,8 +45,6 @@ Module mdlVariables
     Public pathfotosemploy As String = My.Settings.pathfotosemploy
     Public iconosi As String = My.Settings.iconosi
     Public rutaimg, presentaimagen As String
-    Public MS, MSfir, MSsel As New MemoryStream
-    Public cargarfotos, ftsinstala As New OpenFileDialog
 
     'EMPRESA Y CORREO
     Public nameprise, propiprise, direprise, cityprise, teleprise, telaprise, telcprise, mailsprise As String

@@ -26,6 +26,10 @@ Public Class Entorno
     Public Shared Respuesta As DialogResult = DialogResult.OK
     ''' <summary>When set, the next open-file dialog gets this file (full path) and Open is pressed; then it is cleared.</summary>
     Public Shared Archivo As String
+    Private Shared contestado As Form
+    ''' <summary>When set, the next modal window (not a message box) is handed to this action instead of being closed; then it is cleared. Assert after EnPantalla's action, not in it.</summary>
+    Public Shared EnVentana As Action(Of Form)
+    Private Shared enUso As Form
     Private Shared ReadOnly trabajos As New BlockingCollection(Of Action)
     Private Shared hilo As Thread
     Private ReadOnly carpeta As String
@@ -96,6 +100,7 @@ Public Class Entorno
                              Mensajes.Clear()
                              Respuesta = DialogResult.OK
                              Archivo = Nothing
+                             EnVentana = Nothing
                              Dim reloj As New System.Windows.Forms.Timer With {.Interval = 50}
                              AddHandler reloj.Tick, AddressOf CerrarMensajes
                              reloj.Start()
@@ -121,16 +126,61 @@ Public Class Entorno
                 Mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
                 Dim boton As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = Respuesta OrElse b.Text = Respuesta.ToString())
                 If Respuesta <> DialogResult.OK AndAlso boton IsNot Nothing Then boton.PerformClick() Else f.Close()
+                contestado = Nothing
+            ElseIf f Is contestado Then
+                ' Open was pressed on this file dialog: it closes by itself.
+            ElseIf f.Modal AndAlso f.Controls.Cast(Of Control)().Any(Function(c) c.GetType().Name = "MWFFileView") AndAlso Not SinMiniaturas(f) Then
+                ' A file dialog still making thumbnails is answered or closed at the next tick.
             ElseIf f.Modal AndAlso Archivo IsNot Nothing AndAlso f.Controls.OfType(Of Button)().Any(Function(b) b.Text = "Open") Then
                 f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Archivo
                 Archivo = Nothing
-                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                contestado = f
+                ' Pressed after this tick, so a message box the dialog opens is closed by the next one.
+                Dim abrir As Button = f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open")
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    abrir.PerformClick()
+                                                    contestado = Nothing
+                                                End Sub))
+            ElseIf f Is enUso Then
+                ' the action is still working in this window (its message boxes are closed by these nested ticks)
+            ElseIf f.Modal AndAlso EnVentana IsNot Nothing Then
+                Dim accion As Action(Of Form) = EnVentana
+                EnVentana = Nothing
+                enUso = f
+                ' Posted, so the ticks go on closing the message boxes the action raises.
+                f.BeginInvoke(Sub()
+                                  Try
+                                      accion(f)
+                                  Finally
+                                      enUso = Nothing
+                                  End Try
+                              End Sub)
             ElseIf f.Modal Then
                 Mensajes.Add("ventana " & f.Name)
                 f.Close()
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Mono's file dialog makes its thumbnails on a thread that holds a lock while it calls the UI thread,
+    ''' and closing the dialog waits for that lock for ever. The thumbnails are stopped first (False while
+    ''' that thread is busy: the next tick tries again).
+    ''' </summary>
+    Private Shared Function SinMiniaturas(f As Form) As Boolean
+        Const campos As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim vista As Control = f.Controls.Cast(Of Control)().First(Function(c) c.GetType().Name = "MWFFileView")
+        Dim creador As Object = vista.GetType().GetField("thumbCreator", campos).GetValue(vista)
+        If creador Is Nothing Then Return True
+        Dim cerrojo As Object = creador.GetType().GetField("lockobject", campos).GetValue(creador)
+        If Not Monitor.TryEnter(cerrojo) Then Return False
+        Try
+            creador.GetType().GetField("stopped", campos).SetValue(creador, True)
+        Finally
+            Monitor.Exit(cerrojo)
+        End Try
+        Return True
+    End Function
 
     ''' <summary>Raises KeyPress on a box as the keyboard does (Enter = ChrW(13)).</summary>
     Public Shared Sub Teclear(caja As Control, tecla As Char)

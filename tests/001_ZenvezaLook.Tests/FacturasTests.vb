@@ -118,4 +118,24 @@ Public Class FacturasTests
         Assert.StartsWith("NUEVA MIRADA - COMPROBANTES ELECTRONICOS NOTA DE CREDITO Nº 001-002-", correo.Item1)
         Assert.Equal(2, correo.Item3)
     End Sub
+    <Fact>
+    Public Sub CreditNoteCounterIsSetOnItsOwnWithoutTouchingTheInvoiceCounter()
+        Dim factura As Integer = CInt(Entorno.Sql("SELECT xfac FROM dbo.tbdsCadenas"))
+        Dim nota As Integer = CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas"))
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripMenuItem30.PerformClick()
+                                   Dim f As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+                                   f.TxtPass.Text = "ven2024"
+                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   f.TxtFacturar.Text = CStr(nota + 40)
+                                   Ventas.Presionar(f.BtnFactura)
+                                   Assert.Equal(CStr(nota + 40), f.TxtFacturar.Text)
+                               End Sub)
+            Assert.Equal(nota + 40, CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas")))
+            Assert.Equal(factura, CInt(Entorno.Sql("SELECT xfac FROM dbo.tbdsCadenas")))
+        Finally
+            Entorno.Sql("UPDATE dbo.tbdsCadenas SET xncred=@a", nota)
+        End Try
+    End Sub
 End Class

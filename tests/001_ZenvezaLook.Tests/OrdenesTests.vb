@@ -213,4 +213,27 @@ Public Class OrdenesTests
         Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GAREGR- ODT:99060'"))
         Assert.Equal("0|2", Ventas.Fila("SELECT krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GARING- ODT:99060'"))
     End Sub
+    <Fact>
+    Public Sub VoidingAnArrivedNearVisionOrderKeepsItsLensesForReuse()
+        Ventas.Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'")
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdMedidas WHERE odtmednum='ODT:99022'")
+        Ventas.Paciente("PC:99022", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99022", "PC:99022", "1710034065", 60D, 60D, "LLEGADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdMedidas (odtmednum,odtmedtipo,odtmedrxfodesf,odtmedrxfodcyl,odtmedrxfodesfc,odtmedrxfodcylc,odtmedrxfodeje,odtmedrxfoiesf,odtmedrxfoicyl,odtmedrxfoiesfc,odtmedrxfoicylc,odtmedrxfoieje) " &
+                    "VALUES ('ODT:99022','Visión Cercana','-0.50','-0.50','+1.50','-0.50','90°','-0.25','-','+1.75','-','-')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenAnula.PerformClick()
+                               Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
+                               Ventas.Pulsar(f.OptAnular)
+                               f.TxtOdt.Text = "99022"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               f.BtnAnular.PerformClick()
+                               f.TxtAutor.Text = "adm2024"
+                               f.BtnAutor.PerformClick()
+                           End Sub)
+        Assert.Equal("Visión Cercana|LLEGADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'"))
+        Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99022'"))
+    End Sub
 End Class

@@ -8,10 +8,120 @@ Imports Zenveza.Look
 Public Class PacientesTests
 
     <Fact>
+    Public Sub NewPatientIsRegisteredAndQueued()
+        Clinica.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC VERA ANA"
+                                   f.BtnBuscar.PerformClick()
+                                   Assert.Equal("PRUEBAPAC VERA", f.TxtApelcli.Text.Trim())
+                                   Assert.Equal("ANA", f.TxtNomcli.Text.Trim())
+                                   Ventas.Pulsar(f.OptSidoc)
+                                   Ventas.Pulsar(f.OptCedul)
+                                   f.TxtRuc.Text = "1700000001"
+                                   Assert.True(f.grpdats.Enabled)
+                                   Clinica.Datos(f)
+                                   f.BtnAceptar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Assert.True(f.IsDisposed)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Dim codigo As String = CStr(Entorno.Sql("SELECT pctcod FROM dbo.tbdsPacientes WHERE pctced='1700000001' AND pctapel='PRUEBAPAC VERA'"))
+        Assert.StartsWith("PC:", codigo)
+        Assert.Equal("ANA|PRUEBAPAC VERA ANA|1985-07-14|CASAD@|FEMENINO|NINGUNA|PUYO|PASTAZA|ORIENTE|ana.vera@gmail.com|CALLE 1|099-123-4567|NUEVO",
+                     Ventas.Fila("SELECT pctnom, pctalia, to_char(pctfena,'YYYY-MM-DD'), pctciv, pctgen, pctdis, pctciu, pctprov, pctreg, pctmail, pctdir, pcttelc, pctestate FROM dbo.tbdsPacientes WHERE pctcod=@a", codigo))
+        Assert.Equal("EN TURNO", Clinica.Turno(codigo))
+    End Sub
+
+    <Fact>
+    Public Sub NewPatientIsNamedByTheIdCardRegistry()
+        Clinica.Limpiar()
+        Dim consultas As Integer = CInt(Entorno.Sql("SELECT xapicedu FROM dbo.tbdsCadenas"))
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscCI.Text = "1804567897"
+                                   Assert.Equal("NUÑEZ ORDOÑEZ JOSE ANDRES", f.TxtBuscar.Text)
+                                   f.BtnBuscar.PerformClick()
+                                   Assert.Equal("1804567897", f.TxtRuc.Text)
+                                   Assert.True(f.OptCedul.Checked)
+                                   Assert.True(f.grpdats.Enabled)
+                                   Clinica.Datos(f)
+                                   f.BtnAceptar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("NUÑEZ ORDOÑEZ|JOSE ANDRES", Ventas.Fila("SELECT pctapel, pctnom FROM dbo.tbdsPacientes WHERE pctced='1804567897'"))
+        Assert.Equal(CStr(consultas + 1), Ventas.Fila("SELECT xapicedu FROM dbo.tbdsCadenas"))
+    End Sub
+
+    <Fact>
+    Public Sub RegisteredPatientIsUpdatedAndQueued()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97008", "1750000888", "PRUEBAPAC LEON", "MARIO")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC LEON MARIO / PC:97008"
+                                   f.BtnBuscar.PerformClick()
+                                   Assert.Equal("PC:97008", f.TxtHistoria.Text)
+                                   Assert.Equal("JULIO", f.CmbMes.Text)
+                                   Assert.Equal("CASAD@", f.CmbEstado.Text)
+                                   f.CmbEstado.SelectedIndex = 0
+                                   f.TxtDircli.Text = "AV. ALBERTO ZAMBRANO"
+                                   f.BtnActualiza.PerformClick()
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("SOLTER@|AV. ALBERTO ZAMBRANO|1985-07-14|PRUEBAPAC LEON MARIO", Ventas.Fila("SELECT pctciv, pctdir, to_char(pctfena,'YYYY-MM-DD'), pctalia FROM dbo.tbdsPacientes WHERE pctcod='PC:97008'"))
+        Assert.Equal("1", Ventas.Fila("SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente='PC:97008'"))
+        Assert.Equal("EN TURNO", Clinica.Turno("PC:97008"))
+    End Sub
+
+    <Fact>
+    Public Sub IdAlreadyRegisteredIsRefused()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97009", "1750000777", "PRUEBAPAC SOLIS", "EVA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC SOLIS EVA MARIA"
+                                   f.BtnBuscar.PerformClick()
+                                   Ventas.Pulsar(f.OptSidoc)
+                                   Ventas.Pulsar(f.OptCedul)
+                                   f.TxtRuc.Text = "1750000777"
+                                   Assert.Contains("NÚMERO DE IDENTIFICACIÓN YA EXISTE", Entorno.Mensajes)
+                                   Assert.Equal(String.Empty, f.TxtRuc.Text)
+                                   Assert.False(f.grpdats.Enabled)
+                                   Assert.False(f.BtnAceptar.Enabled)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("1", Ventas.Fila("SELECT count(*) FROM dbo.tbdsPacientes WHERE pctced='1750000777'"))
+    End Sub
+
+    <Fact>
     Public Sub QueueHandsThePatientToTheExamAndThenToTheWorkOrder()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97001", "1710034065", "MORA", "LUIS")
         mdlFunciones.Funturno("PC:97001", "MORA", "LUIS")
+        Entorno.Sql("INSERT INTO dbo.tbdsMensajes (msjcode, msjmesa, msjpacy) VALUES ('PC:97001', 'CONTROL DE PRESION OCULAR', 'MORA LUIS / PC:97001')")
+        Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
                                Try
@@ -34,6 +144,14 @@ Public Class PacientesTests
                                    Clinica.Boton(a.DtgvPacientes, Clinica.FilaDe(a.DtgvPacientes, 2, "PC:97001"))
                                    Dim o As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
                                    Assert.Equal("MORA LUIS / PC:97001", o.TxtPaciente.Text)
+                                   o.TxtPass.Text = "ven2024"
+                                   Entorno.Teclear(o.TxtPass, ChrW(13))
+                                   o.optPrin.Checked = True
+                                   Ventas.Pulsar(o.OptOrden)
+                                   o.BtnPaciente.PerformClick()
+                                   Dim nota As FrmObservar = Application.OpenForms.OfType(Of FrmObservar)().Single()
+                                   Assert.Equal("CONTROL DE PRESION OCULAR", nota.lblMensaje.Text)
+                                   Assert.False(nota.TxtMensaje.Visible)
                                Finally
                                    Clinica.Salir()
                                End Try
@@ -114,7 +232,108 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
-    Public Sub PastExamsAreShownConsultedAndPrinted()
+    Public Sub ExamIsRecordedAndShownInTheHistory()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97010", "1750000666", "PRUEBAPAC CANO", "LIDIA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97010")
+                                   Assert.Equal("HS:0001", x.TxtHistoria.Text)
+                                   Assert.Equal(0, x.DtgvHistoria.Rows.Count)
+                                   Clinica.Medir(x)
+                                   Ventas.Pulsar(x.ChkDiagnos)
+                                   Assert.StartsWith("Astigmatismo Miópico Compuesto", x.TxtDiagod.Text)
+                                   Ventas.Pulsar(x.OptSeis)
+                                   x.TxtBuscapaci.Text = "PRUEBAPAC CANO LIDIA / PC:97010"
+                                   x.tablero.SelectTab(Enumerable.Range(0, x.tablero.TabCount).First(Function(i) x.tablero.TabPages(i).Contains(x.BtnMensaje)))
+                                   x.BtnMensaje.PerformClick()
+                                   Dim o As FrmObservar = Application.OpenForms.OfType(Of FrmObservar)().Single()
+                                   o.TxtMensaje.Text = "TRAE SUS LENTES ANTERIORES"
+                                   o.BtnMensaje.PerformClick()
+                                   x.tablero.SelectTab(x.BtnRegistrar.Parent)
+                                   x.BtnRegistrar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Assert.True(x.IsDisposed)
+                                   Dim y As FrmExamen = Clinica.Examinar(p, "PC:97010")
+                                   Assert.Equal("HS:0002", y.TxtHistoria.Text)
+                                   Assert.Equal(1, y.DtgvHistoria.Rows.Count)
+                                   Ventas.Celda(y.DtgvHistoria, 0, 0)
+                                   Assert.Equal("-1.25", y.RxfaodEsf.Text)
+                                   Assert.Equal("20/20", y.RxfaoiAv.Text)
+                                   Assert.Equal("VISION BORROSA", y.TxtMpcx.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("PRUEBAOPT|VISION BORROSA|Astigmatismo Miópico Compuesto contra la regla.|H 52.2|Miopía|H 52.1|Uso de corrección óptica permanente.|" &
+                     "Visión Lejana|SEIS MESES|NO SOLICITA|" & Today.AddMonths(6).ToString("yyyy-MM-dd"),
+                     Ventas.Fila("SELECT exausr, exampc, exadiagod, exacieod, exadiagoi, exacieoi, exatrata, exatpvis, exatime, exaimg, to_char(exafecha,'YYYY-MM-DD') FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97010' AND exanumisto='HS:0001'"))
+        Assert.Equal("-1.25|-0.50|90°|20/20|-1.00|20/20", Ventas.Fila("SELECT rxfodesf, rxfodcyl, rxfodeje, rxfodav, rxfoiesf, rxfoiav FROM dbo.tbdsExaRxFi WHERE rxfcodpaci='PC:97010' AND rxfnumisto='HS:0001'"))
+        Assert.Equal("20/40|20/30", Ventas.Fila("SELECT agvod, agvoi FROM dbo.tbdsExaAgv WHERE agvcodpaci='PC:97010' AND agvnumisto='HS:0001'"))
+        Assert.Equal("43.00|44.00", Ventas.Fila("SELECT kerodhori, kerodverti FROM dbo.tbdsExaKerat WHERE kercodpaci='PC:97010' AND kernumisto='HS:0001'"))
+        Assert.Equal("-1.25|8.6|-", Ventas.Fila("SELECT ktmpd1d, ktmcb1d, ktmpd2d FROM dbo.tbdsExaLentecon WHERE ktmcodpaci='PC:97010' AND ktmnumisto='HS:0001'"))
+        Assert.Equal("2", Ventas.Fila("SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente='PC:97010'"))
+        Assert.Equal("TRAE SUS LENTES ANTERIORES|PRUEBAPAC CANO LIDIA / PC:97010", Ventas.Fila("SELECT msjmesa, msjpacy FROM dbo.tbdsMensajes WHERE msjcode='PC:97010'"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientIsUpdatedFromTheExam()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97012", "1750000444", "PRUEBAPAC MENA", "RAUL")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton4.PerformClick()
+                                   Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+                                   x.TxtPass.Text = "opt2024"
+                                   Entorno.Teclear(x.TxtPass, ChrW(13))
+                                   x.TxtBuscapaci.Text = "PRUEBAPAC MENA RAUL / PC:97012"
+                                   Entorno.EnVentana = Sub(v)
+                                                           Dim a As FrmExapactua = v
+                                                           a.CmbEstado.SelectedIndex = 0
+                                                           a.TxtDire.Text = "BARRIO OBRERO"
+                                                           a.BtnActualiza.PerformClick()
+                                                           a.BtnSalir.PerformClick()
+                                                       End Sub
+                                   x.BtnBuscli.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Assert.Equal("PC:97012", x.TxtPaciente.Text)
+                                   Assert.Equal("RAUL", x.TxtNomcli.Text)
+                                   Assert.Equal("HS:0001", x.TxtHistoria.Text)
+                                   Assert.Equal("EXAMEN PACIENTE NUEVO", x.lblTitu.Text)
+                                   Assert.Equal(1, x.tablero.SelectedIndex)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("SOLTER@|BARRIO OBRERO|1985-07-14", Ventas.Fila("SELECT pctciv, pctdir, to_char(pctfena,'YYYY-MM-DD') FROM dbo.tbdsPacientes WHERE pctcod='PC:97012'"))
+    End Sub
+
+    <Fact>
+    Public Sub ExamWithoutDiagnosisIsNotSaved()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97011", "1750000555", "PRUEBAPAC RIOS", "IVAN")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97011")
+                                   Clinica.Medir(x)
+                                   Ventas.Pulsar(x.OptSeis)
+                                   x.tablero.SelectTab(x.BtnRegistrar.Parent)
+                                   x.BtnRegistrar.PerformClick()
+                                   Assert.Contains("NO SE HA SELECCIONADO EL DIAGNOSTICO", Entorno.Mensajes)
+                                   Assert.False(x.IsDisposed)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Null(Entorno.Sql("SELECT exanumisto FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97011'"))
+        Assert.Equal("1", Ventas.Fila("SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente='PC:97011'"))
+    End Sub
+
+    <Fact>
+    Public Sub PastExamsAreShownConsultedPrintedAndGetTheirImage()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97004", "1601234568", "VACA", "PEDRO")
         Clinica.Examen("PC:97004", "HS:0001", New Date(2025, 3, 10, 9, 0, 0))
@@ -156,10 +375,22 @@ Public Class PacientesTests
                                    c.BtnTodohist.PerformClick()
                                    Dim todo As DataTable = Clinica.Reporte("rptiExaConsulta").Single()
                                    Assert.Equal("-1.25|MIOPIA|VACA PEDRO", String.Join("|", todo.Rows(0)("rxfodesf"), todo.Rows(0)("exadiagod"), todo.Rows(0)("pctalia")))
+                                   Dim imagen As String = IO.Path.GetFullPath("C:/Brirovan Team/CalroTec/ResourceBox/Imagenes/PC97004-1.jpg")
+                                   Using b As New Drawing.Bitmap(8, 8)
+                                       b.Save(imagen, Drawing.Imaging.ImageFormat.Jpeg)
+                                   End Using
+                                   Entorno.Archivo = imagen
+                                   Entorno.Respuesta = DialogResult.Yes
+                                   c.BtnCimagen.PerformClick()
+                                   Ventas.Celda(c.DtgvHistorias, 0, 0)
+                                   Assert.Equal("IMAGEN", c.TxtImagen.Text)
+                                   c.BtnVimagen.PerformClick()
+                                   Assert.Contains("ventana FrmExamImag", Entorno.Mensajes)
                                Finally
                                    Clinica.Salir()
                                End Try
                            End Sub)
+        Assert.EndsWith("PC97004-1.jpg", CStr(Entorno.Sql("SELECT exaimg FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97004'")))
     End Sub
 
     <Fact>
@@ -199,7 +430,7 @@ Public Class PacientesTests
     <Fact>
     Public Sub PatientsReportListsAndPrintsThePatients()
         Clinica.Limpiar()
-        Clinica.Paciente("PC:97003", "1804567897", "AAAPRUEBA", "JOSE")
+        Clinica.Paciente("PC:97003", "1750000999", "AAAPRUEBA", "JOSE")
         Dim total As Integer = CInt(Entorno.Sql("SELECT count(*) FROM dbo.tbdsPacientes"))
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
@@ -244,6 +475,9 @@ Friend Module Clinica
     End Sub
 
     Sub Limpiar()
+        For Each t As String In {"tbdsTurnos WHERE trncode", "tbdsHistonum WHERE codpaciente", "tbdsPacientes WHERE pctcod"}
+            Entorno.Sql("DELETE FROM dbo." & t & " IN (SELECT pctcod FROM dbo.tbdsPacientes WHERE pctapel LIKE 'PRUEBAPAC%' OR pctced='1804567897')")
+        Next
         For Each t As String In {"tbdsPacientes WHERE pctcod", "tbdsHistonum WHERE codpaciente", "tbdsTurnos WHERE trncode",
                                  "tbdsMensajes WHERE msjcode", "tbdsExaGeneral WHERE exacodpaci", "tbdsExaAgv WHERE agvcodpaci",
                                  "tbdsExaAutoref WHERE atrcodpaci", "tbdsExaRxFi WHERE rxfcodpaci", "tbdsExaRxAn WHERE rxacodpaci",
@@ -276,6 +510,46 @@ Friend Module Clinica
                                  "tbdsExaRxPa (rxpcodpaci,rxpnumisto", "tbdsExaRxTo (rxtcodpaci,rxtnumisto", "tbdsExaKerat (kercodpaci,kernumisto",
                                  "tbdsExaLentecon (ktmcodpaci,ktmnumisto"}
             Entorno.Sql("INSERT INTO dbo." & t & ") VALUES (@a,@b)", codigo, historia)
+        Next
+    End Sub
+
+    ''' <summary>Fills the personal data of a new patient as the user types it (the names and the ID are already in).</summary>
+    Sub Datos(f As FrmPacientes)
+        f.CmbDia.SelectedItem = "14"
+        f.CmbMes.SelectedItem = "JULIO"
+        f.CmbAnio.SelectedItem = 1985
+        f.TxtCiudad.Text = "PUYO"
+        f.CmbEstado.SelectedItem = "CASAD@"
+        f.CmbGenero.SelectedItem = "FEMENINO"
+        f.TxtMail.Text = "ana.vera"
+        f.CmbMail.SelectedItem = "@gmail.com"
+        f.TxtDircli.Text = "CALLE 1"
+        Entorno.Teclear(f.TxtDircli, ChrW(13))
+        f.TxtCelu.Text = "0991234567"
+        Entorno.Teclear(f.TxtCelu, ChrW(13))
+    End Sub
+
+    ''' <summary>Opens a new exam from the toolbar, signs the optometrist in and loads the patient.</summary>
+    Function Examinar(p As MdiPrincipal, codigo As String) As FrmExamen
+        p.ToolStripButton4.PerformClick()
+        Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+        x.TxtPass.Text = "opt2024"
+        Entorno.Teclear(x.TxtPass, ChrW(13))
+        x.TxtPaciente.Text = codigo
+        x.BtnBuscar.PerformClick()
+        Return x
+    End Function
+
+    ''' <summary>Types the anamnesis, final Rx, acuity, keratometry and a first contact-lens trial, each value closed with Enter.</summary>
+    Sub Medir(x As FrmExamen)
+        For Each par As Tuple(Of TextBox, String) In {Tuple.Create(x.TxtMpc, "VISION BORROSA"), Tuple.Create(x.RxfodEsf, "-1.25"),
+                                                      Tuple.Create(x.RxfodCyl, "-0.50"), Tuple.Create(x.RxfodEje, "90"), Tuple.Create(x.RxfodAv, "20/20"),
+                                                      Tuple.Create(x.RxfoiEsf, "-1.00"), Tuple.Create(x.RxfoiAv, "20/20"), Tuple.Create(x.AgdOd, "20/40"),
+                                                      Tuple.Create(x.AgdOi, "20/30"), Tuple.Create(x.KerodHori, "43.00"), Tuple.Create(x.KerodVerti, "44.00"),
+                                                      Tuple.Create(x.TxtKtmpd1d, "-1.25"), Tuple.Create(x.TxtKtmcb1d, "8.6")}
+            x.tablero.SelectTab(Enumerable.Range(0, x.tablero.TabCount).First(Function(i) x.tablero.TabPages(i).Contains(par.Item1)))
+            par.Item1.Text = par.Item2
+            Entorno.Teclear(par.Item1, ChrW(13))
         Next
     End Sub
 

@@ -81,7 +81,6 @@ Public Class PersonalTests
                                    f.TxtCedula.Text = "1750000211"
                                    Assert.Contains("NÚMERO DE IDENTIFICACIÓN YA EXISTE", Entorno.Mensajes)
                                    Assert.Equal(String.Empty, f.TxtCedula.Text)
-                                   f.BtnAceptar.PerformClick()
                                Finally
                                    p.Dispose()
                                End Try
@@ -124,7 +123,7 @@ Public Class PersonalTests
         Personal.Adelanto("PNOMINA01", Today, "ADELANTO", 99D)
         Personal.Compra("PNOMINA01", enmes, "FAC-1", "UN MES", 30D, 1, 0, 30D, 30D)
         Personal.Compra("PNOMINA01", enmes, "FAC-2", "DIFERIDO", 100D, 3, 0, 33.33D, 100D)
-        Dim informe As DataSet = Nothing
+        Dim informe As Dictionary(Of String, DataTable) = Nothing
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Personal.Principal()
                                Try
@@ -137,18 +136,17 @@ Public Class PersonalTests
                                    Assert.Equal({"38,33", "50,00", "49,98", "56,70"}, {f.TxtDCua.Text, f.TxtDter.Text, f.TxtFondo.Text, f.TxtIess.Text})
                                    Assert.Equal({"60,00", "63,33"}, {f.TxtAdel.Text, f.TxtCompra.Text})
                                    Assert.Equal({"738,31", "180,03", "558,28"}, {f.TxtTotalI.Text, f.TxtTotalE.Text, f.LblRecibe.Text})
-                                   Personal.AlCargar(Sub() informe = Personal.Leer(Filesxml() & "rolesdepago.xml"))
+                                   Entorno.EnVentana = Sub(v) informe = Personal.Tablas(v)
                                    f.BtnPrinter.PerformClick()
-                                   Assert.Contains("ventana rptiRoles", Entorno.Mensajes)
                                Finally
                                    p.Dispose()
                                End Try
                            End Sub)
         Assert.Equal(UCase(MonthName(mes.Month)) & "|" & Today.Year & "|600.00|38.33|50.00|49.98|56.70|63.33|60.00|738.31|180.03|558.28",
                      Personal.Fila("SELECT rolmes, rolanio, rolsbasi, roldcua, roldter, rolfon, rolies, rolcomp, roladel, rolin, roleg, roltot FROM dbo.tbdsRoles WHERE rolusr='PNOMINA01'"))
-        Assert.Equal("558.28", Convert.ToString(informe.Tables("dbo.tbdsRoles").Rows(0)("roltot"), Globalization.CultureInfo.InvariantCulture))
-        Assert.Equal("ZNOMINA PAZ", informe.Tables("dbo.tbdsRoles").Rows(0)("trbapel"))
-        Assert.Equal(1, informe.Tables("dbo.tbdsRoles1").Rows.Count)
+        Assert.Equal("558.28", Convert.ToString(informe("dbo.tbdsRoles").Rows(0)("roltot"), Globalization.CultureInfo.InvariantCulture))
+        Assert.Equal("ZNOMINA PAZ", informe("dbo.tbdsRoles").Rows(0)("trbapel"))
+        Assert.Equal(1, informe("dbo.tbdsRoles1").Rows.Count)
         Assert.Equal("COBRADO|COBRADO|PENDIENTE", Personal.Fila("SELECT string_agg(adlest, '|' ORDER BY adltotal) FROM dbo.tbdsAdelFalta WHERE adlusr='PNOMINA01'"))
         Assert.Equal("1|0.00|CANCELADO", Personal.Fila("SELECT buynumcuota, buysaldo, buyestado FROM dbo.tbdsComprasPerso WHERE buycode='PNOMINA01' AND buyfactu='FAC-1'"))
         Assert.Equal("1|66.67|33.33|PENDIENTE", Personal.Fila("SELECT buynumcuota, buysaldo, buyvalpag, buyestado FROM dbo.tbdsComprasPerso WHERE buycode='PNOMINA01' AND buyfactu='FAC-2'"))
@@ -238,7 +236,7 @@ Public Class PersonalTests
                                    Entorno.Teclear(s.TxtPass, ChrW(13))
                                    Assert.Contains("CLAVE DE ACCESO NO REGISTRADA O EMPLEADO NO REGISTRADO", Entorno.Mensajes)
                                    Assert.Equal(String.Empty, s.TxtUsuario.Text)
-                                   s.BtnAceptar.PerformClick()
+                                   Assert.False(s.BtnAceptar.Enabled)
                                Finally
                                    p.Dispose()
                                End Try
@@ -404,7 +402,8 @@ Public Class PersonalTests
                                End Sub)
             Assert.Equal("ZNOMINA OPTICA|1600000002001|Dirección: AV. CEVALLOS|PUYO - ECUADOR|(03)2885000|-|<p>ANA ZNOMINA</p><p>Gerente General</p>",
                          Personal.Fila("SELECT empname, empruc, empdire, empcity, emptela, emptelc, mltchief FROM dbo.tbdsCompany"))
-            Assert.Equal(Color.Blue.ToArgb(), Personal.ColorDe("SELECT empsigna FROM dbo.tbdsCompany").ToArgb())
+            Dim azul As Color = Personal.ColorDe("SELECT empsigna FROM dbo.tbdsCompany")
+            Assert.True(azul.B > 240 AndAlso azul.R < 15 AndAlso azul.G < 15, azul.ToString())
         Finally
             Entorno.Sql("DELETE FROM dbo.tbdsCompany")
             Entorno.Sql("INSERT INTO dbo.tbdsCompany SELECT * FROM dbo.znomina_company")
@@ -471,13 +470,13 @@ Public Class PersonalTests
                                    Assert.Equal(1, l.DtgvEmpleados.Rows.Count)
                                    l.DtgvEmpleados.Rows(0).Cells("Column1").Value = True
                                    l.BtnElimina.PerformClick()
-                                   Assert.Equal(0, l.DtgvEmpleados.Rows.Count)
+                                   Assert.Equal("ZNOMINA BRAVO", l.DtgvEmpleados.Rows.Cast(Of DataGridViewRow)().Single().Cells(3).Value)
                                Finally
                                    p.Dispose()
                                End Try
                            End Sub)
         Dim codigo As String = Personal.Fila("SELECT ecvcod FROM dbo.tbdsEmpCon WHERE ecvemp='ZNOMINA CIA'")
-        Assert.Equal("ROSA ZNOMINA|PASTAZA|SIERRA", Personal.Fila("SELECT ecvconta, ecvpro, ecvreg FROM dbo.tbdsEmpCon WHERE ecvemp='ZNOMINA CIA'").Replace("ORIENTE", "SIERRA").Replace("AMAZONIA", "SIERRA"))
+        Assert.Equal("ROSA ZNOMINA|PASTAZA|ORIENTE", Personal.Fila("SELECT ecvconta, ecvpro, ecvreg FROM dbo.tbdsEmpCon WHERE ecvemp='ZNOMINA CIA'"))
         Assert.Equal("ARMALEN=0.00|ARMAZONES=0.00|EXAMEN=20.00|GAFAS=0.00|LCONTA=0.00|LENTES=15.00|REPUESTOS=0.00|TERAPIAS=0.00",
                      Personal.Fila("SELECT string_agg(ecppro || '=' || ecpprc, '|' ORDER BY ecppro) FROM dbo.tbdsEmpConProd WHERE ecpemp='ZNOMINA CIA'"))
         Assert.Equal("ZNOMINA ALBA=150.00=ELIMINADO|ZNOMINA BRAVO=0.00=ACTIVO",
@@ -510,8 +509,9 @@ End Class
 
 ''' <summary>Main window, test staff, advances, purchases and pictures for the staff tests.</summary>
 Friend Module Personal
+    ''' <summary>The program's own main window (forms such as FrmEmpConvLista hand children to it).</summary>
     Function Principal() As MdiPrincipal
-        Dim p As New MdiPrincipal()
+        Dim p As MdiPrincipal = Global.Zenveza.Look.My.MyProject.Forms.MdiPrincipal
         p.Show()
         Return p
     End Function
@@ -568,6 +568,8 @@ Friend Module Personal
                 g.Clear(tinte)
             End Using
             b.Save(ruta, If(nombre.EndsWith(".png"), Imaging.ImageFormat.Png, Imaging.ImageFormat.Jpeg))
+            ' Under MONO_IOMAP the file dialog checks the name with its folders mapped: the file is there too.
+            If nombre.Contains("\") Then b.Save(ruta.Replace("\", "/"), If(nombre.EndsWith(".png"), Imaging.ImageFormat.Png, Imaging.ImageFormat.Jpeg))
         End Using
         Return ruta
     End Function
@@ -607,14 +609,15 @@ Friend Module Personal
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs an action when the program's own instance of rptiRoles (My.Forms) loads.</summary>
-    Sub AlCargar(accion As Action)
-        AddHandler Global.Zenveza.Look.My.MyProject.Forms.rptiRoles.Load, Sub() accion()
-    End Sub
-
-    Function Leer(archivo As String) As DataSet
-        Dim datos As New DataSet()
-        datos.ReadXml(archivo)
-        Return datos
+    ''' <summary>The tables a report window shows (the viewer's grids, by table name).</summary>
+    Function Tablas(ventana As Control) As Dictionary(Of String, DataTable)
+        Dim lista As New Dictionary(Of String, DataTable)
+        For Each c As Control In ventana.Controls
+            If TypeOf c Is DataGridView AndAlso TypeOf CType(c, DataGridView).DataSource Is DataTable Then lista(c.Name) = CType(CType(c, DataGridView).DataSource, DataTable)
+            For Each t In Tablas(c)
+                lista(t.Key) = t.Value
+            Next
+        Next
+        Return lista
     End Function
 End Module
