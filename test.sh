@@ -24,4 +24,11 @@ bash stubs/CedulaApi/serve.sh
 bash stubs/Smtp/serve.sh
 # 019: MariaDB with its schema
 bash 019_RegistroAPP/db/setup.sh
-xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1
+out=$(mktemp)
+set +e
+xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1 2>&1 | tee "$out"
+rc=${PIPESTATUS[0]}
+set -e
+sum() { grep -oE "$1: +[0-9]+" "$out" | awk '{n += $2} END {print n + 0}'; }
+echo "$(sum Passed) passed, $(sum Failed) failed"
+exit "$rc"

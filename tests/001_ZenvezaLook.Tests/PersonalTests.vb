@@ -142,7 +142,7 @@ Public Class PersonalTests
                                    p.Dispose()
                                End Try
                            End Sub)
-        Assert.Equal(UCase(MonthName(mes.Month)) & "|" & Today.Year & "|600.00|38.33|50.00|49.98|56.70|63.33|60.00|738.31|180.03|558.28",
+        Assert.Equal(UCase(New Globalization.CultureInfo("es-EC").DateTimeFormat.GetMonthName(mes.Month)) & "|" & Today.Year & "|600.00|38.33|50.00|49.98|56.70|63.33|60.00|738.31|180.03|558.28",
                      Personal.Fila("SELECT rolmes, rolanio, rolsbasi, roldcua, roldter, rolfon, rolies, rolcomp, roladel, rolin, roleg, roltot FROM dbo.tbdsRoles WHERE rolusr='PNOMINA01'"))
         Assert.Equal("558.28", Convert.ToString(informe("dbo.tbdsRoles").Rows(0)("roltot"), Globalization.CultureInfo.InvariantCulture))
         Assert.Equal("ZNOMINA PAZ", informe("dbo.tbdsRoles").Rows(0)("trbapel"))
@@ -273,7 +273,7 @@ Public Class PersonalTests
                                    p.Dispose()
                                End Try
                            End Sub)
-        Assert.Equal("EM:0001|ZNOMINA LOCAL|COMPRAS|90.00|DIFERIDO|3|1|30.00|60.00|PENDIENTE|SI|" & UCase(MonthName(Today.Month)),
+        Assert.Equal("EM:0001|ZNOMINA LOCAL|COMPRAS|90.00|DIFERIDO|3|1|30.00|60.00|PENDIENTE|SI|" & UCase(New Globalization.CultureInfo("es-EC").DateTimeFormat.GetMonthName(Today.Month)),
                      Personal.Fila("SELECT buyemp, buylocal, buytipo, buyvalor, buypago, buycuotas, buynumcuota, buyvalpag, buysaldo, buyestado, buydescontar, buyfechapago FROM dbo.tbdsComprasPerso WHERE buycode='CNOMINA01'"))
         Assert.Equal("COBRADO", Personal.Fila("SELECT adlest FROM dbo.tbdsAdelFalta WHERE adlusr='CNOMINA01'"))
     End Sub
