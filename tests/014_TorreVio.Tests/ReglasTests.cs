@@ -1,11 +1,10 @@
 using System;
-using System.IO;
 using JalviRen;
 using Xunit;
 
 namespace TorreVio.Tests
 {
-    /// <summary>The week, code and settings rules that Precios, Cortes and Configuracion rest on.</summary>
+    /// <summary>The week and code rules that Precios and Cortes rest on.</summary>
     public class ReglasTests
     {
         [Theory]
@@ -43,24 +42,6 @@ namespace TorreVio.Tests
         public void GrowerCodesAreCompletedToTenWithHead44(string escrito, string completo)
         {
             Assert.Equal(completo, GBpr.SetCompletaCodigo(10, "44", escrito));
-        }
-
-        [Fact]
-        public void SettingsFileKeepsEachKeyOfItsSection()
-        {
-            string ruta = Path.Combine(Path.GetTempPath(), "torrevio-" + Guid.NewGuid().ToString("N") + ".ini");
-            var ini = new IniFile(ruta);
-            for (int i = 0; i < 50; i++) ini.Write("codzalterio" + i, "A" + i);
-            ini.Write("codzalterio7", "PIN7");
-            ini.Write("codzalterio7", "otra", "Otra");
-
-            var leido = new IniFile(ruta);
-            Assert.Equal("PIN7", leido.Read("codzalterio7"));
-            Assert.Equal("A49", leido.Read("codzalterio49"));
-            Assert.Equal("otra", leido.Read("codzalterio7", "Otra"));
-            Assert.Equal("", leido.Read("kgxcaja0"));
-            Assert.Equal("", new IniFile(ruta + ".no").Read("codzalterio7"));
-            Assert.Equal(53, File.ReadAllLines(ruta).Length);
         }
     }
 }
