@@ -33,8 +33,7 @@ Partial Public Class FrmCierrePrin
             cmdodtfin = New SqlCommand(textcapodt, mainframe)
             lectorodtfin = cmdodtfin.ExecuteReader
             ' Only the last order in ordnum order is kept. If no order matches, capodtfinal stays
-            ' empty, Mid returns an empty string and Integer.Parse throws. The message box then
-            ' shows the error, and rgodtini and rgodtfin stay empty.
+            ' empty, Mid returns an empty string and the newest number reads as 0 below.
             While lectorodtfin.Read
                 capodtfinal = lectorodtfin.Item("ordnum")
             End While

@@ -86,7 +86,7 @@ Partial Public Class FrmNCredito
         BackgroundImage = Image.FromFile(Base())
         Icon = My.Resources.logo
         lblFecha.Text = Localcity() & ", " & Fechactual()
-        ' The date is kept as a yyyy/MM/dd string and is passed in that form to sp_numerfactu.
+        ' The date is kept as a yyyy/MM/dd string.
         TxtFecha.Text = Format(Now, "yyyy/MM/dd")
         Calculoiva()
         With TxtPaciente
