@@ -63,7 +63,6 @@ Public Class CajaTests
                                    f.BtnPagar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
                                Finally
-                                   IO.File.WriteAllLines("/tmp/t11/msgs.txt", Entorno.Mensajes)
                                    p.Dispose()
                                End Try
                            End Sub)
@@ -221,7 +220,6 @@ Friend Module Ventas
                                Try
                                    accion(p)
                                Finally
-                                   IO.File.WriteAllLines("/tmp/t11/msgs.txt", Entorno.Mensajes)
                                    p.Dispose()
                                End Try
                            End Sub)

@@ -79,7 +79,6 @@ Public Class FacturasTests
                                visor = v.VisorPdf.Controls(0).Text
                                v.Dispose()
                            End Sub)
-        IO.File.WriteAllText("/tmp/t11/visor.txt", visor)
         Assert.Equal(mes + 69D, CDec(Entorno.Sql("SELECT xmesfactu FROM dbo.tbdsCadenas")))
         Assert.Contains("ARMAZON PRUEBA", visor)
         Assert.DoesNotContain("LENTE PRUEBA", visor)
