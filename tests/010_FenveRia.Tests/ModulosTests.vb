@@ -44,8 +44,8 @@ Public Class ModulosTests
         Dim dir As String = Empresa()
         Dim salida As String = Path.Combine(dir, "codebar")
         Directory.CreateDirectory(salida)
-        ' Any TrueType font stands for the Code 39 font the data folder holds.
-        File.Copy(Directory.GetFiles("/usr/share/fonts", "*.ttf", SearchOption.AllDirectories)(0), Path.Combine(dir, "c39hrp36dltt.ttf"))
+        ' DejaVu Sans (fonts-dejavu-core, which test.sh installs) stands for the Code 39 font the data folder holds.
+        File.Copy("/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf", Path.Combine(dir, "c39hrp36dltt.ttf"))
         Tabla(Path.Combine(dir, "cfm0101.nsd"), "empresa:K1" & vbTab & "ruta imagen", "01" & vbTab & salida)
 
         CodeBar.GenerarCodeBar(" 4300000012 ")

@@ -43,7 +43,7 @@ Public Class PageEditClientTests
               "4300000012" & vbTab & "Doce" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "FP00")
         Tabla("ges1003.nsd", Cuentas)
         Tabla("cliex01.nsd", "codigo:K1" & vbTab & "lock puntos", "4300000013P" & vbTab & "1")
-        File.Copy(Directory.GetFiles("/usr/share/fonts", "*.ttf", SearchOption.AllDirectories)(0), Path.Combine(dir, "c39hrp36dltt.ttf"))
+        File.Copy("/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf", Path.Combine(dir, "c39hrp36dltt.ttf"))
         Return dir
     End Function
 
