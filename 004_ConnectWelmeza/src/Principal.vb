@@ -97,6 +97,11 @@ Public Class Principal
 
     Private Sub ClDfecha_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ClDfecha.KeyDown
         MoverFoco(sender, e)
+        ' Mono's MaskedTextBox raises no KeyPress while it has a mask, so Enter is handed on from here.
+        If e.KeyCode = System.Windows.Forms.Keys.Return Then
+            e.SuppressKeyPress = True
+            ClDfecha_KeyPress(sender, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+        End If
     End Sub
 
     ''' <summary>

@@ -86,6 +86,11 @@ Public Class Principal
 
     Private Sub ClDfecha_KeyDown(sender As Object, e As KeyEventArgs) Handles ClDfecha.KeyDown
         MoverFoco(sender, e)
+        ' Mono's MaskedTextBox raises no KeyPress while it has a mask, so Enter is handed on from here.
+        If e.KeyCode = Keys.Return Then
+            e.SuppressKeyPress = True
+            ClDfecha_KeyPress(sender, New KeyPressEventArgs(Chr(13)))
+        End If
     End Sub
 
     Private Sub ClDfecha_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ClDfecha.KeyPress

@@ -89,6 +89,11 @@ Public Class Principal
   End Sub
   Private Sub ClDfecha_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ClDfecha.KeyDown
     MoverFoco(sender, e)
+    ' Mono's MaskedTextBox raises no KeyPress while it has a mask, so Enter is handed on from here.
+    If e.KeyCode = Keys.Return Then
+      e.SuppressKeyPress = True
+      ClDfecha_KeyPress(sender, New System.Windows.Forms.KeyPressEventArgs(Chr(13)))
+    End If
   End Sub
   Private Sub ClDfecha_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ClDfecha.KeyPress
     ' Handled stops Enter from being processed further once focus has moved to the end date.

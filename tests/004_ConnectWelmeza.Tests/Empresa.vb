@@ -79,6 +79,16 @@ Module Empresa
                  End Sub)
     End Sub
 
+    ''' <summary>A key pressed on a control as Mono's message loop passes it: key down, then its character.</summary>
+    Sub Tecla(ByVal c As Control, ByVal tecla As Keys)
+        For Each mensaje As Integer In {&H100, &H102}
+            Dim m As Message = Message.Create(c.Handle, mensaje, New IntPtr(tecla), IntPtr.Zero)
+            If c.PreProcessControlMessage(m) <> PreProcessControlState.MessageProcessed Then
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {m})
+            End If
+        Next
+    End Sub
+
     ''' <summary>The fields of one exported line.</summary>
     Function Columnas(ByVal linea As String) As String()
         Return linea.Split(New String() {"|#|"}, StringSplitOptions.None)

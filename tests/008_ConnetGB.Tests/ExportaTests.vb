@@ -88,4 +88,14 @@ Public Class ExportaTests
         Assert.Equal("F", XDocument.Load(Xml).Root.Element("TipoFac").Value)
     End Sub
 
+    <Fact>
+    Public Sub EnterEnDesdeFechaPasaAHastaFecha()
+        Dim f As Principal = Abre(Of Principal)()
+        Dim desde As MaskedTextBox = Control(Of MaskedTextBox)(f, "ClDfecha")
+        desde.Focus()
+        Tecla(desde, Keys.Return)
+        Assert.Same(Control(Of MaskedTextBox)(f, "ClHFEcha"), f.ActiveControl)
+        f.Close()
+    End Sub
+
 End Class
