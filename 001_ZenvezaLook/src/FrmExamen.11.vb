@@ -384,4 +384,82 @@ Partial Public Class FrmExamen
         End With
     End Sub
 
+    ''' <summary>
+    ''' The past exam's Rx boxes take the same keys as the final Rx boxes (RxfodEsf to RxfodAvc);
+    ''' Enter moves through OD, then OI.
+    ''' </summary>
+    Private Sub RxfaEsf_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodEsf.KeyPress, RxfaoiEsf.KeyPress
+        Dim caja As TextBox = sender
+        e.KeyChar = UCase(e.KeyChar)
+        If InStr(1, "0123456789+-.ABCDEFGHIJKLMNOPQRSTUVWXYZ" & vbBack & vbCr, e.KeyChar) = 0 Then
+            Numeros()
+            e.KeyChar = Chr(0)
+        ElseIf e.KeyChar = Chr(13) Then
+            e.Handled = True
+            If caja.Text.Trim = String.Empty Then caja.Text = "+0.00"
+            Medidasrx(caja.Text.Trim)
+            If resrx = 1 Then
+                caja.SelectionStart = 0
+                caja.SelectionLength = caja.TextLength
+                caja.Focus()
+                Exit Sub
+            End If
+            If caja Is RxfaodEsf Then RxfaodCyl.Focus() Else RxfaoiCyl.Focus()
+        End If
+    End Sub
+
+    Private Sub RxfaCyl_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodCyl.KeyPress, RxfaoiCyl.KeyPress
+        Dim caja As TextBox = sender
+        If InStr(1, "0123456789-." & vbBack & vbCr, e.KeyChar) = 0 Then
+            Numeros()
+            e.KeyChar = Chr(0)
+        ElseIf e.KeyChar = Chr(13) Then
+            e.Handled = True
+            If caja.Text.Trim <> String.Empty Then
+                Medidasrx(caja.Text.Trim)
+                If resrx = 1 Then
+                    caja.SelectionStart = 0
+                    caja.SelectionLength = caja.TextLength
+                    caja.Focus()
+                    Exit Sub
+                End If
+            End If
+            If caja Is RxfaodCyl Then RxfaodEje.Focus() Else RxfaoiEje.Focus()
+        End If
+    End Sub
+
+    Private Sub RxfaEje_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodEje.KeyPress, RxfaoiEje.KeyPress
+        Dim caja As TextBox = sender
+        If InStr(1, "0123456789" & vbBack & vbCr, e.KeyChar) = 0 Then
+            Numeros()
+            e.KeyChar = Chr(0)
+        ElseIf e.KeyChar = Chr(13) Then
+            e.Handled = True
+            If caja.Text.Trim <> "0°" Then caja.Text = Ojitos(caja.Text.Trim)
+            If caja Is RxfaodEje Then RxfaodAv.Focus() Else RxfaoiAv.Focus()
+        End If
+    End Sub
+
+    Private Sub RxfaAv_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodAv.KeyPress, RxfaoiAv.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        If InStr(1, "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789/+-." & vbBack & vbCr, e.KeyChar) = 0 Then
+            Numeros()
+            e.KeyChar = Chr(0)
+        ElseIf e.KeyChar = Chr(13) Then
+            e.Handled = True
+            If sender Is RxfaodAv Then RxfaodAvc.Focus() Else RxfaoiAvc.Focus()
+        End If
+    End Sub
+
+    Private Sub RxfaAvc_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RxfaodAvc.KeyPress, RxfaoiAvc.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        If InStr(1, "0123456789/+-.CDMPLUZNV" & vbBack & vbCr, e.KeyChar) = 0 Then
+            Numeros()
+            e.KeyChar = Chr(0)
+        ElseIf e.KeyChar = Chr(13) Then
+            e.Handled = True
+            If sender Is RxfaodAvc Then RxfaoiEsf.Focus() Else RxfaaoAv.Focus()
+        End If
+    End Sub
+
 End Class

@@ -394,6 +394,32 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub EnterMovesThroughThePastExamsRxOdThenOi()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97013", "1750000333", "PRUEBAPAC LARA", "NORA")
+        Clinica.Examen("PC:97013", "HS:0001", New Date(2025, 3, 10))
+        Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97013', 2)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97013")
+                                   Ventas.Celda(x.DtgvHistoria, 0, 0)
+                                   Dim cajas As TextBox() = {x.RxfaodEsf, x.RxfaodCyl, x.RxfaodEje, x.RxfaodAv, x.RxfaodAvc,
+                                                             x.RxfaoiEsf, x.RxfaoiCyl, x.RxfaoiEje, x.RxfaoiAv, x.RxfaoiAvc, x.RxfaaoAv}
+                                   x.tablero.SelectTab(Enumerable.Range(0, x.tablero.TabCount).First(Function(i) x.tablero.TabPages(i).Contains(x.RxfaodEsf)))
+                                   For i As Integer = 0 To 9
+                                       Entorno.Teclear(cajas(i), ChrW(13))
+                                       Assert.Same(cajas(i + 1), x.ActiveControl)
+                                   Next
+                                   Entorno.Teclear(x.RxfaodAvc, "*"c)
+                                   Assert.Contains("ESTE CAMPO SOLO ADMITE NUMEROS", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MergeMovesTheRepeatedPatientsExamsInDateOrder()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97005", "1710034065", "TAPIA", "ROSA")
