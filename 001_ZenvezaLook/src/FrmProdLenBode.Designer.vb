@@ -264,7 +264,6 @@ Partial Class FrmProdLenBode
         '
         Me.OptRegis.AutoSize = True
         Me.OptRegis.BackColor = System.Drawing.Color.Transparent
-        Me.OptRegis.Enabled = False
         Me.OptRegis.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.OptRegis.Location = New System.Drawing.Point(27, 102)
         Me.OptRegis.Name = "OptRegis"

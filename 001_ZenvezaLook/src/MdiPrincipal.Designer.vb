@@ -211,7 +211,6 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
         Me.ToolStripMenuItem6.Size = New System.Drawing.Size(232, 22)
         Me.ToolStripMenuItem6.Text = "Modificar Op. Certificado"
-        Me.ToolStripMenuItem6.Visible = False
         '
         'ToolStripSeparator22
         '
@@ -237,7 +236,6 @@ Partial Class MdiPrincipal
         Me.MnuAdela.Name = "MnuAdela"
         Me.MnuAdela.Size = New System.Drawing.Size(232, 22)
         Me.MnuAdela.Text = "Adelantos/Faltantes/Compras"
-        Me.MnuAdela.Visible = False
         '
         'ToolStripMenuItem2
         '
@@ -409,7 +407,6 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
         Me.ToolStripMenuItem22.Size = New System.Drawing.Size(198, 22)
         Me.ToolStripMenuItem22.Text = "Armazones con Descto."
-        Me.ToolStripMenuItem22.Visible = False
         '
         'ToolStripMenuItem10
         '
@@ -429,7 +426,6 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
         Me.ToolStripMenuItem23.Size = New System.Drawing.Size(198, 22)
         Me.ToolStripMenuItem23.Text = "Cambio de Precios"
-        Me.ToolStripMenuItem23.Visible = False
         '
         'ToolStripMenuItem33
         '
@@ -543,7 +539,6 @@ Partial Class MdiPrincipal
         Me.ToolStripMenuItem31.Name = "ToolStripMenuItem31"
         Me.ToolStripMenuItem31.Size = New System.Drawing.Size(173, 22)
         Me.ToolStripMenuItem31.Text = "Lentes Anulados"
-        Me.ToolStripMenuItem31.Visible = False
         '
         'OrdenDeTrabajoToolStripMenuItem
         '
@@ -760,7 +755,6 @@ Partial Class MdiPrincipal
         Me.ReiniciarToolStripMenuItem.Name = "ReiniciarToolStripMenuItem"
         Me.ReiniciarToolStripMenuItem.Size = New System.Drawing.Size(64, 20)
         Me.ReiniciarToolStripMenuItem.Text = "Reiniciar"
-        Me.ReiniciarToolStripMenuItem.Visible = False
         '
         'ToolStrip
         '

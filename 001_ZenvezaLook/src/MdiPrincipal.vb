@@ -394,8 +394,6 @@ Public Class MdiPrincipal
     End Sub
 
     Private Sub ReiniciarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReiniciarToolStripMenuItem.Click
-        ' ReiniciarToolStripMenuItem is hidden in the designer, so this runs only if that item is
-        ' made visible.
         Call Reiniciarsystem()
     End Sub
 

@@ -142,6 +142,32 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub WarehouseRegistersANewLensWithItsLimitThenAddsToItsStock()
+        Lentes.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuLenbode.PerformClick()
+                                   Dim f As FrmProdLenBode = p.MdiChildren.OfType(Of FrmProdLenBode)().Single()
+                                   Assert.True(f.OptRegis.Enabled)
+                                   Catalogo.Pulsar(f.OptRegis)
+                                   f.CmbProte.SelectedItem = "SMART BLUE"
+                                   For Each stock As String In {"3", "2"}
+                                       For Each par As Tuple(Of TextBox, String) In {Tuple.Create(f.TxtEsf, "+12.12"), Tuple.Create(f.TxtCyl, "-12.12"),
+                                                                                     Tuple.Create(f.TxtStok, stock), Tuple.Create(f.TxtLimite, "6")}
+                                           par.Item1.Text = par.Item2
+                                           Entorno.Teclear(par.Item1, ChrW(13))
+                                       Next
+                                       f.BtnRegistra.PerformClick()
+                                   Next
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("SMART BLUE|5|6", Catalogo.Fila("SELECT bdgprot, bdgstock, bdglimite FROM dbo.tbdsProLenBode WHERE bdgesf='+12.12' AND bdgcyl='-12.12'"))
+    End Sub
+
+    <Fact>
     Public Sub LensesOfAnOrderAreRequestedFromTheSupplierOneRowPerEye()
         Lentes.Limpiar()
         Catalogo.Proveedor("PR.19821", "T12 PROVELUNAS")
@@ -300,7 +326,7 @@ Public Class LentesTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   Catalogo.Menu(p, "ToolStripMenuItem31_Click")
+                                   p.ToolStripMenuItem31.PerformClick()
                                    Dim f As FrmLenAnulados = p.MdiChildren.OfType(Of FrmLenAnulados)().Single()
                                    Assert.Equal(2, f.dtgvLentes.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(0).Value).StartsWith("ODT:9700")))
                                    f.TxtOrden.Text = "97008"
@@ -340,9 +366,8 @@ Public Class LentesTests
     <Fact>
     Public Sub SupplierLensInvoiceAddsVatAndMarksItsLensesInvoiced()
         Lentes.Limpiar()
-        Lentes.Elens()
-        Lentes.Solicitud("ODT:97009", "DERECHO", "T12 ELENS / PR.30013", Today, "-2.00", "-0.75", "EL-T12-1", 30D)
-        Lentes.Solicitud("ODT:97009", "IZQUIERDO", "T12 ELENS / PR.30013", Today, "-1.50", "-0.50", "EL-T12-2", 20D)
+        Lentes.Solicitud("ODT:97009", "DERECHO", "ELENS / PR.30013", Today, "-2.00", "-0.75", "EL-T12-1", 30D)
+        Lentes.Solicitud("ODT:97009", "IZQUIERDO", "ELENS / PR.30013", Today, "-1.50", "-0.50", "EL-T12-2", 20D)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
@@ -431,12 +456,5 @@ Friend Module Lentes
         Entorno.Sql("INSERT INTO dbo.tbdsProLenMed (medcode,medesflmi,medesflma,medesflmin,medesflman) VALUES (@a,'-6.00','+4.00',-6,4)", codigo)
         Rellenar("tbdsProLenMed", "medcode='" & codigo & "'")
         Entorno.Sql("INSERT INTO dbo.tbdsProLenValo (valcode,valcosto,valprecio,valmini,valaux) VALUES (@a,20,@b,@c,'-')", codigo, neto, neto * 0.9D)
-    End Sub
-
-    ''' <summary>The lens supplier SrptSoliLenteElens invoices (code PR.30013, whose key uses sequence 20082010).</summary>
-    Sub Elens()
-        If Catalogo.Fila("SELECT prvcod FROM dbo.tbdsProvee WHERE prvcod='PR.30013'") Is Nothing Then
-            Catalogo.Proveedor("PR.30013", "T12 ELENS", "1790827356001")
-        End If
     End Sub
 End Module

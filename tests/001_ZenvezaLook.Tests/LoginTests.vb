@@ -41,6 +41,8 @@ Public Class LoginTests
                                    Assert.True(p.ExámenesToolStripMenuItem.Available)
                                    Assert.True(p.OrdenDeTrabajoToolStripMenuItem.Available)
                                    Assert.False(p.ToolStripButton6.Available)
+                                   Assert.True({p.MnuAdela, p.ToolStripMenuItem6, p.ToolStripMenuItem22, p.ToolStripMenuItem23, p.ToolStripMenuItem31,
+                                                p.ReiniciarToolStripMenuItem}.All(Function(m) m.Available))
                                Finally
                                    Cerrar(inicio)
                                End Try
@@ -96,6 +98,7 @@ Public Class LoginTests
                                    Assert.True(p.ToolStripButton7.Available)
                                    Assert.False(p.ProductosToolStripMenuItem.Available)
                                    Assert.False(p.OrdenDeTrabajoToolStripMenuItem.Available)
+                                   Assert.False(p.MnuAdela.Available)
                                    Assert.False(p.ToolStripButton2.Available)
                                    Assert.Equal("LAURA PRUEBA", p.ToolStripStatusLabel2.Text)
                                Finally
@@ -116,6 +119,8 @@ Public Class LoginTests
                                    Assert.False(p.ToolStripButton4.Available)
                                    Assert.True(p.ToolStripButton6.Available)
                                    Assert.True(p.OrdenDeTrabajoToolStripMenuItem.Available)
+                                   Assert.True({p.MnuAdela, p.ToolStripMenuItem22, p.ToolStripMenuItem31}.All(Function(m) m.Available))
+                                   Assert.False({p.ToolStripMenuItem6, p.ToolStripMenuItem23, p.ReiniciarToolStripMenuItem}.Any(Function(m) m.Available))
                                    Assert.Equal("JUAN PRUEBA", p.ToolStripStatusLabel2.Text)
                                Finally
                                    Cerrar(inicio)

@@ -77,6 +77,24 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub GroupOfABrandBringsItsDefaultPricesFromTheFirstStart()
+        Catalogo.Limpiar()
+        Catalogo.Armazon("M-T12008", "T12 LUNA", "M", 100D, 1, "Principal")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuArmazon.PerformClick()
+                                   Dim f As FrmProdArmazon = p.MdiChildren.OfType(Of FrmProdArmazon)().Single()
+                                   f.CmbArmmarca.SelectedItem = "T12 LUNA"
+                                   f.CmbGrupo.SelectedItem = "M"
+                                   Assert.Equal({"140,00", "112,00"}, {f.TxtArmprecio.Text, f.TxtArmmini.Text})
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ContactLensIsRegisteredInTheProductAndLensCataloguesWithoutVat()
         Catalogo.Limpiar()
         Catalogo.Proveedor("PR.19813", "T12 LENTICON")
@@ -229,7 +247,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   Catalogo.Menu(p, "ToolStripMenuItem22_Click")
+                                   p.ToolStripMenuItem22.PerformClick()
                                    Dim f As FrmProdArmDesto = p.MdiChildren.OfType(Of FrmProdArmDesto)().Single()
                                    f.TxtArmcod.Text = "Z-T12003"
                                    Assert.Equal("115,00", f.TxtPrecio.Text)
@@ -251,7 +269,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   Catalogo.Menu(p, "ToolStripMenuItem23_Click")
+                                   p.ToolStripMenuItem23.PerformClick()
                                    Dim f As FrmProdPrec = p.MdiChildren.OfType(Of FrmProdPrec)().Single()
                                    f.CmbCatega.SelectedItem = "REPUESTOS"
                                    f.CmbSubcate.SelectedItem = "TORNILLO T12"
@@ -277,7 +295,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   Catalogo.Menu(p, "ToolStripMenuItem23_Click")
+                                   p.ToolStripMenuItem23.PerformClick()
                                    Dim f As FrmProdPrec = p.MdiChildren.OfType(Of FrmProdPrec)().Single()
                                    f.CmbCatega.SelectedItem = "ARMAZONES"
                                    f.CmbSubcate.SelectedItem = "GRUPO: Y"
@@ -465,12 +483,6 @@ Friend Module Catalogo
         p.Show()
         Return p
     End Function
-
-    ''' <summary>Runs a menu item's handler of MdiPrincipal, as a click does, for items the designer hides.</summary>
-    Sub Menu(p As MdiPrincipal, manejador As String)
-        GetType(MdiPrincipal).GetMethod(manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).
-            Invoke(p, New Object() {p, EventArgs.Empty})
-    End Sub
 
     ''' <summary>Deletes every test row (brands, codes and names with "T12", orders ODT:97xxx).</summary>
     Sub Limpiar()
