@@ -82,3 +82,19 @@ INSERT INTO dbo.tbdsTeraTipo (tiptcode, tipdcode, tipdnom) VALUES ('TV001', 'PRC
     ('TV002', 'PRC0003', 'LECTURA CERCA-LEJOS');
 INSERT INTO dbo.tbdsTeraTidet (trecode, treter) VALUES ('PRC0001', 'FIJAR LA CUENTA Y VER DOS CORDONES EN X'), ('PRC0002', 'MOVER LA CUENTA HACIA LA NARIZ'),
     ('PRC0003', 'LEER UNA LINEA CERCA Y UNA LEJOS ALTERNANDO');
+
+-- The lens supplier Lentes > Factura Elens invoices (SrptSoliLenteElens lists only the code PR.30013 and, for its RUC,
+-- builds the invoice authorization with the sequence 20082010).
+INSERT INTO dbo.tbdsProvee (prvruc, prvcod, prvtip, prvemp, prvrep, prvali, prvdir, prvmail, prvcasi, prvpais, prvrgs, prvprov, prvciu,
+                            prvfonoa, prvfonob, prvfonoc, prvfonop, prvobs, prvsecu)
+VALUES ('1790827356001', 'PR.30013', 'PV', 'ELENS', '-', 'ELENS', 'QUITO', '-', '-', 'ECUADOR', 'SIERRA', 'PICHINCHA', 'QUITO',
+        '(02)2500000', '-', '-', '(02)2500000', '-', '20082010');
+
+-- Frame price groups A to Z (the letters of Cambio de Grupo and of the brands in Armazones): default sale and minimum
+-- prices with VAT, which FrmProdArmazon and FrmProduCambio read by letter.
+INSERT INTO dbo.tbdsProArmCos (paccode, pacmay, pacmin)
+SELECT chr(64 + n), 10 * (n + 1), 8 * (n + 1) FROM generate_series(1, 26) AS n;
+
+-- Occupations a patient's record picks from (FrmPacientes, the exam's ACTUALIZAR DATOS); both screens add more.
+INSERT INTO dbo.tbdsAnexos (optsg, optnom) VALUES ('OCP', 'AGRICULTOR'), ('OCP', 'AMA DE CASA'), ('OCP', 'COMERCIANTE'),
+    ('OCP', 'EMPLEADO PRIVADO'), ('OCP', 'EMPLEADO PUBLICO'), ('OCP', 'ESTUDIANTE'), ('OCP', 'JUBILADO');

@@ -281,6 +281,8 @@ Public Class PacientesTests
     Public Sub PatientIsUpdatedFromTheExam()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97012", "1750000444", "PRUEBAPAC MENA", "RAUL")
+        ' No occupation, as FrmPacientes' update leaves a patient when none is picked.
+        Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctocp='' WHERE pctcod='PC:97012'")
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
                                Try
@@ -292,6 +294,7 @@ Public Class PacientesTests
                                    Entorno.EnVentana = Sub(v)
                                                            Dim a As FrmExapactua = v
                                                            a.CmbEstado.SelectedIndex = 0
+                                                           a.CmbOcupa.SelectedItem = "ESTUDIANTE"
                                                            a.TxtDire.Text = "BARRIO OBRERO"
                                                            a.BtnActualiza.PerformClick()
                                                            a.BtnSalir.PerformClick()
@@ -307,7 +310,7 @@ Public Class PacientesTests
                                    Clinica.Salir()
                                End Try
                            End Sub)
-        Assert.Equal("SOLTER@|BARRIO OBRERO|1985-07-14", Ventas.Fila("SELECT pctciv, pctdir, to_char(pctfena,'YYYY-MM-DD') FROM dbo.tbdsPacientes WHERE pctcod='PC:97012'"))
+        Assert.Equal("SOLTER@|ESTUDIANTE|BARRIO OBRERO|1985-07-14", Ventas.Fila("SELECT pctciv, pctocp, pctdir, to_char(pctfena,'YYYY-MM-DD') FROM dbo.tbdsPacientes WHERE pctcod='PC:97012'"))
     End Sub
 
     <Fact>
