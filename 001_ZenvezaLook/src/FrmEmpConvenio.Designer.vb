@@ -327,7 +327,7 @@ Partial Class FrmEmpConvenio
         Me.TxtCedcli.Font = New System.Drawing.Font("Tahoma", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtCedcli.Location = New System.Drawing.Point(309, 20)
         Me.TxtCedcli.Margin = New System.Windows.Forms.Padding(4)
-        Me.TxtCedcli.MaxLength = 9
+        Me.TxtCedcli.MaxLength = 10
         Me.TxtCedcli.Name = "TxtCedcli"
         Me.TxtCedcli.Size = New System.Drawing.Size(180, 30)
         Me.TxtCedcli.TabIndex = 12

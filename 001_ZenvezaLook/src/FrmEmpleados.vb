@@ -166,7 +166,7 @@ Public Class FrmEmpleados
             CmbSexo.Focus()
         End If
     End Sub
-    Private Sub CmbEstado_TextChanged(sender As Object, e As EventArgs) Handles CmbEstado.TextChanged
+    Private Sub CmbEstado_TextChanged(sender As Object, e As EventArgs) Handles CmbEstado.TextChanged, CmbEstado.SelectedIndexChanged
         ' Only these two states open the spouse box. BtnAceptar requires it filled for them and
         ' stores "-" for the rest.
         If (CmbEstado.Text.Trim = "CASAD@") Or (CmbEstado.Text.Trim = "UNIÓN LIBRE") Then

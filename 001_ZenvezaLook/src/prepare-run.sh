@@ -30,6 +30,7 @@ for f in bases.jpg LogoPrin.png LogoPrin1.png LogoPrin3.png Critical.png Tips.pn
 for f in Garantias.jpg Progresivos.jpg Progresivo.jpg; do put "$look${b}Resources${b}Saludos${b}$f"; done
 for f in Locker.png Blanco.jpg blanco.jpg BlancoMan.jpg BlancoWoman.jpg FirSel.jpg; do put "$box${b}Fotos${b}$f"; done
 for d in rptXml docXml FoldElec${b}pdf FoldElec${b}documentosautorizados; do folder "$look$b$d$b"; done
+folder "$box${b}Fotos$b"
 folder "$box${b}Imagenes$b"
 folder "C:${b}PDFs$b"
 if command -v psql >/dev/null; then
@@ -37,3 +38,11 @@ if command -v psql >/dev/null; then
     put "$box${b}Fotos${b}$ced.jpg"
   done
 fi
+# Pictures a user puts in the two picture folders get their Windows name as well: Mono's file dialog opens the folder
+# through its link and returns "C:\...\Imagenes\name.png" as ONE name, which it checks and the program then loads.
+shopt -s nullglob
+for d in Fotos Imagenes; do
+  for f in "C:/Brirovan Team/CalroTec/ResourceBox/$d"/*; do
+    [ -e "$box$b$d$b${f##*/}" ] || ln -s "$f" "$box$b$d$b${f##*/}"
+  done
+done

@@ -24,7 +24,7 @@ Public Class Entorno
     Public Shared ReadOnly Mensajes As New List(Of String)
     ''' <summary>Button a message box is answered with (OK closes it); EnPantalla resets it to OK.</summary>
     Public Shared Respuesta As DialogResult = DialogResult.OK
-    ''' <summary>When set, the next open-file dialog gets this file (full path) and Open is pressed; then it is cleared.</summary>
+    ''' <summary>When set, the next open-file dialog gets this file (a full path, or a name in the folder it shows) and Open is pressed; then it is cleared.</summary>
     Public Shared Archivo As String
     Private Shared contestado As Form
     ''' <summary>When set, the next modal window (not a message box) is handed to this action instead of being closed; then it is cleared. Assert after EnPantalla's action, not in it.</summary>
@@ -45,14 +45,20 @@ Public Class Entorno
             Sql("INSERT INTO dbo.tbdsUsuarios (usremp,usrswt,usraut) VALUES (@a,@b,0)", Usuarios(u, 0), mdlRutinas.Encriptar(Usuarios(u, 6)))
         Next
         carpeta = Path.Combine(Path.GetTempPath(), "zenveza-tests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Directory.SetCurrentDirectory(carpeta)
+        Preparar()
+    End Sub
+
+    ''' <summary>Runs prepare-run.sh on the working folder, as start.sh does at every start.</summary>
+    Public Shared Sub Preparar()
         Dim dir As New DirectoryInfo(AppContext.BaseDirectory)
         Do Until File.Exists(Path.Combine(dir.FullName, "001_ZenvezaLook", "src", "prepare-run.sh"))
             dir = dir.Parent
         Loop
-        Using p As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(dir.FullName, "001_ZenvezaLook", "src", "prepare-run.sh") & """ """ & carpeta & """") With {.UseShellExecute = False})
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(dir.FullName, "001_ZenvezaLook", "src", "prepare-run.sh") & """ """ & Directory.GetCurrentDirectory() & """") With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
-        Directory.SetCurrentDirectory(carpeta)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -186,6 +192,14 @@ Public Class Entorno
     Public Shared Sub Teclear(caja As Control, tecla As Char)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(caja, New Object() {New KeyPressEventArgs(tecla)})
+    End Sub
+
+    ''' <summary>Types the text into a box key by key as the keyboard does (KeyPress, then the box's own limits such as MaxLength).</summary>
+    Public Shared Sub Escribir(caja As Control, texto As String)
+        For Each tecla As Char In texto
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(caja, New Object() {Message.Create(caja.Handle, &H102, New IntPtr(AscW(tecla)), IntPtr.Zero)})
+        Next
     End Sub
 End Class
 

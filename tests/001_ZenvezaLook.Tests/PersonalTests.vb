@@ -12,7 +12,9 @@ Public Class PersonalTests
     <Fact>
     Public Sub EmployeeIsRegisteredWithPhotoChildEmergencyContactAndRole()
         Personal.Limpiar()
-        Dim foto As String = Personal.Imagen("nueva.jpg", Color.Red)
+        ' Put where a user puts pictures, then the program is started again.
+        Personal.Imagen("C:/Brirovan Team/CalroTec/ResourceBox/Fotos/nueva.jpg", Color.Red)
+        Entorno.Preparar()
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Personal.Principal()
                                Try
@@ -22,11 +24,13 @@ Public Class PersonalTests
                                    f.TxtApellidos.Text = "ZNOMINA ROJAS"
                                    f.TxtNombres.Text = "ANA LUCIA"
                                    f.DtpFechaNac.Value = New Date(1990, 5, 10)
-                                   f.CmbEstado.SelectedItem = "SOLTER@"
+                                   f.CmbEstado.SelectedItem = "CASAD@"
+                                   Assert.False(f.TxtConyugue.ReadOnly)
+                                   f.TxtConyugue.Text = "LUIS ZNOMINA"
                                    f.CmbSexo.SelectedItem = "Femenino"
                                    f.TxtCiudad.Text = "PUYO"
                                    f.TxtDireccion.Text = "CALLE ATAHUALPA"
-                                   Entorno.Archivo = foto
+                                   Entorno.Archivo = "nueva.jpg"
                                    f.BtnFoto.PerformClick()
                                    f.BtnAceptar.PerformClick()
                                    Assert.Equal("ALZNOMINA1", f.TxtUsr.Text)
@@ -56,8 +60,8 @@ Public Class PersonalTests
                                    p.Dispose()
                                End Try
                            End Sub)
-        Assert.Equal("ZNOMINA ROJAS|ANA LUCIA|ALZNOMINA1|ANA ZNOMINA|1750000201.jpg|MARIA ZNOMINA|MAMÁ",
-                     Personal.Fila("SELECT trbapel, trbnom, trbusr, trbalis, trbfoto, trbemer, trbpare FROM dbo.tbdsEmpleados WHERE trbced='1750000201'"))
+        Assert.Equal("ZNOMINA ROJAS|ANA LUCIA|ALZNOMINA1|ANA ZNOMINA|CASAD@|LUIS ZNOMINA|1750000201.jpg|MARIA ZNOMINA|MAMÁ",
+                     Personal.Fila("SELECT trbapel, trbnom, trbusr, trbalis, trbcivil, trbconyu, trbfoto, trbemer, trbpare FROM dbo.tbdsEmpleados WHERE trbced='1750000201'"))
         Assert.Equal("LUCAS ZNOMINA", Personal.Fila("SELECT hjenombres FROM dbo.tbdsEmpleHijos WHERE hjecedu='1750000201'"))
         Assert.Equal("Vendedor|Tiempo Completo|600.00|NO|SI|NO|ALZNOMINA1",
                      Personal.Fila("SELECT empcrg, empctt, empsue, empdcua, empdter, empfon, emplog FROM dbo.tbdsEmpresa WHERE empced='1750000201'"))
@@ -335,8 +339,9 @@ Public Class PersonalTests
     Public Sub SignatureAndStampAreRegisteredForTheEmployeeKey()
         Personal.Limpiar()
         Personal.Empleado("ONOMINA03", "1750000271", "ZNOMINA CRUZ", "ELSA", "Optómetra", 800D, "NO", "NO", "NO", "clv271")
-        Dim firma As String = Personal.Imagen(Mainpathimg() & "znomfirma.png", Color.Blue)
-        Dim sello As String = Personal.Imagen(Mainpathimg() & "znomsello.png", Color.Lime)
+        Personal.Imagen("C:/Brirovan Team/CalroTec/ResourceBox/Imagenes/znomfirma.png", Color.Blue)
+        Personal.Imagen("C:/Brirovan Team/CalroTec/ResourceBox/Imagenes/znomsello.png", Color.Lime)
+        Entorno.Preparar()
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Personal.Principal()
                                Try
@@ -347,9 +352,9 @@ Public Class PersonalTests
                                    Assert.Equal("ONOMINA03", f.LblUsuario.Text)
                                    f.TxtUsuario.Text = "DRA. ELSA ZNOMINA"
                                    f.TxtTitulo.Text = "OPTOMETRA"
-                                   Entorno.Archivo = firma
+                                   Entorno.Archivo = "znomfirma.png"
                                    f.BtnFirma.PerformClick()
-                                   Entorno.Archivo = sello
+                                   Entorno.Archivo = "znomsello.png"
                                    f.BtnSello.PerformClick()
                                    f.BtnRegistrar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
@@ -457,6 +462,9 @@ Public Class PersonalTests
                                    l.BtnModificar.PerformClick()
                                    l.BtnRegistrar.PerformClick()
                                    Dim g As FrmEmpConvenio = p.MdiChildren.OfType(Of FrmEmpConvenio)().Single()
+                                   Entorno.Escribir(g.TxtCedcli, "1750000281")
+                                   Assert.Contains("NÚMERO DE IDENTIFICACIÓN YA EXISTE", Entorno.Mensajes)
+                                   Assert.Equal(String.Empty, g.TxtCedcli.Text)
                                    g.TxtCedcli.Text = "1750000282"
                                    Entorno.Teclear(g.TxtCedcli, ChrW(13))
                                    g.TxtApelcli.Text = "ZNOMINA BRAVO"
@@ -557,9 +565,8 @@ Friend Module Personal
     End Sub
 
     ''' <summary>
-    ''' Writes a 16x16 picture of one colour and returns its full path. A name with the program's
-    ''' "C:\..." folders is written as the program writes and reads pictures under Mono (one file of
-    ''' that name in the working folder).
+    ''' Writes a 16x16 picture of one colour at the name in the working folder and returns its full path.
+    ''' A name with the program's "C:\..." folders is one file, as the program writes pictures under Mono.
     ''' </summary>
     Function Imagen(nombre As String, tinte As Color) As String
         Dim ruta As String = IO.Path.Combine(IO.Directory.GetCurrentDirectory(), nombre)
@@ -568,8 +575,6 @@ Friend Module Personal
                 g.Clear(tinte)
             End Using
             b.Save(ruta, If(nombre.EndsWith(".png"), Imaging.ImageFormat.Png, Imaging.ImageFormat.Jpeg))
-            ' Under MONO_IOMAP the file dialog checks the name with its folders mapped: the file is there too.
-            If nombre.Contains("\") Then b.Save(ruta.Replace("\", "/"), If(nombre.EndsWith(".png"), Imaging.ImageFormat.Png, Imaging.ImageFormat.Jpeg))
         End Using
         Return ruta
     End Function
