@@ -191,7 +191,6 @@ Public Class MdiInicio
 
                     .ReiniciarToolStripMenuItem.Visible = False
                     .ToolStripMenuItem21.Visible = False
-                    .ToolStripMenuItem6.Visible = False
                     .ToolStripMenuItem23.Visible = False
                     .ToolStripMenuItem33.Visible = False
 

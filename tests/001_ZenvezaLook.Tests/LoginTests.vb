@@ -119,8 +119,8 @@ Public Class LoginTests
                                    Assert.False(p.ToolStripButton4.Available)
                                    Assert.True(p.ToolStripButton6.Available)
                                    Assert.True(p.OrdenDeTrabajoToolStripMenuItem.Available)
-                                   Assert.True({p.MnuAdela, p.ToolStripMenuItem22, p.ToolStripMenuItem31}.All(Function(m) m.Available))
-                                   Assert.False({p.ToolStripMenuItem6, p.ToolStripMenuItem23, p.ReiniciarToolStripMenuItem}.Any(Function(m) m.Available))
+                                   Assert.True({p.MnuAdela, p.ToolStripMenuItem6, p.ToolStripMenuItem22, p.ToolStripMenuItem31}.All(Function(m) m.Available))
+                                   Assert.False({p.ToolStripMenuItem23, p.ReiniciarToolStripMenuItem}.Any(Function(m) m.Available))
                                    Assert.Equal("JUAN PRUEBA", p.ToolStripStatusLabel2.Text)
                                Finally
                                    Cerrar(inicio)
