@@ -110,6 +110,30 @@ Public Class CajaTests
         Assert.Equal("100.00|40.00|60.00", Ventas.Fila("SELECT cmpsaldo, cmpabo, cmptotal FROM dbo.tbdsCmpCaja WHERE cmpodt='ODT:99002'"))
     End Sub
 
+    <Fact>
+    Public Sub CashWithDecimalsTypesWithItsCommaAndCounts()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99003", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99003", "PC:99003", "1710034065", 120D, 20D, "TERMINADO")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenCaja.PerformClick()
+                               Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtFindOdt.Text = "99003"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+                               f.BtnCargadat.PerformClick()
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.Focus()
+                               Entorno.Teclear(f.TxtEfectivo, "60,63")
+                               Assert.Equal("60,63", f.TxtEfectivo.Text)
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.Equal("-39,37", f.TxtDiferencia.Text)
+                           End Sub)
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")

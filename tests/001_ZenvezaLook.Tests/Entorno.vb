@@ -187,6 +187,18 @@ Public Class Entorno
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(caja, New Object() {New KeyPressEventArgs(tecla)})
     End Sub
+
+    ''' <summary>Types into the box with the focus as the keyboard does: what is pending runs first, then each character
+    ''' reaches the box as WM_CHAR (KeyPress, then the box inserts it at the caret unless handled) and what that posts
+    ''' runs before the next key.</summary>
+    Public Shared Sub Teclear(caja As Control, texto As String)
+        Application.DoEvents()
+        For Each tecla As Char In texto
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(caja, New Object() {Message.Create(caja.Handle, &H102, New IntPtr(AscW(tecla)), IntPtr.Zero)})
+            Application.DoEvents()
+        Next
+    End Sub
 End Class
 
 <CollectionDefinition("Programa")>
