@@ -59,6 +59,9 @@ Public Class FrmFacturaProve
 
             TxtRuc.Text = lectorprovee("prvruc")
             TxtSecu.Text = lectorprovee("prvsecu")
+            ' FrmProveedor saves an empty sequence as "-": the box stays empty, so Enter in the
+            ' invoice number asks for the sequence instead of building the key from "-".
+            If TxtSecu.Text.Trim = "-" Then TxtSecu.Clear()
 
             lectorprovee.Close()
             TxtFactu.Focus()

@@ -134,6 +134,30 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub SupplierSavedWithoutSequenceHasItAskedForBeforeTheSriAccessKey()
+        Proveedores.Limpiar()
+        Catalogo.Proveedor("PR.19835", "T12 SIN SECUENCIA", "1790012344001")
+        Entorno.Sql("UPDATE dbo.tbdsProvee SET prvsecu='-' WHERE prvcod='PR.19835'")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem34.PerformClick()
+                                   Dim f As FrmFacturaProve = p.MdiChildren.OfType(Of FrmFacturaProve)().Single()
+                                   f.CmbProve.SelectedItem = "T12 SIN SECUENCIA - PR.19835"
+                                   f.DtpFechaP.Value = New Date(2026, 12, 1)
+                                   f.TxtFactu.Text = "001002000098003"
+                                   Entorno.Teclear(f.TxtFactu, ChrW(13))
+                                   Assert.Equal("", f.TxtSri.Text)
+                                   f.TxtSecu.Text = "87654321"
+                                   Entorno.Teclear(f.TxtSecu, ChrW(13))
+                                   Assert.StartsWith("011220260117900123440012001002000098003876543211", f.TxtSri.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChequeRegisteredForTwoInvoicesPaysTheFirstAndLeavesTheSecondWithABalance()
         Proveedores.Limpiar()
         Catalogo.Proveedor("PR.19835", "T12 ACREEDOR")
