@@ -13,7 +13,7 @@ SET search_path = dbo, public;
 -- ---------------------------------------------------------------- settings and company
 -- One row: VAT percent, invoice series, counters (each holds the last number used unless noted).
 CREATE TABLE dbo.tbdsCadenas (
-    xviva      integer        NOT NULL DEFAULT 15,    -- VAT percent ("1." & xviva is the factor in FrmProdPrec)
+    xviva      integer        NOT NULL DEFAULT 12,    -- VAT percent (12: the code's 1.12 literals)
     xnest      varchar(3)     NOT NULL DEFAULT '001', -- invoice establishment
     xnpem      varchar(3)     NOT NULL DEFAULT '001', -- invoice emission point
     xfac       integer        NOT NULL DEFAULT 0,     -- last invoice number

@@ -21,7 +21,7 @@ BEGIN
     RETURN replace(btrim(v), ',', '.')::numeric;
 END $$;
 
--- VAT factor from the settings row (xviva 15 -> 1.15).
+-- VAT factor from the settings row (xviva 12 -> 1.12).
 CREATE FUNCTION dbo.fn_factoriva() RETURNS numeric LANGUAGE sql STABLE AS $$
     SELECT 1 + coalesce((SELECT xviva FROM dbo.tbdsCadenas LIMIT 1), 0) / 100.0
 $$;

@@ -3,7 +3,7 @@
 SET search_path = dbo, public;
 SET client_min_messages = warning;
 
-INSERT INTO dbo.tbdsCadenas (xnpem) VALUES ('002');   -- VAT 15 %, invoice series 001-002 (srptFactufechas searches it), counters at their first values
+INSERT INTO dbo.tbdsCadenas (xnpem, xviva) VALUES ('002', 12);   -- VAT 12 % (the rate the code's 1.12 literals hold), invoice series 001-002 (srptFactufechas searches it), counters at their first values
 INSERT INTO dbo.tbdsCadeDocum (xprinter) VALUES ('-');
 INSERT INTO dbo.tbdsMensajesPer (msjcontrol, msjcumples)
 VALUES ('Le recordamos que tiene pendiente su control visual.', '¡Feliz cumpleaños! Le desea su óptica.');

@@ -20,7 +20,6 @@ Public Class FrmProdArmDesto
         Me.Text = Titulos()
         Me.BackgroundImage = Image.FromFile(Base())
         Me.Icon = My.Resources.logo
-        Calculoiva()
     End Sub
 
     ''' <summary>
@@ -143,9 +142,9 @@ Public Class FrmProdArmDesto
                     REM ****************  CAPSULA LECTORA
                     lectoramrdesto = cmdarmdesto.ExecuteReader
                     While lectoramrdesto.Read
-                        ' The stored sale price has no tax; porcevaliva adds it for display. Example:
-                        ' 100,00 becomes 115,00 with VAT 15. If several rows match, the last one read wins.
-                        TxtPrecio.Text = Normalizar(lectoramrdesto.Item("prdvpreven") * porcevaliva)
+                        ' The stored sale price has no tax; 1.12 adds it for display. Example:
+                        ' 100,00 becomes 112,00. If several rows match, the last one read wins.
+                        TxtPrecio.Text = Normalizar(lectoramrdesto.Item("prdvpreven") * 1.12)
                     End While
                     REM ************** CIERRRE DEL LECTORAMRDESTO
                     lectoramrdesto.Close()
@@ -235,9 +234,9 @@ Public Class FrmProdArmDesto
 
             REM *********************  SE ELIMINA EL IVA PARA RECALCULARLO MAS ADELANTE CON EL PORCENTAJE
             nupreci = String.Empty
-            ' Takes the tax back out before saving, so the stored price is net. Example: 74,75 /
-            ' 1,15 = 65,00.
-            nupreci = Normalizar(Decimal.Parse(TxtNprecio.Text.Trim) / porcevaliva)
+            ' Takes the tax back out before saving, so the stored price is net. Example: 72,80 /
+            ' 1.12 = 65,00.
+            nupreci = Normalizar(Decimal.Parse(TxtNprecio.Text.Trim) / 1.12)
             REM *************** LIMPIEZA DE CAPSULA LECTORA COMANDOS SQL
             cmdarmdesto = Nothing
             REM ********************** VERIFICAR SI ES PRIMERA VEZ O ACTUALIZACION DE PRECIO

@@ -54,8 +54,8 @@ Public Class FrmProdLentecon
             cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
             lectorauxiliar = cmdauxiliar.ExecuteReader
             lectorauxiliar.Read()
-            ' porceiva is read from the first row of tbdsCadenas and used as a percentage: 15
-            ' means a divisor of 1.15 when saving. If the table is empty, the indexer throws and
+            ' porceiva is read from the first row of tbdsCadenas and used as a percentage: 12
+            ' means a divisor of 1.12 when saving. If the table is empty, the indexer throws and
             ' the message is shown.
             porceiva = lectorauxiliar("xviva")
             lectorauxiliar.Close()
@@ -758,11 +758,11 @@ Public Class FrmProdLentecon
             With cmdproducto.Parameters
                 .AddWithValue("@valcode", TxtLenccode.Text.Trim)
                 .AddWithValue("@valcosto", "0")
-                ' sp_lencostos gets the typed prices without VAT, like the product prices above,
-                ' passed through Puntos, while @valcosto is sent as "0". For example, 11,50 / 1,15 =
+                ' sp_lencostos gets the typed prices divided by the literal 1.12 and passed
+                ' through Puntos, while @valcosto is sent as "0". For example, 11,20 / 1.12 =
                 ' 10,00.
-                .AddWithValue("@valprecio", Puntos(Decimal.Parse(TxtLencprecio.Text.Trim) / (1 + (porceiva / 100))))
-                .AddWithValue("@valmini", Puntos(Decimal.Parse(TxtLencmini.Text.Trim) / (1 + (porceiva / 100))))
+                .AddWithValue("@valprecio", Puntos(Decimal.Parse(TxtLencprecio.Text.Trim) / 1.12))
+                .AddWithValue("@valmini", Puntos(Decimal.Parse(TxtLencmini.Text.Trim) / 1.12))
                 cmdproducto.ExecuteNonQuery()
             End With
             'GRABADO DE LAS MEDIDAS DEL LENTE

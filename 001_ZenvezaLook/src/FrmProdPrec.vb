@@ -37,8 +37,9 @@ Public Class FrmProdPrec
             ' Only the first row of tbdsCadenas is read; its xviva value supplies the VAT for
             ' every price on this screen.
             lectoriva.Read()
-            ' The factor is kept as text in the regional form: xviva 15 gives "1,15", which the
-            ' price arithmetic below reads back as 1.15.
+            ' The factor is kept as text in the regional form: xviva 12 gives "1,12", which the
+            ' price arithmetic below reads back as 1.12 ("1." & xviva, "1.12", reads as 112 with
+            ' the decimal comma).
             valoriva = CStr(1 + lectoriva("xviva") / 100)
             lectoriva.Close()
         Catch ex As Exception

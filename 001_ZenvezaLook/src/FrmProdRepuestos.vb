@@ -12,8 +12,6 @@ Public Class FrmProdRepuestos
 
         Me.Icon = My.Resources.logo
 
-        Calculoiva()
-
     End Sub
 
     Private Sub TxtRepcode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtRepcode.KeyPress
@@ -226,8 +224,7 @@ Public Class FrmProdRepuestos
 
         End If
 
-        ' The price is typed with VAT and stored without it, like every other product.
-        preventa = Puntos(Normalizar(Decimal.Parse(Me.TxtRepprecio.Text.Trim) / porcevaliva))
+        preventa = Puntos(Decimal.Parse(Me.TxtRepprecio.Text.Trim))
 
         ' The product row is written before its cost and stock record, which is keyed by the same
         ' trimmed code.

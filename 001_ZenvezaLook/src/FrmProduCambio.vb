@@ -44,7 +44,6 @@ Public Class FrmProduCambio
         Me.Text = Titulos() & Titulodos()
         Me.BackgroundImage = Image.FromFile(Base())
         Me.Icon = My.Resources.logo
-        Calculoiva()
     End Sub
 
     Private Sub CmbProductos_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbProductos.SelectedValueChanged
@@ -338,10 +337,10 @@ Public Class FrmProduCambio
                 ' If the group has no price row, reading the fields raises an exception. The Catch
                 ' shows it, and both prices stay empty.
                 lectorprodus.Read()
-                ' Price-list values include VAT and are divided by porcevaliva before they are
-                ' stored, e.g. 115 becomes 100. Puntos converts them when they are written.
-                capcosmay = Normalizar(lectorprodus("pacmay") / porcevaliva)
-                capcosmin = Normalizar(lectorprodus("pacmin") / porcevaliva)
+                ' Price-list values are divided by 1.12 before they are stored, e.g. 112 becomes
+                ' 100. Puntos converts them when they are written.
+                capcosmay = Normalizar(lectorprodus("pacmay") / 1.12)
+                capcosmin = Normalizar(lectorprodus("pacmin") / 1.12)
                 lectorprodus.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)

@@ -25,7 +25,6 @@ Public Class SrptFacturas
         TxtPaciente.Visible = True
         ' keysri starts empty so no file is passed to the viewer before an order is selected.
         keysri = String.Empty
-        Calculoiva()
     End Sub
 
     Private Sub TxtPaciente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPaciente.KeyPress
@@ -215,9 +214,9 @@ Public Class SrptFacturas
                 DtgvDetalle.Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight    'alineando la columna hacia la derecha
                 'sacando el iva'
                 For R As Integer = 0 To DtgvDetalle.Rows.Count - 1
-                    ' Stored line totals include VAT; dividing by the VAT factor (1,15 for 15 %) shows
-                    ' the net amount, e.g. 115.00 becomes 100.00.
-                    DtgvDetalle.Rows(R).Cells(6).Value = Normalizar(Decimal.Parse(DtgvDetalle.Rows(R).Cells(6).Value / porcevaliva))
+                    ' Stored line totals include 12% VAT; dividing by 1.12 shows the net amount,
+                    ' e.g. 112.00 becomes 100.00.
+                    DtgvDetalle.Rows(R).Cells(6).Value = Normalizar(Decimal.Parse(DtgvDetalle.Rows(R).Cells(6).Value / 1.12))
                 Next
                 textfactura = String.Empty
                 textfactura = "SELECT * FROM dbo.tbdsFactura WHERE facorden=@orden"

@@ -58,7 +58,6 @@ Public Class SrptSoliLenteElens
         Me.Text = Titulos() & Titulodos()
         Me.BackgroundImage = System.Drawing.Image.FromFile(Base)
         Icon = My.Resources.logo
-        Calculoiva()
     End Sub
 
     Private Sub CmbProve_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbProve.SelectedIndexChanged
@@ -217,8 +216,8 @@ Public Class SrptSoliLenteElens
             subto = Decimal.Parse(TxtSubto.Text.Trim)
             baseimp = Normalizar(subto)
             TxtBase.Text = Normalizar(baseimp)
-            ' VAT is porceiva % of the base. A base of 100,00 gives 15,00 VAT and a total of 115,00.
-            iva = CDec(baseimp) * porceiva / 100
+            ' VAT is 12% of the base. A base of 100,00 gives 12,00 VAT and a total of 112,00.
+            iva = CDec(baseimp) * 0.12
             TxtIva.Text = Normalizar(iva)
             total = baseimp + iva
             TxtTotal.Text = Normalizar(total)

@@ -32,8 +32,8 @@ Module mdlRutinas
         Return Replace(CStr(valor), ".", ",")
     End Function
     ''' <summary>
-    ''' Lee el IVA de tbdsCadenas: porceiva queda con el porcentaje (15) y porcevaliva con el
-    ''' factor (1,15) que divide los precios con IVA.
+    ''' Lee el IVA de tbdsCadenas: porceiva queda con el porcentaje (12) y porcevaliva con el
+    ''' factor (1,12) que divide los precios con IVA.
     ''' </summary>
     Public Sub Calculoiva()
         Try

@@ -306,10 +306,10 @@ Friend Module Ventas
                     Mid(codigo, 4), codigo, cedula, nombre.Split(" "c)(0), nombre.Split(" "c)(1), nombre, correo)
     End Sub
 
-    ''' <summary>An order of today with the given total and deposit (VAT 15 % inside the total).</summary>
+    ''' <summary>An order of today with the given total and deposit (VAT 12 % inside the total).</summary>
     Sub Orden(numero As String, paciente As String, cedula As String, total As Decimal, abono As Decimal, estado As String,
               Optional condicion As String = "PENDIENTE", Optional usuario As String = "PRUEBAVEN", Optional tipo As String = "Ord. Trabajo")
-        Dim base As Decimal = Math.Round(total / 1.15D, 2)
+        Dim base As Decimal = Math.Round(total / 1.12D, 2)
         Entorno.Sql("INSERT INTO dbo.tbdsOrdTrabajo (ordnum,ordtip,ordusr,ordfec,ordhora,ordhistory,ordcodcli,ordcedcli,ordvin,ordprise,ordcedvin,ordopt,ordfecex," &
                     "ordestado,ordautoriza,ordcondi,ordtrabajo,ordsnarma,ordbarra,ordnodt,ordnusr,ordnfec,ordnhor,ordfecent,ordsubto,orddesc,ordbase,ordiva,ordtotal," &
                     "ordabono,ordsaldo,ordobser,ordfpago,ordlocal) VALUES (@a,@l,@b,CURRENT_DATE,'10:00:00','1',@c,@d,'-','-','-','-',CURRENT_DATE," &

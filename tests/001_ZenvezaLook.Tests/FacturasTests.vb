@@ -7,12 +7,12 @@ Imports Zenveza.Look
 <Collection("Programa")>
 Public Class FacturasTests
 
-    ''' <summary>A paid order of 115,00 (frame 69,00 + lenses 46,00, VAT 15 % inside).</summary>
+    ''' <summary>A paid order of 112,00 (frame 67,20 + lenses 44,80, VAT 12 % inside).</summary>
     Private Shared Sub OrdenPagada(numero As String, paciente As String, correo As String)
         Ventas.Paciente(paciente, "1710034065", "PEREZ ANA", correo)
-        Ventas.Orden(numero, paciente, "1710034065", 115D, 115D, "ENTREGADO", condicion:="CANCELADO")
-        Ventas.Detalle(numero, "ARMAZONES", "Z9940", "ARMAZON PRUEBA", 1, 69D, "ARMAZON")
-        Ventas.Detalle(numero, "LENTES", "Z9941", "LENTE PRUEBA", 1, 46D, "MONOFOCAL")
+        Ventas.Orden(numero, paciente, "1710034065", 112D, 112D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle(numero, "ARMAZONES", "Z9940", "ARMAZON PRUEBA", 1, 67.2D, "ARMAZON")
+        Ventas.Detalle(numero, "LENTES", "Z9941", "LENTE PRUEBA", 1, 44.8D, "MONOFOCAL")
     End Sub
 
     Private Shared Function Facturar(p As MdiPrincipal, orden As String) As FrmFactura
@@ -72,14 +72,14 @@ Public Class FacturasTests
                                m.BtnModificar.PerformClick()
                                Assert.Equal(1, f.DtgvDetalle.Rows.Count)
                                Assert.Equal("60,00", CStr(f.DtgvDetalle.Rows(0).Cells(6).Value))
-                               Assert.Equal("69,00", f.TxtDodt.Text)
+                               Assert.Equal("67,20", f.TxtDodt.Text)
                                Entorno.Respuesta = DialogResult.Yes
                                f.BtnFacElec.PerformClick()
                                Dim v As FrmFactuVisor = Application.OpenForms.OfType(Of FrmFactuVisor)().Single()
                                visor = v.VisorPdf.Controls(0).Text
                                v.Dispose()
                            End Sub)
-        Assert.Equal(mes + 69D, CDec(Entorno.Sql("SELECT xmesfactu FROM dbo.tbdsCadenas")))
+        Assert.Equal(mes + 67.2D, CDec(Entorno.Sql("SELECT xmesfactu FROM dbo.tbdsCadenas")))
         Assert.Contains("ARMAZON PRUEBA", visor)
         Assert.DoesNotContain("LENTE PRUEBA", visor)
     End Sub

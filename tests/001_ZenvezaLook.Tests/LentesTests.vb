@@ -40,8 +40,8 @@ Public Class LentesTests
                                    f.CmbIndice.SelectedItem = "NORMAL / 1.498 - 1.53"
                                    f.TxtEsflmi.Text = "-6.00"
                                    f.TxtEsflma.Text = "+4.00"
-                                   f.TxtCosto.Text = "23,00"
-                                   f.TxtVenta.Text = "57,50"
+                                   f.TxtCosto.Text = "22,40"
+                                   f.TxtVenta.Text = "56,00"
                                    Entorno.Teclear(f.TxtVenta, ChrW(13))
                                    f.BtnAceptar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
@@ -74,8 +74,8 @@ Public Class LentesTests
                                    Assert.Equal(1, f.DtgvTipos.Rows.Count)
                                    Catalogo.Celda(f.DtgvTipos, 0, 0)
                                    Assert.Equal("T12.L.1", f.TxtCode.Text)
-                                   Assert.Equal("46,00", f.TxtVenta.Text)
-                                   f.TxtVenta.Text = "69,00"
+                                   Assert.Equal("44,80", f.TxtVenta.Text)
+                                   f.TxtVenta.Text = "67,20"
                                    f.TxtDias.Text = "8"
                                    Entorno.Respuesta = DialogResult.Yes
                                    f.BtnMody.PerformClick()
@@ -353,8 +353,8 @@ Public Class LentesTests
                                    Next
                                    f.BtnCarga.PerformClick()
                                    Assert.Equal("50,00", f.TxtSubto.Text)
-                                   Assert.Equal("7,50", f.TxtIva.Text)
-                                   Assert.Equal("57,50", f.TxtTotal.Text)
+                                   Assert.Equal("6,00", f.TxtIva.Text)
+                                   Assert.Equal("56,00", f.TxtTotal.Text)
                                    f.TxtFactu.Text = "001002000097009"
                                    Entorno.Teclear(f.TxtFactu, ChrW(13))
                                    Assert.Equal(49, f.TxtSri.Text.Length)
@@ -363,7 +363,7 @@ Public Class LentesTests
                                    p.Dispose()
                                End Try
                            End Sub)
-        Assert.Equal("PR.30013|001-002|000097009|50.00|7.50|57.50|57.50|PENDIENTE", Catalogo.Fila("SELECT cmpcod, cmpcfac, cmpnfac, cmpsub, cmpiva, cmptot, cmpsld, cmpest FROM dbo.tbdsCmpFac WHERE cmpnum='001002000097009'"))
+        Assert.Equal("PR.30013|001-002|000097009|50.00|6.00|56.00|56.00|PENDIENTE", Catalogo.Fila("SELECT cmpcod, cmpcfac, cmpnfac, cmpsub, cmpiva, cmptot, cmpsld, cmpest FROM dbo.tbdsCmpFac WHERE cmpnum='001002000097009'"))
         Assert.Equal("2", Catalogo.Fila("SELECT count(*) FROM dbo.tbdsSolicitud WHERE sltnumord='ODT:97009' AND sltfactu='001002000097009'"))
     End Sub
 End Class

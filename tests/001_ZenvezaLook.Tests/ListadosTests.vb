@@ -88,8 +88,8 @@ Public Class ListadosTests
     Public Sub InvoiceReprintShowsNetLinesAndOpensItsPdf()
         Ventas.Limpiar()
         Ventas.Paciente("PC:99053", "1710034065", "PEREZ ANA", "-")
-        Ventas.Orden("ODT:99053", "PC:99053", "1710034065", 115D, 115D, "ENTREGADO", condicion:="CANCELADO")
-        Ventas.Detalle("ODT:99053", "ARMAZONES", "Z9953", "ARMAZON PRUEBA", 1, 115D, "ARMAZON")
+        Ventas.Orden("ODT:99053", "PC:99053", "1710034065", 112D, 112D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle("ODT:99053", "ARMAZONES", "Z9953", "ARMAZON PRUEBA", 1, 112D, "ARMAZON")
         Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
                     "VALUES ('001-002-000099053',99053,CURRENT_DATE,'PC:99053','ODT:99053','PEREZ ANA / PC:99053','1710034065','CALLE 1','-','-','EFECTIVO','PRUEBAVEN','-','-','-','-','-','-')")
         Dim clave As String = "1512202601160000000200120020000990530000000010"

@@ -13,7 +13,7 @@ Public Class ProductosTests
     Public Sub FrameIsRegisteredWithNetPricesStockAndInitialKardex()
         Catalogo.Limpiar()
         Catalogo.Proveedor("PR.19812", "T12 OPTIPROV")
-        Catalogo.GrupoPrecios("Z", 115D, 92D)
+        Catalogo.GrupoPrecios("Z", 112D, 89.6D)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
@@ -26,7 +26,7 @@ Public Class ProductosTests
                                    f.CmbArmmarca.SelectedItem = "T12 RAYO"
                                    Assert.Contains("Z", f.CmbGrupo.Items.Cast(Of Object).Select(Function(o) CStr(o)))
                                    f.CmbGrupo.SelectedItem = "Z"
-                                   Assert.Equal("115,00", f.TxtArmprecio.Text)
+                                   Assert.Equal("112,00", f.TxtArmprecio.Text)
                                    f.TxtArmcod.Text = "T12001"
                                    Entorno.Teclear(f.TxtArmcod, ChrW(13))
                                    f.TxtArmnom.Text = "AVIADOR"
@@ -95,9 +95,9 @@ Public Class ProductosTests
                                    f.CmbLenccolor.SelectedItem = "T12 AZUL"
                                    f.CmbLentipo.SelectedItem = "T12 MENSUAL"
                                    f.CmbLencprove.SelectedItem = "T12 LENTICON"
-                                   f.TxtLencprecio.Text = "46,00"
+                                   f.TxtLencprecio.Text = "44,80"
                                    Entorno.Teclear(f.TxtLencprecio, ChrW(13))
-                                   f.TxtLencmini.Text = "34,50"
+                                   f.TxtLencmini.Text = "33,60"
                                    Entorno.Teclear(f.TxtLencmini, ChrW(13))
                                    f.TxtCaja.Text = "6"
                                    Entorno.Teclear(f.TxtCaja, ChrW(13))
@@ -133,9 +133,9 @@ Public Class ProductosTests
                                    f.CmbLenlmarca.SelectedItem = "T12 FOSTER"
                                    f.CmbLenlprove.SelectedItem = "T12 LECTORES"
                                    f.TxtCantidad.Text = "4"
-                                   f.TxtLenlprecio.Text = "23,00"
+                                   f.TxtLenlprecio.Text = "22,40"
                                    Entorno.Teclear(f.TxtLenlprecio, ChrW(13))
-                                   f.TxtLenlmini.Text = "11,50"
+                                   f.TxtLenlmini.Text = "11,20"
                                    Entorno.Teclear(f.TxtLenlmini, ChrW(13))
                                    f.BtnLenlaceptar.PerformClick()
                                Finally
@@ -148,7 +148,7 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
-    Public Sub SparePartIsStoredWithoutVatLikeEveryProduct()
+    Public Sub SparePartIsRegisteredWithThePriceTypedAndOneInStock()
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
@@ -166,7 +166,7 @@ Public Class ProductosTests
                                End Try
                            End Sub)
         Assert.Equal("REPUESTOS|PLAQUETA SILICONA", Catalogo.Fila("SELECT prdcate, prdnomdis FROM dbo.tbdsProductos WHERE prdcode='T12RP1'"))
-        Assert.Equal("2.00|0.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12RP1'"))
+        Assert.Equal("2.30|0.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12RP1'"))
         Assert.Equal("1", Catalogo.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='T12RP1'"))
     End Sub
 
@@ -182,9 +182,9 @@ Public Class ProductosTests
                                    Entorno.Teclear(f.TxtServcode, ChrW(13))
                                    f.TxtServnom.Text = "TALLADO ESPECIAL"
                                    f.TxtDias.Text = "5"
-                                   f.TxtSerpre.Text = "34,50"
+                                   f.TxtSerpre.Text = "33,60"
                                    Entorno.Teclear(f.TxtSerpre, ChrW(13))
-                                   f.TxtSermini.Text = "23,00"
+                                   f.TxtSermini.Text = "22,40"
                                    Entorno.Teclear(f.TxtSermini, ChrW(13))
                                    f.BtnSeraceptar.PerformClick()
                                Finally
@@ -208,9 +208,9 @@ Public Class ProductosTests
                                    Entorno.Teclear(f.TxtVarcode, ChrW(13))
                                    f.TxtVarnom.Text = "ESTUCHE RIGIDO"
                                    f.TxtCantidad.Text = "10"
-                                   f.TxtVarprec.Text = "5,75"
+                                   f.TxtVarprec.Text = "5,60"
                                    Entorno.Teclear(f.TxtVarprec, ChrW(13))
-                                   f.TxtVarmini.Text = "4,60"
+                                   f.TxtVarmini.Text = "4,48"
                                    Entorno.Teclear(f.TxtVarmini, ChrW(13))
                                    f.BtnVaraceptar.PerformClick()
                                Finally
@@ -232,9 +232,9 @@ Public Class ProductosTests
                                    Catalogo.Menu(p, "ToolStripMenuItem22_Click")
                                    Dim f As FrmProdArmDesto = p.MdiChildren.OfType(Of FrmProdArmDesto)().Single()
                                    f.TxtArmcod.Text = "Z-T12003"
-                                   Assert.Equal("115,00", f.TxtPrecio.Text)
+                                   Assert.Equal("112,00", f.TxtPrecio.Text)
                                    f.CmbDesto.SelectedItem = "25 %"
-                                   Assert.Equal("86,25", f.TxtNprecio.Text)
+                                   Assert.Equal("84,00", f.TxtNprecio.Text)
                                    f.btnCambiar.PerformClick()
                                Finally
                                    p.Dispose()
@@ -255,11 +255,11 @@ Public Class ProductosTests
                                    Dim f As FrmProdPrec = p.MdiChildren.OfType(Of FrmProdPrec)().Single()
                                    f.CmbCatega.SelectedItem = "REPUESTOS"
                                    f.CmbSubcate.SelectedItem = "TORNILLO T12"
-                                   Assert.Equal("2,30", f.TxtPremaya.Text)
-                                   Assert.Equal("1,15", f.TxtPremina.Text)
-                                   f.TxtPreminn.Text = "2,30"
+                                   Assert.Equal("2,24", f.TxtPremaya.Text)
+                                   Assert.Equal("1,12", f.TxtPremina.Text)
+                                   f.TxtPreminn.Text = "2,24"
                                    Entorno.Teclear(f.TxtPreminn, ChrW(13))
-                                   f.TxtPremayn.Text = "3,45"
+                                   f.TxtPremayn.Text = "3,36"
                                    Entorno.Teclear(f.TxtPremayn, ChrW(13))
                                    f.BtnCambiar.PerformClick()
                                Finally
@@ -283,9 +283,9 @@ Public Class ProductosTests
                                    f.CmbSubcate.SelectedItem = "GRUPO: Y"
                                    Catalogo.Pulsar(f.OptGrupo)
                                    Assert.Equal("Y", f.TxtCodigo.Text)
-                                   f.TxtPreminn.Text = "46,00"
+                                   f.TxtPreminn.Text = "44,80"
                                    Entorno.Teclear(f.TxtPreminn, ChrW(13))
-                                   f.TxtPremayn.Text = "69,00"
+                                   f.TxtPremayn.Text = "67,20"
                                    Entorno.Teclear(f.TxtPremayn, ChrW(13))
                                    f.BtnCambiar.PerformClick()
                                Finally
@@ -298,7 +298,7 @@ Public Class ProductosTests
     <Fact>
     Public Sub BrandMovedToAnotherGroupRenamesItsFramesEverywhereWithTheGroupPrices()
         Catalogo.Limpiar()
-        Catalogo.GrupoPrecios("X", 80.5D, 57.5D)
+        Catalogo.GrupoPrecios("X", 78.4D, 56D)
         Catalogo.Armazon("Z-T12006", "T12 GIRO", "Z", 100D, 2, "Principal")
         Catalogo.Armazon("Z-T12007", "T12 GIRO", "Z", 100D, 1, "Sucursal")
         Entorno.EnPantalla(Sub()

@@ -96,25 +96,25 @@ Public Class TrabajoTests
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99080")
                                Assert.Equal("-1.25", f.RxfodEsf.Text)
                                Assert.Equal(1, f.DtgvProductos.Rows.Count)
-                               Assert.Equal("66,13", f.TxtTotal.Text)
+                               Assert.Equal("64,40", f.TxtTotal.Text)
                                Ventas.Pulsar(f.ChkEfectivo)
                                f.TxtEfectivo.ReadOnly = False
                                f.TxtEfectivo.Text = "30,00"
                                Entorno.Teclear(f.TxtEfectivo, ChrW(13))
-                               Assert.Equal("36,13", f.TxtSaldo.Text)
+                               Assert.Equal("34,40", f.TxtSaldo.Text)
                                Ventas.Presionar(f.BtnRegistrar)
                                orden = f.TxtOrden.Text
                                tablas = Ventas.Informe("rptiOrdendeTrabajo", Sub() Ventas.Presionar(f.BtnPrinter))
                            End Sub)
         Assert.StartsWith("ODT:", orden)
-        Assert.Equal("PC:99080|Ord. Trabajo|66.13|30.00|36.13|PENDIENTE", Ventas.Fila("SELECT ordcodcli, ordtip, ordtotal, ordabono, ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum=@a", orden))
-        Assert.Equal("Z9980|1|66.13", Ventas.Fila("SELECT odtdetcode, odtdetcanti, odtdettotal FROM dbo.tbdsOrdDetalle WHERE odtdetord=@a AND odtdetcate='ARMAZONES'", orden))
+        Assert.Equal("PC:99080|Ord. Trabajo|64.40|30.00|34.40|PENDIENTE", Ventas.Fila("SELECT ordcodcli, ordtip, ordtotal, ordabono, ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum=@a", orden))
+        Assert.Equal("Z9980|1|64.40", Ventas.Fila("SELECT odtdetcode, odtdetcanti, odtdettotal FROM dbo.tbdsOrdDetalle WHERE odtdetord=@a AND odtdetcate='ARMAZONES'", orden))
         Assert.Equal("4", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9980'"))
         Assert.Equal("EFECTIVO|30.00", Ventas.Fila("SELECT tdetpgformpag, tdetpgvalor FROM dbo.tbdsOrdDetPag WHERE tdetpgdocu=@a", orden))
         Assert.Equal("Visión Lejana|-1.25|-0.50|-1.00|62", Ventas.Fila("SELECT odtmedtipo, odtmedrxfodesf, odtmedrxfodcyl, odtmedrxfoiesf, odtmedrxfdp FROM dbo.tbdsOrdMedidas WHERE odtmednum=@a", orden))
         Assert.Equal(orden, CStr(tablas("dbo.tbdsOrdTrabajo").Rows(0)("ordnum")))
     End Sub
-    ''' <summary>Discount on the frame line (66,13 with VAT, minimum 46,00) through the change box, the key typed in FrmAutorizar.</summary>
+    ''' <summary>Discount on the frame line (64,40 with VAT, minimum 44,80) through the change box, the key typed in FrmAutorizar.</summary>
     Private Shared Sub Descontar(f As FrmOrdenTrabajo, descuento As String, clave As String)
         Ventas.Celda(f.DtgvProductos, 4, 0)
         f.TxtDestocambi.Text = descuento
@@ -133,7 +133,7 @@ Public Class TrabajoTests
         Ventas.EnPrincipal(Sub(p)
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99081", "Z9981")
                                Descontar(f, "25,00", "todolove")
-                               Assert.Equal(41.13D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
+                               Assert.Equal(39.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
                                Ventas.Pulsar(f.ChkEfectivo)
                                f.TxtEfectivo.ReadOnly = False
                                f.TxtEfectivo.Text = f.TxtTotal.Text
@@ -142,7 +142,7 @@ Public Class TrabajoTests
                                orden = f.TxtOrden.Text
                            End Sub)
         Assert.Equal("0.00|CANCELADO", Ventas.Fila("SELECT ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum=@a", orden))
-        Assert.Equal("41.13|25.00", Ventas.Fila("SELECT odtdettotal, odtdetdescu FROM dbo.tbdsOrdDetalle WHERE odtdetord=@a AND odtdetcate='ARMAZONES'", orden))
+        Assert.Equal("39.40|25.00", Ventas.Fila("SELECT odtdettotal, odtdetdescu FROM dbo.tbdsOrdDetalle WHERE odtdetord=@a AND odtdetcate='ARMAZONES'", orden))
     End Sub
 
     <Fact>
@@ -152,10 +152,10 @@ Public Class TrabajoTests
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99082", "Z9982")
                                Descontar(f, "25,00", "clave1")
                                Assert.Contains("ERROR: LAS CLAVES NO COINCIDEN", Entorno.Mensajes)
-                               Assert.Equal(66.13D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
+                               Assert.Equal(64.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
                                Descontar(f, "10,00", "-")
                                Assert.DoesNotContain("ventana FrmAutorizar", Entorno.Mensajes)
-                               Assert.Equal(56.13D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
+                               Assert.Equal(54.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
                                Assert.Equal(10D, CDec(f.DtgvProductos.Rows(0).Cells(7).Value))
                                Ventas.Presionar(f.BtnSalir)
                            End Sub)
@@ -181,7 +181,7 @@ Public Class TrabajoTests
                                Dim fila As Integer = b.DtgvTipos.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(16).Value) = "ZL9901").Index
                                Ventas.Celda(b.DtgvTipos, 0, fila)
                                Ventas.Presionar(b.BtnSelDer)
-                               Assert.Equal("46,00", b.LblPre1.Text)
+                               Assert.Equal("44,80", b.LblPre1.Text)
                                Ventas.Presionar(b.BtnOpc1)
                                Ventas.Presionar(b.BtnSalir)
                                Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
@@ -191,7 +191,7 @@ Public Class TrabajoTests
                                Assert.True(f.OptVla.Checked)
                                Dim lente As DataGridViewRow = f.DtgvProductos.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(4).Value) = "ZL9901")
                                Assert.Equal("LENTES", CStr(lente.Cells(2).Value))
-                               Assert.Equal(46D, CDec(lente.Cells(8).Value))
+                               Assert.Equal(44.8D, CDec(lente.Cells(8).Value))
                            End Sub)
     End Sub
     <Fact>
