@@ -153,15 +153,15 @@ Partial Public Class FrmFactura
         End Select
         Try
             Wikonex()
-            ' TxtDodt holds a price that includes 15% VAT. For example, 23.00 / 1.15 gives a base
-            ' of 20.00 and VAT of 20.00 × 0.15 = 3.00. The total is rebuilt from base plus VAT
-            ' rather than copied from the input.
+            ' TxtDodt holds a price that includes 12% VAT, as in the credit note. For example,
+            ' 22.40 / 1.12 gives a base of 20.00 and VAT of 20.00 × 0.12 = 2.40. The total is
+            ' rebuilt from base plus VAT rather than copied from the input.
             If capcatecrt.Trim <> "CERTIFICADO" Then
                 basefv = 0
                 basefv = Decimal.Parse(TxtDodt.Text.Trim)
-                basefv = Normalizar(basefv / (1 + 0.15))
+                basefv = Normalizar(basefv / (1 + 0.12))
                 basef = Puntos2(basefv)
-                ivav = Normalizar(basefv * 0.15)
+                ivav = Normalizar(basefv * 0.12)
                 iva = Puntos2(ivav)
                 totfacv = basefv + ivav
                 totfac = Puntos2(totfacv)
