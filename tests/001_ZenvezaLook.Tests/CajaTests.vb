@@ -110,6 +110,30 @@ Public Class CajaTests
         Assert.Equal("100.00|40.00|60.00", Ventas.Fila("SELECT cmpsaldo, cmpabo, cmptotal FROM dbo.tbdsCmpCaja WHERE cmpodt='ODT:99002'"))
     End Sub
 
+    <Fact>
+    Public Sub CashWithDecimalsTypesWithItsCommaAndCounts()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99003", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99003", "PC:99003", "1710034065", 120D, 20D, "TERMINADO")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenCaja.PerformClick()
+                               Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtFindOdt.Text = "99003"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+                               f.BtnCargadat.PerformClick()
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.Focus()
+                               Entorno.Teclear(f.TxtEfectivo, "60,63")
+                               Assert.Equal("60,63", f.TxtEfectivo.Text)
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.Equal("-39,37", f.TxtDiferencia.Text)
+                           End Sub)
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
@@ -282,10 +306,10 @@ Friend Module Ventas
                     Mid(codigo, 4), codigo, cedula, nombre.Split(" "c)(0), nombre.Split(" "c)(1), nombre, correo)
     End Sub
 
-    ''' <summary>An order of today with the given total and deposit (VAT 15 % inside the total).</summary>
+    ''' <summary>An order of today with the given total and deposit (VAT 12 % inside the total).</summary>
     Sub Orden(numero As String, paciente As String, cedula As String, total As Decimal, abono As Decimal, estado As String,
               Optional condicion As String = "PENDIENTE", Optional usuario As String = "PRUEBAVEN", Optional tipo As String = "Ord. Trabajo")
-        Dim base As Decimal = Math.Round(total / 1.15D, 2)
+        Dim base As Decimal = Math.Round(total / 1.12D, 2)
         Entorno.Sql("INSERT INTO dbo.tbdsOrdTrabajo (ordnum,ordtip,ordusr,ordfec,ordhora,ordhistory,ordcodcli,ordcedcli,ordvin,ordprise,ordcedvin,ordopt,ordfecex," &
                     "ordestado,ordautoriza,ordcondi,ordtrabajo,ordsnarma,ordbarra,ordnodt,ordnusr,ordnfec,ordnhor,ordfecent,ordsubto,orddesc,ordbase,ordiva,ordtotal," &
                     "ordabono,ordsaldo,ordobser,ordfpago,ordlocal) VALUES (@a,@l,@b,CURRENT_DATE,'10:00:00','1',@c,@d,'-','-','-','-',CURRENT_DATE," &

@@ -462,7 +462,7 @@ Public Class PersonalTests
                                    l.BtnModificar.PerformClick()
                                    l.BtnRegistrar.PerformClick()
                                    Dim g As FrmEmpConvenio = p.MdiChildren.OfType(Of FrmEmpConvenio)().Single()
-                                   Entorno.Escribir(g.TxtCedcli, "1750000281")
+                                   Entorno.Teclear(g.TxtCedcli, "1750000281")
                                    Assert.Contains("NÚMERO DE IDENTIFICACIÓN YA EXISTE", Entorno.Mensajes)
                                    Assert.Equal(String.Empty, g.TxtCedcli.Text)
                                    g.TxtCedcli.Text = "1750000282"
