@@ -46,8 +46,8 @@ Partial Public Class FrmCierrePrin
             ' The queued Backspace deletes that inserted separator, and End moves the caret after
             ' the new comma. SendKeys acts on whichever control has focus when the keys are
             ' processed.
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             ' capnumer and longinum are shared by every amount box, so they are cleared after each
             ' use.
             longinum = 0
@@ -102,8 +102,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtTUsr1.Clear()
             Me.TxtTUsr1.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -149,8 +149,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtTUsr2.Clear()
             Me.TxtTUsr2.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -193,8 +193,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtTUsr3.Clear()
             Me.TxtTUsr3.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -237,8 +237,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtTUsr4.Clear()
             Me.TxtTUsr4.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -281,8 +281,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtFUsr1.Clear()
             Me.TxtFUsr1.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -325,8 +325,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtFUsr2.Clear()
             Me.TxtFUsr2.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -369,8 +369,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtFUsr3.Clear()
             Me.TxtFUsr3.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -413,8 +413,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.TxtFUsr4.Clear()
             Me.TxtFUsr4.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -509,8 +509,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.Txtvlote.Clear()
             Me.Txtvlote.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -576,8 +576,8 @@ Partial Public Class FrmCierrePrin
             longinum = Len(capnumer)
             Me.Txtvlote2.Clear()
             Me.Txtvlote2.Text = Mid(capnumer, 1, longinum) & ","
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If

@@ -621,7 +621,7 @@ Partial Public Class FrmExamen
                 e.Handled = True
                 ' Enter is turned into a Tab, so the next field follows the form's tab order
                 ' rather than a named control.
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub
@@ -633,7 +633,7 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub
@@ -645,7 +645,7 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub
@@ -657,7 +657,7 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub
@@ -669,7 +669,7 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub
@@ -681,7 +681,7 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                System.Windows.Forms.SendKeys.Send("{TAB}")
+                SendKeys.Send("{TAB}")
             End If
         End If
     End Sub

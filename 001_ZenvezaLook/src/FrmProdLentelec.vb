@@ -230,8 +230,8 @@ Public Class FrmProdLentelec
             longinum = Len(capnumer)
             TxtLenlprecio.Clear()
             TxtLenlprecio.Text = Mid(capnumer, 1, longinum) & ","
-            Windows.Forms.SendKeys.Send("{BKSP}")
-            Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -271,8 +271,8 @@ Public Class FrmProdLentelec
             longinum = Len(capnumer)
             TxtLenlmini.Clear()
             TxtLenlmini.Text = Mid(capnumer, 1, longinum) & ","
-            Windows.Forms.SendKeys.Send("{BKSP}")
-            Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If

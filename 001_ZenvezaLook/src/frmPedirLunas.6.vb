@@ -33,8 +33,8 @@ Partial Public Class FrmPedirLunas
             TxtPuente.Text = Mid(capnumer, 1, longinum) + "."
             ' SendKeys only queues these keys. They are processed after this handler returns, so
             ' they act on the text after the typed key has been handled.
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -66,8 +66,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtHbox.Clear()
             TxtHbox.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -94,8 +94,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtVbox.Clear()
             TxtVbox.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -122,8 +122,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtDiam.Clear()
             TxtDiam.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -150,8 +150,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtPano.Clear()
             TxtPano.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -178,8 +178,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtPanto.Clear()
             TxtPanto.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -206,8 +206,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtVertice.Clear()
             TxtVertice.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If
@@ -234,8 +234,8 @@ Partial Public Class FrmPedirLunas
             longinum = Len(capnumer)
             TxtEspejo.Clear()
             TxtEspejo.Text = Mid(capnumer, 1, longinum) + "."
-            System.Windows.Forms.SendKeys.Send("{BKSP}")
-            System.Windows.Forms.SendKeys.Send("{END}")
+            SendKeys.Send("{BKSP}")
+            SendKeys.Send("{END}")
             longinum = 0
             capnumer = String.Empty
         End If

@@ -423,6 +423,24 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub EnterInAnExamBoxMovesToTheNextInTabOrder()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97014", "1750000341", "PRUEBAPAC LARA", "NORA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97014")
+                                   x.tablero.SelectTab(Enumerable.Range(0, x.tablero.TabCount).First(Function(i) x.tablero.TabPages(i).Contains(x.TxtKtmcb1d)))
+                                   x.TxtKtmcb1d.Focus()
+                                   Entorno.Teclear(x.TxtKtmcb1d, ChrW(13).ToString())
+                                   Assert.Same(x.TxtKtmdim1d, x.ActiveControl)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MergeMovesTheRepeatedPatientsExamsInDateOrder()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97005", "1710034065", "TAPIA", "ROSA")
