@@ -530,6 +530,14 @@ BEGIN
     IF categoria = 'CERTIFICADO' THEN
         factor := 1;
     END IF;
+    -- FrmOrdenPresu sends the frame with brand "-": the brand is that of the frame it picked (@identis is its prdId),
+    -- so that FrmOrdenTrabajo and sp_downstock find its stock by code and brand.
+    IF categoria = 'ARMAZONES' AND coalesce(marka, '-') = '-' THEN
+        SELECT p.prdmar INTO marka FROM dbo.tbdsProductos p
+         WHERE p.prdcode = codigo AND p.prdcate = 'ARMAZONES'
+         ORDER BY (p.prdId = dbo.fn_int(identis)) DESC
+         LIMIT 1;
+    END IF;
     IF right(categoria, 1) = '.' THEN
         SELECT d.prdpred, d.prdpred INTO preven, premin FROM dbo.tbdsProduDesto d WHERE d.prdcoded = codigo LIMIT 1;
     ELSIF categoria IN ('LENTES', 'LCONTA') THEN

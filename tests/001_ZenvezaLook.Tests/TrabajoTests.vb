@@ -48,7 +48,7 @@ Public Class TrabajoTests
         Assert.Equal(numero, CStr(tablas("dbo.tbdsOrdTerEjer").Rows(0)("trdcode")))
     End Sub
     ''' <summary>A patient with one exam (history 1, far vision) and a frame Z9980 of 57,50 + VAT in stock at Principal.</summary>
-    Private Shared Sub PacienteConExamen(paciente As String, Optional armazon As String = "Z9980")
+    Friend Shared Sub PacienteConExamen(paciente As String, Optional armazon As String = "Z9980")
         Ventas.Limpiar()
         For Each t As String In {"DELETE FROM dbo.tbdsHistonum WHERE codpaciente=@a", "DELETE FROM dbo.tbdsExaGeneral WHERE exacodpaci=@a",
                                  "DELETE FROM dbo.tbdsExaRxFi WHERE rxfcodpaci=@a", "DELETE FROM dbo.tbdsExaRxAn WHERE rxacodpaci=@a", "DELETE FROM dbo.tbdsExaAgv WHERE agvcodpaci=@a",
@@ -71,7 +71,7 @@ Public Class TrabajoTests
     End Sub
 
     ''' <summary>Opens a new work order from the toolbar, logs the seller in and loads the patient and the frame.</summary>
-    Private Shared Function NuevaOrden(p As MdiPrincipal, paciente As String, Optional armazon As String = "Z9980") As FrmOrdenTrabajo
+    Friend Shared Function NuevaOrden(p As MdiPrincipal, paciente As String, Optional armazon As String = "Z9980") As FrmOrdenTrabajo
         Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
         p.ToolStripButton2.PerformClick()
         Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
@@ -161,12 +161,14 @@ Public Class TrabajoTests
                            End Sub)
     End Sub
     <Fact>
-    Public Sub BudgetOfLensesGoesOnToAWorkOrderWithItsRx()
+    Public Sub BudgetOfLensAndFrameBecomesAnOrderThatLowersStockAndPrints()
         PacienteConExamen("PC:99083", "Z9983")
         Entorno.Sql("INSERT INTO dbo.tbdsProduLentes (lenid,lencate,lencode,lenprov,lendise,lensubdi,lentipo,lencondi,lenmarkA,lennombre,lenmater,lenclase,lencolorA,lencolorB,lencolorC,lenprotA,lenprotB,lenestate,lenindi) " &
                     "VALUES (99901,'LENTES','ZL9901','PR.30001','MONOFOCALES','TERMINADO','STOCK','0','ZLENS','ZLENTE PRUEBA','POLICARBONATO','-','BLANCO','-','-','ANTIREFLEJO','-','ACTIVO','1.59')")
         Entorno.Sql("INSERT INTO dbo.tbdsProLenMed (medcode,medesflmi,medesflma,medesfcylmi,medesfcylma,medcylmi,medcylma,medaddlmi,medaddlma,medtlmi,medtlma,medpris) VALUES ('ZL9901','-','-','-','-','-','-','-','-','-','-','-')")
         Entorno.Sql("INSERT INTO dbo.tbdsProLenValo (valcode,valcosto,valprecio,valmini,valaux) VALUES ('ZL9901',10,40,30,'-')")
+        Dim orden As String = Nothing
+        Dim tablas As Dictionary(Of String, DataTable) = Nothing
         Ventas.EnPrincipal(Sub(p)
                                Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
                                p.ToolStripButton9.PerformClick()
@@ -182,6 +184,7 @@ Public Class TrabajoTests
                                Ventas.Celda(b.DtgvTipos, 0, fila)
                                Ventas.Presionar(b.BtnSelDer)
                                Assert.Equal("46,00", b.LblPre1.Text)
+                               b.TxtCode.Text = "Z9983"
                                Ventas.Presionar(b.BtnOpc1)
                                Ventas.Presionar(b.BtnSalir)
                                Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
@@ -192,7 +195,21 @@ Public Class TrabajoTests
                                Dim lente As DataGridViewRow = f.DtgvProductos.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(4).Value) = "ZL9901")
                                Assert.Equal("LENTES", CStr(lente.Cells(2).Value))
                                Assert.Equal(46D, CDec(lente.Cells(8).Value))
+                               f.optPrin.Checked = True
+                               Ventas.Pulsar(f.OptOrden)
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99083"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = f.TxtTotal.Text
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Ventas.Presionar(f.BtnRegistrar)
+                               orden = f.TxtOrden.Text
+                               tablas = Ventas.Informe("rptiOrdendeTrabajo", Sub() Ventas.Presionar(f.BtnPrinter))
                            End Sub)
+        Assert.Equal("4", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9983'"))
+        Assert.Equal("ZMARCA|1|4", Ventas.Fila("SELECT krdmarca, krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", orden))
+        Assert.Equal(orden, CStr(tablas("dbo.tbdsOrdTrabajo").Rows(0)("ordnum")))
     End Sub
     <Fact>
     Public Sub CertificateSaleIsPaidRegisteredAndPrintedOnItsCertificate()
