@@ -704,6 +704,8 @@ BEGIN
 END $$;
 
 -- The seller's lines become the order's detail, plus one note row (side OBSERVA) that FrmPedirLunas reads and rewrites.
+-- The note row is category OBSERVA (FrmGarantia takes the first row by category as the frame, so it sorts after ARMAZONES)
+-- and quantity 0 with no amount (the invoice and credit note carry it as a line of nothing sold).
 CREATE FUNCTION dbo.sp_orddetalle(nomchief varchar DEFAULT NULL, numorde varchar DEFAULT NULL, observa varchar DEFAULT NULL)
 RETURNS void LANGUAGE plpgsql AS $$
 BEGIN
@@ -724,7 +726,7 @@ BEGIN
      ORDER BY t.vtmpid;
     INSERT INTO dbo.tbdsOrdDetalle (odtdetord, odtdetcate, odtdetcode, odtdetnom, odtdetcanti, odtdetpret, odtdettotal, odtdetdescrip,
                                     odtdetpren, odtdetdescu, odtdetlado, odtprover)
-    VALUES (numorde, '-', '-', '-', 0, 0, 0, coalesce(observa, '-'), 0, 0, 'OBSERVA', '-');
+    VALUES (numorde, 'OBSERVA', '-', '-', 0, 0, 0, coalesce(observa, '-'), 0, 0, 'OBSERVA', '-');
 END $$;
 
 -- Stock leaves for every line of the seller's order: frames from the branch, other products by code (and brand).

@@ -81,8 +81,9 @@ Namespace LibreriaFacturacionElectronica
                 mensajes.Add("FECHA DE EMISION NO VALIDA: " & info.Element("fechaEmision").Value)
             End If
 
+            ' A line may sell nothing (quantity 0, as the note line of an order does); a negative quantity is refused.
             Dim detalles = raiz.Element("detalles").Elements("detalle").ToList()
-            If detalles.Count = 0 OrElse detalles.Any(Function(d) Comprobante.Valor(d.Element("cantidad").Value) <= 0) Then
+            If detalles.Count = 0 OrElse detalles.Any(Function(d) Comprobante.Valor(d.Element("cantidad").Value) < 0) Then
                 mensajes.Add("DETALLES DEL COMPROBANTE VACIOS O CON CANTIDAD NO VALIDA")
             End If
 

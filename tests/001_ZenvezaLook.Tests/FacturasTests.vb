@@ -118,6 +118,43 @@ Public Class FacturasTests
         Assert.Equal(2, correo.Item3)
     End Sub
     <Fact>
+    Public Sub OrderMadeOnTheScreensIsInvoicedAndCreditNotedAsItStands()
+        TrabajoTests.PacienteConExamen("PC:99043", "Z9943")
+        Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctmail='ana.pantalla@localhost' WHERE pctcod='PC:99043'")
+        Ventas.Servicios()
+        Dim antes As Integer = Ventas.Correos().Count
+        Dim orden As String = Nothing
+        Ventas.EnPrincipal(Sub(p)
+                               Dim o As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99043", "Z9943")
+                               Ventas.Pulsar(o.ChkEfectivo)
+                               o.TxtEfectivo.ReadOnly = False
+                               o.TxtEfectivo.Text = o.TxtTotal.Text
+                               Entorno.Teclear(o.TxtEfectivo, ChrW(13))
+                               Ventas.Presionar(o.BtnRegistrar)
+                               orden = o.TxtOrden.Text
+                               Dim f As FrmFactura = Facturar(p, Mid(orden, 5))
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               Entorno.Mensajes.Clear()
+                               p.ToolStripMenuItem30.PerformClick()
+                               Dim n As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+                               n.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(n.TxtPass, ChrW(13))
+                               n.TxtPaciente.Text = "PEREZ ANA / PC:99043"
+                               n.BtnPaciente.PerformClick()
+                               Ventas.Celda(n.DtgvLista, 0, 0)
+                               n.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        Assert.Equal(2, CInt(Entorno.Sql("SELECT count(*) FROM dbo.tbdsElectroDocs WHERE doccode=@a", orden)))
+        Assert.Equal("PC:99043", Ventas.Fila("SELECT ncrcode FROM dbo.tbdsNotaCredito WHERE ncrorden=@a", orden))
+        Assert.Equal(2, Ventas.Correos().Skip(antes).Count(Function(c) c.Item2 = "ana.pantalla@localhost" AndAlso c.Item3 = 2))
+    End Sub
+    <Fact>
     Public Sub CreditNoteCounterIsSetOnItsOwnWithoutTouchingTheInvoiceCounter()
         Dim factura As Integer = CInt(Entorno.Sql("SELECT xfac FROM dbo.tbdsCadenas"))
         Dim nota As Integer = CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas"))

@@ -187,14 +187,18 @@ Public Class OrdenesTests
     End Sub
     <Fact>
     Public Sub FrameWarrantyIsRecordedAndTheNewFrameLeavesStock()
-        Ventas.Limpiar()
-        Ventas.Paciente("PC:99060", "1710034065", "PEREZ ANA", "-")
-        Ventas.Orden("ODT:99060", "PC:99060", "1710034065", 60D, 60D, "ENTREGADO", condicion:="CANCELADO")
-        Ventas.Detalle("ODT:99060", "ARMAZONES", "Z9960", "ARMAZON VIEJO", 1, 60D, "ARMAZON")
-        Entorno.Sql("INSERT INTO dbo.tbdsKardex (krdfec,krdlocal,krddocu,krdmarca,krdgrupo,krdcode,krding,krdegr,krdtotal) VALUES (LOCALTIMESTAMP,'Principal','ODT:99060','ZMARCA','Z','Z9960',0,1,2)")
-        Entorno.Sql("INSERT INTO dbo.tbdsProdStock (prdscate,prdsmarca,prdsgrupo,prdscode,prdscanti,prdslocal) VALUES ('ARMAZONES','ZMARCA','Z','Z9960',2,'Principal'), ('ARMAZONES','ZMARCA','Z','Z9961',3,'Principal')")
+        TrabajoTests.PacienteConExamen("PC:99060", "Z9960")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdStock (prdscate,prdsmarca,prdsgrupo,prdscode,prdscanti,prdslocal) VALUES ('ARMAZONES','ZMARCA','Z','Z9961',3,'Principal')")
         Entorno.Sql("INSERT INTO dbo.tbdsProductos (prdcate,prdgrupo,prdcode,prdnomdis,prdmar) VALUES ('ARMAZONES','Z','Z9961','ARMAZON NUEVO','ZMARCA')")
+        Dim orden As String = Nothing
         Ventas.EnPrincipal(Sub(p)
+                               Dim o As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99060", "Z9960")
+                               Ventas.Pulsar(o.ChkEfectivo)
+                               o.TxtEfectivo.ReadOnly = False
+                               o.TxtEfectivo.Text = o.TxtTotal.Text
+                               Entorno.Teclear(o.TxtEfectivo, ChrW(13))
+                               Ventas.Presionar(o.BtnRegistrar)
+                               orden = o.TxtOrden.Text
                                p.ToolStripMenuItem10.PerformClick()
                                Dim f As FrmGarantia = p.MdiChildren.OfType(Of FrmGarantia)().Single()
                                f.TxtPaciente.Text = "PEREZ ANA / PC:99060"
@@ -207,11 +211,11 @@ Public Class OrdenesTests
                                f.BtnAceptar.PerformClick()
                                Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
                            End Sub)
-        Assert.StartsWith("Se entregó la garantía del armazón por «Quebrado», de la Orden de Trabajo ODT:99060, código del armazón Z9961",
-                          Ventas.Fila("SELECT grtobs FROM dbo.tbdsGarantias WHERE grtodt='ODT:99060'"))
+        Assert.StartsWith("Se entregó la garantía del armazón por «Quebrado», de la Orden de Trabajo " & orden & ", código del armazón Z9961",
+                          Ventas.Fila("SELECT grtobs FROM dbo.tbdsGarantias WHERE grtodt=@a", orden))
         Assert.Equal("2", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9961'"))
-        Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GAREGR- ODT:99060'"))
-        Assert.Equal("0|2", Ventas.Fila("SELECT krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu='GARING- ODT:99060'"))
+        Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GAREGR- " & orden))
+        Assert.Equal("Z9960|0|4", Ventas.Fila("SELECT krdcode, krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GARING- " & orden))
     End Sub
     <Fact>
     Public Sub VoidingAnArrivedNearVisionOrderKeepsItsLensesForReuse()
