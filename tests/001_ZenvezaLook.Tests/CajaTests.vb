@@ -253,22 +253,22 @@ Friend Module Ventas
     End Function
 
     Sub Limpiar()
-        Entorno.Sql("DELETE FROM dbo.tbdsFactura WHERE facorden LIKE '%:99%'")
-        Entorno.Sql("DELETE FROM dbo.tbdsElectroDocs WHERE doccode LIKE '%:99%'")
-        Entorno.Sql("DELETE FROM dbo.tbdsNotaCredito WHERE ncrorden LIKE '%:99%'")
+        Entorno.Sql("DELETE FROM dbo.tbdsFactura WHERE facorden LIKE '%:99%' OR faccode LIKE 'PC:99%'")
+        Entorno.Sql("DELETE FROM dbo.tbdsElectroDocs WHERE doccode LIKE '%:99%' OR doccode IN (SELECT ordnum FROM dbo.tbdsOrdTrabajo WHERE ordcodcli LIKE 'PC:99%')")
+        Entorno.Sql("DELETE FROM dbo.tbdsNotaCredito WHERE ncrorden LIKE '%:99%' OR ncrcode LIKE 'PC:99%'")
         For Each t As String In {"DELETE FROM dbo.tbdsOrdPagoGen WHERE pgodtusr LIKE 'PRUEBA%'",
                                  "DELETE FROM dbo.tbdsGastos WHERE gstusr LIKE 'PRUEBA%'",
                                  "DELETE FROM dbo.tbdsOrdDetPag WHERE tdetpgusr LIKE 'PRUEBA%'",
                                  "DELETE FROM dbo.tbdsCmpCaja WHERE cmpcodcli LIKE 'PC:99%'",
                                  "DELETE FROM dbo.tbdsOrdRetirosC WHERE retord LIKE '%:99%'",
-                                 "DELETE FROM dbo.tbdsOrdDetalle WHERE odtdetord LIKE '%:99%'",
+                                 "DELETE FROM dbo.tbdsOrdDetalle WHERE odtdetord LIKE '%:99%' OR odtdetord IN (SELECT ordnum FROM dbo.tbdsOrdTrabajo WHERE ordcodcli LIKE 'PC:99%')",
                                  "DELETE FROM dbo.tbdsOrdTrabajo WHERE ordcodcli LIKE 'PC:99%'",
                                  "DELETE FROM dbo.tbdsPacientes WHERE pctcod LIKE 'PC:99%'",
                                  "DELETE FROM dbo.tbdsKardex WHERE krdcode LIKE 'Z99%'",
                                  "DELETE FROM dbo.tbdsProdStock WHERE prdscode LIKE 'Z99%'",
                                  "DELETE FROM dbo.tbdsProductos WHERE prdcode LIKE 'Z99%'",
                                  "DELETE FROM dbo.tbdsProdCostos WHERE prdvcode LIKE 'Z99%'",
-                                 "DELETE FROM dbo.tbdsGarantias WHERE grtodt LIKE '%:99%'",
+                                 "DELETE FROM dbo.tbdsGarantias WHERE grtodt LIKE '%:99%' OR grtpacy LIKE 'PC:99%'",
                                  "DELETE FROM dbo.tbdsProduLentes WHERE lencode LIKE 'ZL99%'", "DELETE FROM dbo.tbdsProLenMed WHERE medcode LIKE 'ZL99%'",
                                  "DELETE FROM dbo.tbdsProLenValo WHERE valcode LIKE 'ZL99%'"}
             Entorno.Sql(t)

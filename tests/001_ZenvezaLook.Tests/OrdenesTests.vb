@@ -199,6 +199,7 @@ Public Class OrdenesTests
                                Entorno.Teclear(o.TxtEfectivo, ChrW(13))
                                Ventas.Presionar(o.BtnRegistrar)
                                orden = o.TxtOrden.Text
+                               Entorno.Mensajes.Clear()
                                p.ToolStripMenuItem10.PerformClick()
                                Dim f As FrmGarantia = p.MdiChildren.OfType(Of FrmGarantia)().Single()
                                f.TxtPaciente.Text = "PEREZ ANA / PC:99060"
