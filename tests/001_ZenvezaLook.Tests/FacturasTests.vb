@@ -126,12 +126,7 @@ Public Class FacturasTests
         Dim orden As String = Nothing
         Ventas.EnPrincipal(Sub(p)
                                Dim o As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99043", "Z9943")
-                               Ventas.Pulsar(o.ChkEfectivo)
-                               o.TxtEfectivo.ReadOnly = False
-                               o.TxtEfectivo.Text = o.TxtTotal.Text
-                               Entorno.Teclear(o.TxtEfectivo, ChrW(13))
-                               Ventas.Presionar(o.BtnRegistrar)
-                               orden = o.TxtOrden.Text
+                               orden = TrabajoTests.PagarEnEfectivo(o)
                                Dim f As FrmFactura = Facturar(p, Mid(orden, 5))
                                Entorno.Respuesta = DialogResult.Yes
                                f.BtnFacElec.PerformClick()

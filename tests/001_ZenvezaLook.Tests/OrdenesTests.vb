@@ -193,12 +193,7 @@ Public Class OrdenesTests
         Dim orden As String = Nothing
         Ventas.EnPrincipal(Sub(p)
                                Dim o As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99060", "Z9960")
-                               Ventas.Pulsar(o.ChkEfectivo)
-                               o.TxtEfectivo.ReadOnly = False
-                               o.TxtEfectivo.Text = o.TxtTotal.Text
-                               Entorno.Teclear(o.TxtEfectivo, ChrW(13))
-                               Ventas.Presionar(o.BtnRegistrar)
-                               orden = o.TxtOrden.Text
+                               orden = TrabajoTests.PagarEnEfectivo(o)
                                Entorno.Mensajes.Clear()
                                p.ToolStripMenuItem10.PerformClick()
                                Dim f As FrmGarantia = p.MdiChildren.OfType(Of FrmGarantia)().Single()

@@ -87,6 +87,16 @@ Public Class TrabajoTests
         Return f
     End Function
 
+    ''' <summary>Pays the whole order in cash and registers it; returns its number.</summary>
+    Friend Shared Function PagarEnEfectivo(f As FrmOrdenTrabajo) As String
+        Ventas.Pulsar(f.ChkEfectivo)
+        f.TxtEfectivo.ReadOnly = False
+        f.TxtEfectivo.Text = f.TxtTotal.Text
+        Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+        Ventas.Presionar(f.BtnRegistrar)
+        Return f.TxtOrden.Text
+    End Function
+
     <Fact>
     Public Sub NewWorkOrderIsRegisteredWithItsPaymentStockAndPrintout()
         PacienteConExamen("PC:99080")
@@ -134,12 +144,7 @@ Public Class TrabajoTests
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99081", "Z9981")
                                Descontar(f, "25,00", "todolove")
                                Assert.Equal(39.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
-                               Ventas.Pulsar(f.ChkEfectivo)
-                               f.TxtEfectivo.ReadOnly = False
-                               f.TxtEfectivo.Text = f.TxtTotal.Text
-                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
-                               Ventas.Presionar(f.BtnRegistrar)
-                               orden = f.TxtOrden.Text
+                               orden = PagarEnEfectivo(f)
                            End Sub)
         Assert.Equal("0.00|CANCELADO", Ventas.Fila("SELECT ordsaldo, ordcondi FROM dbo.tbdsOrdTrabajo WHERE ordnum=@a", orden))
         Assert.Equal("39.40|25.00", Ventas.Fila("SELECT odtdettotal, odtdetdescu FROM dbo.tbdsOrdDetalle WHERE odtdetord=@a AND odtdetcate='ARMAZONES'", orden))
@@ -199,12 +204,7 @@ Public Class TrabajoTests
                                Ventas.Pulsar(f.OptOrden)
                                f.TxtPaciente.Text = "PEREZ ANA / PC:99083"
                                f.BtnPaciente.PerformClick()
-                               Ventas.Pulsar(f.ChkEfectivo)
-                               f.TxtEfectivo.ReadOnly = False
-                               f.TxtEfectivo.Text = f.TxtTotal.Text
-                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
-                               Ventas.Presionar(f.BtnRegistrar)
-                               orden = f.TxtOrden.Text
+                               orden = PagarEnEfectivo(f)
                                tablas = Ventas.Informe("rptiOrdendeTrabajo", Sub() Ventas.Presionar(f.BtnPrinter))
                            End Sub)
         Assert.Equal("4", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9983'"))
