@@ -343,7 +343,7 @@ namespace Autorize
             {
                 clCodPai.Text = location2;
             }
-            conjobb.Filter("codigo pais iso2 = " + location2);
+            conjobb.Filter("codigo pais iso2 = '" + location2 + "'");
             if (conjobb.RecordCount > 0)
             {
                 clPais.Text = Strings.Trim(conjobbPunt.get_Fields("pais"));

@@ -2,6 +2,7 @@ using System;
 using System.IO;
 using System.Linq;
 using System.Text;
+using System.Threading;
 using System.Windows;
 using System.Windows.Controls;
 using Microsoft.Win32;
@@ -93,6 +94,21 @@ namespace LKSaveTo.Tests
             Assert.Equal("3\tc0010 empresa 3", c0010[7]);
             Assert.Equal("3\tc0010 empresa 3", c0010[3]);
             Assert.Contains("PROCESO FINALIZADO CON ÉXITO", MessageBox.Mostrados);
+        }
+
+        [Fact]
+        public void AceptarWithATableMissingShowsTheErrorAndStopsTheWheel()
+        {
+            EmpresaActiva();
+            var w = new MainWindow();
+            w.clFolder.Text = Carpeta();
+            Elegir(w, "07");
+
+            w.BotAceptar.PerformClick();
+
+            Assert.True(SpinWait.SpinUntil(() => { lock (MessageBox.Mostrados) return MessageBox.Mostrados.Any(m => m.StartsWith("No existe la tabla") && m.Contains("c000003.nsd")); }, TimeSpan.FromSeconds(30)));
+            Assert.Equal(Visibility.Hidden, w.imgRueda.Visibility);
+            Assert.False(w.Cerrada.IsSet);
         }
 
         [Fact]
