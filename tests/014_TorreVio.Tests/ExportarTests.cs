@@ -65,6 +65,18 @@ namespace TorreVio.Tests
         }
 
         [Fact]
+        public void ExportarWritesHalfKilosInTheTwoDecimalsOfTheKilosField()
+        {
+            string dir = Empresa();
+            File.AppendAllText(Path.Combine(dir, "corag01.nsd"), "7\t4400000046\tPIN2\t7\t24\t12.5\t15/02/24\n");
+
+            Semana(12, 18).BotExportar.PerformClick();
+
+            Assert.Contains("202407COOP1000046" + "98765" + "000012,50" + DateTime.Now.ToString("yyyyMMdd"),
+                File.ReadAllLines(Path.Combine(dir, "export", "FicheroProduccion_120224_180224.txt")));
+        }
+
+        [Fact]
         public void ExportarWithNothingInTheRangeWritesNoFile()
         {
             string dir = Empresa();

@@ -92,6 +92,12 @@ namespace TorreVio.Pages
             // A row must be selected in grExportar. The range is read back from that row, not from
             // the calendar.
             System.Data.DataRowView dr = (DataRowView)grExportar.SelectedItem;
+            if (dr == null)
+            {
+                System.Windows.MessageBox.Show("No ha escogido antes ningún tipo de fichero a exportar", "atención", System.Windows.MessageBoxButton.OK, System.Windows.MessageBoxImage.Hand);
+                JalviRen.GBpr.ListInforme.Clear();
+                return;
+            }
             string desdefecha = dr.Row["desdefecha"].ToString();
             string hastafecha = dr.Row["hastafecha"].ToString();
             string anyo = "";
@@ -204,15 +210,15 @@ namespace TorreVio.Pages
                         continue;
                     }
 
-                    string kgs = Convert.ToString(data[i, 0]);
+                    string kgs = data[i, 0].ToString("0.00", System.Globalization.CultureInfo.InvariantCulture);
                     // This stamps the day the export runs, as yyyyMMdd, not a day of the selected
                     // range.
                     string fecha = DateTime.Now.Year + Microsoft.VisualBasic.Strings.Right("00" + DateTime.Now.Month, 2) + Microsoft.VisualBasic.Strings.Right("00" + DateTime.Now.Day, 2);
 
                     // The kilos field is nine characters: the total left-padded with zeros to six,
-                    // then ",00". So 1234 becomes "001234,00". Totals longer than six characters
-                    // keep only their last six.
-                    kgs = Microsoft.VisualBasic.Strings.Right("000000" + kgs, 6) + ",00";
+                    // then a comma and two decimals. So 1234 becomes "001234,00". Totals longer than
+                    // six characters keep only their last six.
+                    kgs = Microsoft.VisualBasic.Strings.Right("000000" + kgs.Substring(0, kgs.Length - 3), 6) + "," + kgs.Substring(kgs.Length - 2);
                     string codigo = Microsoft.VisualBasic.Strings.Trim(db1.Fields["codigo"]);
 
                     // The member code is right-aligned in six characters with spaces, so "45"
