@@ -187,6 +187,8 @@ namespace LKSaveTo
             imgRueda.Spin= true;
             timer.Start();
 
+            try
+            {
             await Task.Run( () => {
 
 
@@ -342,6 +344,16 @@ namespace LKSaveTo
 
 
             });
+            }
+            catch (Exception ex)
+            {
+                timer.Stop();
+                BarraP.Maximum = 0;
+                imgRueda.Visibility = Visibility.Hidden;
+                imgRueda.Spin = false;
+                MessageBox.Show(ex.Message, "Error");
+                return;
+            }
 
             timer.Stop();
             // Maximum is reset to 0 so the bar does not show the finished run.
