@@ -60,5 +60,16 @@ namespace RepartosNet.Tests {
             Assert.Equal(2, f.RecordCount);
             Assert.Equal("S", Webar(dir, "B200").Fields["publicar"]);
         }
+
+        /// <summary>Page2 opened with no article code on the command line.</summary>
+        [Fact]
+        public void SavingWithNoArticleCodeWritesNoWebRecord() {
+            string dir = Empresa("A100\tS\n");
+            BaseDB bd = new BaseDB();
+            bd.LeerEmpresa();
+            bd.SaveWeb(true);
+
+            Assert.Equal(0, Webar(dir, "").RecordCount);
+        }
     }
 }

@@ -138,6 +138,9 @@ namespace PubliWeb {
         }
         
         public void SaveWeb(bool PublicoartiC) {
+            if (string.IsNullOrEmpty(codigo)) {
+                return;
+            }
             AbrirTablas();
             webAR.Filter("codigo = " + codigo);
             if (webAR.RecordCount > 0) {
