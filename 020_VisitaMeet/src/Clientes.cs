@@ -99,7 +99,7 @@ namespace VisitaMeet
                 clCodPai.Text = resul;
             }
 
-            miFic.Filter("codigo pais iso2 = " + resul);
+            miFic.Filter("codigo pais iso2 = '" + resul + "'");
             if (miFic.RecordCount > 0)
             {
                 clPais.Text = Strings.Trim(miFic.Fields["pais"]);
