@@ -151,7 +151,7 @@ namespace JalviRen
                                 {
                                     p = p + ":";
                                     ((System.Windows.Controls.TextBox)ctrl).Text = p.Trim();
-                                    ((System.Windows.Controls.TextBox)ctrl).SelectionStart = ((System.Windows.Controls.TextBox)ctrl).SelectionStart + 1;
+                                    ((System.Windows.Controls.TextBox)ctrl).SelectionStart = ss + 1;
                                 }
 
                                 if (ss == lgth)
