@@ -50,7 +50,7 @@ namespace WebUsuario
 
             objg.Filter("usuario = " + clUsuario.Text);
 
-            if ( objg.RecordCount > 0 )
+            if ( objg.RecordCount > 0 && string.Equals(Strings.Trim(objg.Fields["usuario"]), Strings.Trim(clUsuario.Text), StringComparison.OrdinalIgnoreCase) )
             {
                 objg.Edit();
             }
@@ -101,7 +101,7 @@ namespace WebUsuario
             objg.Filter("usuario = " + clUsuario.Text);
             Int32 num = Convert.ToInt32(objg.RecordCount);
 
-            if ( num > 0L )
+            if ( num > 0L && string.Equals(Strings.Trim(objg.Fields["usuario"]), Strings.Trim(clUsuario.Text), StringComparison.OrdinalIgnoreCase) )
             {
                 objg.Delete(-1);
             }
