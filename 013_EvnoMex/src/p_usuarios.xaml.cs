@@ -218,7 +218,7 @@ namespace EvnoMex
             fichero.Filter("usuario = " + v_codigo);
 
             //Esto nos muestra el registro=1 o 0  si no existe
-            if (fichero.RecordCount > 0) 
+            if (fichero.RecordCount > 0 && string.Equals(Strings.Trim(fichero.Fields["usuario"]), v_codigo, StringComparison.OrdinalIgnoreCase)) 
             {
                 fichero.Edit();
             }//fin de si existe
@@ -337,7 +337,7 @@ namespace EvnoMex
                 fichero.Filter("usuario = " + v_codigo);
 
                 //Esto nos muestra el registro=1 o 0  si no existe
-                if (fichero.RecordCount > 0) 
+                if (fichero.RecordCount > 0 && string.Equals(Strings.Trim(fichero.Fields["usuario"]), Strings.Trim(v_codigo), StringComparison.OrdinalIgnoreCase)) 
                 {
                    fichero.MoveFirst();
                    fichero.Delete(-1);
