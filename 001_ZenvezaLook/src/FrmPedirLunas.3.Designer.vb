@@ -1,4 +1,0 @@
-Partial Class FrmPedirLunas
-    Inherits System.Windows.Forms.Form
-
-End Class
