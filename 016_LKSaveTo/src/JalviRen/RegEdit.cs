@@ -40,10 +40,10 @@ namespace JalviRen
                 RegistryKey rk = Registry.CurrentUser.OpenSubKey("SOFTWARE\\TELROLIA\\" + Prog + "\\" + Sect);
                 if (rk != null)
                 {
-                    Object OjHey = rk.GetValue(key);
-                    if (OjHey != null)
+                    Object ObjValor = rk.GetValue(key);
+                    if (ObjValor != null)
                     {
-                        _Value = OjHey.ToString();
+                        _Value = ObjValor.ToString();
                     }
                 }
             }

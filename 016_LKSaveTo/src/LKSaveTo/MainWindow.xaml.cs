@@ -31,7 +31,7 @@ namespace LKSaveTo
         /// The worker thread increments this and the UI timer reads it, so the bar is only
         /// refreshed once per second.
         /// </summary>
-        int VopyPorProceso = 0;
+        int ArchivosProcesados = 0;
 
         System.Windows.Threading.DispatcherTimer timer = new System.Windows.Threading.DispatcherTimer();
 
@@ -65,7 +65,7 @@ namespace LKSaveTo
 
         private void Timer_Tick(object sender, EventArgs e)
         {
-            BarraP.Value = VopyPorProceso;
+            BarraP.Value = ArchivosProcesados;
 
         }
 
@@ -113,15 +113,15 @@ namespace LKSaveTo
             var ListItem = ListEmpresas.ItemContainerGenerator.ContainerFromItem(ListEmpresas.SelectedItem) as System.Windows.Controls.ListBoxItem;
             // The first two characters of every item are the slot number, so this works whether or
             // not a name follows.
-            var IpMPosDest = ListItem.Content.ToString().Substring(0, 2);
+            var EmpPosDest = ListItem.Content.ToString().Substring(0, 2);
 
             // Copying onto the same number is refused only when the destination folder is also the
             // source folder.
-            if (IpMPosDest.Equals(Comun))
+            if (EmpPosDest.Equals(Comun))
             {
                 if (Direc.Equals(clFolder.Text))
                 {
-                    MessageBox.Show("No puede guardar la empresa de la posición " + Comun + " en la posición " + IpMPosDest + ". Debe escoger otro número distinto", "Nota");
+                    MessageBox.Show("No puede guardar la empresa de la posición " + Comun + " en la posición " + EmpPosDest + ". Debe escoger otro número distinto", "Nota");
                     return false;
                 }
             }
@@ -140,7 +140,7 @@ namespace LKSaveTo
 
             // ComunDest is set only after every check passes. CopiarDatos reads it immediately
             // after.
-            ComunDest = IpMPosDest;
+            ComunDest = EmpPosDest;
 
             return true;
 
@@ -202,7 +202,7 @@ namespace LKSaveTo
                     var nomdest = fi.Name.Substring(0, 5) + empdest + fi.Name.Substring(7);
 
                     var fileout = Path.Combine(folderdest, nomdest);
-                    VopyPorProceso++;
+                    ArchivosProcesados++;
                     fi.CopyTo(fileout, true);
                 }
 
@@ -225,7 +225,7 @@ namespace LKSaveTo
                 {
                     string nfilehed = fhed.Name.ToLower();
 
-                    VopyPorProceso++;
+                    ArchivosProcesados++;
                     foreach (var Tabla in TablasPenM)
                     {
                         // A .hed file is copied only when a table prefix is followed directly by
@@ -234,8 +234,8 @@ namespace LKSaveTo
                         {
                             string NewFile = nfilehed;
                             NewFile = NewFile.Replace(Tabla.ToLower() + Comun, Tabla.ToLower() + empdest);
-                            var outfill = Path.Combine(folderdest, NewFile);
-                            fhed.CopyTo(outfill, true);
+                            var outfile = Path.Combine(folderdest, NewFile);
+                            fhed.CopyTo(outfile, true);
                         }
                     }
                 }
@@ -258,7 +258,7 @@ namespace LKSaveTo
                 {
                     string nfileini = fhini.Name.ToLower();
 
-                    VopyPorProceso++;
+                    ArchivosProcesados++;
                     foreach (var Tabla in TablasPenIni)
                     {
                         // Same rule as the .hed files: only a table prefix followed directly by
@@ -267,8 +267,8 @@ namespace LKSaveTo
                         {
                             string NewFile = nfileini;
                             NewFile = NewFile.Replace(Tabla.ToLower() + Comun, Tabla.ToLower() + empdest);
-                            var outfill = Path.Combine(folderdest, NewFile);
-                            fhini.CopyTo(outfill, true);
+                            var outfile = Path.Combine(folderdest, NewFile);
+                            fhini.CopyTo(outfile, true);
                         }
                     }
                 }
@@ -282,8 +282,8 @@ namespace LKSaveTo
                 TablasACopiarDatos.Add("c0010");
                 TablasACopiarDatos.Add("c0011");
 
-                var Gordigen = new WelraNex.NSFile();
-                var Gdestidugen = new WelraNex.NSFile();
+                var Gorigen = new WelraNex.NSFile();
+                var Gdestino = new WelraNex.NSFile();
 
                 foreach ( var Tabla in TablasACopiarDatos)
                 {
@@ -291,31 +291,31 @@ namespace LKSaveTo
                     var tabledir = folderorig;
                     // The source and destination are c0000, c0001, c0010 and c0011 files, each
                     // with the company number appended.
-                    Gordigen.OpenFile(ref nomFile, ref tabledir);
+                    Gorigen.OpenFile(ref nomFile, ref tabledir);
 
                     nomFile = folderdest + "\\" + Tabla + empdest + ".nsd";
                     tabledir = folderdest;
 
-                    Gdestidugen.OpenFile(ref nomFile, ref tabledir);
+                    Gdestino.OpenFile(ref nomFile, ref tabledir);
 
-                    Gordigen.Filter("");
+                    Gorigen.Filter("");
                     // The company number picks the record, e.g. "07" becomes bookmark 7, in both
                     // the source and destination tables.
                     var Bkm = Convert.ToInt32(emporig);
                     var Bkmn = Convert.ToInt32(empdest);
-                    Gordigen.set_BookMark(ref Bkm);
-                    Gdestidugen.Filter("");
-                    Gdestidugen.set_BookMark(ref Bkmn);
+                    Gorigen.set_BookMark(ref Bkm);
+                    Gdestino.Filter("");
+                    Gdestino.set_BookMark(ref Bkmn);
 
                     // Edit must come before the field writes and Update after them, or the values
                     // are not stored.
-                    Gdestidugen.Edit();
+                    Gdestino.Edit();
 
                     // Fields are numbered from 1 up to FieldCount inclusive.
-                    for (int field = 1; field <= Gordigen.FieldCount; field++)
+                    for (int field = 1; field <= Gorigen.FieldCount; field++)
                     {
 
-                        var Valor = Gordigen.Fields[field];
+                        var Valor = Gorigen.Fields[field];
                         string sValor = Convert.ToString(Valor);
                         // A null field becomes an empty string so the destination is always given
                         // a string.
@@ -324,13 +324,13 @@ namespace LKSaveTo
                             sValor = "";
                         }
 
-                        Gdestidugen.Fields[field] = sValor;
+                        Gdestino.Fields[field] = sValor;
                     }
 
-                    Gdestidugen.Update();
+                    Gdestino.Update();
 
-                    Gordigen.CloseDB();
-                    Gdestidugen.CloseDB();
+                    Gorigen.CloseDB();
+                    Gdestino.CloseDB();
 
                 }
 
