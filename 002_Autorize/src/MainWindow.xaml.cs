@@ -25,16 +25,16 @@ namespace Autorize
         private void ConfiguracionGeneral()
         {
             string DirecSis = "";
-            string DirecCom = "";
-            string NCom = "";
+            string Comun = "";
+            string DirecEx = "";
             string iNombre = "";
             NSGUTIL.Util conjobb = new NSGUTIL.Util();
             NSGUTIL.Util conjobbPunt = conjobb;
             Int16 optw = 0;
 
-            conjobbPunt.LocalizaEMpresa(ref optw, ref DirecSis, ref NCom, ref DirecCom, ref iNombre);
+            conjobbPunt.LocalizaEMpresa(ref optw, ref DirecSis, ref DirecEx, ref Comun, ref iNombre);
             JalviRen.GB.Direc = DirecSis;
-            JalviRen.GB.Comun = DirecCom;
+            JalviRen.GB.Comun = Comun;
             JalviRen.GB.Namem = iNombre;
             JalviRen.GB.Direc = DirecSis;
             LeerCommand();
@@ -494,75 +494,75 @@ namespace Autorize
         private void Cl_KeyDown(object sender, KeyEventArgs e)
         {
             var me = sender as TextBox;
+            int tipo = 0;
             int longitudMaxima = 0;
-            int keyValue = 0;
             Int32 result;
 
             switch (me.Name)
             {
                 case "clCodigo":
-                    longitudMaxima = 0;
-                    keyValue = 10;
+                    tipo = 0;
+                    longitudMaxima = 10;
                 break;
                 case "clNombre":
-                    longitudMaxima = 0;
-                    keyValue = 50;
+                    tipo = 0;
+                    longitudMaxima = 50;
                 break;
                 case "clNif":
-                    longitudMaxima = 0;
-                    keyValue = 25;
+                    tipo = 0;
+                    longitudMaxima = 25;
                 break;
                 case "clROPO":
-                    longitudMaxima = 0;
-                    keyValue = 25;
+                    tipo = 0;
+                    longitudMaxima = 25;
                     break;
                 case "clROPOvto":
-                    longitudMaxima = 5;
-                    keyValue = 8;
+                    tipo = 5;
+                    longitudMaxima = 8;
                 break;
                 case "clDireccion":
-                    longitudMaxima = 0;
-                    keyValue = 80;
+                    tipo = 0;
+                    longitudMaxima = 80;
                 break;
                 case "clPoblacion":
-                    longitudMaxima = 0;
-                    keyValue = 80;
+                    tipo = 0;
+                    longitudMaxima = 80;
                 break;
                 case "clProvincia":
-                    longitudMaxima = 0;
-                    keyValue = 80;
+                    tipo = 0;
+                    longitudMaxima = 80;
                 break;
                 case "clPais":
-                    longitudMaxima = 0;
-                    keyValue = 80;
+                    tipo = 0;
+                    longitudMaxima = 80;
                 break;
                 case "clCPostal":
-                    longitudMaxima = 0;
-                    keyValue = 20;
+                    tipo = 0;
+                    longitudMaxima = 20;
                 break;
                 case "clTelefonos":
-                    longitudMaxima = 0;
-                    keyValue = 80;
+                    tipo = 0;
+                    longitudMaxima = 80;
                 break;
                 case "clEmail":
-                    longitudMaxima = 0;
-                    keyValue = 90;
+                    tipo = 0;
+                    longitudMaxima = 90;
                 break;
                 case "clObs":
-                    longitudMaxima = 0;
-                    keyValue = 90;
+                    tipo = 0;
+                    longitudMaxima = 90;
                 break;
                 case "clCodPob":
-                    longitudMaxima = 0;
-                    keyValue = 5;
+                    tipo = 0;
+                    longitudMaxima = 5;
                 break;
                 case "clCodPro":
-                    longitudMaxima = 0;
-                    keyValue = 5;
+                    tipo = 0;
+                    longitudMaxima = 5;
                 break;
                 case "clCodPai":
-                    longitudMaxima = 0;
-                    keyValue = 5;
+                    tipo = 0;
+                    longitudMaxima = 5;
                 break;
             }
             result = Mueve_Cursor(sender, e, "clCodigo", "clObs");
@@ -582,7 +582,7 @@ namespace Autorize
             {
                 String a = new KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
                 JalviRen.Lkutil kUtil = new JalviRen.Lkutil();
-                bool validar = kUtil.PantX(me, longitudMaxima, keyValue, a);
+                bool validar = kUtil.PantX(me, tipo, longitudMaxima, a);
                 if (validar)
                 {
                     e.Handled = true;
