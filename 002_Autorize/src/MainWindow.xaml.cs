@@ -29,10 +29,9 @@ namespace Autorize
             string DirecEx = "";
             string iNombre = "";
             NSGUTIL.Util conjobb = new NSGUTIL.Util();
-            NSGUTIL.Util conjobbPunt = conjobb;
             Int16 optw = 0;
 
-            conjobbPunt.LocalizaEMpresa(ref optw, ref DirecSis, ref DirecEx, ref Comun, ref iNombre);
+            conjobb.LocalizaEMpresa(ref optw, ref DirecSis, ref DirecEx, ref Comun, ref iNombre);
             JalviRen.GB.Direc = DirecSis;
             JalviRen.GB.Comun = Comun;
             JalviRen.GB.Namem = iNombre;
@@ -78,14 +77,13 @@ namespace Autorize
         private void InsertAutorizados()
         {
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sArchivoDB;
             string sCaminoDB;
 
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
-            conjobbPunt.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
             conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
             iRecordCount = conjobb.RecordCount;
@@ -98,23 +96,23 @@ namespace Autorize
             {
                 conjobb.AddNew();
             }
-            conjobbPunt.set_Fields("codigo cliente", JalviRen.GBPR.CodigoCliente);
-            conjobbPunt.set_Fields("codigo autorizado", clCodigo.Text);
-            conjobbPunt.set_Fields("nombre", clNombre.Text);
-            conjobbPunt.set_Fields("nif", clNif.Text);
-            conjobbPunt.set_Fields("direccion", clDireccion.Text);
-            conjobbPunt.set_Fields("poblacion", clPoblacion.Text);
-            conjobbPunt.set_Fields("provincia", clProvincia.Text);
-            conjobbPunt.set_Fields("pais", clPais.Text);
-            conjobbPunt.set_Fields("c.postal", clCPostal.Text);
-            conjobbPunt.set_Fields("telefonos", clTelefonos.Text);
-            conjobbPunt.set_Fields("email", clEmail.Text);
-            conjobbPunt.set_Fields("ropo", clROPO.Text);
-            conjobbPunt.set_Fields("ropo vto", clROPOvto.Text);
-            conjobbPunt.set_Fields("observaciones", clObs.Text);
-            conjobbPunt.set_Fields("codigo pais", clCodPai.Text);
-            conjobbPunt.set_Fields("codigo provincia", clCodPro.Text);
-            conjobbPunt.set_Fields("codigo poblacion", clCodPob.Text);
+            conjobb.set_Fields("codigo cliente", JalviRen.GBPR.CodigoCliente);
+            conjobb.set_Fields("codigo autorizado", clCodigo.Text);
+            conjobb.set_Fields("nombre", clNombre.Text);
+            conjobb.set_Fields("nif", clNif.Text);
+            conjobb.set_Fields("direccion", clDireccion.Text);
+            conjobb.set_Fields("poblacion", clPoblacion.Text);
+            conjobb.set_Fields("provincia", clProvincia.Text);
+            conjobb.set_Fields("pais", clPais.Text);
+            conjobb.set_Fields("c.postal", clCPostal.Text);
+            conjobb.set_Fields("telefonos", clTelefonos.Text);
+            conjobb.set_Fields("email", clEmail.Text);
+            conjobb.set_Fields("ropo", clROPO.Text);
+            conjobb.set_Fields("ropo vto", clROPOvto.Text);
+            conjobb.set_Fields("observaciones", clObs.Text);
+            conjobb.set_Fields("codigo pais", clCodPai.Text);
+            conjobb.set_Fields("codigo provincia", clCodPro.Text);
+            conjobb.set_Fields("codigo poblacion", clCodPob.Text);
             conjobb.Update();
             conjobb.CloseDB();
         }
@@ -122,21 +120,20 @@ namespace Autorize
         private void DeleteAutorizados()
         {
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sArchivoDB;
             string sCaminoDB;
 
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
-            conjobbPunt.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
             conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
             iRecordCount = conjobb.RecordCount;
 
             if (iRecordCount > 0L)
             {
-                conjobbPunt.Delete(-1);
+                conjobb.Delete(-1);
             }
             conjobb.CloseDB();
         }
@@ -144,7 +141,6 @@ namespace Autorize
         private void GetAutorizados()
         {
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sArchivoDB;
             string sCaminoDB;
@@ -152,28 +148,28 @@ namespace Autorize
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
 
-            conjobbPunt.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
             conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
             iRecordCount = conjobb.RecordCount;
             if (iRecordCount > 0L)
             {
-                clCodigo.Text = Strings.Trim(conjobbPunt.get_Fields("codigo autorizado"));
-                clNombre.Text = Strings.Trim(conjobbPunt.get_Fields("nombre"));
-                clNif.Text = Strings.Trim(conjobbPunt.get_Fields("nif"));
-                clROPO.Text = Strings.Trim(conjobbPunt.get_Fields("ropo"));
-                clROPOvto.Text = Strings.Trim(conjobbPunt.get_Fields("ropo vto"));
-                clDireccion.Text = Strings.Trim(conjobbPunt.get_Fields("direccion"));
-                clPoblacion.Text = Strings.Trim(conjobbPunt.get_Fields("poblacion"));
-                clProvincia.Text = Strings.Trim(conjobbPunt.get_Fields("provincia"));
-                clPais.Text = Strings.Trim(conjobbPunt.get_Fields("pais"));
-                clCPostal.Text = Strings.Trim(conjobbPunt.get_Fields("c.postal"));
-                clTelefonos.Text = Strings.Trim(conjobbPunt.get_Fields("telefonos"));
-                clEmail.Text = Strings.Trim(conjobbPunt.get_Fields("email"));
-                clObs.Text = Strings.Trim(conjobbPunt.get_Fields("observaciones"));
-                clCodPai.Text = Strings.Trim(conjobbPunt.get_Fields("codigo pais"));
-                clCodPro.Text = Strings.Trim(conjobbPunt.get_Fields("codigo provincia"));
-                clCodPob.Text = Strings.Trim(conjobbPunt.get_Fields("codigo poblacion"));
+                clCodigo.Text = Strings.Trim(conjobb.get_Fields("codigo autorizado"));
+                clNombre.Text = Strings.Trim(conjobb.get_Fields("nombre"));
+                clNif.Text = Strings.Trim(conjobb.get_Fields("nif"));
+                clROPO.Text = Strings.Trim(conjobb.get_Fields("ropo"));
+                clROPOvto.Text = Strings.Trim(conjobb.get_Fields("ropo vto"));
+                clDireccion.Text = Strings.Trim(conjobb.get_Fields("direccion"));
+                clPoblacion.Text = Strings.Trim(conjobb.get_Fields("poblacion"));
+                clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
+                clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
+                clCPostal.Text = Strings.Trim(conjobb.get_Fields("c.postal"));
+                clTelefonos.Text = Strings.Trim(conjobb.get_Fields("telefonos"));
+                clEmail.Text = Strings.Trim(conjobb.get_Fields("email"));
+                clObs.Text = Strings.Trim(conjobb.get_Fields("observaciones"));
+                clCodPai.Text = Strings.Trim(conjobb.get_Fields("codigo pais"));
+                clCodPro.Text = Strings.Trim(conjobb.get_Fields("codigo provincia"));
+                clCodPob.Text = Strings.Trim(conjobb.get_Fields("codigo poblacion"));
             }
             conjobb.CloseDB();
         }
@@ -182,7 +178,6 @@ namespace Autorize
         {
             Boolean sTengo = false;
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sArchivoDB;
             string sCaminoDB;
@@ -190,7 +185,7 @@ namespace Autorize
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
 
-            conjobbPunt.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
             conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
             iRecordCount = conjobb.RecordCount;
@@ -308,13 +303,12 @@ namespace Autorize
             string[,] aPais = new string[350, 2];
 
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobbPunt.OpenFile(ref sCaminoDB, ref sDirectorio);
+            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
             conjobb.Filter("");
             conjobb.MoveFirst();
             conjobb.Sort("pais");
@@ -322,23 +316,22 @@ namespace Autorize
             string location = "";
             while (!conjobb.Eof)
             {
-                if (Strings.InStr(location, Strings.Trim(conjobbPunt.get_Fields("codigo pais iso2")) + ".") > 0) { }
+                if (Strings.InStr(location, Strings.Trim(conjobb.get_Fields("codigo pais iso2")) + ".") > 0) { }
                 else
                 {
                     itoPais1++;
-                    aPais[itoPais1, 0] = Strings.Trim(conjobbPunt.get_Fields("codigo pais iso2"));
-                    aPais[itoPais1, 1] = Strings.Trim(conjobbPunt.get_Fields("pais"));
+                    aPais[itoPais1, 0] = Strings.Trim(conjobb.get_Fields("codigo pais iso2"));
+                    aPais[itoPais1, 1] = Strings.Trim(conjobb.get_Fields("pais"));
                     location = location + Strings.Trim(aPais[itoPais1, 0]) + ".";
                 }
                 conjobb.MoveNext();
             }
             NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
-            NSGUTIL.Util conjobbPunt3 = conjobb3;
             
             string location2;
             string ctResul = "";
             System.Array matriz = aPais;
-            location2 = conjobbPunt3.WindowsMatrix(ref matriz, ref ctResul);
+            location2 = conjobb3.WindowsMatrix(ref matriz, ref ctResul);
             if (location2.Length > 0)
             {
                 clCodPai.Text = location2;
@@ -346,7 +339,7 @@ namespace Autorize
             conjobb.Filter("codigo pais iso2 = '" + location2 + "'");
             if (conjobb.RecordCount > 0)
             {
-                clPais.Text = Strings.Trim(conjobbPunt.get_Fields("pais"));
+                clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
             }
             conjobb.CloseDB();
 
@@ -359,13 +352,12 @@ namespace Autorize
             string[,] aProvincia = new string[100, 2];
 
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobbPunt.OpenFile(ref sCaminoDB, ref sDirectorio);
+            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
             conjobb.Filter("codigo pais iso2 = 'ES'");
             conjobb.MoveFirst();
             conjobb.Sort("provincia");
@@ -373,32 +365,31 @@ namespace Autorize
             string location = "";
             while (!conjobb.Eof)
             {
-                if (Strings.InStr(location, Strings.Trim(conjobbPunt.get_Fields("codigo provincia")) + ".") > 0) { }
+                if (Strings.InStr(location, Strings.Trim(conjobb.get_Fields("codigo provincia")) + ".") > 0) { }
                 else
                 {
                     itoProvincia1++;
-                    aProvincia[itoProvincia1, 0] = Strings.Trim(conjobbPunt.get_Fields("codigo provincia"));
-                    aProvincia[itoProvincia1, 1] = Strings.Trim(conjobbPunt.get_Fields("provincia"));
+                    aProvincia[itoProvincia1, 0] = Strings.Trim(conjobb.get_Fields("codigo provincia"));
+                    aProvincia[itoProvincia1, 1] = Strings.Trim(conjobb.get_Fields("provincia"));
                     location = location + Strings.Trim(aProvincia[itoProvincia1, 0]) + ".";
                 }
                 conjobb.MoveNext();
             }
             NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
-            NSGUTIL.Util conjobbPunt3 = conjobb3;
 
             string location2;
             string ctResul = "";
             System.Array matriz = aProvincia;
-            location2 = conjobbPunt3.WindowsMatrix(ref matriz, ref ctResul);
+            location2 = conjobb3.WindowsMatrix(ref matriz, ref ctResul);
             if (location2.Length > 0)
             {
                 conjobb.Filter("codigo provincia = " + location2);
                 if (conjobb.RecordCount > 0)
                 {
-                    clCodPai.Text = Strings.Trim(conjobbPunt.get_Fields("codigo pais iso2"));
-                    clCodPro.Text = Strings.Trim(conjobbPunt.get_Fields("codigo provincia"));
-                    clProvincia.Text = Strings.Trim(conjobbPunt.get_Fields("provincia"));
-                    clPais.Text = Strings.Trim(conjobbPunt.get_Fields("pais"));
+                    clCodPai.Text = Strings.Trim(conjobb.get_Fields("codigo pais iso2"));
+                    clCodPro.Text = Strings.Trim(conjobb.get_Fields("codigo provincia"));
+                    clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
+                    clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
                 }
             }
             conjobb.CloseDB();
@@ -411,13 +402,12 @@ namespace Autorize
             int itoPoblacion1 = 0;
 
             WelraNex.NSFile conjobb = new WelraNex.NSFile();
-            WelraNex.NSFile conjobbPunt = conjobb;
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobbPunt.OpenFile(ref sCaminoDB, ref sDirectorio);
+            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
             if (clCodPro.Text.Trim().Length > 0)
             {
                 conjobb.Filter("codigo pais iso2 = 'ES' and codigo provincia = " + clCodPro.Text);
@@ -437,17 +427,16 @@ namespace Autorize
             while (!conjobb.Eof)
             {
                 itoPoblacion1++;
-                aPoblacion[itoPoblacion1, 0] = Strings.Trim(conjobbPunt.get_Fields("codigo provincia")) + "." + Strings.Trim(conjobbPunt.get_Fields("codigo municipio"));
-                aPoblacion[itoPoblacion1, 1] = Strings.Trim(conjobbPunt.get_Fields("provincia"));
-                aPoblacion[itoPoblacion1, 2] = Strings.Trim(conjobbPunt.get_Fields("municipio"));
+                aPoblacion[itoPoblacion1, 0] = Strings.Trim(conjobb.get_Fields("codigo provincia")) + "." + Strings.Trim(conjobb.get_Fields("codigo municipio"));
+                aPoblacion[itoPoblacion1, 1] = Strings.Trim(conjobb.get_Fields("provincia"));
+                aPoblacion[itoPoblacion1, 2] = Strings.Trim(conjobb.get_Fields("municipio"));
                 conjobb.MoveNext();
             }
             NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
-            NSGUTIL.Util conjobbPunt3 = conjobb3;
 
             string location2;
             System.Array matriz = aPoblacion;
-            location2 = conjobbPunt3.WindowsMatrix(ref matriz, ref location);
+            location2 = conjobb3.WindowsMatrix(ref matriz, ref location);
             if (location2.Length > 0)
             {
                 string[] row = location2.Split(new Char[] { '.' });
@@ -457,9 +446,9 @@ namespace Autorize
                 conjobb.Filter("codigo pais iso2='ES' and codigo provincia = "+row[0]+" and codigo municipio = "+row[1]);
                 if (conjobb.RecordCount >0)
                 {
-                    clPais.Text = Strings.Trim(conjobbPunt.get_Fields("pais"));
-                    clPoblacion.Text = Strings.Trim(conjobbPunt.get_Fields("municipio"));
-                    clProvincia.Text = Strings.Trim(conjobbPunt.get_Fields("provincia"));
+                    clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
+                    clPoblacion.Text = Strings.Trim(conjobb.get_Fields("municipio"));
+                    clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
                 }
             }
             conjobb.CloseDB();

@@ -21,9 +21,7 @@ namespace Autorize.Windows
             // selected) hands the caller an empty code.
             JalviRen.GBPR.ResultVisualiza = "";
             Clgrid.ItemsSource = null;
-            DataGrid tmpgrid = new DataGrid();
             System.Data.DataTable mtable = new System.Data.DataTable();
-            tmpgrid = Clgrid;
 
             // SeleccionaAutorizado reads the "codigo" column by name, so these names must stay in
             // step with it.
@@ -33,10 +31,9 @@ namespace Autorize.Windows
             mtable.Columns.Add("telefonos");
             mtable.Columns.Add("observaciones");
             NSFile minstapi = new NSFile();
-            NSFile mapi = minstapi;
             string mfichero = JalviRen.GB.Direc + "\\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             string mdirectorio = JalviRen.GB.Direc;
-            mapi.OpenFile(ref mfichero, ref mdirectorio);
+            minstapi.OpenFile(ref mfichero, ref mdirectorio);
 
             // Only the authorised people of the current customer are listed.
             minstapi.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente);
@@ -55,7 +52,7 @@ namespace Autorize.Windows
 
             // The rows are already copied into mtable, so the file can be closed before binding.
             minstapi.CloseDB();
-            tmpgrid.ItemsSource = mtable.AsDataView();
+            Clgrid.ItemsSource = mtable.AsDataView();
         }
 
         private void SeleccionaAutorizado()
