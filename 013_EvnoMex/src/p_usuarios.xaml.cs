@@ -471,62 +471,62 @@ namespace EvnoMex
             //Lo usan varios métodos para ello 
             //Son suficiente con el nombre del texbox
             TextBox cl1 = sender as TextBox;
-            int x1 = 0;
+            int tipo = 0;
             int MaxCar = 0;
 
             switch (cl1.Name.ToLower())
             {
 
                 case "clusuario":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 50;
                     break;
                 case "clnombre":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 50;
                     break;
                 case "clpedidosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clrepartosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clcobrosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clvisitasagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clinventariosalmacen":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clpedidosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clrepartosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clcobrosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clvisitasadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clinventariosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clalmacenpedido":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
             }
@@ -570,7 +570,7 @@ namespace EvnoMex
                 //Clase Util
                 Lkutil util = new Lkutil();
 
-                bool resultado = util.PantX(cl1, x1, MaxCar, pKey);
+                bool resultado = util.PantX(cl1, tipo, MaxCar, pKey);
 
                 //Verifica si el PantX es false y Handled el código fuente
                 if (resultado == true)
