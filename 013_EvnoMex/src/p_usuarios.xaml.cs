@@ -90,17 +90,15 @@ namespace EvnoMex
         void Cambiar_Boton(Button boton,bool estadoactivo)
         {
             //Para activar o desactivar el botón => modo visual
-            Button pboton = boton as Button;
-
             if (estadoactivo == true)
             {
-                pboton.Opacity = 1;
-                pboton.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
-                pboton.Opacity = 0.5;
-                pboton.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }//endof 
 

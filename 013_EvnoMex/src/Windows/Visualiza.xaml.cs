@@ -23,9 +23,7 @@ namespace EvnoMex.Windows
             // empty result, meaning no user was chosen.
             JalviRen.GBPR.ResultVisualiza = "";
             Clgrid.ItemsSource = null;
-            DataGrid lgrid = new DataGrid();
             System.Data.DataTable Datos = new System.Data.DataTable();
-            lgrid = Clgrid;
             Datos.Columns.Add("usuario");
             Datos.Columns.Add("nombre");
             WelraNex.NSFile lfile = new WelraNex.NSFile();
@@ -40,7 +38,7 @@ namespace EvnoMex.Windows
                 lfile.MoveNext();
             }
             lfile.CloseDB();
-            lgrid.ItemsSource = Datos.AsDataView();
+            Clgrid.ItemsSource = Datos.AsDataView();
         }
 
         private void SeleccionaAutorizado()
