@@ -181,7 +181,7 @@ namespace EvnoMex
             if (reg > 0)
             {
                 NSFile fichero = new NSFile();
-                string ruta = GB.Direc + "\\almac" + GB.Comun + ".nsd";
+                string ruta = GB.Direc + "\\almac" + GB.Comun + GB.DBformat;
                 string direc = GB.Direc;
                 fichero.OpenFile(ruta, direc);
                 fichero.Filter("");
