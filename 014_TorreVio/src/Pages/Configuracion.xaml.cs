@@ -327,7 +327,7 @@ namespace TorreVio.Pages
 
 
             TextBox tb = (TextBox)(e.OriginalSource);
-            bool rigth = false;
+            bool right = false;
             bool left = false;
             switch (e.Key)
             {
@@ -335,7 +335,7 @@ namespace TorreVio.Pages
                 case System.Windows.Input.Key.Tab:
                 case System.Windows.Input.Key.Enter:
                 case System.Windows.Input.Key.Down:
-                    rigth = true;
+                    right = true;
                     break;
 
                 case System.Windows.Input.Key.Up: left = true; break;
@@ -344,7 +344,7 @@ namespace TorreVio.Pages
             }
 
 
-            // The Tab case above has already set rigth, so Shift+Tab ends up with both flags set.
+            // The Tab case above has already set right, so Shift+Tab ends up with both flags set.
             // That means focus first moves forward and then the left block moves it back from the
             // original box.
             if (Keyboard.IsKeyDown(Key.LeftShift) && Keyboard.IsKeyDown(Key.Tab))
@@ -354,7 +354,7 @@ namespace TorreVio.Pages
             }
 
 
-            if (rigth)
+            if (right)
             {
                 e.Handled = true;
                 // The focus order is the order in which the TextBoxes raised Loaded, across all

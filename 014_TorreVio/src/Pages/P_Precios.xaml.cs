@@ -459,14 +459,14 @@ namespace TorreVio.Pages
         private void Cl_KeyDown(object sender, System.Windows.Input.KeyEventArgs e)
         {
             var mitxt = sender as TextBox;
-            int modoint = 0;
-            int modoint2 = 0;
+            int tipo = 0;
+            int longitud = 0;
             var txt = mitxt.Name.ToLower();
             switch (txt)
             {
                 case "clsemana":
-                    modoint = 0;
-                    modoint2 = 2;
+                    tipo = 0;
+                    longitud = 2;
                     break;
             }
             // The same name is passed as first and last control, so Up and Down do nothing and
@@ -498,7 +498,7 @@ namespace TorreVio.Pages
                 var KeyString = new System.Windows.Input.KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
                 var lkutil = new JalviRen.Lkutil();
                 // A true result means PantX rejects the key for this control, so it is swallowed.
-                var retorno2 = lkutil.PantX(mitxt, modoint, modoint2, KeyString);
+                var retorno2 = lkutil.PantX(mitxt, tipo, longitud, KeyString);
                 //sí retorno true se limita x control
                 if (retorno2 == true)
                 {
@@ -534,10 +534,10 @@ namespace TorreVio.Pages
 
         private void Bot_Click(object sender, RoutedEventArgs e)
         {
-            var txt = (Button)sender;
-            var b = txt.Name.ToLower();
+            var boton = (Button)sender;
+            var nombre = boton.Name.ToLower();
             // Names are compared in lower case, so "Botborrar" and "Botcancelar" match.
-            switch (b)
+            switch (nombre)
             {
                 case "botborrar":
                     Borrar();
@@ -558,9 +558,9 @@ namespace TorreVio.Pages
 
         private void botEditarCorte_Click(object sender, System.Windows.RoutedEventArgs e)
         {
-            var txt = (System.Windows.Controls.Button)sender;
-            var b = txt.Name.ToLower();
-            switch (b)
+            var boton = (System.Windows.Controls.Button)sender;
+            var nombre = boton.Name.ToLower();
+            switch (nombre)
             {
                 case "botbuscarcodigo":
                     TorreVio.Windows.Visualiza consulta = new TorreVio.Windows.Visualiza();
@@ -612,25 +612,25 @@ namespace TorreVio.Pages
         private void mgrid_PreviewKeyDown(object sender, KeyEventArgs e)
         {
             var tb = (TextBox)e.OriginalSource;
-            var tabfoward1 = false;
-            var tabfoward2 = false;
+            var mvnext = false;
+            var mvprev = false;
             switch (e.Key)
             {
                 case Key.Tab:
                 case Key.Return:
                 case Key.Down:
-                    tabfoward1 = true;
+                    mvnext = true;
                     break;
                 case Key.Up:
-                    tabfoward2 = true;
+                    mvprev = true;
                     break;
             }
             //shift + tab
             if ((Keyboard.IsKeyDown(Key.LeftShift) && Keyboard.IsKeyDown(Key.Tab)))
             {
-                tabfoward2 = true;
+                mvprev = true;
             }
-            if (tabfoward1)
+            if (mvnext)
             {
                 e.Handled = true;
                 // The box's position in m_listTextBox is taken as its row order.
@@ -647,7 +647,7 @@ namespace TorreVio.Pages
                     tb.MoveFocus(new TraversalRequest(FocusNavigationDirection.Down));
                 }
             }
-            if (tabfoward2)
+            if (mvprev)
             {
                 e.Handled = true;
                 var num = this.m_listTextBox.IndexOf(tb) - 1;

@@ -37,7 +37,7 @@ namespace TorreVio.Pages
             var rutCortesGenerales = new WelraNex.NSFile();
             var rutCorte = new WelraNex.NSFile();
             var rutCosecheros = new WelraNex.NSFile();
-            string dataPath;
+            string orden;
             rutCortesGenerales.OpenFile(JalviRen.GB.Direc + "\\" + "cortg" + JalviRen.GB.Comun + JalviRen.GB.DBformat, JalviRen.GB.Direc);
             rutCorte.OpenFile(JalviRen.GB.Direc + "\\" + "corag" + JalviRen.GB.Comun + JalviRen.GB.DBformat, JalviRen.GB.Direc);
             rutCosecheros.OpenFile(JalviRen.GB.Direc + "\\" + "ges10" + JalviRen.GB.Comun + JalviRen.GB.DBformat, JalviRen.GB.Direc);
@@ -56,8 +56,8 @@ namespace TorreVio.Pages
             listado.Columns.Add("totales");
 
             rutCortesGenerales.Filter(""); // filtramos la consulta
-            dataPath = "fecha+semana";
-            rutCortesGenerales.Sort(ref dataPath);
+            orden = "fecha+semana";
+            rutCortesGenerales.Sort(ref orden);
             // Starting at the last record of the fecha+semana sort and stepping back with
             // MovePrevious lists the latest vouchers first.
             rutCortesGenerales.MoveLast();
@@ -149,7 +149,7 @@ namespace TorreVio.Pages
             var rutCortesGenerales = new WelraNex.NSFile();
             var rutCorte = new WelraNex.NSFile();
             var rutCosecheros = new WelraNex.NSFile();
-            string dataPath2;
+            string orden;
 
             rutCortesGenerales.OpenFile(JalviRen.GB.Direc + "\\" + "cortg" + JalviRen.GB.Comun + JalviRen.GB.DBformat, JalviRen.GB.Direc);
             rutCorte.OpenFile(JalviRen.GB.Direc + "\\" + "corag" + JalviRen.GB.Comun + JalviRen.GB.DBformat, JalviRen.GB.Direc);
@@ -171,8 +171,8 @@ namespace TorreVio.Pages
             // The filter uses the box text exactly as it stands. After Cl_LostFocus, that is the
             // code as completed by SetCompletaCodigo.
             rutCortesGenerales.Filter("cuenta = " + clCosechero.Text); // filtramos la consulta
-            dataPath2 = "fecha+semana";
-            rutCortesGenerales.Sort(ref dataPath2);
+            orden = "fecha+semana";
+            rutCortesGenerales.Sort(ref orden);
             rutCortesGenerales.MoveLast();
 
             var i = 0;
@@ -426,14 +426,14 @@ namespace TorreVio.Pages
         private void Cl_KeyDown(object sender, KeyEventArgs e)
         {
             TextBox text = sender as TextBox;
-            int dataini = 0, datafin = 0; // datos extraídos de la tabla
+            int tipo = 0, longitud = 0;
             switch (text.Name.ToLower())
             {
                 case "clcosechero":
                     {
-                        // Only clCosechero gets a range. Any other box passes 0 and 0.
-                        dataini = 0;
-                        datafin = 10;
+                        // Only clCosechero gets a length. Any other box passes 0 and 0.
+                        tipo = 0;
+                        longitud = 10;
                         break;
                     }
             }
@@ -476,9 +476,9 @@ namespace TorreVio.Pages
                 tecla = new System.Windows.Input.KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
                 Lkutil clutil = new Lkutil();
                 bool result;
-                // PantX gets the key together with the 0–10 range set above. When it returns true,
+                // PantX gets the key together with the type and length set above. When it returns true,
                 // the key is swallowed so it never reaches the box.
-                result = clutil.PantX(text, dataini, datafin, tecla);
+                result = clutil.PantX(text, tipo, longitud, tecla);
                 if (result == true)
                 {
                     e.Handled = true;
@@ -515,9 +515,9 @@ namespace TorreVio.Pages
 
         private void Bot_Click(object sender, RoutedEventArgs e)
         {
-            var botton = (Button)sender;
+            var boton = (Button)sender;
 
-            switch (botton.Name.ToLower())
+            switch (boton.Name.ToLower())
             {
                 case "botactualizar":
                     {
@@ -564,9 +564,9 @@ namespace TorreVio.Pages
 
         private void botEditarCorte_Click(object sender, RoutedEventArgs e)
         {
-            var botton = (Button)sender;
+            var boton = (Button)sender;
 
-            switch (botton.Name.ToLower())
+            switch (boton.Name.ToLower())
             {
 
                 case "botbuscarcodigo":
@@ -632,14 +632,14 @@ namespace TorreVio.Pages
         private void Cl_TextChanged(object sender, TextChangedEventArgs e)
         {
             // controlar los campos de codigo para activar botones 
-            TextBox textXX = (TextBox)sender;
-            string tag = textXX.Name.Trim().ToLower();
+            TextBox texto = (TextBox)sender;
+            string tag = texto.Name.Trim().ToLower();
 
             // Only a box named clUsuario changes button state. For clCosechero, the only box wired
             // here, this handler changes nothing.
             if (tag == "clusuario")
             {
-                var usuarioText = textXX.Text.Trim();
+                var usuarioText = texto.Text.Trim();
                 if (!string.IsNullOrEmpty(usuarioText))
                 {
                     Cambiar_Boton(BotVer, true);

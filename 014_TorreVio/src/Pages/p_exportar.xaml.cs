@@ -173,7 +173,7 @@ namespace TorreVio.Pages
                 while (!db2.Eof)
                 {
                     cuenta = Microsoft.VisualBasic.Strings.Trim(db2.Fields["cuenta"]);
-                    string ccuenta = Microsoft.VisualBasic.Strings.Trim(db2.Fields["codigo producto"]);
+                    string producto = Microsoft.VisualBasic.Strings.Trim(db2.Fields["codigo producto"]);
                     // semana and anyo come from the last record read for this member. A line is
                     // only written after at least one mapped record, so they never come from
                     // another member. Week "7" becomes "07" and year "24" becomes "2024".
@@ -187,7 +187,7 @@ namespace TorreVio.Pages
                     // mapping are left out of the totals.
                     for (int i = 0; i < codzalterio.Count; i++)
                     {
-                        if (codzalterio[i].Equals(ccuenta))
+                        if (codzalterio[i].Equals(producto))
                         {
                             fpos = true;
                             cpos = i;

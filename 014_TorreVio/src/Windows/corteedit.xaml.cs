@@ -55,11 +55,11 @@ namespace TorreVio.Windows
 			{
 				string cod = cf.get_Fields("codigo producto");
 				cp.Filter("codigo del articulo = " + cod);
-				var db2 = "";
+				var descripcion = "";
 				if (cp.RecordCount > 0)
 				{
-					db2 = cp.get_Fields("descripcion");
-					db2 = db2.Trim();
+					descripcion = cp.get_Fields("descripcion");
+					descripcion = descripcion.Trim();
 				}
 				double colka = cf.get_Fields("kilos");
 
@@ -68,13 +68,13 @@ namespace TorreVio.Windows
 				pinnas = pinnas + cf.get_Fields("piñas");
 				// Units are left blank. The description stays empty when no article matches the
 				// code.
-				dt.Rows.Add(cod, db2, "", colka);
+				dt.Rows.Add(cod, descripcion, "", colka);
 				cf.MoveNext();
 			}
 
 			grRecogidas.ItemsSource = dt.AsDataView();
 
-			string cogido = "";
+			string cuenta = "";
 			cr.Filter("numero vale = " + GBpr.NumerodeVale);
 			if (cr.RecordCount > 0)
 			{
@@ -85,7 +85,7 @@ namespace TorreVio.Windows
 				clLote.Text = cr.get_Fields("numero lote");
 				clEmbolsadas.Text = cr.get_Fields("p.embolsadas");
 				// The grower code comes from the header and drives the name lookup below.
-				cogido = cr.get_Fields("cuenta");
+				cuenta = cr.get_Fields("cuenta");
 
 				// This is set only when a header record exists, so a voucher with lines but no
 				// header shows the grid without a bunch count.
@@ -93,7 +93,7 @@ namespace TorreVio.Windows
 			}
 
 			string nom = "";
-			cs.Filter("codigo = " + cogido);
+			cs.Filter("codigo = " + cuenta);
 			cs.MoveFirst();
 			if (cs.RecordCount > 0)
 			{
@@ -101,7 +101,7 @@ namespace TorreVio.Windows
 				nom = nom.Trim();
 			}
 			lblNombre.Content = nom;
-			clCosechero.Text = cogido;
+			clCosechero.Text = cuenta;
 
 			cs.CloseDB();
 			cf.CloseDB();

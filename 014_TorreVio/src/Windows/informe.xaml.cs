@@ -116,13 +116,13 @@ namespace TorreVio.Windows
 		private void Cl_KeyDown(object sender, KeyEventArgs e)
 		{
 			TextBox CTextbox = sender as TextBox;
-			int Longitud = 0, longitudAdd = 0;
+			int tipo = 0, longitud = 0;
 			switch (CTextbox.Name.ToLower() ?? "")
 			{
 				case "clsemana":
 					{
-						Longitud = 0;
-						longitudAdd = 2;
+						tipo = 0;
+						longitud = 2;
 						break;
 					}
 			}
@@ -148,13 +148,13 @@ namespace TorreVio.Windows
 			{
 				return;
 			}
-			// Only non-navigation keys reach PantX. clSemana passes Longitud 0 and longitudAdd 2;
+			// Only non-navigation keys reach PantX. clSemana passes tipo 0 and longitud 2;
 			// any other name passes 0 and 0.
 			if (nret == 0)
 			{
 				string Caracter = new KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
 				Lkutil BpLk = new JalviRen.Lkutil();
-				bool aceptado = BpLk.PantX(CTextbox, Longitud, longitudAdd, Caracter);
+				bool aceptado = BpLk.PantX(CTextbox, tipo, longitud, Caracter);
 				if (aceptado)
 					e.Handled = true; // SOBREESCRIBO EL ACTUAL CARÁCTER
 			}
