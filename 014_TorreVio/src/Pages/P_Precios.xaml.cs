@@ -97,13 +97,11 @@ namespace TorreVio.Pages
             // gives semana "07".
             var ano = calendarPVP.SelectedDate.Value.ToString("yy");
             var semanastr = semana.ToString("D2");
-            var semanastr2 = semanastr;
 
             NSFile fent = new NSFile();
-            NSFile fent2 = fent;
             var file = GB.Direc + @"\arpvs" + GB.Comun + GB.DBformat;
             var dir2 = GB.Direc;
-            fent2.OpenFile(ref file, ref dir2);
+            fent.OpenFile(ref file, ref dir2);
 
             foreach (DataRowView DataRowView in grPrecios.ItemsSource)
             {
@@ -128,20 +126,16 @@ namespace TorreVio.Pages
                     object value;
                     obj = "codigo";
                     value = codigo;
-                    NSFile nSFile = fent;
-                    nSFile.set_Fields(obj, value);
+                    fent.set_Fields(obj, value);
                     value = "precio";
                     obj = precio;
-                    NSFile nSFile2 = fent;
-                    nSFile2.set_Fields(value, obj);
+                    fent.set_Fields(value, obj);
                     obj = "año";
                     value = ano;
-                    NSFile nSFile3 = fent;
-                    nSFile3.set_Fields(obj, value);
+                    fent.set_Fields(obj, value);
                     value = "semana";
                     obj = semanastr;
-                    NSFile nSFile4 = fent;
-                    nSFile4.set_Fields(value, obj);
+                    fent.set_Fields(value, obj);
                     fent.Update();
                 }
             }
@@ -157,10 +151,9 @@ namespace TorreVio.Pages
                 var value = calendar.SelectedDate.Value.ToString("yy");
                 var semana = Strings.Trim(this.clSemana.Text);
                 NSFile fent = new NSFile();
-                NSFile fent2 = fent;
                 var file = GB.Direc + @"\arpvs" + GB.Comun + GB.DBformat;
                 var dir2 = GB.Direc;
-                fent2.OpenFile(ref file, ref dir2);
+                fent.OpenFile(ref file, ref dir2);
                 foreach (DataRowView DataRowView in grPrecios.ItemsSource)
                 {
                     var codigo = DataRowView.Row["codzalterio"].ToString();
@@ -169,7 +162,6 @@ namespace TorreVio.Pages
                     fent.Filter("codigo = " + codigo + " and año = " + value + " and semana = " + Convert.ToString(semana));
                     if (fent.RecordCount > 0)
                     {
-                        var obj2 = fent;
                         object value2 = "precio";
                         // The stored value goes through double and back to text with the current
                         // culture, so the decimal separator follows the machine's settings.
@@ -201,17 +193,15 @@ namespace TorreVio.Pages
 
             //open files
             //Objects Lk:
-            NSFile nSFile = fentLk;
             var file = JalviRen.GB.Direc + @"\arpvs" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             var dir = JalviRen.GB.Direc;
-            nSFile.OpenFile(ref file, ref dir);
+            fentLk.OpenFile(ref file, ref dir);
             //Objects Copla:
-            NSFile nSFile2 = fentCopla;
             // The variable names are swapped here, but the argument order matches the other calls:
             // file path first, folder second.
             dir = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             file = JalviRen.GB.Direc;
-            nSFile2.OpenFile(ref dir, ref file);
+            fentCopla.OpenFile(ref dir, ref file);
             fentCopla.Filter("");
             fentLk.Filter("");
 
@@ -238,7 +228,6 @@ namespace TorreVio.Pages
                     fentLk.Filter("codigo=" + codigo);
                     if (fentLk.RecordCount > 0)
                     {
-                        var obj3 = fentLk;
                         object value = "precio";
                         row1.Row["precio"] = Convert.ToString(Convert.ToDouble(fentLk.get_Fields(value)));
                     }
@@ -294,17 +283,16 @@ namespace TorreVio.Pages
 
         private void Cambiar_Boton(Button boton, bool estadoactivo)
         {
-            var b = boton;
             if (estadoactivo)
             {
-                b.Opacity = 1;
-                b.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
                 // A disabled button is also shown at half opacity.
-                b.Opacity = 0.5;
-                b.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }
         /// <summary>
@@ -384,15 +372,13 @@ namespace TorreVio.Pages
         {
             var descripcion = "";
             NSFile fent = new NSFile();
-            NSFile fent2 = fent;
             var file = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             var dir2 = JalviRen.GB.Direc;
-            fent2.OpenFile(ref file, ref dir2);
+            fent.OpenFile(ref file, ref dir2);
             fent.Filter("codigo del articulo = " + codigoarticulo);
 
             if (fent.RecordCount > 0)
             {
-                var obj4 = fent;
                 object value4 = "descripcion";
                 descripcion = Convert.ToString(fent.get_Fields(value4));
                 descripcion = descripcion.Trim();

@@ -322,18 +322,17 @@ namespace TorreVio.Pages
 
         private void Cambiar_Boton(System.Windows.Controls.Button boton, bool estadoactivo)
         {
-            System.Windows.Controls.Button botoncito = boton;
             if (estadoactivo)
             {
-                botoncito.Opacity = 1;
-                botoncito.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
                 // Half opacity is the visual cue for a disabled button, and full opacity restores
                 // it.
-                botoncito.Opacity = (double)0.5;
-                botoncito.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
 
         }

@@ -33,8 +33,7 @@ namespace TorreVio.Pages
 
         private void SetPrepararFicheros()
         {
-            System.Collections.Generic.List<System.DateTime> datos = new System.Collections.Generic.List<System.DateTime>();
-            datos = calendar.SelectedDates.ToList();
+            System.Collections.Generic.List<System.DateTime> datos = calendar.SelectedDates.ToList();
             if (datos.Count < 1)
             {
                 return;
@@ -304,17 +303,16 @@ namespace TorreVio.Pages
 
         private void Cambiar_Boton(System.Windows.Controls.Button boton, bool estadoactivo)
         {
-            var c = boton;
             if (estadoactivo)
             {
-                c.Opacity = 1;
-                c.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
                 // Disabled buttons are also dimmed to half opacity.
-                c.Opacity = 0.5;
-                c.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }
 

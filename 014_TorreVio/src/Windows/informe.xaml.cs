@@ -45,16 +45,15 @@ namespace TorreVio.Windows
 		/// </summary>
 		private void Cambiar_Boton(Button boton, bool estadoactivo)
 		{
-			Button CBoton = boton;
 			if (estadoactivo)
 			{
-				CBoton.Opacity = 1.0;
-				CBoton.IsEnabled = true;
+				boton.Opacity = 1.0;
+				boton.IsEnabled = true;
 			}
 			else
 			{
-				CBoton.Opacity = 0.5;
-				CBoton.IsEnabled = false;
+				boton.Opacity = 0.5;
+				boton.IsEnabled = false;
 			}
 		}
 

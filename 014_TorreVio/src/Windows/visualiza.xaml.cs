@@ -28,9 +28,7 @@ namespace TorreVio.Windows
 		{
 			GBPR.ResultVisualiza = "";
 			Clgrid.ItemsSource = null;
-			var CGrid = new DataGrid();
 			var Datos = new DataTable();
-			CGrid = this.Clgrid;
 			Datos.Columns.Add("usuario");
 			Datos.Columns.Add("nombre");
 			string DataFile = "\\ges10" + GB.Comun + GB.DBformat;
@@ -47,7 +45,7 @@ namespace TorreVio.Windows
 				dbase.MoveNext();
 			}
 			dbase.CloseDB();
-			CGrid.ItemsSource = Datos.AsDataView();
+			Clgrid.ItemsSource = Datos.AsDataView();
 		}
 
 		/// <summary>
