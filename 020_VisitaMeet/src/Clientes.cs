@@ -465,83 +465,83 @@ namespace VisitaMeet
             CurrentControl = sender as TextBox;
 
 
-            // A and B are passed to PantX for each field. Fields not listed, such as clAgente and
-            // clZona, keep 0 and 0.
-            double A = 0;
-            double B = 0;
+            // tipo and longitud are passed to PantX for each field. Fields not listed, such as
+            // clAgente and clZona, keep 0 and 0.
+            double tipo = 0;
+            double longitud = 0;
             switch (CurrentControl.Name)
             {
                 case "clCodigo":
-                    A = 0;
-                    B = 10;
+                    tipo = 0;
+                    longitud = 10;
                     break;
                 case "clNombre":
-                    A = 0;
-                    B = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 case "clNif":
-                    A = 0;
-                    B = 25;
+                    tipo = 0;
+                    longitud = 25;
                     break;
                 case "clROPO":
-                    A = 0;
-                    B = 25;
+                    tipo = 0;
+                    longitud = 25;
                     break;
                 case "clROPOvto":
-                    A = 5;
-                    B = 8;
+                    tipo = 5;
+                    longitud = 8;
                     break;
                 case "clDireccion":
-                    A = 0;
-                    B = 80;
+                    tipo = 0;
+                    longitud = 80;
                     break;
                 case "clPoblacion":
-                    A = 0;
-                    B = 80;
+                    tipo = 0;
+                    longitud = 80;
                     break;
                 case "clProvincia":
-                    A = 0;
-                    B = 80;
+                    tipo = 0;
+                    longitud = 80;
                     break;
                 case "clPais":
-                    A = 0;
-                    B = 80;
+                    tipo = 0;
+                    longitud = 80;
                     break;
                 case "clCPostal":
-                    A = 0;
-                    B = 20;
+                    tipo = 0;
+                    longitud = 20;
                     break;
                 case "clTelefonos":
-                    A = 0;
-                    B = 80;
+                    tipo = 0;
+                    longitud = 80;
                     break;
                 case "clEmail":
-                    A = 0;
-                    B = 90;
+                    tipo = 0;
+                    longitud = 90;
                     break;
                 case "clObs":
-                    A = 0;
-                    B = 90;
+                    tipo = 0;
+                    longitud = 90;
                     break;
                 case "clCodPob":
-                    A = 0;
-                    B = 5;
+                    tipo = 0;
+                    longitud = 5;
                     break;
                 case "clCodPro":
-                    A = 0;
-                    B = 5;
+                    tipo = 0;
+                    longitud = 5;
                     break;
                 case "clCodPai":
-                    A = 0;
-                    B = 5;
+                    tipo = 0;
+                    longitud = 5;
                     break;
             }
 
             KeyEventArgs args = e;
-            int El;
-            El = Mueve_Cursor(sender, args, "clCodigo", "clObs");
+            int resultado;
+            resultado = Mueve_Cursor(sender, args, "clCodigo", "clObs");
 
-            switch (El)
+            switch (resultado)
             {
                 case -1:
                     {
@@ -567,7 +567,7 @@ namespace VisitaMeet
             // Runs only for keys that Mueve_Cursor did not consume. This handler is wired to
             // PreviewKeyDown, so marking the key handled stops it before it reaches the TextBox
             // text.
-            if (El == 0)
+            if (resultado == 0)
             {
                 string ModificKey;
                 KeyConverter k = new KeyConverter();
@@ -577,7 +577,7 @@ namespace VisitaMeet
                 Lkutil utili = new Lkutil();
                 bool EsValido;
 
-                EsValido = utili.PantX(CurrentControl, (int)A, (int)B, (string)ModificKey);
+                EsValido = utili.PantX(CurrentControl, (int)tipo, (int)longitud, (string)ModificKey);
                 if (EsValido == true)
                     e.Handled = true;
 
