@@ -467,8 +467,8 @@ namespace VisitaMeet
 
             // tipo and longitud are passed to PantX for each field. Fields not listed, such as
             // clAgente and clZona, keep 0 and 0.
-            double tipo = 0;
-            double longitud = 0;
+            int tipo = 0;
+            int longitud = 0;
             switch (CurrentControl.Name)
             {
                 case "clCodigo":
@@ -537,9 +537,8 @@ namespace VisitaMeet
                     break;
             }
 
-            KeyEventArgs args = e;
             int resultado;
-            resultado = Mueve_Cursor(sender, args, "clCodigo", "clObs");
+            resultado = Mueve_Cursor(sender, e, "clCodigo", "clObs");
 
             switch (resultado)
             {
@@ -577,7 +576,7 @@ namespace VisitaMeet
                 Lkutil utili = new Lkutil();
                 bool EsValido;
 
-                EsValido = utili.PantX(CurrentControl, (int)tipo, (int)longitud, (string)ModificKey);
+                EsValido = utili.PantX(CurrentControl, tipo, longitud, ModificKey);
                 if (EsValido == true)
                     e.Handled = true;
 
