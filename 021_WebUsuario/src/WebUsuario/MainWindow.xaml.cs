@@ -292,9 +292,9 @@ namespace WebUsuario
         private void Cl_LostFocus(object sender, RoutedEventArgs e)
         {
             var simple = sender as TextBox;
-            string Expr_7 = simple.Name.ToLower();
+            string nombre = simple.Name.ToLower();
             {
-                if ( Expr_7 != "clusuario" )
+                if ( nombre != "clusuario" )
                 {
                     return;
                 }
@@ -308,40 +308,40 @@ namespace WebUsuario
         {
             // DOco Para controlar la teclas en el panel
             var simple = sender as TextBox;
-            int iniciox = 0;
-            int fin = 0;
+            int tipo = 0;
+            int longitud = 0;
 
             switch ( simple.Name.ToString().ToLower() )
             {
                 case "clusuario":
                 {
-                    iniciox = 0;
-                    fin = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 }
                 case "clpass":
                 {
-                    iniciox = 0;
-                    fin = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 }
                 case "clnombre":
                 {
-                    iniciox = 0;
-                    fin = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 }
 
                 case "clusuarioasistencia":
                 {
-                    iniciox = 0;
-                    fin = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 }
                 case "clusuarioerp":
                 {
-                    iniciox = 0;
-                    fin = 50;
+                    tipo = 0;
+                    longitud = 50;
                     break;
                 }
 
@@ -389,7 +389,7 @@ namespace WebUsuario
             {
                 var key = new KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
                 var objutil = new JalviRen.Lkutil();
-                var res = objutil.PantX(simple, iniciox, fin, key);
+                var res = objutil.PantX(simple, tipo, longitud, key);
                 if ( res )
                 {
                     e.Handled = true;
