@@ -46,7 +46,7 @@ namespace WebUsuario
 
             var objg = new NSFile();
 
-            ((_NSFile)objg).OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
+            objg.OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
 
             objg.Filter("usuario = " + clUsuario.Text);
 
@@ -96,7 +96,7 @@ namespace WebUsuario
 
             var objg = new NSFile();
 
-            ((_NSFile)objg).OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
+            objg.OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
 
             objg.Filter("usuario = " + clUsuario.Text);
             Int32 num = Convert.ToInt32(objg.RecordCount);
@@ -116,7 +116,7 @@ namespace WebUsuario
         {
             var objg = new NSFile();
 
-            ((_NSFile)objg).OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
+            objg.OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
 
             objg.Filter("usuario = " + clUsuario.Text);
             Int32 num = Convert.ToInt32(objg.RecordCount);
@@ -159,7 +159,7 @@ namespace WebUsuario
         {
             bool bres = false;
             var objg = new NSFile();
-            ((_NSFile)objg).OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
+            objg.OpenFile(GB.Direc + @"\webus" + GB.Comun + GB.DBformat, GB.Direc);
             objg.Filter("usuario = " + clUsuario.Text);
             Int32 num = Convert.ToInt32(objg.RecordCount);
             if ( num > 0L )
