@@ -124,10 +124,10 @@ namespace PubliWeb {
         }
         
         public void AbrirTablas() {
-            string fichero = global::RepartosNet.GB.Direc + "\\webar" + comun + ".nsd";
+            string fichero = global::RepartosNet.GB.Direc + "\\webar" + comun + global::RepartosNet.GB.DBformat;
             string directorio = global::RepartosNet.GB.Direc;
             webAR.OpenFile(ref fichero, ref directorio);
-            fichero = global::RepartosNet.GB.Direc + "\\artic" + comun + ".nsd";
+            fichero = global::RepartosNet.GB.Direc + "\\artic" + comun + global::RepartosNet.GB.DBformat;
             directorio = global::RepartosNet.GB.Direc;
             ArtiC.OpenFile(ref fichero, ref directorio);
         }
