@@ -53,11 +53,9 @@ namespace LKgUtil {
                 name = "empresa no localizable. Error";
             }
 
-            active = name;
-            
             values.DirEC = dataDir;
             values.DirEX = exeDir;
-            values.NamEM = active;
+            values.NamEM = name;
             values.ComUN = etiqUN;
             values.Registro = registro;
             values.RegistroToKen = registroTk;
@@ -85,8 +83,7 @@ namespace LKgUtil {
                 name = "empresa no localizable. Error";
             }
 
-            active = name;
-            return active;
+            return name;
         }
         
         public string GetCompanyNumber()
@@ -182,8 +179,6 @@ namespace JalviRen {
         // metodo de escritura en registro del sistema
         public void Save_REgistry(string key, string Value, string Section = null, string Default = null, string Program = null)
         {
-            String keyReturn = "";
-            
             String section = "Settings";
             String program = "Contanet_Gestion";
             
