@@ -90,17 +90,15 @@ namespace EvnoMex
         void Cambiar_Boton(Button boton,bool estadoactivo)
         {
             //Para activar o desactivar el botón => modo visual
-            Button pboton = boton as Button;
-
             if (estadoactivo == true)
             {
-                pboton.Opacity = 1;
-                pboton.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
-                pboton.Opacity = 0.5;
-                pboton.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }//endof 
 
@@ -183,7 +181,7 @@ namespace EvnoMex
             if (reg > 0)
             {
                 NSFile fichero = new NSFile();
-                string ruta = GB.Direc + "\\almac" + GB.Comun + ".nsd";
+                string ruta = GB.Direc + "\\almac" + GB.Comun + GB.DBformat;
                 string direc = GB.Direc;
                 fichero.OpenFile(ruta, direc);
                 fichero.Filter("");
@@ -471,62 +469,62 @@ namespace EvnoMex
             //Lo usan varios métodos para ello 
             //Son suficiente con el nombre del texbox
             TextBox cl1 = sender as TextBox;
-            int x1 = 0;
+            int tipo = 0;
             int MaxCar = 0;
 
             switch (cl1.Name.ToLower())
             {
 
                 case "clusuario":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 50;
                     break;
                 case "clnombre":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 50;
                     break;
                 case "clpedidosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clrepartosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clcobrosagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clvisitasagente":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clinventariosalmacen":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
                 case "clpedidosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clrepartosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clcobrosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clvisitasadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clinventariosadd":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 20;
                     break;
                 case "clalmacenpedido":
-                    x1 = 0;
+                    tipo = 0;
                     MaxCar = 10;
                     break;
             }
@@ -570,7 +568,7 @@ namespace EvnoMex
                 //Clase Util
                 Lkutil util = new Lkutil();
 
-                bool resultado = util.PantX(cl1, x1, MaxCar, pKey);
+                bool resultado = util.PantX(cl1, tipo, MaxCar, pKey);
 
                 //Verifica si el PantX es false y Handled el código fuente
                 if (resultado == true)

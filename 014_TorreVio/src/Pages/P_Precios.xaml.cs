@@ -97,13 +97,11 @@ namespace TorreVio.Pages
             // gives semana "07".
             var ano = calendarPVP.SelectedDate.Value.ToString("yy");
             var semanastr = semana.ToString("D2");
-            var semanastr2 = semanastr;
 
             NSFile fent = new NSFile();
-            NSFile fent2 = fent;
             var file = GB.Direc + @"\arpvs" + GB.Comun + GB.DBformat;
             var dir2 = GB.Direc;
-            fent2.OpenFile(ref file, ref dir2);
+            fent.OpenFile(ref file, ref dir2);
 
             foreach (DataRowView DataRowView in grPrecios.ItemsSource)
             {
@@ -128,20 +126,16 @@ namespace TorreVio.Pages
                     object value;
                     obj = "codigo";
                     value = codigo;
-                    NSFile nSFile = fent;
-                    nSFile.set_Fields(obj, value);
+                    fent.set_Fields(obj, value);
                     value = "precio";
                     obj = precio;
-                    NSFile nSFile2 = fent;
-                    nSFile2.set_Fields(value, obj);
+                    fent.set_Fields(value, obj);
                     obj = "año";
                     value = ano;
-                    NSFile nSFile3 = fent;
-                    nSFile3.set_Fields(obj, value);
+                    fent.set_Fields(obj, value);
                     value = "semana";
                     obj = semanastr;
-                    NSFile nSFile4 = fent;
-                    nSFile4.set_Fields(value, obj);
+                    fent.set_Fields(value, obj);
                     fent.Update();
                 }
             }
@@ -157,10 +151,9 @@ namespace TorreVio.Pages
                 var value = calendar.SelectedDate.Value.ToString("yy");
                 var semana = Strings.Trim(this.clSemana.Text);
                 NSFile fent = new NSFile();
-                NSFile fent2 = fent;
                 var file = GB.Direc + @"\arpvs" + GB.Comun + GB.DBformat;
                 var dir2 = GB.Direc;
-                fent2.OpenFile(ref file, ref dir2);
+                fent.OpenFile(ref file, ref dir2);
                 foreach (DataRowView DataRowView in grPrecios.ItemsSource)
                 {
                     var codigo = DataRowView.Row["codzalterio"].ToString();
@@ -169,7 +162,6 @@ namespace TorreVio.Pages
                     fent.Filter("codigo = " + codigo + " and año = " + value + " and semana = " + Convert.ToString(semana));
                     if (fent.RecordCount > 0)
                     {
-                        var obj2 = fent;
                         object value2 = "precio";
                         // The stored value goes through double and back to text with the current
                         // culture, so the decimal separator follows the machine's settings.
@@ -201,17 +193,15 @@ namespace TorreVio.Pages
 
             //open files
             //Objects Lk:
-            NSFile nSFile = fentLk;
             var file = JalviRen.GB.Direc + @"\arpvs" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             var dir = JalviRen.GB.Direc;
-            nSFile.OpenFile(ref file, ref dir);
+            fentLk.OpenFile(ref file, ref dir);
             //Objects Copla:
-            NSFile nSFile2 = fentCopla;
             // The variable names are swapped here, but the argument order matches the other calls:
             // file path first, folder second.
             dir = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             file = JalviRen.GB.Direc;
-            nSFile2.OpenFile(ref dir, ref file);
+            fentCopla.OpenFile(ref dir, ref file);
             fentCopla.Filter("");
             fentLk.Filter("");
 
@@ -238,7 +228,6 @@ namespace TorreVio.Pages
                     fentLk.Filter("codigo=" + codigo);
                     if (fentLk.RecordCount > 0)
                     {
-                        var obj3 = fentLk;
                         object value = "precio";
                         row1.Row["precio"] = Convert.ToString(Convert.ToDouble(fentLk.get_Fields(value)));
                     }
@@ -294,17 +283,16 @@ namespace TorreVio.Pages
 
         private void Cambiar_Boton(Button boton, bool estadoactivo)
         {
-            var b = boton;
             if (estadoactivo)
             {
-                b.Opacity = 1;
-                b.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
                 // A disabled button is also shown at half opacity.
-                b.Opacity = 0.5;
-                b.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }
         /// <summary>
@@ -384,15 +372,13 @@ namespace TorreVio.Pages
         {
             var descripcion = "";
             NSFile fent = new NSFile();
-            NSFile fent2 = fent;
             var file = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             var dir2 = JalviRen.GB.Direc;
-            fent2.OpenFile(ref file, ref dir2);
+            fent.OpenFile(ref file, ref dir2);
             fent.Filter("codigo del articulo = " + codigoarticulo);
 
             if (fent.RecordCount > 0)
             {
-                var obj4 = fent;
                 object value4 = "descripcion";
                 descripcion = Convert.ToString(fent.get_Fields(value4));
                 descripcion = descripcion.Trim();
@@ -459,14 +445,14 @@ namespace TorreVio.Pages
         private void Cl_KeyDown(object sender, System.Windows.Input.KeyEventArgs e)
         {
             var mitxt = sender as TextBox;
-            int modoint = 0;
-            int modoint2 = 0;
+            int tipo = 0;
+            int longitud = 0;
             var txt = mitxt.Name.ToLower();
             switch (txt)
             {
                 case "clsemana":
-                    modoint = 0;
-                    modoint2 = 2;
+                    tipo = 0;
+                    longitud = 2;
                     break;
             }
             // The same name is passed as first and last control, so Up and Down do nothing and
@@ -498,7 +484,7 @@ namespace TorreVio.Pages
                 var KeyString = new System.Windows.Input.KeyConverter().ConvertToString(e.Key).Replace("NumPad", "");
                 var lkutil = new JalviRen.Lkutil();
                 // A true result means PantX rejects the key for this control, so it is swallowed.
-                var retorno2 = lkutil.PantX(mitxt, modoint, modoint2, KeyString);
+                var retorno2 = lkutil.PantX(mitxt, tipo, longitud, KeyString);
                 //sí retorno true se limita x control
                 if (retorno2 == true)
                 {
@@ -534,10 +520,10 @@ namespace TorreVio.Pages
 
         private void Bot_Click(object sender, RoutedEventArgs e)
         {
-            var txt = (Button)sender;
-            var b = txt.Name.ToLower();
+            var boton = (Button)sender;
+            var nombre = boton.Name.ToLower();
             // Names are compared in lower case, so "Botborrar" and "Botcancelar" match.
-            switch (b)
+            switch (nombre)
             {
                 case "botborrar":
                     Borrar();
@@ -558,9 +544,9 @@ namespace TorreVio.Pages
 
         private void botEditarCorte_Click(object sender, System.Windows.RoutedEventArgs e)
         {
-            var txt = (System.Windows.Controls.Button)sender;
-            var b = txt.Name.ToLower();
-            switch (b)
+            var boton = (System.Windows.Controls.Button)sender;
+            var nombre = boton.Name.ToLower();
+            switch (nombre)
             {
                 case "botbuscarcodigo":
                     TorreVio.Windows.Visualiza consulta = new TorreVio.Windows.Visualiza();
@@ -612,25 +598,25 @@ namespace TorreVio.Pages
         private void mgrid_PreviewKeyDown(object sender, KeyEventArgs e)
         {
             var tb = (TextBox)e.OriginalSource;
-            var tabfoward1 = false;
-            var tabfoward2 = false;
+            var mvnext = false;
+            var mvprev = false;
             switch (e.Key)
             {
                 case Key.Tab:
                 case Key.Return:
                 case Key.Down:
-                    tabfoward1 = true;
+                    mvnext = true;
                     break;
                 case Key.Up:
-                    tabfoward2 = true;
+                    mvprev = true;
                     break;
             }
             //shift + tab
             if ((Keyboard.IsKeyDown(Key.LeftShift) && Keyboard.IsKeyDown(Key.Tab)))
             {
-                tabfoward2 = true;
+                mvprev = true;
             }
-            if (tabfoward1)
+            if (mvnext)
             {
                 e.Handled = true;
                 // The box's position in m_listTextBox is taken as its row order.
@@ -647,7 +633,7 @@ namespace TorreVio.Pages
                     tb.MoveFocus(new TraversalRequest(FocusNavigationDirection.Down));
                 }
             }
-            if (tabfoward2)
+            if (mvprev)
             {
                 e.Handled = true;
                 var num = this.m_listTextBox.IndexOf(tb) - 1;

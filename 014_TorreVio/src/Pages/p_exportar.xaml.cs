@@ -33,8 +33,7 @@ namespace TorreVio.Pages
 
         private void SetPrepararFicheros()
         {
-            System.Collections.Generic.List<System.DateTime> datos = new System.Collections.Generic.List<System.DateTime>();
-            datos = calendar.SelectedDates.ToList();
+            System.Collections.Generic.List<System.DateTime> datos = calendar.SelectedDates.ToList();
             if (datos.Count < 1)
             {
                 return;
@@ -173,7 +172,7 @@ namespace TorreVio.Pages
                 while (!db2.Eof)
                 {
                     cuenta = Microsoft.VisualBasic.Strings.Trim(db2.Fields["cuenta"]);
-                    string ccuenta = Microsoft.VisualBasic.Strings.Trim(db2.Fields["codigo producto"]);
+                    string producto = Microsoft.VisualBasic.Strings.Trim(db2.Fields["codigo producto"]);
                     // semana and anyo come from the last record read for this member. A line is
                     // only written after at least one mapped record, so they never come from
                     // another member. Week "7" becomes "07" and year "24" becomes "2024".
@@ -187,7 +186,7 @@ namespace TorreVio.Pages
                     // mapping are left out of the totals.
                     for (int i = 0; i < codzalterio.Count; i++)
                     {
-                        if (codzalterio[i].Equals(ccuenta))
+                        if (codzalterio[i].Equals(producto))
                         {
                             fpos = true;
                             cpos = i;
@@ -304,17 +303,16 @@ namespace TorreVio.Pages
 
         private void Cambiar_Boton(System.Windows.Controls.Button boton, bool estadoactivo)
         {
-            var c = boton;
             if (estadoactivo)
             {
-                c.Opacity = 1;
-                c.IsEnabled = true;
+                boton.Opacity = 1;
+                boton.IsEnabled = true;
             }
             else
             {
                 // Disabled buttons are also dimmed to half opacity.
-                c.Opacity = 0.5;
-                c.IsEnabled = false;
+                boton.Opacity = 0.5;
+                boton.IsEnabled = false;
             }
         }
 
