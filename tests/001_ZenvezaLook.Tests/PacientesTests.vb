@@ -1,7 +1,7 @@
 Imports Zenveza.Look
 
 ''' <summary>
-''' Patients, exams and the waiting queue (issue 10): each job opened from the main window of a
+''' Patients, exams and the waiting queue: each job opened from the main window of a
 ''' logged-in user, as the program does. Test patients are PC:97xxx.
 ''' </summary>
 <Collection("Programa")>

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports Zenveza.Look
 
 ''' <summary>
-''' Company, staff, payroll and agreement companies (issue 13): each job opened from the main window as
+''' Company, staff, payroll and agreement companies: each job opened from the main window as
 ''' the menu does. Test staff have surnames ZNOMINA*, cédulas 17500002xx and users *NOMINA*;
 ''' agreement companies ZNOMINA*; patients PC:96xxx.
 ''' </summary>
