@@ -66,8 +66,7 @@ Class MainWindow
 
         For Each Lista As UIElement In lista_empresas.Children
             If LCase(Lista.GetType().Name) = "checkbox" Then
-                Dim Checkemp As New CheckBox
-                Checkemp = Lista
+                Dim Checkemp As CheckBox = Lista
                 If Checkemp.IsChecked() Then
                     ' The first two characters of the content are the company code written by
                     ' S_buscar_empresas.
@@ -120,7 +119,7 @@ Class MainWindow
                 archivo = My.Computer.FileSystem.GetName(foundFile)
                 ' This strips the four-character ".exe", because process names are matched without
                 ' an extension.
-                archivo = archivo.ToString.Substring(0, Len(archivo) - 4)
+                archivo = archivo.Substring(0, Len(archivo) - 4)
 
                 ' These two programs are never killed. Every other running program found in the
                 ' program folder is.
@@ -222,7 +221,7 @@ Class MainWindow
         Dim Val_Path As String = Cl_carpeta.Text & "\ForceClose.bat"
         If File.Exists(Cl_carpeta.Text & "\ForceClose.bat") Then
             ' Waiting keeps the next step from starting until the batch file has finished.
-            Dim ProcessID As Integer = Interaction.Shell(Val_Path, AppWinStyle.NormalFocus, True)
+            Interaction.Shell(Val_Path, AppWinStyle.NormalFocus, True)
             AuditoriaSave("Ejecutando cierre... Procesando... (forceclose)")
         End If
 
@@ -234,7 +233,7 @@ Class MainWindow
             File.Delete(v_CarpetaDatos & "\tmp\autobackup.log")
         End If
         Dim CmdSave As String = v_CarpetaExe & "\segurnet.exe comun=" & EmptoSave & " folderor=" & v_CarpetaDatos & " folderdt=" & v_CarpetaDatos & "\tmp"
-        Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
+        Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         ' Shell waits for the backup to finish, and the log was deleted beforehand, so a log found
         ' now comes from this run and means failure.
         If File.Exists(v_CarpetaDatos & "\tmp\autobackup.log") Then
@@ -245,7 +244,7 @@ Class MainWindow
 
     Public Sub S_ejecutar_auditoria(Emptosave As String)
         Dim CmdSave As String = v_CarpetaExe & "\depurnet.exe comun=" & Emptosave & " folder=" & v_CarpetaDatos
-        Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
+        Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         If File.Exists(v_CarpetaDatos & "\autodepur.log") Then
             File.Delete(v_CarpetaDatos & "\autodepur.log")
             v_StopKillEvents = True
@@ -267,7 +266,7 @@ Class MainWindow
             If Val(ArrayRecalc(iii)) > 0 Then
                 Dim CmdSave As String = v_CarpetaExe & "\recalc.exe comun=" & EMptosave & " r/" & Trim(ArrayRecalc(iii)) & " folder=" & v_CarpetaDatos
                 AuditoriaSave("Recalculando .. Recalculando " & ArrayRecalc(iii))
-                Dim ProcessID As Integer = Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
+                Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
                 ' The log is deleted once before the loop, so its presence after a run marks that
                 ' run as failed and stops the remaining codes.
                 If File.Exists(v_CarpetaDatos & "\autorecal.log") Then
@@ -285,7 +284,7 @@ Class MainWindow
 
         Dim fbd As New System.Windows.Forms.FolderBrowserDialog()
         fbd.ShowDialog()
-        Cl_carpeta.Text = fbd.SelectedPath.ToString
+        Cl_carpeta.Text = fbd.SelectedPath
         ' A cancelled dialog leaves the path empty, so the company list is cleared.
         If Trim(Cl_carpeta.Text) > " " Then
             S_buscar_empresas()
@@ -376,8 +375,7 @@ Class MainWindow
         Dim ListEmpresasSelected As String = ""
         For Each Lista As UIElement In lista_empresas.Children
             If LCase(Lista.GetType().Name) = "checkbox" Then
-                Dim Checkemp As New CheckBox
-                Checkemp = Lista
+                Dim Checkemp As CheckBox = Lista
                 If Checkemp.IsChecked() Then
                     ' Builds the "03.07." list that S_buscar_empresas searches.
                     ListEmpresasSelected &= Checkemp.Content.ToString.Substring(0, 2) & "."
