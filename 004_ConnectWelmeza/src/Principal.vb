@@ -29,7 +29,7 @@ Public Class Principal
     Private Sub moverForm()
 
         z_LKModulo.ReleaseCapture()
-        z_LKModulo.SendMessage(Me.Handle, 274, 61458, 0)
+        z_LKModulo.SendMessage(Me.Handle, z_LKModulo.WM_SYSCOMMAND, z_LKModulo.MOUSE_MOVE, 0)
 
     End Sub
     ''' <summary>
