@@ -310,7 +310,7 @@ Public Class Principal
 
     Private Sub moverForm()
         ReleaseCapture()
-        SendMessage(Me.Handle, 274, 61458, 0)
+        SendMessage(Me.Handle, WM_SYSCOMMAND, MOUSE_MOVE, 0)
     End Sub
 
     Private Sub Bot_SAlir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Bot_SAlir.Click
