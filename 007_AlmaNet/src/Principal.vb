@@ -253,7 +253,7 @@ Public Class Principal
     ''' </summary>
     Private Sub moverForm()
         ReleaseCapture()
-        SendMessage(Me.Handle, &H112&, &HF012&, 0)
+        SendMessage(Me.Handle, WM_SYSCOMMAND, MOUSE_MOVE, 0)
     End Sub
 
     Private Sub Bot_SAlir_Click(sender As Object, e As EventArgs) Handles Bot_SAlir.Click
