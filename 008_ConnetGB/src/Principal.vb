@@ -27,7 +27,7 @@ Public Class Principal
     End Sub
     Private Sub moverForm()
         ReleaseCapture()
-        SendMessage(Me.Handle, &H112, &HF012, 0)
+        SendMessage(Me.Handle, WM_SYSCOMMAND, MOUSE_MOVE, 0)
     End Sub
 
     Private Sub Principal_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -42,7 +42,7 @@ Public Class Principal
         Select Case tecl
             ' Esc ends the whole application at once. KeyPreview is on, so this fires whichever
             ' control has focus.
-            Case Chr(27) 'Esc
+            Case Chr(Keys.Escape)
                 End
 
         End Select
