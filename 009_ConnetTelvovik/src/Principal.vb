@@ -26,10 +26,10 @@ Public Class Principal
   End Sub
   Private Sub moverForm()
     Call z_LKModulo.ReleaseCapture()
-    ' WM_SYSCOMMAND (&H112) with &HF012 starts the system move loop, so the user can drag this
+    ' WM_SYSCOMMAND with MOUSE_MOVE starts the system move loop, so the user can drag this
     ' borderless form from anywhere on its surface. ReleaseCapture must come first, or the form
     ' keeps the mouse and the move does not start.
-    Call z_LKModulo.SendMessage(Me.Handle, &H112, &HF012, 0)
+    Call z_LKModulo.SendMessage(Me.Handle, z_LKModulo.WM_SYSCOMMAND, z_LKModulo.MOUSE_MOVE, 0)
   End Sub
   Private Sub Principal_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -45,7 +45,7 @@ Public Class Principal
 
     ' KeyPreview is True, so Escape reaches the form from any control. End stops the process at
     ' once, without closing open data files or writers.
-    If ENTERR = Chr(27) Then
+    If ENTERR = Chr(Keys.Escape) Then
       End
     End If
 
