@@ -121,12 +121,12 @@ Public Class Principal
     End Sub
 
     Private Sub CLMoveFocus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = 38 Then
+        If e.KeyCode = Keys.Up Then
             'Flecha arriba
             If (Val(Me.ActiveControl.Tag) - 1) > 0 Then
                 Cl(Val(Me.ActiveControl.Tag) - 1).Focus()
             End If
-        ElseIf e.KeyCode = 40 Then
+        ElseIf e.KeyCode = Keys.Down Then
             If (Val(Me.ActiveControl.Tag) + 1) <= TpCl Then
                 Cl(Val(Me.ActiveControl.Tag) + 1).Focus()
             End If
@@ -253,7 +253,7 @@ Public Class Principal
         Call ReleaseCapture()
         ' The form has no border, so a drag sends WM_SYSCOMMAND with a move code to let the window
         ' follow the mouse. The mouse capture is released first so the window gets the drag.
-        Call SendMessage(Me.Handle, &H112&, &HF012, 0)
+        Call SendMessage(Me.Handle, WM_SYSCOMMAND, MOUSE_MOVE, 0)
     End Sub
 
     Private Sub Bot_SAlir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bot_SAlir.Click
