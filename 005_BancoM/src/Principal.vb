@@ -234,12 +234,12 @@ Public Class Principal
                 ' banc2, and every other tag goes to bancm as a field of that name.
                 Select Case Cl(Row).Tag
                     Case "codigo"
-                        BancM.Fields(CType(Cl(Row).Tag, Object)) = Trim(Cl(Row).Text)
-                        Banc2.Fields(CType(Cl(Row).Tag, Object)) = Trim(Cl(Row).Text)
+                        BancM.Fields(Cl(Row).Tag) = Trim(Cl(Row).Text)
+                        Banc2.Fields(Cl(Row).Tag) = Trim(Cl(Row).Text)
                     Case "cuaderno 19", "referencia 19", "nif"
-                        Banc2.Fields(CType(Cl(Row).Tag, Object)) = Trim(Cl(Row).Text)
+                        Banc2.Fields(Cl(Row).Tag) = Trim(Cl(Row).Text)
                     Case Else
-                        BancM.Fields(CType(Cl(Row).Tag, Object)) = Trim(Cl(Row).Text)
+                        BancM.Fields(Cl(Row).Tag) = Trim(Cl(Row).Text)
                 End Select
             End If
         Next
@@ -278,9 +278,9 @@ Public Class Principal
             If Cl(Row) Is Nothing = False Then
                 Select Case Cl(Row).Tag
                     Case "cuaderno 19", "referencia 19", "nif"
-                        If Banc2.RecordCount > 0 Then Cl(Row).Text = Trim(Banc2.Fields(CType(Cl(Row).Tag, Object))) Else Cl(Row).Text = ""
+                        If Banc2.RecordCount > 0 Then Cl(Row).Text = Trim(Banc2.Fields(Cl(Row).Tag)) Else Cl(Row).Text = ""
                     Case Else
-                        Cl(Row).Text = Trim(BancM.Fields(CType(Cl(Row).Tag, Object)))
+                        Cl(Row).Text = Trim(BancM.Fields(Cl(Row).Tag))
                 End Select
             End If
         Next
