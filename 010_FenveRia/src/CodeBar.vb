@@ -15,20 +15,20 @@ Module CodeBar
         ' Code 39 needs asterisks as start and stop characters, so " 123 " becomes "*123*".
         Dim CadenaCodigo As String = PrefijoAsterisco & Trim(CodigoToGenerate.ToString) & PrefijoAsterisco
         Dim RutaImagenes As String = "c:\inetpub\wwwroot\Fotos\CODEBARCLIENTS"
-        Dim MyFileSratT As New WelraNex.NSFile
+        Dim MyFileConfig As New WelraNex.NSFile
         ' The config file name is built from the company code, so code "01" opens
         ' Direc\cfm0101.nsd.
-        Call MyFileSratT.OpenFile((DatosBasMovil.Direc & "\cfm01" & DatosBasMovil.CoMun & ".nsd"), DatosBasMovil.Direc)
-        MyFileSratT.Filter("empresa = " & DatosBasMovil.CoMun)
-        If MyFileSratT.RecordCount > 0 Then
-            MyFileSratT.MoveFirst()
+        Call MyFileConfig.OpenFile((DatosBasMovil.Direc & "\cfm01" & DatosBasMovil.CoMun & ".nsd"), DatosBasMovil.Direc)
+        MyFileConfig.Filter("empresa = " & DatosBasMovil.CoMun)
+        If MyFileConfig.RecordCount > 0 Then
+            MyFileConfig.MoveFirst()
             ' A configured "ruta imagen" replaces the default folder only when it is not blank.
-            If Trim(MyFileSratT.Fields("ruta imagen")) > " " Then
-                RutaImagenes = Trim(MyFileSratT.Fields("ruta imagen"))
+            If Trim(MyFileConfig.Fields("ruta imagen")) > " " Then
+                RutaImagenes = Trim(MyFileConfig.Fields("ruta imagen"))
 
             End If
         End If
-        MyFileSratT.CloseDB()
+        MyFileConfig.CloseDB()
         Dim PathD As String = (DatosBasMovil.Direc)
         Dim Ruta As String = (PathD & "\" & FuenteC39)
         ' An empty code stops here, before the font is loaded or anything is drawn.

@@ -1,5 +1,5 @@
 ''' <summary>
-''' These values are shared by every page. ReferenCeTOEdiT carries the selected reference from the
+''' These values are shared by every page. ReferenceToEdit carries the selected reference from the
 ''' list to the edit page.
 ''' </summary>
 Module DatosBasMovil
@@ -8,7 +8,7 @@ Module DatosBasMovil
     Public CoMun As String
     Public NamEM As String
     Public NameOfMyTable As String
-    Public ReferenCeTOEdiT As String
+    Public ReferenceToEdit As String
     Public NumberReg As Long
 
     ''' <summary>

@@ -70,11 +70,11 @@ Module LKUtil
     End Sub
 
     ''' <summary>
-    ''' Pads with zeros between a head and a suffix up to AnchoCAmpo. With a dot, the head is
+    ''' Pads with zeros between a head and a suffix up to AnchoCampo. With a dot, the head is
     ''' the text before the first dot: "12.5" at width 6 gives "120005". Without a dot, a
     ''' non-blank CabeceraCodigo is the head: "45" at width 5 with header "A" gives "A0045".
     ''' </summary>
-    Public Function CompleteCode(ByVal CampoconPunto As String, ByVal AnchoCAmpo As Integer, Optional ByVal CabeceraCodigo As String = "") As String
+    Public Function CompleteCode(ByVal CampoconPunto As String, ByVal AnchoCampo As Integer, Optional ByVal CabeceraCodigo As String = "") As String
         Dim Salida As String = ""
         Dim Cabeza As String = ""
         Dim Suffix As String = ""
@@ -88,7 +88,7 @@ Module LKUtil
             CharPosition = InStr(CampoconPunto, ".", CompareMethod.Binary)
             Cabeza = Mid(CampoconPunto, 1, CharPosition - 1)
             Suffix = Mid(CampoconPunto, CharPosition + 1)
-            Longitud = AnchoCAmpo - (Len(Cabeza) + Len(Suffix))
+            Longitud = AnchoCampo - (Len(Cabeza) + Len(Suffix))
             ' When the parts already fill the width, the input comes back unchanged, dot
             ' included.
             If Longitud > 0 Then
@@ -101,7 +101,7 @@ Module LKUtil
             '[OPCION 2] Viene sin . pero puede venir con cabecera de agrupacion como parametro
             If Trim(CabeceraCodigo) > " " Then Cabeza = CabeceraCodigo
             Suffix = CampoconPunto
-            Longitud = AnchoCAmpo - (Len(Cabeza) + Len(Suffix))
+            Longitud = AnchoCampo - (Len(Cabeza) + Len(Suffix))
             ' Here too, a full width returns the input unchanged, and the header is then not
             ' added.
             If Longitud > 0 Then

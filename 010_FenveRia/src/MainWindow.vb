@@ -15,7 +15,7 @@ Partial Public Class MainWindow
         DatosBasMovil.NameOfMyTable = DatosBasMovil.Direc & "\notic" & DatosBasMovil.CoMun & ".nsd"
         Frame.Navigate(New PageInfoNotice)
     End Sub
-    Public Sub Configuracion_GENeral()
+    Public Sub Configuracion_General()
         Dim BMUti As New NSGUTIL.Util
         BMUti.LocalizaEMpresa(0, DatosBasMovil.Direc, DatosBasMovil.DirEX, DatosBasMovil.CoMun, DatosBasMovil.NamEM)
         ' Replaces whatever CoMun holds after the lookup, so every section file name ends in 01.
@@ -27,7 +27,7 @@ Partial Public Class MainWindow
         InitializeComponent()
         ' Must run before any menu selection, because each handler builds its file path from Direc
         ' and CoMun.
-        Configuracion_GENeral()
+        Configuracion_General()
         ' Agregue cualquier inicialización después de la llamada de InitializeComponent().
 
     End Sub

@@ -11,20 +11,20 @@ Partial Public Class PageEditClient
 
     Private Sub PageEditClient_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
 
-        Call CargarDAtos()
+        Call CargarDatos()
     End Sub
 
 
     Private Sub PageEditClient_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
-        Dim keyArgs = TryCast(e.OriginalSource, UIElement)
+        Dim FocusElement = TryCast(e.OriginalSource, UIElement)
 
-        If keyArgs Is Nothing Then Exit Sub
+        If FocusElement Is Nothing Then Exit Sub
         If e.Key = Key.Escape Then Call SalirFrame()
         If e.Key = Key.Enter Or e.Key = Key.Down Then
-            keyArgs.MoveFocus(New TraversalRequest(FocusNavigationDirection.Next))
+            FocusElement.MoveFocus(New TraversalRequest(FocusNavigationDirection.Next))
         End If
         If e.Key = Key.Up Then
-            keyArgs.MoveFocus(New TraversalRequest(FocusNavigationDirection.Up))
+            FocusElement.MoveFocus(New TraversalRequest(FocusNavigationDirection.Up))
         End If
     End Sub
 
@@ -76,11 +76,11 @@ Partial Public Class PageEditClient
         End If
 
     End Sub
-    Public Sub CargarDAtos()
+    Public Sub CargarDatos()
         Dim Dbf As New WelraNex.NSFile
         Call Dbf.OpenFile(NameOfMyTable, Direc)
         Dbf.Filter("")
-        Dbf.Filter("usuario = '" & ReferenCeTOEdiT & "'")
+        Dbf.Filter("usuario = '" & ReferenceToEdit & "'")
         Dbf.MoveFirst()
         If Dbf.RecordCount > 0 Then
             TextCode.Text = Trim(Dbf.Fields("cuenta"))
@@ -355,13 +355,13 @@ Partial Public Class PageEditClient
             cplanCta = ""
             ccodigoF = ""
 
-            Dim bbc As New WelraNex.NSFile
-            Call bbc.OpenFile(Direc & "\cfm01" & CoMun & ".nsd", Direc)
-            bbc.Filter("")
-            bbc.Filter("empresa = " & CoMun)
-            If bbc.RecordCount > 0 Then
+            Dim cconfig As New WelraNex.NSFile
+            Call cconfig.OpenFile(Direc & "\cfm01" & CoMun & ".nsd", Direc)
+            cconfig.Filter("")
+            cconfig.Filter("empresa = " & CoMun)
+            If cconfig.RecordCount > 0 Then
                 cplanCta = Trim(
-                bbc.Fields("serie cuenta").ToString)
+                cconfig.Fields("serie cuenta").ToString)
 
             Else
                 Await MessageBox("Atención", "No se puede activar un cliente sin aplicar una cuenta ", 0)
@@ -383,7 +383,7 @@ Partial Public Class PageEditClient
 
             cclien.CloseDB()
 
-            bbc.CloseDB()
+            cconfig.CloseDB()
         End If
     End Sub
 

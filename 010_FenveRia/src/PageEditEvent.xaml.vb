@@ -15,7 +15,7 @@ Public Class PageEditEvent
 
     Private Sub PageEditEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         ' Loaded can fire again when the page is shown again, so the record is reloaded each time.
-        CargarDAtos()
+        CargarDatos()
     End Sub
 
     Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
@@ -207,7 +207,7 @@ Public Class PageEditEvent
     End Sub
 
 
-    Sub CargarDAtos()
+    Sub CargarDatos()
 
 
         Dim rs As New NSFile()
@@ -216,7 +216,7 @@ Public Class PageEditEvent
         rs.OpenFile(NameOfMyTable, Direc)
         rs.Filter("")
 
-        rs.Filter("referencia= " & ReferenCeTOEdiT)
+        rs.Filter("referencia= " & ReferenceToEdit)
         rs.MoveFirst()
         ' With no matching record the boxes keep their empty values and the reference box stays
         ' blank, which keeps Save disabled.

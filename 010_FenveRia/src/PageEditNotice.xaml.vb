@@ -12,7 +12,7 @@ Imports MahApps.Metro
 ''' </summary>
 Public Class PageEditNotice
     Private Sub PageEditEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
-        CargarDAtos()
+        CargarDatos()
     End Sub
 
     ''' <summary>
@@ -122,11 +122,11 @@ Public Class PageEditNotice
         End If
     End Sub
 
-    Public Sub CargarDAtos()
+    Public Sub CargarDatos()
         Dim Rst As New WelraNex.NSFile
         Rst.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
         Rst.Filter("")
-        Rst.Filter("referencia= " + DatosBasMovil.ReferenCeTOEdiT)
+        Rst.Filter("referencia= " + DatosBasMovil.ReferenceToEdit)
         Rst.MoveFirst()
         If Rst.RecordCount > 0 Then
             TextReference.Text = Trim(Rst.Fields("referencia") + "")

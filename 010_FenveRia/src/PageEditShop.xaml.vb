@@ -5,7 +5,7 @@ Partial Public Class PageEditShop
     Inherits Page
 
     Private Sub PageEditEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
-        CargarDAtos()
+        CargarDatos()
     End Sub
     Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
         Dim element As UIElement = TryCast(e.OriginalSource, UIElement)
@@ -124,14 +124,14 @@ Partial Public Class PageEditShop
         End If
     End Sub
     ''' <summary>
-    ''' This loads the record whose reference equals DatosBasMovil.ReferenCeTOEdiT, trimmed; with no
+    ''' This loads the record whose reference equals DatosBasMovil.ReferenceToEdit, trimmed; with no
     ''' match every field stays blank.
     ''' </summary>
-    Public Sub CargarDAtos()
+    Public Sub CargarDatos()
         Dim NS As New WelraNex.NSFile
         NS.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
         NS.Filter("")
-        NS.Filter("referencia= " & DatosBasMovil.ReferenCeTOEdiT)
+        NS.Filter("referencia= " & DatosBasMovil.ReferenceToEdit)
         NS.MoveFirst()
         If NS.RecordCount > 0 Then
             Me.TextReference.Text = Trim(NS.Fields("referencia"))

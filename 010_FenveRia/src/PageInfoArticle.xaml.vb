@@ -65,24 +65,24 @@ Partial Public Class PageInfoArticle
     Public Sub CargaDatos()
         DeleteArticle.IsEnabled = False
         DeleteArticle.Opacity = 0.2
-        Dim CodTyP As String = ""
+        Dim CodTipo As String = ""
         Dim DtGrid As New DataGrid
 
         ' Index 0 must stay the TOP tab and 1 the OUTLET tab. Any other index leaves the type
         ' code empty and binds the rows to a grid that is not on screen.
         Select Case TabControlArticles.SelectedIndex
             Case 0
-                CodTyP = "TOP"
+                CodTipo = "TOP"
                 DtGrid = articlesTopDataGrid
             Case 1
-                CodTyP = "OUT"
+                CodTipo = "OUT"
                 DtGrid = articleOutletDataGrid
             Case Else
         End Select
 
         Dim consult As New WelraNex.NSFile
-        Dim DtSoruce As New DataTable("DT")
-        With DtSoruce
+        Dim DtSource As New DataTable("DT")
+        With DtSource
             .Columns.Add("codigo")
             .Columns.Add("nombre")
             .Columns.Add("precio")
@@ -92,7 +92,7 @@ Partial Public Class PageInfoArticle
         consult.OpenFile(DatosBasmovil.NameOfMyTable, DatosBasmovil.Direc)
         consultO.OpenFile(DatosBasmovil.Direc & "\artic" & DatosBasmovil.CoMun & ".nsd", DatosBasmovil.Direc)
 
-        consult.Filter("tipo codigo = " & CodTyP)
+        consult.Filter("tipo codigo = " & CodTipo)
         consult.MoveFirst()
         consult.Sort("codigo articulo")
         ' Rewinds after sorting, so the loop starts at the lowest code.
@@ -106,13 +106,13 @@ Partial Public Class PageInfoArticle
             If consultO.RecordCount > 0 Then
                 Dato = Trim(consultO.KField(2, 0))
             End If
-            DtSoruce.Rows.Add(consult.Fields("codigo articulo").ToString, Dato.ToString, "")
+            DtSource.Rows.Add(consult.Fields("codigo articulo").ToString, Dato.ToString, "")
             consult.MoveNext()
         End While
         consult.CloseDB()
         consultO.CloseDB()
 
-        DtGrid.ItemsSource = DtSoruce.AsDataView
+        DtGrid.ItemsSource = DtSource.AsDataView
 
     End Sub
 
@@ -158,12 +158,12 @@ Partial Public Class PageInfoArticle
     ''' list of the selected tab.
     ''' </summary>
     Public Sub SaveDatos()
-        Dim CodTyP As String = ""
+        Dim CodTipo As String = ""
         Select Case TabControlArticles.SelectedIndex
             Case 0
-                CodTyP = "TOP"
+                CodTipo = "TOP"
             Case 1
-                CodTyP = "OUT"
+                CodTipo = "OUT"
         End Select
 
         Dim consultO As New WelraNex.NSFile
@@ -177,21 +177,21 @@ Partial Public Class PageInfoArticle
         consult.OpenFile(DatosBasmovil.NameOfMyTable, DatosBasmovil.Direc)
         consult.AddNew()
         consult.Fields("codigo articulo") = CodArt
-        consult.Fields("tipo codigo") = CodTyP
+        consult.Fields("tipo codigo") = CodTipo
         consult.Update()
         consult.CloseDB()
     End Sub
 
     Public Async Sub KillDatos()
-        Dim CodTyP As String = ""
+        Dim CodTipo As String = ""
         Dim DtGrid As New DataGrid
 
         Select Case TabControlArticles.SelectedIndex
             Case 0
-                CodTyP = "TOP"
+                CodTipo = "TOP"
                 DtGrid = articlesTopDataGrid
             Case 1
-                CodTyP = "OUT"
+                CodTipo = "OUT"
                 DtGrid = articleOutletDataGrid
         End Select
 
@@ -199,14 +199,14 @@ Partial Public Class PageInfoArticle
 
         ' Column 0 is codigo, as built in CargaDatos.
         Dim Fila As Object = DtGrid.SelectedItem
-        DatosBasmovil.ReferenCeTOEdiT = Fila(0).ToString
+        DatosBasmovil.ReferenceToEdit = Fila(0).ToString
         Dim Respuesta As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
         ' Any answer other than an explicit NO deletes the record.
         If Respuesta <> MessageDialogResult.Negative Then
             Dim consult As New WelraNex.NSFile
             consult.OpenFile(DatosBasmovil.NameOfMyTable, DatosBasmovil.Direc)
             ' Filtering by type as well keeps the same code in the other list.
-            consult.Filter("codigo articulo = " & DatosBasmovil.ReferenCeTOEdiT & " and tipo codigo = " & CodTyP)
+            consult.Filter("codigo articulo = " & DatosBasmovil.ReferenceToEdit & " and tipo codigo = " & CodTipo)
             If consult.RecordCount > 0 Then
                 consult.MoveFirst()
                 consult.Delete(-1)

@@ -5,7 +5,7 @@ Imports MahApps.Metro.Controls.Dialogs
 
 Public Class PageInfoClient
     Inherits Page
-    Private z As Integer
+    Private TabCargada As Integer
     Private Sub NewClientDataGrid_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles NewClientDataGrid.SelectionChanged
         If sender.SelectedItems.Count > 0 Then
             DeleteClients.IsEnabled = True
@@ -94,17 +94,17 @@ Public Class PageInfoClient
     Private Sub TabControlclients_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles TabControlClients.SelectionChanged
 
         Dim tc As TabControl = sender
-        ' z holds the last loaded tab index. Row selections in either DataGrid raise
+        ' TabCargada holds the last loaded tab index. Row selections in either DataGrid raise
         ' SelectionChanged, which bubbles up to this handler, so without this check every row
         ' click would reload the grid.
-        If z <> tc.SelectedIndex.ToString Then
-            z = tc.SelectedIndex.ToString
+        If TabCargada <> tc.SelectedIndex.ToString Then
+            TabCargada = tc.SelectedIndex.ToString
             CargaDatos()
         End If
 
     End Sub
 
-    Sub GotoTOEditClient()
+    Sub GotoEditClient()
         Dim condicion As String = ""
         Dim dg As New DataGrid
 
@@ -121,16 +121,16 @@ Public Class PageInfoClient
         Dim a = dg.SelectedItem
         If dg.SelectedItems.Count > 0 Then
             ' Index 2 is the usuario column built in CargaDatos.
-            DatosBasMovil.ReferenCeTOEdiT = a(2).ToString
+            DatosBasMovil.ReferenceToEdit = a(2).ToString
         Else
-            DatosBasMovil.ReferenCeTOEdiT = ""
+            DatosBasMovil.ReferenceToEdit = ""
         End If
 
         NavigationService.Navigate(New PageEditClient, UriKind.Absolute)
     End Sub
 
     Private Sub Bot_Edit_Client(sender As Object, e As RoutedEventArgs) Handles EditClient.Click
-        GotoTOEditClient()
+        GotoEditClient()
     End Sub
 
     Async Public Function MessageBox(Title As String, Message As String, TipoMSG As Integer) As Task(Of MessageDialogResult)
@@ -175,7 +175,7 @@ Public Class PageInfoClient
         Dim a = dg.SelectedItem
         ' Fielddatos is captured before the await, so the account deleted is the one selected when
         ' the dialog opened.
-        DatosBasMovil.ReferenCeTOEdiT = a(2).ToString
+        DatosBasMovil.ReferenceToEdit = a(2).ToString
         Dim Fielddatos As String = a(2).ToString
 
         Dim Result As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)

@@ -12,48 +12,48 @@ Public Class PageInfoShop
     End Sub
 
     Private Sub EditEvent_Click(sender As Object, e As RoutedEventArgs) Handles EditEvent.Click
-        GotoTOEditEVENTO()
+        GotoEditShop()
 
     End Sub
     Private Sub DeleteEvent_Click(sender As Object, e As RoutedEventArgs)
         KillDatos()
     End Sub
     Public Sub LoadEvents()
-        Dim MyFileKillShop As New WelraNex.NSFile
-        dim DtsUnxDia as new datatable("DT")
-        dtsunxdia.Columns.Add("referencia")
-        dtsunxdia.Columns.Add("nombre")
-        dtsunxdia.Columns.Add("direccion")
-        dtsunxdia.Columns.Add("poblacion")
-        MyFileKillShop.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
+        Dim MyFileShop As New WelraNex.NSFile
+        dim Tiendas as new datatable("DT")
+        Tiendas.Columns.Add("referencia")
+        Tiendas.Columns.Add("nombre")
+        Tiendas.Columns.Add("direccion")
+        Tiendas.Columns.Add("poblacion")
+        MyFileShop.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
         ' An empty filter selects every record, so the grid lists the whole table.
-        MyFileKillShop.Filter("")
+        MyFileShop.Filter("")
         
-        MyFileKillShop.MoveFirst()
-        Do While Not MyFileKillShop.Eof
+        MyFileShop.MoveFirst()
+        Do While Not MyFileShop.Eof
             ' The file's "titulo" field fills the grid's "nombre" column. Every value is stored as
             ' text, in column order.
-            DtsUnxDia.Rows.Add({ MyFileKillShop.Fields("referencia").ToString(),MyFileKillShop.Fields("titulo").ToString(),MyFileKillShop.Fields("direccion").ToString(),MyFileKillShop.Fields("poblacion").ToString()})
-            MyFileKillShop.MoveNext()
+            Tiendas.Rows.Add({ MyFileShop.Fields("referencia").ToString(),MyFileShop.Fields("titulo").ToString(),MyFileShop.Fields("direccion").ToString(),MyFileShop.Fields("poblacion").ToString()})
+            MyFileShop.MoveNext()
         Loop
-        MyFileKillShop.CloseDB()
+        MyFileShop.CloseDB()
         ' A new view is bound on each call, so a reload replaces all rows and clears the
         ' selection.
-        OrderSearch.ItemsSource = DtsUnxDia.AsDataView()
+        OrderSearch.ItemsSource = Tiendas.AsDataView()
     End Sub
 
     Private Sub PageInfoEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         LoadEvents()
     End Sub
-    Public Sub GotoTOEditEVENTO()
+    Public Sub GotoEditShop()
 
         Dim objselected As Object = OrderSearch.SelectedItem
         ' Without a selected row, objselected is Nothing and indexing it raises an error. Resume
         ' Next turns that into a non-zero Err.Number, which blocks navigation below.
         On Error Resume Next
-        DatosBasMovil.ReferenCeTOEdiT = objselected(0).ToString
+        DatosBasMovil.ReferenceToEdit = objselected(0).ToString
 
-        ' The edit page gets the reference only through the shared ReferenCeTOEdiT, so navigate
+        ' The edit page gets the reference only through the shared ReferenceToEdit, so navigate
         ' only after it was read.
         If Err.Number = 0 Then
             NavigationService.Navigate(New PageEditShop, UriKind.Absolute)
@@ -61,7 +61,7 @@ Public Class PageInfoShop
         On Error GoTo 0
     End Sub
     Private Sub OrderSearch_MouseDoubleClick(sender As Object, e As MouseButtonEventArgs) Handles OrderSearch.MouseDoubleClick
-        GotoTOEditEVENTO()
+        GotoEditShop()
 
     End Sub
     ''' <summary>
@@ -84,7 +84,7 @@ Public Class PageInfoShop
 
     Public Async Sub KillDatos()
         Dim objselected As Object = OrderSearch.SelectedItem
-        DatosBasMovil.ReferenCeTOEdiT = objselected(0).ToString
+        DatosBasMovil.ReferenceToEdit = objselected(0).ToString
 
         If Err.Number = 0 Then
             ' Type 1 shows SI/NO. NO returns Negative and leaves before the file is opened.
@@ -98,7 +98,7 @@ Public Class PageInfoShop
                     HisKiller.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
                     ' The filter matches the reference read from the first column of the selected
                     ' row.
-                    HisKiller.Filter("referencia = " & DatosBasMovil.ReferenCeTOEdiT)
+                    HisKiller.Filter("referencia = " & DatosBasMovil.ReferenceToEdit)
                     ' The delete runs only if a matching record exists. Otherwise the file is left
                     ' unchanged.
                     If HisKiller.RecordCount > 0 Then

@@ -58,7 +58,7 @@ Public Class PageConfig
         NSD.Fields("ruta imagen") = Trim(TextPathImages.Text)
         NSD.Fields("serie cuenta") = Trim(TextNewCounter.Text)
         NSD.Fields("plantilla cuenta") = Trim(TextNewTemplate.Text)
-        NSD.Fields("enlace empresas") = GEt_EmpresasSel()
+        NSD.Fields("enlace empresas") = Get_EmpresasSel()
         NSD.Fields("empresa") = DatosBasMovil.CoMun
         NSD.Update()
         NSD.CloseDB()
@@ -85,7 +85,7 @@ Public Class PageConfig
         NSD2.Update()
         NSD2.CloseDB()
     End Sub
-    Public Function GEt_EmpresasSel() As String
+    Public Function Get_EmpresasSel() As String
         Dim i As Integer = 0
         Dim valor As String = ""
         For i = 0 To listEmp.SelectedItems.Count - 1
@@ -139,7 +139,7 @@ Public Class PageConfig
         Dim i As Integer = 0
         listEmp.Items.Clear()
         ' Codes run from 01 to 99 and always have two digits, which the two-character Left in
-        ' GEt_EmpresasSel and Set_EmpresasSel relies on.
+        ' Get_EmpresasSel and Set_EmpresasSel relies on.
         For i = 1 To 99
             index = Trim(Format(i, "00"))
             filename = DatosBasMovil.Direc & "\total" & index & ".gnt"

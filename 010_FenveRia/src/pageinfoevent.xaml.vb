@@ -12,7 +12,7 @@ Public Class PageInfoEvent
     End Sub
 
     Private Sub EditEvent_Click(sender As Object, e As RoutedEventArgs) Handles EditEvent.Click
-        GotoTOEditEVENTO()
+        GotoEditEvent()
     End Sub
 
     ''' <summary>
@@ -27,24 +27,24 @@ Public Class PageInfoEvent
         file = New WelraNex.NSFile()
 
         ' Column order matters because edit and delete read the reference at index 0.
-        Dim Uaios As New DataTable("DT")
-        Uaios.Columns.Add("referencia")
-        Uaios.Columns.Add("nombre")
-        Uaios.Columns.Add("desde")
-        Uaios.Columns.Add("hasta")
-        Uaios.Columns.Add("direccion")
-        Uaios.Columns.Add("isla")
+        Dim Eventos As New DataTable("DT")
+        Eventos.Columns.Add("referencia")
+        Eventos.Columns.Add("nombre")
+        Eventos.Columns.Add("desde")
+        Eventos.Columns.Add("hasta")
+        Eventos.Columns.Add("direccion")
+        Eventos.Columns.Add("isla")
         file.OpenFile(NameOfMyTable, Direc)
         file.Filter("")
         file.MoveFirst()
         While file.Eof = False
             ' File fields such as "titulo" and "desde fecha" are stored under the grid's own
             ' column names.
-            Uaios.Rows.Add({file.Fields("referencia").ToString, file.Fields("titulo").ToString, file.Fields("desde fecha").ToString, file.Fields("hasta fecha").ToString, file.Fields("direccion").ToString, file.Fields("isla").ToString})
+            Eventos.Rows.Add({file.Fields("referencia").ToString, file.Fields("titulo").ToString, file.Fields("desde fecha").ToString, file.Fields("hasta fecha").ToString, file.Fields("direccion").ToString, file.Fields("isla").ToString})
             file.MoveNext()
         End While
         file.CloseDB()
-        OrderSearch.ItemsSource = Uaios.AsDataView()
+        OrderSearch.ItemsSource = Eventos.AsDataView()
     End Sub
 
     Private Sub PageInfoEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
@@ -55,13 +55,13 @@ Public Class PageInfoEvent
     End Sub
 
 
-    Sub GotoTOEditEVENTO()
+    Sub GotoEditEvent()
         Dim Carga = OrderSearch.SelectedItem
         ' If nothing is selected, Carga is Nothing and Carga(0) fails; the error is swallowed here
         ' and the Err.Number check below skips navigation.
         On Error Resume Next
         ' Index 0 is the "referencia" column, so LoadEvents must keep that column first.
-        ReferenCeTOEdiT = Carga(0).ToString
+        ReferenceToEdit = Carga(0).ToString
         If Err.Number = 0 Then
             NavigationService.Navigate(New PageEditEvent, UriKind.Absolute)
         End If
@@ -70,7 +70,7 @@ Public Class PageInfoEvent
 
 
     Private Sub OrderSearch_MouseDoubleClick(sender As Object, e As MouseButtonEventArgs) Handles OrderSearch.MouseDoubleClick
-        GotoTOEditEVENTO()
+        GotoEditEvent()
     End Sub
 
 
@@ -95,17 +95,17 @@ Public Class PageInfoEvent
 
     Async Sub KillDatos()
         Dim Carga = OrderSearch.SelectedItem
-        ReferenCeTOEdiT = Carga(0).ToString
+        ReferenceToEdit = Carga(0).ToString
 
 
         If Err.Number = 0 Then
-            Dim resultQUESTION As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
+            Dim resultQuestion As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
 
             ' Any result other than Negative counts as confirmation.
-            If resultQUESTION <> MessageDialogResult.Negative Then
+            If resultQuestion <> MessageDialogResult.Negative Then
                 Dim file As New WelraNex.NSFile
                 file.OpenFile(NameOfMyTable, Direc)
-                file.Filter("referencia = " & ReferenCeTOEdiT)
+                file.Filter("referencia = " & ReferenceToEdit)
                 ' Only the first matching record is deleted; the grid is then rebuilt from the
                 ' file.
                 If file.RecordCount > 0 Then
@@ -123,7 +123,7 @@ Public Class PageInfoEvent
     Public Async Function MessageBox(Title As String, Message As String, TipoMSG As Integer) As Task(Of MessageDialogResult)
 
         Dim mySettings As New MetroDialogSettings()
-        Dim mySettingsTRUE As New MetroDialogSettings()
+        Dim mySettings2 As New MetroDialogSettings()
         Dim ParentWindow = TryCast(Window.GetWindow(Me), MahApps.Metro.Controls.MetroWindow)
 
         ' 0 shows a single CONTINUAR button; 1 asks SI/NO.

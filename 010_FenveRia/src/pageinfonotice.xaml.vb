@@ -20,7 +20,7 @@ Public Class PageInfoNotice
     ''' //Editar Evento
     ''' </summary>
     Private Sub EditEvent_Click(sender As Object, e As RoutedEventArgs) Handles EditEvent.Click
-        GotoTOEditEVENTO()
+        GotoEditNotice()
     End Sub
     ''' <summary>
     ''' //Eliminar evento
@@ -69,14 +69,14 @@ Public Class PageInfoNotice
     ''' <summary>
     ''' Ir a editar los evento
     ''' </summary>
-    Public Sub GotoTOEditEVENTO()
+    Public Sub GotoEditNotice()
         Dim selectedItems As Object = Me.OrderSearch.SelectedItem
         ' If nothing is selected, indexing the empty selection raises an error. Err.Number
         ' then stays nonzero and no navigation happens.
         On Error Resume Next
         ' Index 0 of the selected DataRowView is the "referencia" column, the first one added
         ' in LoadEvents.
-        DatosBasMovil.ReferenCeTOEdiT = selectedItems(0).ToString()
+        DatosBasMovil.ReferenceToEdit = selectedItems(0).ToString()
         If Err.Number = 0 Then
             NavigationService.Navigate(New PageEditNotice, UriKind.Absolute)
         End If
@@ -87,7 +87,7 @@ Public Class PageInfoNotice
     ''' //Ir a la página editar el evento
     ''' </summary>
     Private Sub OrderSearch_MouseDoubleClick(sender As Object, e As Input.MouseButtonEventArgs) Handles OrderSearch.MouseDoubleClick
-        Call GotoTOEditEVENTO()
+        Call GotoEditNotice()
     End Sub
     ''' <summary>
     ''' //Cambio de estado de los botones
@@ -108,10 +108,10 @@ Public Class PageInfoNotice
     End Sub
 
     Async Sub KillDatos()
-        Dim getRESU As Object = OrderSearch.SelectedItem
-        ' The reference goes into DatosBasMovil.ReferenCeTOEdiT, which the delete filter below
+        Dim selectedItem As Object = OrderSearch.SelectedItem
+        ' The reference goes into DatosBasMovil.ReferenceToEdit, which the delete filter below
         ' reads.
-        DatosBasMovil.ReferenCeTOEdiT = getRESU(0).ToString()
+        DatosBasMovil.ReferenceToEdit = selectedItem(0).ToString()
         If Err.Number = 0 Then
             ' Type 1 shows a SI/NO dialog.
             Dim CONFIRMA As MessageDialogResult = Await Me.MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
@@ -119,7 +119,7 @@ Public Class PageInfoNotice
             If CONFIRMA <> 0 Then
                 Dim Records As WelraNex.NSFile = New WelraNex.NSFile()
                 Records.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
-                Records.Filter("referencia = " & DatosBasMovil.ReferenCeTOEdiT)
+                Records.Filter("referencia = " & DatosBasMovil.ReferenceToEdit)
                 ' Only the first record matching the reference is deleted.
                 If (Records.RecordCount > 0) Then
                     Records.MoveFirst()
@@ -133,19 +133,19 @@ Public Class PageInfoNotice
 
     End Sub
     Async Function MessageBox(Title As String, Message As String, TipoMSG As Integer) As Task(Of MessageDialogResult)
-        Dim resulT2 As MetroDialogSettings = New MetroDialogSettings()
-        Dim resulT As MetroDialogSettings = New MetroDialogSettings()
-        ' PARENT is Nothing when the hosting window is not a MetroWindow.
-        Dim PARENT As MetroWindow = TryCast(Window.GetWindow(Me), MetroWindow)
+        Dim mySettings As MetroDialogSettings = New MetroDialogSettings()
+        Dim mySettings2 As MetroDialogSettings = New MetroDialogSettings()
+        ' ParentWindow is Nothing when the hosting window is not a MetroWindow.
+        Dim ParentWindow As MetroWindow = TryCast(Window.GetWindow(Me), MetroWindow)
         Select Case TipoMSG
             Case 0
-                resulT2.AffirmativeButtonText = "CONTINUAR"
-                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(PARENT, Title, Message, MessageDialogStyle.Affirmative, resulT2)
+                mySettings.AffirmativeButtonText = "CONTINUAR"
+                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.Affirmative, mySettings)
                 Return CONFIRMA
             Case 1
-                resulT2.AffirmativeButtonText = "SI"
-                resulT2.NegativeButtonText = "NO"
-                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(PARENT, Title, Message, MessageDialogStyle.AffirmativeAndNegative, resulT2)
+                mySettings.AffirmativeButtonText = "SI"
+                mySettings.NegativeButtonText = "NO"
+                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
                 Return CONFIRMA
             Case Else
                 Return ""

@@ -30,7 +30,7 @@ Public Class PageEditClientTests
         DatosBasMovil.Direc = dir
         DatosBasMovil.CoMun = "01"
         DatosBasMovil.NameOfMyTable = dir & "\clapp01.nsd"
-        DatosBasMovil.ReferenCeTOEdiT = "juanp"
+        DatosBasMovil.ReferenceToEdit = "juanp"
         DialogManager.Mostrados.Clear()
         Tabla("clapp01.nsd", "cuenta:K1" & vbTab & "nombre" & vbTab & "apellidos" & vbTab & "nif" & vbTab & "fecha nacimiento" & vbTab & "direccion" & vbTab & "poblacion" & vbTab & "provincia" & vbTab & "c.postal" & vbTab & "pais" & vbTab & "email" & vbTab & "telefonos" & vbTab & "usuario:K2" & vbTab & "clave" & vbTab & "activo",
               vbTab & "Juan" & vbTab & "Pérez" & vbTab & "X1" & vbTab & "01/02/90" & vbTab & "C/ Mayor 1" & vbTab & "Arrecife" & vbTab & "Las Palmas" & vbTab & "35500" & vbTab & "España" & vbTab & "juan@correo.es" & vbTab & "600100200" & vbTab & "juanp" & vbTab & "secreto" & vbTab & "0")
