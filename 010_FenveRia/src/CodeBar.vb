@@ -72,8 +72,6 @@ Module CodeBar
     ''' Returns the code unchanged.
     ''' </summary>
     Public Function FormatoCodigoBarras(ByVal code As String) As String
-        Dim strResult As String = String.Empty
-        strResult = String.Format("{0}", code)
-        Return strResult
+        Return String.Format("{0}", code)
     End Function
 End Module

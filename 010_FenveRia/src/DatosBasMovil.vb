@@ -16,10 +16,9 @@ Module DatosBasMovil
     ''' </summary>
     Public Function IsOkReference(ValorReference As String) As Boolean
         Dim MyFileCheckCliCode As New WelraNex.NSFile
-        Dim CLIREF As String = ValorReference
         IsOkReference = False
         Call MyFileCheckCliCode.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
-        MyFileCheckCliCode.Filter("referencia = " & CLIREF)
+        MyFileCheckCliCode.Filter("referencia = " & ValorReference)
         MyFileCheckCliCode.CloseDB()
         If MyFileCheckCliCode.RecordCount > 0 Then
             IsOkReference = True

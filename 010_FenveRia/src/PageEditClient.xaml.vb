@@ -167,17 +167,17 @@ Partial Public Class PageEditClient
         '/////////////////////////envio email
         Dim correo As New System.Net.Mail.MailMessage()
         Dim smtp As New System.Net.Mail.SmtpClient()
-        smtp.Credentials = New Net.NetworkCredential(_FromEmail.ToString(), _PassE.ToString())     ' propio
-        smtp.Host = _SMTP.ToString
-        smtp.Port = _Puerto.ToString
+        smtp.Credentials = New Net.NetworkCredential(_FromEmail, _PassE)     ' propio
+        smtp.Host = _SMTP
+        smtp.Port = _Puerto
         smtp.EnableSsl = _SSL
         smtp.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
 
-        correo.To.Add(_ToEmail.ToString())
+        correo.To.Add(_ToEmail)
         correo.From = New System.Net.Mail.MailAddress(_FromEmail, _FromEmailName, System.Text.Encoding.UTF8)
-        correo.Subject = _Subject.ToString
+        correo.Subject = _Subject
         correo.SubjectEncoding = System.Text.Encoding.UTF8
-        correo.Body = _Menssage.ToString
+        correo.Body = _Menssage
         correo.BodyEncoding = System.Text.Encoding.UTF8
         correo.Priority = System.Net.Mail.MailPriority.Normal
         correo.IsBodyHtml = False

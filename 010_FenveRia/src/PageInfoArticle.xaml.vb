@@ -106,7 +106,7 @@ Partial Public Class PageInfoArticle
             If consultO.RecordCount > 0 Then
                 Dato = Trim(consultO.KField(2, 0))
             End If
-            DtSource.Rows.Add(consult.Fields("codigo articulo").ToString, Dato.ToString, "")
+            DtSource.Rows.Add(consult.Fields("codigo articulo").ToString, Dato, "")
             consult.MoveNext()
         End While
         consult.CloseDB()
@@ -125,8 +125,8 @@ Partial Public Class PageInfoArticle
     Private Sub TabControlArticles_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles TabControlArticles.SelectionChanged
         Dim AuxCon2 As TabControl = sender
         Static ID_Mode As Integer
-        If ID_Mode <> AuxCon2.SelectedIndex.ToString Then
-            ID_Mode = AuxCon2.SelectedIndex.ToString
+        If ID_Mode <> AuxCon2.SelectedIndex Then
+            ID_Mode = AuxCon2.SelectedIndex
             CargaDatos()
         End If
     End Sub
@@ -141,13 +141,11 @@ Partial Public Class PageInfoArticle
         Select Case TipoMSG
             Case 0
                 mySettings.AffirmativeButtonText = "CONTINUAR"
-                Dim Resultado As MessageDialogResult = Await Ventana.ShowMessageAsync(Title, Message, MessageDialogStyle.Affirmative, mySettings)
-                Return Resultado
+                Return Await Ventana.ShowMessageAsync(Title, Message, MessageDialogStyle.Affirmative, mySettings)
             Case 1
                 mySettings.AffirmativeButtonText = "SI"
                 mySettings.NegativeButtonText = "NO"
-                Dim Resultado2 As MessageDialogResult = Await Ventana.ShowMessageAsync(Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
-                Return Resultado2
+                Return Await Ventana.ShowMessageAsync(Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
             Case Else
                 Return ""
         End Select

@@ -97,8 +97,8 @@ Public Class PageInfoClient
         ' TabCargada holds the last loaded tab index. Row selections in either DataGrid raise
         ' SelectionChanged, which bubbles up to this handler, so without this check every row
         ' click would reload the grid.
-        If TabCargada <> tc.SelectedIndex.ToString Then
-            TabCargada = tc.SelectedIndex.ToString
+        If TabCargada <> tc.SelectedIndex Then
+            TabCargada = tc.SelectedIndex
             CargaDatos()
         End If
 

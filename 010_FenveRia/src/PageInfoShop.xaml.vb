@@ -117,7 +117,6 @@ Public Class PageInfoShop
     ''' TipoMSG 0 shows a single CONTINUAR button. TipoMSG 1 shows SI and NO.
     ''' </summary>
     Public Async Function MessageBox(ByVal Title As String, ByVal Message As String, ByVal TipoMSG As Integer) As Task(Of MahApps.Metro.Controls.Dialogs.MessageDialogResult)
-        Dim requestNameTask As MahApps.Metro.Controls.Dialogs.MessageDialogResult
         Dim settings = New MahApps.Metro.Controls.Dialogs.MetroDialogSettings()
         Dim settings2 = New MahApps.Metro.Controls.Dialogs.MetroDialogSettings()
         ' This is Nothing when the page is not hosted in a MetroWindow.
@@ -125,15 +124,13 @@ Public Class PageInfoShop
         Select Case TipoMSG
             Case 0
                 settings.AffirmativeButtonText = "CONTINUAR"
-                requestNameTask = Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(MyWindow, Title, Message, MahApps.Metro.Controls.Dialogs.MessageDialogStyle.Affirmative, settings)
-                Return requestNameTask
+                Return Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(MyWindow, Title, Message, MahApps.Metro.Controls.Dialogs.MessageDialogStyle.Affirmative, settings)
 
             Case 1
                 settings.AffirmativeButtonText = "SI"
                 settings.NegativeButtonText = "NO"
 
-                requestNameTask = Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(MyWindow, Title, Message, MahApps.Metro.Controls.Dialogs.MessageDialogStyle.AffirmativeAndNegative, settings)
-                Return requestNameTask
+                Return Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(MyWindow, Title, Message, MahApps.Metro.Controls.Dialogs.MessageDialogStyle.AffirmativeAndNegative, settings)
             Case Else
                 Return ""
         End Select

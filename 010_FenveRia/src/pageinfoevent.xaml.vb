@@ -131,14 +131,12 @@ Public Class PageInfoEvent
             '//MENSAJE DE ATENCION
             Case 0
                 mySettings.AffirmativeButtonText = "CONTINUAR"
-                Dim result = (Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.Affirmative, mySettings))
-                Return result
+                Return Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.Affirmative, mySettings)
 
             Case 1
                 mySettings.AffirmativeButtonText = "SI"
                 mySettings.NegativeButtonText = "NO"
-                Dim result = (Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings))
-                Return result
+                Return Await MahApps.Metro.Controls.Dialogs.DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
 
             Case Else
                 Return ""

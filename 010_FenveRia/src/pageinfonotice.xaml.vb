@@ -140,13 +140,11 @@ Public Class PageInfoNotice
         Select Case TipoMSG
             Case 0
                 mySettings.AffirmativeButtonText = "CONTINUAR"
-                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.Affirmative, mySettings)
-                Return CONFIRMA
+                Return Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.Affirmative, mySettings)
             Case 1
                 mySettings.AffirmativeButtonText = "SI"
                 mySettings.NegativeButtonText = "NO"
-                Dim CONFIRMA As MessageDialogResult = Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
-                Return CONFIRMA
+                Return Await DialogManager.ShowMessageAsync(ParentWindow, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
             Case Else
                 Return ""
         End Select
