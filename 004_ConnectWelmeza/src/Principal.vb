@@ -11,7 +11,7 @@ Public Class Principal
         AddHandler Me.Paint, AddressOf OnPaint
     End Sub
 
-    Sub Configuracion_GENEral()
+    Sub Configuracion_General()
         Dim utLL As NSGUTIL.Util
         Dim Resp As Short
 
@@ -55,7 +55,7 @@ Public Class Principal
 
     Private Sub Principal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Configuracion_GENEral()
+        Configuracion_General()
 
 
     End Sub
@@ -67,7 +67,7 @@ Public Class Principal
 
     End Sub
 
-    Private Sub ShapeForM_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShapeForm_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             moverForm()
         End If
@@ -157,10 +157,10 @@ Public Class Principal
     Private Sub BotTransFerir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotTransFerir.Click
 
         If Opt_Welmeza.Checked = True Then
-            EjecutarTraspasofACTURASgbLANCA()
+            EjecutarTraspasoFacturasWelmeza()
         End If
         If Opt_Propios.Checked = True Then
-            ejECUTARtRASPASOSfACTURASpROPIAS()
+            EjecutarTraspasosFacturasPropias()
         End If
 
         MsgBox("Proceso finalizado", MsgBoxStyle.Information)
@@ -171,10 +171,10 @@ Public Class Principal
     ''' This exports the own-brand data to three files: products from invoice lines, then
     ''' delivery-note lines together with their customers.
     ''' </summary>
-    Sub ejECUTARtRASPASOSfACTURASpROPIAS()
+    Sub EjecutarTraspasosFacturasPropias()
 
         Dim NetoAlbar As Double
-        Dim ComaDesc As Double
+        Dim Bruto As Double
         Dim Neto_Desc As Double
         Dim Pre_Uni As Double
         Dim TipoClie As String
@@ -194,7 +194,7 @@ Public Class Principal
         Dim TipoFac As String
         Dim DatV As String
         Dim Linex1 As String
-        Dim Un100 As Double
+        Dim DtoUd As Double
         Dim TipoiVa As Double
         Dim Precio As Double
         Dim sepaC As String = "|#|"
@@ -214,9 +214,9 @@ Public Class Principal
         Dim objStreamWriter12 As StreamWriter
         Dim objStreamWriter14 As StreamWriter
         Dim Codx As String = ""
-        Dim Codz As String = ""
+        Dim CodigosEscritos As String = ""
         Dim CodAgen As String = ""
-        Dim extraeepi As String = ""
+        Dim ClientesEscritos As String = ""
 
 
         DbFRAS = New WelraNex.NSFile
@@ -279,10 +279,10 @@ Public Class Principal
 
                 Dbarts.Filter("\1\" & DbFRAS.KField(2, 0))
 
-                ' Codz collects "code||" entries so that each product is written once. The test is
-                ' a substring search, so a code is also treated as already written when it matches
-                ' the tail of a longer code already listed.
-                If InStr(Codz, DbFRAS.KField(2, 0) + "||") = 0 Then
+                ' CodigosEscritos collects "code||" entries so that each product is written once. The
+                ' test is a substring search, so a code is also treated as already written when it
+                ' matches the tail of a longer code already listed.
+                If InStr(CodigosEscritos, DbFRAS.KField(2, 0) + "||") = 0 Then
 
                     If Dbarts.RecordCount > 0 Then
 
@@ -304,7 +304,7 @@ Public Class Principal
 
                             objStreamWriter10.WriteLine(Codx)
 
-                            Codz = Codz + DbFRAS.KField(2, 0) + "||"
+                            CodigosEscritos = CodigosEscritos + DbFRAS.KField(2, 0) + "||"
 
                         End If
 
@@ -386,17 +386,17 @@ Public Class Principal
                                     Acumula = True
 
                                     NetoAlbar = 0
-                                    ComaDesc = 0
+                                    Bruto = 0
                                     Neto_Desc = 0
 
                                     NetoAlbar = DatNumeric(DbFRAS.KField(23, 0))
-                                    ' ComaDesc is the gross amount (quantity × price), and
+                                    ' Bruto is the gross amount (quantity × price), and
                                     ' Neto_Desc is gross minus the stored net, which is the
                                     ' discount on the line. For example, quantity 4, price 2.50
                                     ' and net 9.00 give 10.00 − 9.00 = 1.00.
-                                    ComaDesc = DatNumeric(DbFRAS.KField(3, 0)) * DatNumeric(DbFRAS.KField(4, 0))
+                                    Bruto = DatNumeric(DbFRAS.KField(3, 0)) * DatNumeric(DbFRAS.KField(4, 0))
 
-                                    Neto_Desc = ComaDesc - NetoAlbar
+                                    Neto_Desc = Bruto - NetoAlbar
 
                                     ' The year is "20" plus the last two characters of field 2, so
                                     ' field 2 must be at least 2 characters long or Substring
@@ -406,20 +406,20 @@ Public Class Principal
                                     Linex = Linex & sepaC & sepaC & sepaC & sepaC
                                     Linex = Linex & Strings.Trim(DbFRAS.KField(4, 0).ToString) & sepaC
 
-                                    Un100 = 0
+                                    DtoUd = 0
                                     If DatNumeric(DbFRAS.KField(3, 0)) Then
                                         If Neto_Desc Then
                                             ' The discount per unit is rounded to 2 decimals and
                                             ' its minus sign is stripped, so the column never
                                             ' holds a negative value. For example, 1.00 / 4 gives
                                             ' 0.25, and −1 / 2 also ends up as 0.5.
-                                            Un100 = Neto_Desc / DatNumeric(DbFRAS.KField(3, 0))
-                                            Un100 = Math.Round(Un100, 2)
-                                            Un100 = DatNumeric(Replace(Strings.Trim(Un100), "-", ""))
+                                            DtoUd = Neto_Desc / DatNumeric(DbFRAS.KField(3, 0))
+                                            DtoUd = Math.Round(DtoUd, 2)
+                                            DtoUd = DatNumeric(Replace(Strings.Trim(DtoUd), "-", ""))
                                         End If
                                     End If
 
-                                    Linex = Linex & Strings.Trim(Un100) & sepaC
+                                    Linex = Linex & Strings.Trim(DtoUd) & sepaC
 
                                     ' This column receives the line's net amount (field 23).
                                     TipoiVa = NetoAlbar
@@ -454,12 +454,12 @@ Public Class Principal
 
                     If Acumula Then
 
-                        ' extraeepi keeps each customer to one output line. The match is a
-                        ' substring search on "code|", just like Codz above.
-                        If InStr(extraeepi, DbLast.KField(1, 0).ToString & "|") = 0 Then
+                        ' ClientesEscritos keeps each customer to one output line. The match is a
+                        ' substring search on "code|", just like CodigosEscritos above.
+                        If InStr(ClientesEscritos, DbLast.KField(1, 0).ToString & "|") = 0 Then
                             objStreamWriter14.WriteLine(Codx)
                         End If
-                        extraeepi = extraeepi + DbLast.KField(1, 0) + "|"
+                        ClientesEscritos = ClientesEscritos + DbLast.KField(1, 0) + "|"
 
                         Codx = ""
 
@@ -487,10 +487,10 @@ Public Class Principal
     ''' This exports one line per invoice line of the configured supplier. Each line holds product,
     ''' amounts, dates, customer data and the zone, agent and customer-type descriptions.
     ''' </summary>
-    Sub EjecutarTraspasofACTURASgbLANCA()
+    Sub EjecutarTraspasoFacturasWelmeza()
 
         Dim NetoAlbar As Double
-        Dim ComaDesc As Double
+        Dim Bruto As Double
         Dim Neto_Desc As Double
         Dim Pre_Uni As Double
         Dim TipoClie As String
@@ -513,7 +513,7 @@ Public Class Principal
         Dim TipoDOR As String
         Dim CodigoProveedor As String
         Dim Linex1 As String
-        Dim Un100 As Double
+        Dim DtoUd As Double
         Dim TipoiVa As Double
         Dim Precio As Double
         Dim sepaC As String = "|#|"
@@ -525,14 +525,14 @@ Public Class Principal
         Dim DbLast As WelraNex.NSFile
         Dim Dbarts As WelraNex.NSFile
         Dim Dbcli As WelraNex.NSFile
-        Dim oku As Boolean = False
+        Dim Incluir As Boolean = False
         Dim utLL As NSGUTIL.Util = New NSGUTIL.UtilClass
         Dim Resp As String = ""
         Dim Conce As String = ""
 
         Dim objStreamWriter8 As StreamWriter
         Dim Codx As String = ""
-        Dim Aa As String
+        Dim FacturaAnterior As String
         Dim LineaF As Integer
 
 
@@ -576,58 +576,58 @@ Public Class Principal
 
         If DbFRAS.RecordCount > 2 Then Barra.Maximum = DbFRAS.RecordCount
         H = 0
-        Aa = ""
+        FacturaAnterior = ""
         LineaF = 0
         Do While Not DbFRAS.Eof()
             H = H + 1
             Barra.Value = H
 
-            oku = False
+            Incluir = False
 
             ' An empty TipoFac or Familia setting means no restriction on that criterion. TipoFac
             ' is matched as a substring.
             If TipoFac.Trim = "" Then
-                oku = True
+                Incluir = True
             Else
                 If InStr(TipoFac, DbFRAS.Fields("tipo resumen fra")) Then
-                    oku = True
+                    Incluir = True
                 Else
-                    oku = False
+                    Incluir = False
                 End If
 
             End If
 
-            If oku Then
+            If Incluir Then
 
                 If Familia.Trim = "" Then
-                    oku = True
+                    Incluir = True
                 Else
                     If Familia.Trim = DbFRAS.Fields("/marca").ToString.Trim Then
-                        oku = True
+                        Incluir = True
                     Else
-                        oku = False
+                        Incluir = False
                     End If
                 End If
 
 
             End If
 
-            If oku Then
+            If Incluir Then
 
                 If DatNumeric(DbFRAS.Fields("uds")) = 0 Then
-                    oku = False
+                    Incluir = False
                 End If
 
             End If
 
             Codx = ""
 
-            If oku Then
+            If Incluir Then
 
-                If Aa > " " And (Aa <> (DbFRAS.Fields("tipo resumen fra") + DbFRAS.Fields("numero resumen fra"))) Then LineaF = 0
+                If FacturaAnterior > " " And (FacturaAnterior <> (DbFRAS.Fields("tipo resumen fra") + DbFRAS.Fields("numero resumen fra"))) Then LineaF = 0
                 LineaF = LineaF + 1
 
-                Aa = DbFRAS.Fields("tipo resumen fra") + DbFRAS.Fields("numero resumen fra")
+                FacturaAnterior = DbFRAS.Fields("tipo resumen fra") + DbFRAS.Fields("numero resumen fra")
                 Dbcli.Filter("codigo = " + DbFRAS.Fields("codigo cliente"))
                 Codx = DbFRAS.Fields("numero resumen fra") + sepaC
 
@@ -647,18 +647,18 @@ Public Class Principal
 
                 Codx = Codx & SetChangeComaxPunto(Strings.Trim(DbFRAS.Fields("precio"))) & sepaC
 
-                Dim AAA As Double
+                Dim PrecioUd As Double
 
-                AAA = DatNumeric(DbFRAS.Fields("precio"))
+                PrecioUd = DatNumeric(DbFRAS.Fields("precio"))
                 Dim Uds As Double
                 Dim ComaDesc11 As Double
                 Dim Neto11 As Double
-                Dim Neto111 As Double
+                Dim DtoLinea As Double
 
                 Uds = DatNumeric(Strings.Trim(DbFRAS.Fields("uds")))
 
-                Neto11 = Uds * AAA
-                Dim tiposcon As Double = 0
+                Neto11 = Uds * PrecioUd
+                Dim DtoUnidad As Double = 0
                 Dim cuanti As String
 
                 ' This is the per-unit discount: (uds × precio − importe sin iva) / uds, rounded
@@ -666,18 +666,18 @@ Public Class Principal
                 ' which is 1.00 per unit. The sign is kept here, and the check on Uds avoids
                 ' dividing by zero.
                 If Uds Then
-                    Neto111 = Neto11 - DatNumeric(Strings.Trim(DbFRAS.Fields("importe sin iva")))
-                    tiposcon = Neto111 / Uds
+                    DtoLinea = Neto11 - DatNumeric(Strings.Trim(DbFRAS.Fields("importe sin iva")))
+                    DtoUnidad = DtoLinea / Uds
 
-                    tiposcon = Math.Round(tiposcon, 2)
+                    DtoUnidad = Math.Round(DtoUnidad, 2)
                 End If
 
                 cuanti = ""
                 ' A zero discount is written as an empty column, not as 0.
-                If tiposcon = 0 Then
+                If DtoUnidad = 0 Then
                     cuanti = ""
                 Else
-                    cuanti = Strings.Trim(tiposcon)
+                    cuanti = Strings.Trim(DtoUnidad)
                 End If
 
                 Codx = Codx & SetChangeComaxPunto(Strings.Trim(cuanti)) & sepaC
@@ -686,7 +686,7 @@ Public Class Principal
                 ' The net is rebuilt from the rounded unit discount, so it can differ from the
                 ' stored amount. For example, uds 3, precio 10 and importe 28 give a discount of
                 ' 0.67 and a net of (10 − 0.67) × 3 = 27.99, not 28.
-                Neto11 = (AAA - tiposcon) * Uds
+                Neto11 = (PrecioUd - DtoUnidad) * Uds
                 Neto11 = Math.Round(Neto11, 2)
 
                 Codx = Codx & SetChangeComaxPunto(Strings.Trim(Neto11)) & sepaC
