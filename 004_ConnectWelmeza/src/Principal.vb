@@ -195,7 +195,6 @@ Public Class Principal
         Dim DatV As String
         Dim Linex1 As String
         Dim DtoUd As Double
-        Dim TipoiVa As Double
         Dim Precio As Double
         Dim sepaC As String = "|#|"
         Dim Fecha As Date
@@ -422,9 +421,7 @@ Public Class Principal
                                     Linex = Linex & Strings.Trim(DtoUd) & sepaC
 
                                     ' This column receives the line's net amount (field 23).
-                                    TipoiVa = NetoAlbar
-
-                                    Linex = Linex & Strings.Trim(TipoiVa) & sepaC
+                                    Linex = Linex & Strings.Trim(NetoAlbar) & sepaC
 
                                     ' These 17 empty columns fix the position of the final two
                                     ' columns.
