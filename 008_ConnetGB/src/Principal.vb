@@ -2,18 +2,18 @@ Imports System.IO
 
 Public Class Principal
 
-    Public Sub Configuracion_GENEral()
+    Public Sub Configuracion_General()
         Dim Bulti As NSGUTIL.Util
-        Dim Vendedor As String
+        Dim CarpetaExe As String
         Dim RazonSoc As String
         Dim Gestion As Short
         Bulti = New NSGUTIL.UtilClass
 
-        Vendedor = ""
+        CarpetaExe = ""
         RazonSoc = ""
         Gestion = 0
 
-        Call Bulti.LocalizaEMpresa(Gestion, Direc, Vendedor, Comun, RazonSoc)
+        Call Bulti.LocalizaEMpresa(Gestion, Direc, CarpetaExe, Comun, RazonSoc)
         lblEmp.Text = Trim(Comun) & ", " & Trim(RazonSoc)
     End Sub
 
@@ -52,7 +52,7 @@ Public Class Principal
     Private Sub Principal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Runs before any transfer. Direc and Comun, which build every data-file path below, are
         ' passed into LocalizaEMpresa here.
-        Configuracion_GENEral()
+        Configuracion_General()
     End Sub
 
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class Principal
         If e.Button = Windows.Forms.MouseButtons.Left Then moverForm()
     End Sub
 
-    Private Sub ShapeForM_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShapeForm_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then moverForm()
     End Sub
 
@@ -140,10 +140,10 @@ Public Class Principal
         ' The two options are radio buttons, so only one routine runs. The message appears even
         ' when neither writes anything.
         If Opt_GallinaBlanca.Checked = True Then
-            EjecutarTraspasofACTURASgbLANCA()
+            EjecutarTraspasoFacturasGBlanca()
         End If
         If Opt_Propios.Checked = True Then
-            ejECUTARtRASPASOSfACTURASpROPIAS()
+            EjecutarTraspasosFacturasPropias()
         End If
         MsgBox("Proceso finalizado", MsgBoxStyle.Information)
 
@@ -153,20 +153,20 @@ Public Class Principal
     ''' Own-client transfer: writes product, sales-line and end-customer files, keeping only
     ''' articles whose field 15 equals CodigoProveedor.
     ''' </summary>
-    Public Sub ejECUTARtRASPASOSfACTURASpROPIAS()
+    Public Sub EjecutarTraspasosFacturasPropias()
 
-        Dim ImBrut As Double
         Dim ImNeto As Double
+        Dim ImBrut As Double
         Dim ImDto As Double
         Dim ImUni As Double
         Dim CodPro As String
-        Dim Cabeceras As String
-        Dim CodAlb As String
+        Dim TiposPropios As String
+        Dim CodArticulos As String
         Dim Carpeta As String
         Dim FTPname As String
         Dim FTPpath As String
         Dim FTPpass As String
-        Dim Sentencia As String
+        Dim TipoFac As String
         Dim Var_StfArticulo As StreamWriter
         Dim Var_StfFacturasCli As StreamWriter
         Dim Var_StfClientesFinal As StreamWriter
@@ -184,19 +184,19 @@ Public Class Principal
         Dim RegArti As WelraNex.NSFile
         Dim RegGes10 As WelraNex.NSFile
 
-        ImBrut = 0
         ImNeto = 0
+        ImBrut = 0
         ImDto = 0
         ImUni = 0
 
         CodPro = ""
-        Cabeceras = ""
-        CodAlb = ""
+        TiposPropios = ""
+        CodArticulos = ""
         Carpeta = ""
         FTPname = ""
         FTPpath = ""
         FTPpass = ""
-        Sentencia = ""
+        TipoFac = ""
         LineasAlbar = ""
         LineaFactura = ""
         ' Every output field is separated by "|#|". An empty column is two separators in a row, so
@@ -218,9 +218,9 @@ Public Class Principal
         FTPname = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPname")
         FTPpath = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPpath")
         FTPpass = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPpass")
-        Sentencia = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TipoFac")
+        TipoFac = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TipoFac")
         CodPro = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "CodigoProveedor")
-        Cabeceras = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TiposPropios")
+        TiposPropios = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TiposPropios")
 
         Barra.Visible = True
         ' The bar starts at 1..2 and is only widened when there are more than two records. ii
@@ -248,13 +248,13 @@ Public Class Principal
         Do While RegAlba.Eof = False
             ' A line counts only if its field 40 appears anywhere inside the TiposPropios text.
             ' The progress bar advances only for such lines, so it may stop short of Maximum.
-            If InStr(Cabeceras, RegAlba.KField(40, 0)) Then
+            If InStr(TiposPropios, RegAlba.KField(40, 0)) Then
                 ii = ii + 1
                 Barra.Value = ii
                 RegArti.Filter("\1\" & RegAlba.KField(2, 0))
-                ' CodAlb collects every written article code followed by "||", so each product is
-                ' written at most once per run.
-                If InStr(CodAlb, RegAlba.KField(2, 0) + "||") = 0 Then
+                ' CodArticulos collects every written article code followed by "||", so each product
+                ' is written at most once per run.
+                If InStr(CodArticulos, RegAlba.KField(2, 0) + "||") = 0 Then
                     If RegArti.RecordCount > 0 Then
                         RegArti.MoveFirst()
                         If RegArti.KField(15, 0) = CodPro Then
@@ -265,7 +265,7 @@ Public Class Principal
                             Next
                             LineasAlbar = LineasAlbar & "gb" & Sep & Sep
                             Var_StfArticulo.WriteLine(LineasAlbar)
-                            CodAlb = CodAlb + RegAlba.KField(2, 0) + "||"
+                            CodArticulos = CodArticulos + RegAlba.KField(2, 0) + "||"
                         End If
                     End If
                 End If
@@ -292,7 +292,7 @@ Public Class Principal
 
             ' Invoice headers are selected by matching field 34 against the same TiposPropios
             ' text.
-            If InStr(Cabeceras, RegFactura.KField(34, 0)) > 0 Then
+            If InStr(TiposPropios, RegFactura.KField(34, 0)) > 0 Then
 
                 RegGes10.Filter("\1\" + RegFactura.KField(1, 0))
                 If RegGes10.RecordCount > 0 Then
@@ -324,15 +324,15 @@ Public Class Principal
                             If RegArti.RecordCount > 0 Then
                                 If RegArti.KField(15, 0) = CodPro Then
                                     HayAl = True
-                                    ImBrut = 0
                                     ImNeto = 0
+                                    ImBrut = 0
                                     ImDto = 0
-                                    ImBrut = DatNumeric(RegAlba.KField(23, 0))
-                                    ' ImNeto is quantity times unit price (fields 3 and 4), ImBrut
+                                    ImNeto = DatNumeric(RegAlba.KField(23, 0))
+                                    ' ImBrut is quantity times unit price (fields 3 and 4), ImNeto
                                     ' is field 23, and ImDto is their difference. For example, 4 ×
                                     ' 2.50 = 10.00 with field 23 = 9.00 gives ImDto 1.00.
-                                    ImNeto = DatNumeric(RegAlba.KField(3, 0)) * DatNumeric(RegAlba.KField(4, 0))
-                                    ImDto = ImNeto - ImBrut
+                                    ImBrut = DatNumeric(RegAlba.KField(3, 0)) * DatNumeric(RegAlba.KField(4, 0))
+                                    ImDto = ImBrut - ImNeto
                                     ' The year column is "20" plus the last two characters of
                                     ' field 2, so a value ending in "24" gives "2024".
                                     LineaFactura = RegFactura.KField(4, 0) + Sep + "20" + RegFactura.KField(2, 0).ToString.Substring(RegFactura.KField(2, 0).ToString.Length - 2, 2) + Sep + RegAlba.KField(9, 0) + Sep + RegAlba.KField(2, 0) + Sep + Trim(RegAlba.KField(3, 0)) + Sep + "UN" + Sep
@@ -354,7 +354,7 @@ Public Class Principal
                                         End If
                                     End If
                                     LineaFactura = LineaFactura & Trim(ImUni) & Sep
-                                    LineaFactura = LineaFactura & Trim(ImBrut) & Sep
+                                    LineaFactura = LineaFactura & Trim(ImNeto) & Sep
                                     For jj = 1 To 17
                                         LineaFactura = LineaFactura & Sep
                                     Next
@@ -400,15 +400,15 @@ Public Class Principal
     ''' Supplier-client transfer: only documents whose tipo equals TipoFac are taken, and every
     ''' article is written without the supplier check.
     ''' </summary>
-    Public Sub EjecutarTraspasofACTURASgbLANCA()
+    Public Sub EjecutarTraspasoFacturasGBlanca()
 
-        Dim CodAlb As String
-        Dim TipoIva As String
+        Dim CodArticulos As String
+        Dim TipoDoc As String
         Dim Carpeta As String
         Dim FTPname As String
         Dim FTPpath As String
         Dim FTPpass As String
-        Dim Sentencia As String
+        Dim TipoFac As String
         Dim LineasAlbar As String
         Dim CabeceraCliente As String
         Dim Sep As String
@@ -427,13 +427,13 @@ Public Class Principal
         Dim RegArti As WelraNex.NSFile
         Dim RegGes10 As WelraNex.NSFile
 
-        CodAlb = ""
-        TipoIva = "CC"
+        CodArticulos = ""
+        TipoDoc = "CC"
         Carpeta = ""
         FTPname = ""
         FTPpath = ""
         FTPpass = ""
-        Sentencia = ""
+        TipoFac = ""
         LineasAlbar = ""
         CabeceraCliente = ""
         Sep = "|#|"
@@ -451,7 +451,7 @@ Public Class Principal
         FTPname = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPname")
         FTPpath = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPpath")
         FTPpass = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "FTPpass")
-        Sentencia = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TipoFac")
+        TipoFac = XML_Read(Direc & "\GBConecta.xml", "GBSetup", "TipoFac")
         Barra.Visible = True
         Barra.Minimum = 1
         Barra.Maximum = 2
@@ -464,7 +464,7 @@ Public Class Principal
         Var_StfFacturasCli = New StreamWriter(LineasAlbar)
 
         ' The tipo condition uses the TipoFac setting exactly as read from GBConecta.xml.
-        RegAlba.Filter("fecha => " & ClDfecha.Text & " and fecha <= " & ClHFEcha.Text & " and tipo = " & Sentencia)
+        RegAlba.Filter("fecha => " & ClDfecha.Text & " and fecha <= " & ClHFEcha.Text & " and tipo = " & TipoFac)
         RegAlba.MoveFirst()
 
         If RegAlba.RecordCount > 2 Then
@@ -477,7 +477,7 @@ Public Class Principal
             Barra.Value = ii
 
             RegArti.Filter("\1\" & RegAlba.KField(2, 0))
-            If InStr(CodAlb, RegAlba.KField(2, 0) + "||") = 0 Then
+            If InStr(CodArticulos, RegAlba.KField(2, 0) + "||") = 0 Then
                 If RegArti.RecordCount > 0 Then
                     RegArti.MoveFirst()
                     LineasAlbar = RegAlba.KField(2, 0) + Sep + Trim(RegArti.KField(2, 0)) + Sep
@@ -489,7 +489,7 @@ Public Class Principal
                 End If
                 ' The code is remembered even when the article was not found, so a missing article
                 ' is looked up only once.
-                CodAlb = CodAlb + RegAlba.KField(2, 0) + "||"
+                CodArticulos = CodArticulos + RegAlba.KField(2, 0) + "||"
             End If
 
             RegAlba.MoveNext()
@@ -503,7 +503,7 @@ Public Class Principal
         LineasAlbar = Carpeta & "\AlbaranesDistribuidor." & Format(FecHora, "dd-MM-yyyy") & ".txt"
         Var_Stfservicio = New StreamWriter(LineasAlbar)
 
-        RegFactura.Filter("fecha => " & ClDfecha.Text & " and fecha <= " & ClHFEcha.Text & " and tipo = " & Sentencia)
+        RegFactura.Filter("fecha => " & ClDfecha.Text & " and fecha <= " & ClHFEcha.Text & " and tipo = " & TipoFac)
         RegFactura.MoveFirst()
         If RegFactura.RecordCount > 2 Then
             Barra.Maximum = RegFactura.RecordCount
@@ -545,9 +545,9 @@ Public Class Principal
                 ' A negative field 51 marks the whole document as "DV", otherwise "CC". The same
                 ' value goes on every one of its lines.
                 If DatNumeric(Trim(RegFactura.KField(51, 0))) < 0 Then
-                    TipoIva = "DV"
+                    TipoDoc = "DV"
                 Else
-                    TipoIva = "CC"
+                    TipoDoc = "CC"
                 End If
 
                 RegAlba.Filter("\1\" + RegFactura.KField(3, 0) + RegFactura.KField(4, 0))
@@ -556,7 +556,7 @@ Public Class Principal
                 RegAlba.Sort("numero reg. del articul")
                 Do While RegAlba.Eof = False
                     CabeceraCliente = RegFactura.KField(4, 0) + Sep + "20" + RegFactura.KField(2, 0).ToString.Substring(RegFactura.KField(2, 0).ToString.Length - 2, 2) + Sep + "GB" + Sep
-                    CabeceraCliente = CabeceraCliente + RegAlba.KField(9, 0) + Sep + TipoIva + Sep + Sep
+                    CabeceraCliente = CabeceraCliente + RegAlba.KField(9, 0) + Sep + TipoDoc + Sep + Sep
                     CabeceraCliente = CabeceraCliente + RegAlba.KField(2, 0) + Sep
                     CabeceraCliente = CabeceraCliente + Trim(RegAlba.KField(3, 0)) + Sep
                     CabeceraCliente = CabeceraCliente + "UN"
