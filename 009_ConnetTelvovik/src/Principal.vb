@@ -3,17 +3,17 @@ Imports NSGUTIL
 
 Public Class Principal
 
-  Sub Configuracion_GENEral()
+  Sub Configuracion_General()
     Dim obj As Util
-    Dim Emp1 As String = ""
-    Dim Emp2 As String = ""
+    Dim CarpetaExe As String = ""
+    Dim NombreEmpresa As String = ""
 
     obj = New UtilClass()
 
     ' Direc and Comun build every data-file and settings path used by the exports, so this must
     ' run before a transfer.
-    obj.LocalizaEMpresa(0, z_LKModulo.Direc, Emp1, z_LKModulo.Comun, Emp2)
-    lblEmp.Text = Trim(z_LKModulo.Comun) & ", " & Trim(Emp2)
+    obj.LocalizaEMpresa(0, z_LKModulo.Direc, CarpetaExe, z_LKModulo.Comun, NombreEmpresa)
+    lblEmp.Text = Trim(z_LKModulo.Comun) & ", " & Trim(NombreEmpresa)
 
   End Sub
 
@@ -39,20 +39,20 @@ Public Class Principal
 
   End Sub
   Private Sub Principal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-    Dim ENTERR As String
+    Dim Tecla As String
 
-    ENTERR = e.KeyChar.ToString
+    Tecla = e.KeyChar.ToString
 
     ' KeyPreview is True, so Escape reaches the form from any control. End stops the process at
     ' once, without closing open data files or writers.
-    If ENTERR = Chr(Keys.Escape) Then
+    If Tecla = Chr(Keys.Escape) Then
       End
     End If
 
   End Sub
   Private Sub Principal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-    Configuracion_GENEral()
+    Configuracion_General()
 
   End Sub
   Private Sub Principal_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
@@ -62,7 +62,7 @@ Public Class Principal
     End If
 
   End Sub
-  Private Sub ShapeForM_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub ShapeForm_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     If e.Button = Windows.Forms.MouseButtons.Left Then
       moverForm()
@@ -143,10 +143,10 @@ Public Class Principal
   Private Sub BotTransFerir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotTransFerir.Click
 
     If Opt_Telvovik.Checked = True Then
-      EjecutarTraspasofACTURASgbLANCA()
+      EjecutarTraspasoFacturasTelvovik()
     End If
     If Opt_Propios.Checked = True Then
-      ejECUTARtRASPASOSfACTURASpROPIAS()
+      EjecutarTraspasosFacturasPropias()
     End If
 
     MsgBox("Proceso finalizado", vbInformation)
@@ -157,21 +157,21 @@ Public Class Principal
   ''' This writes three files for lines whose article field 15 equals CodigoProveedor: distinct
   ''' products, invoice lines and the end customers who have such lines.
   ''' </summary>
-  Public Sub ejECUTARtRASPASOSfACTURASpROPIAS()
-    Dim BaseImpneta As Double = 0
-    Dim bIVA As Double = 0
-    Dim BaseImpInmue As Double = 0
-    Dim tOTALfACTUYRA As Double = 0
+  Public Sub EjecutarTraspasosFacturasPropias()
+    Dim ImNeto As Double = 0
+    Dim ImBruto As Double = 0
+    Dim ImDto As Double = 0
+    Dim DtoUnidad As Double = 0
 
     Dim CodigoProveedor As String = ""
     Dim TiposPropios As String = "F"
-    Dim TxLiniea As String = ""
-    Dim TSEriefACTURA As String = "CC"
-    Dim Ruta_ARchivo As String = ""
+    Dim CodigosEscritos As String = ""
+    Dim TSerieFactura As String = "CC"
+    Dim RutaArchivo As String = ""
     Dim FTPname As String = ""
     Dim FTPpath As String = ""
     Dim FTPpass As String = ""
-    Dim tIPOFA As String = ""
+    Dim TipoFac As String = ""
     Dim NombreFichero As String = ""
     Dim Cadena As String = ""
     Dim NomfiCOL As String = ""
@@ -179,11 +179,11 @@ Public Class Principal
     Dim Cadena2 As String = ""
     Dim separador As String = "|#|"
 
-    Dim FHFActura As Date
+    Dim FechaHoy As Date
     Dim Contador As Long = 0
-    Dim ICOntaor As Long = 0
-    Dim NOMBREBACKUP As String = ""
-    Dim INCLUINEGRATIVAS As Boolean = False
+    Dim IContador As Long = 0
+    Dim ClientesEscritos As String = ""
+    Dim HayLineas As Boolean = False
 
     Dim Filealbar As NSFile = New NSFileClass()
     Dim Fileapunt As NSFile = New NSFileClass()
@@ -198,13 +198,13 @@ Public Class Principal
     FileARTIC.OpenFile(z_LKModulo.Direc & "\artic" & z_LKModulo.Comun & ".nsd", z_LKModulo.Direc)
     Fileges10.OpenFile(z_LKModulo.Direc & "\ges10" & z_LKModulo.Comun & ".nsd", z_LKModulo.Direc)
 
-    Ruta_ARchivo = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FolderSaveXML")
+    RutaArchivo = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FolderSaveXML")
 
     FTPname = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPname")
     FTPpath = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPpath")
     FTPpass = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPpass")
 
-    tIPOFA = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "TipoFac")
+    TipoFac = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "TipoFac")
 
     CodigoProveedor = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "CodigoProveedor")
 
@@ -214,14 +214,14 @@ Public Class Principal
     Barra.Minimum = 1
     Barra.Maximum = 2
 
-    FHFActura = Date.Today
+    FechaHoy = Date.Today
 
     ' Files are named by today's date, not the chosen range. A second run on the same day
     ' overwrites them, because StreamWriter(path) truncates an existing file. Both export methods
     ' write ProductosDistribuidor under the same name.
-    NombreFichero = Ruta_ARchivo & "\ProductosDistribuidor." & Format(FHFActura, "dd-MM-yyyy") & ".txt"
+    NombreFichero = RutaArchivo & "\ProductosDistribuidor." & Format(FechaHoy, "dd-MM-yyyy") & ".txt"
     SW = New System.IO.StreamWriter(NombreFichero)
-    NombreFichero = Ruta_ARchivo & "\LineasFacturasVentasDistribuidor." & Format(FHFActura, "dd-MM-yyyy") & ".txt"
+    NombreFichero = RutaArchivo & "\LineasFacturasVentasDistribuidor." & Format(FechaHoy, "dd-MM-yyyy") & ".txt"
 
     Swlin = New System.IO.StreamWriter(NombreFichero)
 
@@ -246,23 +246,23 @@ Public Class Principal
 
         FileARTIC.Filter("\1\" & Fileapunt.KField(2, 0))
 
-        ' TxLiniea collects codes written so far, each followed by "||". An article already in the
-        ' list is not written again.
-        If InStr(TxLiniea, Fileapunt.KField(2, 0) + "||") = 0 Then
+        ' CodigosEscritos collects codes written so far, each followed by "||". An article
+        ' already in the list is not written again.
+        If InStr(CodigosEscritos, Fileapunt.KField(2, 0) + "||") = 0 Then
           If FileARTIC.RecordCount > 0 Then
             FileARTIC.MoveFirst()
             If FileARTIC.KField(15, 0) = CodigoProveedor Then
               ' Product line: code, trimmed description, 18 empty fields, then "gb" as field 21,
               ' one empty field and a trailing separator.
               Cadena = Fileapunt.KField(2, 0) + separador + Trim(FileARTIC.KField(2, 0)) + separador
-              ICOntaor = 1
-              Do While ICOntaor <= 18
+              IContador = 1
+              Do While IContador <= 18
                 Cadena = Cadena + separador
-                ICOntaor = ICOntaor + 1
+                IContador = IContador + 1
               Loop
               Cadena = Cadena & "gb" & separador & separador
               SW.WriteLine(Cadena)
-              TxLiniea = TxLiniea + Fileapunt.KField(2, 0) + "||"
+              CodigosEscritos = CodigosEscritos + Fileapunt.KField(2, 0) + "||"
             End If
           End If
         End If
@@ -272,7 +272,7 @@ Public Class Principal
 
     End While
 
-    NombreFichero = Ruta_ARchivo & "\ClientesFinalesDistribuidor." & Format(FHFActura, "dd-MM-yyyy") & ".txt"
+    NombreFichero = RutaArchivo & "\ClientesFinalesDistribuidor." & Format(FechaHoy, "dd-MM-yyyy") & ".txt"
 
     SWINMU = New System.IO.StreamWriter(NombreFichero)
 
@@ -297,20 +297,20 @@ Public Class Principal
             + Fileges10.KField(35, 0) + separador _
             + Fileges10.KField(4, 0) + separador + separador + separador + separador + separador _
             + Fileges10.KField(8, 0) + separador
-          ICOntaor = 1
-          Do While ICOntaor <= 8
+          IContador = 1
+          Do While IContador <= 8
             Cadena = Cadena + separador
-            ICOntaor = ICOntaor + 1
+            IContador = IContador + 1
           Loop
           Cadena = Cadena & "  " & separador
 
-          ICOntaor = 1
-          Do While ICOntaor <= 8
+          IContador = 1
+          Do While IContador <= 8
             Cadena = Cadena + separador
-            ICOntaor = ICOntaor + 1
+            IContador = IContador + 1
           Loop
 
-          INCLUINEGRATIVAS = False
+          HayLineas = False
           ' Fileapunt is filtered again here, which replaces the date filter. The products pass
           ' above must therefore finish before this loop.
           Fileapunt.Filter("\1\" + Filealbar.KField(3, 0) + Filealbar.KField(4, 0))
@@ -324,15 +324,15 @@ Public Class Principal
 
               If FileARTIC.RecordCount > 0 Then
                 If FileARTIC.KField(15, 0) = CodigoProveedor Then
-                  INCLUINEGRATIVAS = True
-                  BaseImpneta = 0
-                  bIVA = 0
-                  BaseImpInmue = 0
-                  ' Field 3 × field 4 minus field 23 gives the difference stored in BaseImpInmue.
+                  HayLineas = True
+                  ImNeto = 0
+                  ImBruto = 0
+                  ImDto = 0
+                  ' Field 3 × field 4 minus field 23 gives the difference stored in ImDto.
                   ' For example, 10 × 2.50 = 25.00 and field 23 = 22.00 give 3.00.
-                  BaseImpneta = DatNumeric(Fileapunt.KField(23, 0))
-                  bIVA = DatNumeric(Fileapunt.KField(3, 0)) * DatNumeric(Fileapunt.KField(4, 0))
-                  BaseImpInmue = bIVA - BaseImpneta
+                  ImNeto = DatNumeric(Fileapunt.KField(23, 0))
+                  ImBruto = DatNumeric(Fileapunt.KField(3, 0)) * DatNumeric(Fileapunt.KField(4, 0))
+                  ImDto = ImBruto - ImNeto
 
                   ' "20" plus the last two characters of field 2 gives a four-digit year. Field 2
                   ' must be at least 2 characters long, or Substring throws.
@@ -346,23 +346,23 @@ Public Class Principal
                   Cadena2 = Cadena2 + separador
                   Cadena2 = Cadena2 + separador
                   Cadena2 = Cadena2 & Trim(Fileapunt.KField(4, 0).ToString) & separador
-                  tOTALfACTUYRA = 0
+                  DtoUnidad = 0
                   If DatNumeric(Fileapunt.KField(3, 0)) <> 0 Then
-                    If BaseImpInmue <> 0 Then
+                    If ImDto <> 0 Then
                       ' Per-unit value: 3.00 / 10 = 0.30, rounded to 2 decimals. Removing "-" from
                       ' its text form makes negative results positive.
-                      tOTALfACTUYRA = BaseImpInmue / DatNumeric(Fileapunt.KField(3, 0))
-                      tOTALfACTUYRA = Math.Round(tOTALfACTUYRA, 2)
-                      tOTALfACTUYRA = DatNumeric(Replace(Trim(tOTALfACTUYRA), "-", ""))
+                      DtoUnidad = ImDto / DatNumeric(Fileapunt.KField(3, 0))
+                      DtoUnidad = Math.Round(DtoUnidad, 2)
+                      DtoUnidad = DatNumeric(Replace(Trim(DtoUnidad), "-", ""))
                     End If
 
                   End If
-                  Cadena2 = Cadena2 & Trim(tOTALfACTUYRA) & separador
-                  Cadena2 = Cadena2 & Trim(BaseImpneta) & separador
-                  ICOntaor = 1
-                  Do While ICOntaor <= 17
+                  Cadena2 = Cadena2 & Trim(DtoUnidad) & separador
+                  Cadena2 = Cadena2 & Trim(ImNeto) & separador
+                  IContador = 1
+                  Do While IContador <= 17
                     Cadena2 = Cadena2 + separador
-                    ICOntaor = ICOntaor + 1
+                    IContador = IContador + 1
                   Loop
                   Cadena2 = Cadena2 & Trim(Filealbar.KField(1, 0)) & separador
                   ' dd/mm/yy becomes dd/mm/20yy. This needs field 2 to be at least 6 characters
@@ -378,13 +378,13 @@ Public Class Principal
           End While
 
           ' The customer line is written only if at least one line of this delivery note matched
-          ' CodigoProveedor. NOMBREBACKUP holds customer codes ending in "|", so each customer
+          ' CodigoProveedor. ClientesEscritos holds customer codes ending in "|", so each customer
           ' appears once per file.
-          If INCLUINEGRATIVAS = True Then
-            If InStr(NOMBREBACKUP, Filealbar.KField(1, 0).ToString & "|") = 0 Then
+          If HayLineas = True Then
+            If InStr(ClientesEscritos, Filealbar.KField(1, 0).ToString & "|") = 0 Then
               SWINMU.WriteLine(Cadena)
             End If
-            NOMBREBACKUP = NOMBREBACKUP + Filealbar.KField(1, 0) + "|"
+            ClientesEscritos = ClientesEscritos + Filealbar.KField(1, 0) + "|"
             Cadena = ""
           End If
         End If
@@ -409,30 +409,30 @@ Public Class Principal
   ''' This writes one line per invoice line in the date range that passes the TipoFac and Familia
   ''' filters. Each line is numbered within its invoice and carries customer, zone and agent data.
   ''' </summary>
-  Sub EjecutarTraspasofACTURASgbLANCA()
+  Sub EjecutarTraspasoFacturasTelvovik()
     Dim FICHERO_CBO As String = ""
-    Dim TSEriefACTURA As String = "CC"
+    Dim TSerieFactura As String = "CC"
     Dim CodigoProveedor As String = ""
     Dim TiposPropios As String = "F"
-    Dim Ruta_ARchivo As String = ""
-    Dim FICHERO_I As String = ""
+    Dim RutaArchivo As String = ""
+    Dim FTPname As String = ""
     Dim FTPpath As String = ""
     Dim FTPpass As String = ""
-    Dim tIPOFA As String = ""
+    Dim TipoFac As String = ""
     Dim Familia As String = ""
     Dim NomfiCBO As String = ""
-    Dim cadenaaALBARAN As String = ""
+    Dim LineaFactura As String = ""
     Dim separador As String = "|#|"
 
-    Dim FHFActura As Date
+    Dim FechaHoy As Date
     Dim Contador As Long = 0
-    Dim ICOntaor As Long = 0
+    Dim IContador As Long = 0
 
     Dim Filealbar As NSFile = New NSFileClass()
     Dim Fileapunt As NSFile = New NSFileClass()
     Dim FileARTIC As NSFile = New NSFileClass()
     Dim Fileges10 As NSFile = New NSFileClass()
-    Dim INCLUINEGRATIVAS As Boolean = False
+    Dim Incluir As Boolean = False
     Dim utl As Util = New UtilClass()
     Dim descr As String = ""
     Dim SW As System.IO.StreamWriter
@@ -443,11 +443,11 @@ Public Class Principal
     Fileges10.OpenFile(z_LKModulo.Direc & "\ges10" & z_LKModulo.Comun & ".nsd", z_LKModulo.Direc)
 
     'Leer el fichero DANONECONECTA.xml
-    Ruta_ARchivo = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FolderSaveXML")
-    FICHERO_I = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPname")
+    RutaArchivo = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FolderSaveXML")
+    FTPname = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPname")
     FTPpath = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPpath")
     FTPpass = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPpass")
-    tIPOFA = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "TipoFac")
+    TipoFac = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "TipoFac")
     Familia = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "Familia")
 
 
@@ -455,9 +455,9 @@ Public Class Principal
     Barra.Minimum = 1
     Barra.Maximum = 2
 
-    FHFActura = Date.Today
+    FechaHoy = Date.Today
 
-    NomfiCBO = Ruta_ARchivo & "\ProductosDistribuidor." & Format(FHFActura, "dd-MM-yyyy") & ".txt"
+    NomfiCBO = RutaArchivo & "\ProductosDistribuidor." & Format(FechaHoy, "dd-MM-yyyy") & ".txt"
 
     SW = New System.IO.StreamWriter(NomfiCBO)
 
@@ -474,92 +474,92 @@ Public Class Principal
     End If
 
     Contador = 0
-    Dim stANCNERATIVA As String = ""
-    Dim NocONTADOR As Integer = 0
+    Dim FacturaAnterior As String = ""
+    Dim NumLinea As Integer = 0
     While Fileapunt.Eof = False
       Contador = Contador + 1
       Barra.Value = Contador
 
-      INCLUINEGRATIVAS = False
+      Incluir = False
 
       ' A blank TipoFac setting includes every invoice type. Otherwise the record's type must
       ' appear in the list.
-      If tIPOFA.Trim() = "" Then
-        INCLUINEGRATIVAS = True
+      If TipoFac.Trim() = "" Then
+        Incluir = True
       Else
-        If InStr(tIPOFA, Fileapunt.Fields("tipo resumen fra")) Then
-          INCLUINEGRATIVAS = True
+        If InStr(TipoFac, Fileapunt.Fields("tipo resumen fra")) Then
+          Incluir = True
         Else
-          INCLUINEGRATIVAS = False
+          Incluir = False
         End If
       End If
 
-      If INCLUINEGRATIVAS = True Then
+      If Incluir = True Then
         If Familia.Trim() = "" Then
-          INCLUINEGRATIVAS = True
+          Incluir = True
         Else
           ' The record's family must appear inside the configured list. A blank family on the
           ' record matches for the same InStr reason.
           If InStr(Familia.Trim, Fileapunt.Fields("/familia").ToString.Trim) > 0 Then
-            INCLUINEGRATIVAS = True
+            Incluir = True
           Else
-            INCLUINEGRATIVAS = False
+            Incluir = False
           End If
         End If
       End If
-      cadenaaALBARAN = ""
+      LineaFactura = ""
 
-      If INCLUINEGRATIVAS = True Then
-        If stANCNERATIVA > " " And stANCNERATIVA <> Fileapunt.Fields("tipo resumen fra") + Fileapunt.Fields("numero resumen fra") Then
-          NocONTADOR = 0
+      If Incluir = True Then
+        If FacturaAnterior > " " And FacturaAnterior <> Fileapunt.Fields("tipo resumen fra") + Fileapunt.Fields("numero resumen fra") Then
+          NumLinea = 0
 
         End If
-        NocONTADOR = NocONTADOR + 1
-        stANCNERATIVA = Fileapunt.Fields("tipo resumen fra") + Fileapunt.Fields("numero resumen fra")
+        NumLinea = NumLinea + 1
+        FacturaAnterior = Fileapunt.Fields("tipo resumen fra") + Fileapunt.Fields("numero resumen fra")
         Fileges10.Filter("codigo = " + Fileapunt.Fields("codigo cliente"))
-        cadenaaALBARAN = Fileapunt.Fields("numero resumen fra") + separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(NocONTADOR) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("codigo")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("descripcion")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim("AFVDANONE") & separador
-        cadenaaALBARAN = cadenaaALBARAN & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("/codigo barras")) & separador
+        LineaFactura = Fileapunt.Fields("numero resumen fra") + separador
+        LineaFactura = LineaFactura & Trim(NumLinea) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("codigo")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("descripcion")) & separador
+        LineaFactura = LineaFactura & Trim("AFVDANONE") & separador
+        LineaFactura = LineaFactura & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("/codigo barras")) & separador
 
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("bultos")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("bultos")) & separador
 
-        cadenaaALBARAN = cadenaaALBARAN & "CJ" & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("precio")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("des%")) & separador
+        LineaFactura = LineaFactura & "CJ" & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("precio")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("des%")) & separador
 
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("udsxprecio")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("udsxprecio")) & separador
 
         ' Same year expansion as the other exports: the first 6 characters, then "20", then the
         ' last 2.
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("fecha")).ToString.Substring(0, 6) & "20" & Microsoft.VisualBasic.Right(Fileapunt.Fields("fecha"), 2)
-        cadenaaALBARAN = cadenaaALBARAN & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("codigo cliente")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileapunt.Fields("*nombre")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("fecha")).ToString.Substring(0, 6) & "20" & Microsoft.VisualBasic.Right(Fileapunt.Fields("fecha"), 2)
+        LineaFactura = LineaFactura & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("codigo cliente")) & separador
+        LineaFactura = LineaFactura & Trim(Fileapunt.Fields("*nombre")) & separador
 
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("razon social")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("nif")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("direccion")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("poblacion")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("c.postal")) & separador
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("zona")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("razon social")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("nif")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("direccion")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("poblacion")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("c.postal")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("zona")) & separador
 
         ' descr is filled with the zone description and then reused for the agent at the next
         ' lookup.
         utl.OpenConceptos(z_LKModulo.Direc & "\zona.con", Trim(Fileges10.Fields("zona")), 2, False, descr, False, "", True, False)
-        cadenaaALBARAN = cadenaaALBARAN & Trim(descr) & separador
+        LineaFactura = LineaFactura & Trim(descr) & separador
 
-        cadenaaALBARAN = cadenaaALBARAN & Trim(Fileges10.Fields("agente")) & separador
+        LineaFactura = LineaFactura & Trim(Fileges10.Fields("agente")) & separador
 
         utl.OpenConceptos(z_LKModulo.Direc & "\agentes.con", Trim(Fileges10.Fields("agente")), 2, False, descr, False, "", True, False)
 
         ' The last field has no trailing separator, unlike the lines of the other files.
-        cadenaaALBARAN = cadenaaALBARAN & Trim(descr)
+        LineaFactura = LineaFactura & Trim(descr)
 
-        SW.WriteLine(cadenaaALBARAN)
+        SW.WriteLine(LineaFactura)
 
       End If
 
