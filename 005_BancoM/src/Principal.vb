@@ -29,7 +29,7 @@ Public Class Principal
 
     Private Sub principal_load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         'Carga el formulario completo
-        Configuracion_GENEral()
+        Configuracion_General()
     End Sub
 
     Private Sub principal_activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -53,7 +53,7 @@ Public Class Principal
 
 
     Private Sub Bot_AcePTar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bot_AcePTar.Click
-        Call Graba_BancoS()
+        Call Graba_Bancos()
         Call Limpiar_Fichas()
         Cl(0).Focus()
     End Sub
@@ -89,7 +89,7 @@ Public Class Principal
     End Sub
 
     Private Sub Bot_Grabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bot_Grabar.Click
-        Call Graba_BancoS()
+        Call Graba_Bancos()
         Call Limpiar_Fichas()
         Cl(0).Focus()
     End Sub
@@ -99,13 +99,13 @@ Public Class Principal
     ''' each box must carry a Tag naming its field. Its TabIndex must be unique across the form and
     ''' all three pages and no higher than 100. A duplicate silently replaces the earlier box.
     ''' </summary>
-    Public Sub Configuracion_GENEral()
+    Public Sub Configuracion_General()
         Dim Util As New NSGUTIL.Util
-        Dim fichero As String = ""
+        Dim CarpetaExe As String = ""
         Dim empresa As String = ""
         Dim cid As Control
         Dim Count As Integer = 0, nPage As Integer = 0
-        Util.LocalizaEMpresa(0, Direc, fichero, Comun, empresa)
+        Util.LocalizaEMpresa(0, Direc, CarpetaExe, Comun, empresa)
         Me.lblEmp.Text = Trim(Comun) & ", " & Trim(empresa)
         ' The files are only opened and closed here; every later operation reopens them by path.
         BancM.OpenFile((Direc & "\bancm" & Comun & ".nsd"), Direc)
@@ -202,7 +202,7 @@ Public Class Principal
     Private Sub CLLostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         Select Case sender.Tag
             Case "codigo"
-                Call Busca_banCo(0)
+                Call Busca_Banco(0)
         End Select
     End Sub
 
@@ -210,7 +210,7 @@ Public Class Principal
     ''' Saving replaces rather than edits: any record with the code is deleted and a fresh one added
     ''' in both files. An empty, non-numeric or zero code saves nothing.
     ''' </summary>
-    Public Sub Graba_BancoS()
+    Public Sub Graba_Bancos()
         'Function para grabar los datos de lo banco
         Dim Row As Integer
         Dim Codigo As String
@@ -250,11 +250,11 @@ Public Class Principal
     End Sub
 
     ''' <summary>
-    ''' Loads a bank into the boxes, the mirror of Graba_BancoS: record number Registro of bancm
+    ''' Loads a bank into the boxes, the mirror of Graba_Bancos: record number Registro of bancm
     ''' (chosen in the list), or with 0 the code typed in the code box. An unknown code leaves the
     ''' boxes as they are.
     ''' </summary>
-    Public Sub Busca_banCo(ByVal Registro As Integer)
+    Public Sub Busca_Banco(ByVal Registro As Integer)
         Dim Row As Integer
         Dim Codigo As String
         BancM.OpenFile((Direc & "\bancm" & Comun & ".nsd"), Direc)
@@ -324,12 +324,12 @@ Public Class Principal
         ' The field number of "codigo" is used as a Cl slot, so it must match the code box's
         ' TabIndex, 0.
         cta = Val(BancM.GetFieldNum("codigo").ToString)
-        Call Visualiza_BAnco()
+        Call Visualiza_Banco()
         Cl(cta).Focus()
 
     End Sub
 
-    Public Sub Visualiza_BAnco()
+    Public Sub Visualiza_Banco()
         Dim Util As New LnKUtil12.Util12
         Dim rec As String = ""
         Dim Salida As String = "", Column As Integer = 0
@@ -338,7 +338,7 @@ Public Class Principal
         If Val(Salida) <= 0 Then
             Cl(Column).Text = ""
         Else
-            Call Busca_banCo(Val(Salida))
+            Call Busca_Banco(Val(Salida))
         End If
     End Sub
 
