@@ -5,7 +5,7 @@ Public Class Principal
     Dim NAmeEmp As String = ""
     Dim Cl(100) As TextBox
     Dim TpCl As Integer
-    Dim AlmAC As New WelraNex.NSFile
+    Dim Almac As New WelraNex.NSFile
 
     Public Sub New()
         InitializeComponent()
@@ -14,7 +14,7 @@ Public Class Principal
     End Sub
 
     Private Sub principal_load(sender As Object, e As EventArgs) Handles Me.Load
-        Call Configuracion_GENEral()
+        Call Configuracion_General()
     End Sub
 
     Private Sub principal_activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -55,8 +55,8 @@ Public Class Principal
 
         CodAlma = Trim(Format(Val(Cl(1).Text), "00"))
 
-        AlmAC.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : AlmAC.Filter("codigo almacen = " & CodAlma)
-        If AlmAC.RecordCount > 0 Then AlmAC.Delete(-1)
+        Almac.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : Almac.Filter("codigo almacen = " & CodAlma)
+        If Almac.RecordCount > 0 Then Almac.Delete(-1)
 
         Call Limpiar_Fichas()
         Cl(1).Focus()
@@ -81,18 +81,18 @@ Public Class Principal
         Cl(1).Focus()
     End Sub
 
-    Sub Configuracion_GENEral()
+    Sub Configuracion_General()
         Dim Util As New NSGUTIL.Util
-        Dim nomemp As String = ""
+        Dim CarpetaExe As String = ""
         Dim nomEmpresa As String = ""
         Dim ctrl As Control, c As Integer = 0
 
-        Util.LocalizaEMpresa(0, Direc, nomemp, Comun, nomEmpresa)
+        Util.LocalizaEMpresa(0, Direc, CarpetaExe, Comun, nomEmpresa)
         lblEmp.Text = Trim(Comun) & ", " & Trim(nomEmpresa)
 
 
-        AlmAC.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc)
-        AlmAC.CloseDB()
+        Almac.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc)
+        Almac.CloseDB()
 
         c = 0
         ' Each text box whose Tag contains "text" is stored in Cl under the number in its last two
@@ -162,33 +162,33 @@ Public Class Principal
         ' number gives "00".
         CodAlma = Format(Val(Cl(1).Text), "00")
 
-        AlmAC.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : AlmAC.Filter("codigo almacen = " & CodAlma)
-        If AlmAC.RecordCount = 0 Then
-            AlmAC.CloseDB()
+        Almac.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : Almac.Filter("codigo almacen = " & CodAlma)
+        If Almac.RecordCount = 0 Then
+            Almac.CloseDB()
             Exit Sub
         End If
 
-        Cl(1).Text = CodAlma : Numc = AlmAC.FieldCount
+        Cl(1).Text = CodAlma : Numc = Almac.FieldCount
         ' File field i is shown in box Cl(i), so the column order of the almac file must match the
         ' box numbers. Field 1 is the code itself.
         For i = 2 To Numc
-            Cl(i).Text = Trim(AlmAC.Fields(i))
+            Cl(i).Text = Trim(Almac.Fields(i))
         Next
 
-        AlmAC.CloseDB()
+        Almac.CloseDB()
 
-        Dim AlAc2 As New WelraNex.NSFile
+        Dim Alma2 As New WelraNex.NSFile
 
-        AlAc2.OpenFile(Direc & "\alma2" & Comun & ".nsd", Direc) : AlAc2.Filter("codigo almacen = " & CodAlma)
-        AlAc2.MoveFirst()
-        If AlAc2.RecordCount > 0 Then
-            ClPorcVariacionPVP.Text = Trim(AlAc2.Fields("porcentaje pvp"))
-            ClRopo.Text = Trim(AlAc2.Fields("ropo"))
+        Alma2.OpenFile(Direc & "\alma2" & Comun & ".nsd", Direc) : Alma2.Filter("codigo almacen = " & CodAlma)
+        Alma2.MoveFirst()
+        If Alma2.RecordCount > 0 Then
+            ClPorcVariacionPVP.Text = Trim(Alma2.Fields("porcentaje pvp"))
+            ClRopo.Text = Trim(Alma2.Fields("ropo"))
         Else
             ClPorcVariacionPVP.Text = ""
             ClRopo.Text = ""
         End If
-        AlAc2.CloseDB()
+        Alma2.CloseDB()
     End Sub
 
     Sub Graba_Almacen()
@@ -197,34 +197,34 @@ Public Class Principal
         If Trim(Cl(1).Text) < " " Then Exit Sub
         CodAlma = Trim(Format(Val(Cl(1).Text), "00"))
 
-        AlmAC.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : AlmAC.Filter("codigo almacen = " & CodAlma)
+        Almac.OpenFile(Direc & "\almac" & Comun & ".nsd", Direc) : Almac.Filter("codigo almacen = " & CodAlma)
         ' The whole almac record is replaced rather than edited, so every field is rewritten from
         ' the boxes.
-        If AlmAC.RecordCount > 0 Then AlmAC.Delete(-1)
-        AlmAC.AddNew()
-        AlmAC.Fields("codigo almacen") = CodAlma
+        If Almac.RecordCount > 0 Then Almac.Delete(-1)
+        Almac.AddNew()
+        Almac.Fields("codigo almacen") = CodAlma
 
-        For i = 2 To AlmAC.FieldCount
-            AlmAC.Fields(i) = Trim(Cl(i).Text)
+        For i = 2 To Almac.FieldCount
+            Almac.Fields(i) = Trim(Cl(i).Text)
         Next
 
-        AlmAC.Update() : AlmAC.CloseDB()
+        Almac.Update() : Almac.CloseDB()
 
-        Dim AlAc2 As New WelraNex.NSFile
+        Dim Alma2 As New WelraNex.NSFile
 
         ' The extras live in a second file keyed by the same code. An existing entry there is
         ' edited, otherwise a new one is added.
-        AlAc2.OpenFile(Direc & "\alma2" & Comun & ".nsd", Direc) : AlAc2.Filter("codigo almacen = " & CodAlma)
-        If AlAc2.RecordCount > 0 Then
-            AlAc2.Edit()
+        Alma2.OpenFile(Direc & "\alma2" & Comun & ".nsd", Direc) : Alma2.Filter("codigo almacen = " & CodAlma)
+        If Alma2.RecordCount > 0 Then
+            Alma2.Edit()
         Else
-            AlAc2.AddNew()
+            Alma2.AddNew()
         End If
-        AlAc2.Fields("codigo almacen") = CodAlma
-        AlAc2.Fields("nombre del almacen") = Cl(2).Text
-        AlAc2.Fields("porcentaje pvp") = Trim(ClPorcVariacionPVP.Text)
-        AlAc2.Fields("ropo") = Trim(ClRopo.Text)
-        AlAc2.Update() : AlAc2.CloseDB()
+        Alma2.Fields("codigo almacen") = CodAlma
+        Alma2.Fields("nombre del almacen") = Cl(2).Text
+        Alma2.Fields("porcentaje pvp") = Trim(ClPorcVariacionPVP.Text)
+        Alma2.Fields("ropo") = Trim(ClRopo.Text)
+        Alma2.Update() : Alma2.CloseDB()
 
     End Sub
 

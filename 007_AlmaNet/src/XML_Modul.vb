@@ -6,7 +6,7 @@ Imports System.Text
 Module XML_Modul
 	Private Function XML_New(ByVal FicheroToSave As String,
                              ByVal Cabecera As String,
-                             ByVal CLave As String,
+                             ByVal Clave As String,
                              ByVal Valor As String) As Boolean
 
 		' An empty or blank path returns False without writing anything.
@@ -20,7 +20,7 @@ Module XML_Modul
 		xw.Formatting = Formatting.Indented
 
 		xw.WriteStartElement(Cabecera)
-		xw.WriteStartElement(CLave)
+		xw.WriteStartElement(Clave)
 		xw.WriteString(Valor)
 		xw.WriteEndElement()
 		xw.WriteEndElement()
@@ -34,7 +34,7 @@ Module XML_Modul
 
 	Public Function XML_Read(ByVal FicheroToRead As String,
                              ByVal Cabecera As String,
-                             ByVal CLave As String) As String
+                             ByVal Clave As String) As String
 
 		Dim doc As New XmlDocument
 		Dim nodes As XmlNodeList
@@ -48,7 +48,7 @@ Module XML_Modul
 		doc.Load(FicheroToRead)
 
 		' Section and key are joined into an XPath path, so both must be valid element names.
-		nodes = doc.SelectNodes("/" & Cabecera & "/" & CLave)
+		nodes = doc.SelectNodes("/" & Cabecera & "/" & Clave)
 
 		For Each node In nodes
 			' Only the first matching element's text is returned.
@@ -61,7 +61,7 @@ Module XML_Modul
 
     Public Function XML_Save(ByVal FicheroToSave As String,
                              ByVal Cabecera As String,
-                             ByVal CLave As String,
+                             ByVal Clave As String,
                              ByVal Valor As String) As Boolean
 
         Dim doc As New XmlDocument
@@ -71,12 +71,12 @@ Module XML_Modul
 
         ' A newly created file already holds the value, so the steps below only rewrite it.
         If Dir(FicheroToSave, FileAttribute.Archive) = "" Then
-            XML_New(FicheroToSave, Cabecera, CLave, Valor)
+            XML_New(FicheroToSave, Cabecera, Clave, Valor)
         End If
 
         doc.Load(FicheroToSave)
 
-        nodes = doc.SelectNodes("/" & Cabecera & "/" & CLave)
+        nodes = doc.SelectNodes("/" & Cabecera & "/" & Clave)
 
         ' Every element matching section and key receives the value.
         For Each node In nodes
@@ -98,12 +98,12 @@ Module XML_Modul
 
             bFound = False
 
-            nodes = doc.SelectNodes("/" & Cabecera & "/" & CLave)
+            nodes = doc.SelectNodes("/" & Cabecera & "/" & Clave)
             For Each node In nodes
                 bFound = True
             Next
             If Not bFound Then
-                node = doc.CreateElement(CLave)
+                node = doc.CreateElement(Clave)
                 node.InnerText = Trim(Valor)
                 ' A new key is added under the existing root element.
                 doc.DocumentElement.AppendChild(node)
