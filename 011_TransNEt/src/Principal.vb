@@ -10,7 +10,7 @@ Public Class Principal
     ''' </summary>
     Private Cl(100) As TextBox
     Private TpCl As Integer
-    Private TraNS As New WelraNex.NSFile
+    Private Trans As New WelraNex.NSFile
 
     Public Sub New()
         InitializeComponent()
@@ -19,7 +19,7 @@ Public Class Principal
     End Sub
 
     Private Sub principal_load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Configuracion_GENEral()
+        Configuracion_General()
     End Sub
 
     Private Sub principal_activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -56,9 +56,9 @@ Public Class Principal
         opcion = MsgBox("¿Seguro que desea borrar esta ficha?", MsgBoxStyle.Information + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Atención")
         If opcion = vbNo Then Exit Sub
         Dim Dato As String = Cl(01).Text
-        TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        TraNS.Filter("codigo = " & Dato)
-        If TraNS.RecordCount > 0 Then TraNS.Delete(-1)
+        Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+        Trans.Filter("codigo = " & Dato)
+        If Trans.RecordCount > 0 Then Trans.Delete(-1)
         Limpiar_Fichas()
         Cl(1).Focus()
     End Sub
@@ -79,17 +79,17 @@ Public Class Principal
         Cl(1).Focus()
     End Sub
 
-    Public Sub Configuracion_GENEral()
+    Public Sub Configuracion_General()
         Dim nsUtil As New NSGUTIL.Util
-        Dim StrCadenaConexion As String = ""
-        Dim Cadena As String = ""
+        Dim CarpetaExe As String = ""
+        Dim NombreEmpresa As String = ""
         Dim nCampos As Integer
 
-        nsUtil.LocalizaEMpresa(0, Direc, StrCadenaConexion, Comun, Cadena)
-        lblEmp.Text = Trim(Comun) & ", " & Trim(Cadena)
+        nsUtil.LocalizaEMpresa(0, Direc, CarpetaExe, Comun, NombreEmpresa)
+        lblEmp.Text = Trim(Comun) & ", " & Trim(NombreEmpresa)
 
-        TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        TraNS.CloseDB()
+        Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+        Trans.CloseDB()
 
         nCampos = 0
 
@@ -163,10 +163,10 @@ Public Class Principal
         Dim Salida As String = ""
         Salida = Util.VisualizaAV(Direc & "\", "trans", Comun, "codigo|nombre", 2, "", "")
         If Val(Salida) > 0 Then
-            TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-            TraNS.BookMark = Val(Salida)
-            Cl(1).Text = Trim(TraNS.Fields("codigo"))
-            TraNS.CloseDB()
+            Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+            Trans.BookMark = Val(Salida)
+            Cl(1).Text = Trim(Trans.Fields("codigo"))
+            Trans.CloseDB()
             Busca_transen()
         End If
         Cl(1).Focus()
@@ -176,27 +176,27 @@ Public Class Principal
         Dim DatoABuscar As String
 
         DatoABuscar = Cl(01).Text
-        TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        TraNS.Filter("codigo = " & DatoABuscar)
+        Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+        Trans.Filter("codigo = " & DatoABuscar)
 
         ' An unknown code leaves the typed fields as they are, so saving afterwards creates a new
         ' record.
-        If TraNS.RecordCount = 0 Then
-            TraNS.CloseDB()
+        If Trans.RecordCount = 0 Then
+            Trans.CloseDB()
             Exit Sub
         End If
 
         Cl(1).Text = DatoABuscar
-        Dim nCAmpos As Integer
-        nCAmpos = TraNS.FieldCount
+        Dim nCampos As Integer
+        nCampos = Trans.FieldCount
 
         ' Field n of the record maps to box Cl(n), and field 1 is the code, so boxes 2 to
         ' FieldCount must all exist.
-        For n As Integer = 2 To nCAmpos
-            Cl(n).Text = Trim(TraNS.Fields(n))
+        For n As Integer = 2 To nCampos
+            Cl(n).Text = Trim(Trans.Fields(n))
         Next
 
-        TraNS.CloseDB()
+        Trans.CloseDB()
 
     End Sub
 
@@ -208,26 +208,26 @@ Public Class Principal
         Dim DatoABuscar As String
 
         DatoABuscar = Cl(01).Text
-        TraNS.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        TraNS.Filter("codigo = " & DatoABuscar)
+        Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
+        Trans.Filter("codigo = " & DatoABuscar)
 
         ' Saving replaces the whole record: any record with this code is deleted first, then a new
         ' one is added.
-        If TraNS.RecordCount > 0 Then TraNS.Delete(-1)
+        If Trans.RecordCount > 0 Then Trans.Delete(-1)
 
-        TraNS.AddNew()
-        TraNS.Fields("codigo") = DatoABuscar
+        Trans.AddNew()
+        Trans.Fields("codigo") = DatoABuscar
 
         Dim nCampos As Integer
 
-        nCampos = TraNS.FieldCount
+        nCampos = Trans.FieldCount
         For i As Integer = 2 To nCampos
-            TraNS.Fields(i) = Trim(Cl(i).Text)
+            Trans.Fields(i) = Trim(Cl(i).Text)
         Next
 
-        TraNS.Update()
+        Trans.Update()
 
-        TraNS.CloseDB()
+        Trans.CloseDB()
 
     End Sub
 
