@@ -768,15 +768,15 @@ Public Class FrmEmpleados
     ''' TxtDcuarto, TxtDtercer or TxtFondos.
     ''' </summary>
     Private Sub Decimos()
-        salario = CType(Decimal.Parse(TxtSueldo.Text.Trim()), Decimal)
-        aporteseg = CType(Decimal.Parse(TxtIess.Text.Trim()), Decimal)
-        decuarto = CType(Decimal.Parse(TxtDcuarto.Text.Trim()), Decimal)
-        detercero = CType(Decimal.Parse(TxtDtercer.Text.Trim()), Decimal)
-        fonreser = CType(Decimal.Parse(TxtFondos.Text.Trim()), Decimal)
+        salario = Decimal.Parse(TxtSueldo.Text.Trim())
+        aporteseg = Decimal.Parse(TxtIess.Text.Trim())
+        decuarto = Decimal.Parse(TxtDcuarto.Text.Trim())
+        detercero = Decimal.Parse(TxtDtercer.Text.Trim())
+        fonreser = Decimal.Parse(TxtFondos.Text.Trim())
         ' Net is sueldo plus the three optional extras minus the IESS share. With 450 and all
         ' three checked: 450 + 37,50 + 37,50 + 37,485 - 45 = 517,485 before Normalizar. TxtIess
         ' must already hold the value set on Enter in TxtSueldo, or 0,00 is subtracted.
-        salario = CType(salario + decuarto + detercero + fonreser - aporteseg, Decimal)
+        salario = salario + decuarto + detercero + fonreser - aporteseg
         TxtSalario.Text = Normalizar(CStr(salario))
     End Sub
     Private Sub BtnRegistro_Click(sender As Object, e As EventArgs) Handles BtnRegistro.Click

@@ -119,11 +119,11 @@ Partial Public Class FrmOrdenPresu
                         ' Each checked add-on is appended as the 4-character code, a colon, the
                         ' description and a closing "*". For example, "AD01Tinte" becomes
                         ' "AD01:Tinte*".
-                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked).ToString, 5, 125) & "*"
+                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@code"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mdlVariables.mainframe)
-                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         lectoradicion.Read()
                         codeadicion = lectoradicion("prdvcode")
@@ -187,11 +187,11 @@ Partial Public Class FrmOrdenPresu
                     For Each checked In CmbAdicion2.CheckedItems
                         codeadicion = String.Empty
                         valadprisma = 0
-                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked).ToString, 5, 125) & "*"
+                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@code"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mdlVariables.mainframe)
-                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         lectoradicion.Read()
                         codeadicion = lectoradicion("prdvcode")
@@ -238,11 +238,11 @@ Partial Public Class FrmOrdenPresu
                     For Each checked In CmbAdicion2.CheckedItems
                         codeadicion = String.Empty
                         valadprisma = 0
-                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked).ToString, 5, 125) & "*"
+                        TxtAdider.Text = TxtAdider.Text.Trim & Mid(CmbAdicion2.GetItemText(checked), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(checked), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@code"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mdlVariables.mainframe)
-                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@code", Mid(CmbAdicion2.GetItemText(checked), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         lectoradicion.Read()
                         codeadicion = lectoradicion("prdvcode")

@@ -93,11 +93,11 @@ Partial Public Class FrmOrdenPresu
                         ' Each checked item's first four characters are its code and the rest its
                         ' description. For example, "AD09 Prisma" is appended as "AD09: Prisma*".
                         ' TxtAdiizq is not cleared here, so it keeps text from earlier clicks.
-                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige).ToString, 5, 125) & "*"
+                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@prdvcode"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mainframe)
-                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         ' The result of Read is not checked. A code with no row throws when its
                         ' columns are read, and the outer Catch shows the message.
@@ -147,11 +147,11 @@ Partial Public Class FrmOrdenPresu
                 If codeizqlejos.Trim Is String.Empty Then
                     codeadicion = String.Empty : valadprisma = 0
                     For Each elige As Object In CmbAdicion2.CheckedItems
-                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige).ToString, 5, 125) & "*"
+                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@prdvcode"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mainframe)
-                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         lectoradicion.Read()
                         codeadicion = lectoradicion("prdvcode")
@@ -191,11 +191,11 @@ Partial Public Class FrmOrdenPresu
                 If codeizqlejos.Trim Is String.Empty Then
                     For Each elige As Object In CmbAdicion2.CheckedItems
                         codeadicion = String.Empty : valadprisma = 0
-                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige).ToString, 5, 125) & "*"
+                        TxtAdiizq.Text = TxtAdiizq.Text.Trim & Mid(CmbAdicion2.GetItemText(elige), 1, 4) & ":" & Mid(CmbAdicion2.GetItemText(elige), 5, 125) & "*"
                         buscadicional = "SELECT prdvcode, prdvpreven FROM dbo.tbdsProdCostos WHERE prdvcode=@prdvcode"
                         cmdadicion = Nothing
                         cmdadicion = New SqlCommand(buscadicional, mainframe)
-                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige).ToString, 1, 4))
+                        cmdadicion.Parameters.AddWithValue("@prdvcode", Mid(CmbAdicion2.GetItemText(elige), 1, 4))
                         lectoradicion = cmdadicion.ExecuteReader
                         lectoradicion.Read()
                         codeadicion = lectoradicion("prdvcode")

@@ -125,7 +125,7 @@ Partial Public Class FrmOrdenTrabajo
                 DtgvProductos.Refresh()
 
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message)
                 Wikclose()
             Finally
                 If Not IsDBNull(mainframe) Then

@@ -492,7 +492,7 @@ Partial Public Class FrmOrdenTrabajo
         ' Grid totals include IVA, so dividing by porcevaliva stores the subtotal and discount
         ' without IVA. For example, 2 × 115,00 / 1.15 gives 200,00.
         newsubto = (cantigrilla * CDec(TxtTotacambi.Text.Trim)) / porcevaliva
-        newdescu = (cantigrilla * CDec(descugrilla)) / porcevaliva
+        newdescu = (cantigrilla * descugrilla) / porcevaliva
         Descontar()
         TxtCargardatos.Clear()
         ' Setting "1" reloads the grid and recomputes totals with the edited row.

@@ -331,8 +331,8 @@ Public Class FrmProdLentelec
         prevminsiva = Normalizar(Decimal.Parse(TxtLenlmini.Text.Trim) / (1 + (porceiva / 100)))
         preventa = CStr(0)
         prevmini = CStr(0)
-        preventa = Puntos(CStr(Decimal.Parse(CStr(prevensiva))))
-        prevmini = Puntos(CStr(Decimal.Parse(CStr(prevminsiva))))
+        preventa = Puntos(CStr(Decimal.Parse(prevensiva)))
+        prevmini = Puntos(CStr(Decimal.Parse(prevminsiva)))
         ' The product row is written first and the cost and stock row after it, both under the
         ' same category and code.
         ProductosA("L. LECTURA", "-"c, TxtLenlcode.Text.Trim(), TxtLenldise.Text.Trim, CmbLenlmarca.Text.Trim(), "-", "-", "-", findprove.Trim, "-", CSng(0))

@@ -124,7 +124,7 @@ Public Class FrmProduCambio
 
     Private Sub TxtCodigo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtCodigo.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If e.KeyChar = CType(ChrW(13), Char) Then
+        If e.KeyChar = ChrW(13) Then
             e.Handled = True
             Try
                 Wikonex()
@@ -357,7 +357,7 @@ Public Class FrmProduCambio
 
     Private Sub CmbGrupo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CmbGrupo.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If e.KeyChar = CType(ChrW(13), Char) Then
+        If e.KeyChar = ChrW(13) Then
             e.Handled = True
             ' Enables Cambiar without reloading the prices; they stay as loaded by the last
             ' selection change.

@@ -217,7 +217,7 @@ Public Class SrptSoliLenteElens
             baseimp = Normalizar(subto)
             TxtBase.Text = Normalizar(baseimp)
             ' VAT is 12% of the base. A base of 100,00 gives 12,00 VAT and a total of 112,00.
-            iva = CDec(baseimp) * 0.12
+            iva = baseimp * 0.12
             TxtIva.Text = Normalizar(iva)
             total = baseimp + iva
             TxtTotal.Text = Normalizar(total)
