@@ -187,6 +187,7 @@ namespace LKSaveTo
             imgRueda.Spin= true;
             timer.Start();
 
+            Exception error = null;
             try
             {
             await Task.Run( () => {
@@ -347,12 +348,7 @@ namespace LKSaveTo
             }
             catch (Exception ex)
             {
-                timer.Stop();
-                BarraP.Maximum = 0;
-                imgRueda.Visibility = Visibility.Hidden;
-                imgRueda.Spin = false;
-                MessageBox.Show(ex.Message, "Error");
-                return;
+                error = ex;
             }
 
             timer.Stop();
@@ -361,6 +357,11 @@ namespace LKSaveTo
             imgRueda.Visibility = Visibility.Hidden;
             imgRueda.Spin = false;
 
+            if (error != null)
+            {
+                MessageBox.Show(error.Message, "Error");
+                return;
+            }
 
             MessageBox.Show("PROCESO FINALIZADO CON ÉXITO", "Nota");
             Close();
