@@ -325,9 +325,13 @@ Public Class FrmAdelantos
                 cmdauxiliar.Parameters.AddWithValue("@usr", TxtUsuario.Text.Trim)
                 lectorauxiliar = cmdauxiliar.ExecuteReader
                 ' Only the first matching employee row is read.
-                lectorauxiliar.Read()
-                TxtApelploy.Text = lectorauxiliar.Item("trbapel")
-                TxtNomploy.Text = lectorauxiliar.Item("trbnom")
+                If lectorauxiliar.Read() Then
+                    TxtApelploy.Text = lectorauxiliar.Item("trbapel")
+                    TxtNomploy.Text = lectorauxiliar.Item("trbnom")
+                Else
+                    TxtApelploy.Text = String.Empty
+                    TxtNomploy.Text = String.Empty
+                End If
                 lectorauxiliar.Close()
                 textadelantos = String.Empty
                 ' totales is reset before each kind so sums don't carry over from the previous
