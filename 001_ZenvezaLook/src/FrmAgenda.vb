@@ -31,6 +31,7 @@ Public Class FrmAgenda
         Catch x As Exception
             MessageBox.Show(x.Message)
             Wikclose()
+            Exit Sub
         Finally
             If IsDBNull(mainframe) = False Then
                 Wikclose()
@@ -230,6 +231,7 @@ Public Class FrmAgenda
             Listado()
         Catch x As Exception
             MessageBox.Show(x.Message)
+            BtnAgrega.Enabled = TxtDescri.Text.Trim <> String.Empty
             Wikclose()
         Finally
             If IsDBNull(mainframe) = False Then
@@ -247,6 +249,7 @@ Public Class FrmAgenda
         TxtMail.Clear()
         TxtTelea.Clear()
         TxtTelec.Clear()
+        TxtWebsite.Clear()
         TxtDescri.Clear()
     End Sub
 
