@@ -143,6 +143,7 @@ salir:
             ' width of 60.
             DtgvPacientes.Rows(e.RowIndex).Height = iconReservado.Height + 10
             DtgvPacientes.Columns(e.ColumnIndex).Width = iconReservado.Width + 20
+            iconReservado.Dispose()
 
             e.Handled = True
 
