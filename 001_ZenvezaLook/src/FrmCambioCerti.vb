@@ -153,7 +153,7 @@ Public Class FrmCambioCerti
 			cmdexapaci = Nothing
 			cmdexapaci = New SqlCommand(textexapaci, mainframe)
 			cmdexapaci.Parameters.AddWithValue("@codpaci", cappacy.Trim)
-			cmdexapaci.Parameters.AddWithValue("@fecha", CStr(capfecha))
+			cmdexapaci.Parameters.AddWithValue("@fecha", capfecha)
 			lectorexapaci = cmdexapaci.ExecuteReader
 			' When no row matches, reading a column throws and the catch shows the message
 			' instead.
