@@ -15,7 +15,8 @@ Partial Public Class FrmCierrePrin
         ' The date goes to the query as yyyy-MM-dd text, so the match on ciefec depends on how the
         ' server converts that text to the column type.
         fechac = Format(Now, "yyyy-MM-dd")
-        ' Nothing in this method enables the button again, on success, on early exit or on error.
+        ' The button is enabled again only when an error reaches the Catch, not on success or on
+        ' early exit.
         BtnCargadat.Enabled = False
         Try
             ' Wikonex opens mainframe, which every command below uses. It is closed in the Catch
@@ -90,7 +91,7 @@ Partial Public Class FrmCierrePrin
             ' Each phase runs right after its own Rango call and takes capodtini and capodtfinal
             ' as its bounds. The Rango calls must keep their place before their blocks.
             Rangoorden()
-            If LblUsr1.Text.Trim <> String.Empty Or LblUsr1.Text.Trim <> "-" Then
+            If LblUsr1.Text.Trim <> String.Empty And LblUsr1.Text.Trim <> "-" Then
                 ' The ODT block assigns the payment fields outright, and the CMP, VDT and CRT
                 ' blocks add to them. ODT must therefore run first. Moving a later phase ahead of
                 ' it would overwrite that phase's amounts.
@@ -104,7 +105,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr1.Text = Normalizar(CDbl(Cargarefe("ODT", "TAR. CREDITO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr1.Text.Trim)))
                 TxtTrausr1.Text = Normalizar(Cargarefe("ODT", "TRANSFERENCIA", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim))
             End If
-            If LblUsr2.Text.Trim <> String.Empty Or LblUsr2.Text.Trim <> "-" Then
+            If LblUsr2.Text.Trim <> String.Empty And LblUsr2.Text.Trim <> "-" Then
                 TxtOdtusr2.Text = Normalizar(Cargarodt("ODT", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr2.Text = Normalizar(Cargarefe("ODT", "EFECTIVO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtChqusr2.Text = Normalizar(Cargarefe("ODT", "CHEQUES", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
@@ -112,7 +113,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr2.Text = Normalizar(CDbl(Cargarefe("ODT", "TAR. CREDITO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr2.Text.Trim)))
                 TxtTrausr2.Text = Normalizar(Cargarefe("ODT", "TRANSFERENCIA", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
             End If
-            If LblUsr3.Text.Trim <> String.Empty Or LblUsr3.Text.Trim <> "-" Then
+            If LblUsr3.Text.Trim <> String.Empty And LblUsr3.Text.Trim <> "-" Then
                 TxtOdtusr3.Text = Normalizar(Cargarodt("ODT", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr3.Text = Normalizar(Cargarefe("ODT", "EFECTIVO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtChqusr3.Text = Normalizar(Cargarefe("ODT", "CHEQUES", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
@@ -120,7 +121,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr3.Text = Normalizar(CDbl(Cargarefe("ODT", "TAR. CREDITO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr3.Text.Trim)))
                 TxtTrausr3.Text = Normalizar(Cargarefe("ODT", "TRANSFERENCIA", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
             End If
-            If LblUsr4.Text.Trim <> String.Empty Or LblUsr4.Text.Trim <> "-" Then
+            If LblUsr4.Text.Trim <> String.Empty And LblUsr4.Text.Trim <> "-" Then
                 TxtOdtusr4.Text = Normalizar(Cargarodt("ODT", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr4.Text = Normalizar(Cargarefe("ODT", "EFECTIVO", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtChqusr4.Text = Normalizar(Cargarefe("ODT", "CHEQUES", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
@@ -129,7 +130,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrausr4.Text = Normalizar(Cargarefe("ODT", "TRANSFERENCIA", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
             End If
             Rangocaja()
-            If LblUsr1.Text.Trim <> String.Empty Or LblUsr1.Text.Trim <> "-" Then
+            If LblUsr1.Text.Trim <> String.Empty And LblUsr1.Text.Trim <> "-" Then
                 ' From here on, each payment field adds the new amount to the text already shown.
                 ' Decimal.Parse reads that text with the current culture, so Normalizar's output
                 ' has to parse back as a number in that culture, or the step throws into the
@@ -141,7 +142,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr1.Text = Normalizar(CDbl(Cargarefe("CMP", "TAR. CREDITO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr1.Text.Trim)))
                 TxtTrausr1.Text = Normalizar(CDbl(Cargarefe("CMP", "TRANSFERENCIA", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr1.Text.Trim)))
             End If
-            If LblUsr2.Text.Trim <> String.Empty Or LblUsr2.Text.Trim <> "-" Then
+            If LblUsr2.Text.Trim <> String.Empty And LblUsr2.Text.Trim <> "-" Then
                 TxtCmpusr2.Text = Normalizar(Cargarodt("CMP", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr2.Text = Normalizar(CDbl(Cargarefe("CMP", "EFECTIVO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr2.Text.Trim)))
                 TxtChqusr2.Text = Normalizar(CDbl(Cargarefe("CMP", "CHEQUES", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr2.Text.Trim)))
@@ -149,7 +150,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr2.Text = Normalizar(CDbl(Cargarefe("CMP", "TAR. CREDITO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr2.Text.Trim)))
                 TxtTrausr2.Text = Normalizar(CDbl(Cargarefe("CMP", "TRANSFERENCIA", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr2.Text.Trim)))
             End If
-            If LblUsr3.Text.Trim <> String.Empty Or LblUsr3.Text.Trim <> "-" Then
+            If LblUsr3.Text.Trim <> String.Empty And LblUsr3.Text.Trim <> "-" Then
                 TxtCmpusr3.Text = Normalizar(Cargarodt("CMP", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr3.Text = Normalizar(CDbl(Cargarefe("CMP", "EFECTIVO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr3.Text.Trim)))
                 TxtChqusr3.Text = Normalizar(CDbl(Cargarefe("CMP", "CHEQUES", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr3.Text.Trim)))
@@ -157,7 +158,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr3.Text = Normalizar(CDbl(Cargarefe("CMP", "TAR. CREDITO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr3.Text.Trim)))
                 TxtTrausr3.Text = Normalizar(CDbl(Cargarefe("CMP", "TRANSFERENCIA", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr3.Text.Trim)))
             End If
-            If LblUsr4.Text.Trim <> String.Empty Or LblUsr4.Text.Trim <> "-" Then
+            If LblUsr4.Text.Trim <> String.Empty And LblUsr4.Text.Trim <> "-" Then
                 TxtCmpusr4.Text = Normalizar(Cargarodt("CMP", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr4.Text = Normalizar(CDbl(Cargarefe("CMP", "EFECTIVO", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr4.Text.Trim)))
                 TxtChqusr4.Text = Normalizar(CDbl(Cargarefe("CMP", "CHEQUES", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr4.Text.Trim)))
@@ -166,7 +167,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrausr4.Text = Normalizar(CDbl(Cargarefe("CMP", "TRANSFERENCIA", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr4.Text.Trim)))
             End If
             Rangoventa()
-            If LblUsr1.Text.Trim <> String.Empty Or LblUsr1.Text.Trim <> "-" Then
+            If LblUsr1.Text.Trim <> String.Empty And LblUsr1.Text.Trim <> "-" Then
                 TxtVdtusr1.Text = Normalizar(Cargarodt("VDT", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr1.Text = Normalizar(CDbl(Cargarefe("VDT", "EFECTIVO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr1.Text.Trim)))
                 TxtChqusr1.Text = Normalizar(CDbl(Cargarefe("VDT", "CHEQUES", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr1.Text.Trim)))
@@ -174,7 +175,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr1.Text = Normalizar(CDbl(Cargarefe("VDT", "TAR. CREDITO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr1.Text.Trim)))
                 TxtTrausr1.Text = Normalizar(CDbl(Cargarefe("VDT", "TRANSFERENCIA", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr1.Text.Trim)))
             End If
-            If LblUsr2.Text.Trim <> String.Empty Or LblUsr2.Text.Trim <> "-" Then
+            If LblUsr2.Text.Trim <> String.Empty And LblUsr2.Text.Trim <> "-" Then
                 TxtVdtusr2.Text = Normalizar(Cargarodt("VDT", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr2.Text = Normalizar(CDbl(Cargarefe("VDT", "EFECTIVO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr2.Text.Trim)))
                 TxtChqusr2.Text = Normalizar(CDbl(Cargarefe("VDT", "CHEQUES", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr2.Text.Trim)))
@@ -182,7 +183,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr2.Text = Normalizar(CDbl(Cargarefe("VDT", "TAR. CREDITO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr2.Text.Trim)))
                 TxtTrausr2.Text = Normalizar(CDbl(Cargarefe("VDT", "TRANSFERENCIA", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr2.Text.Trim)))
             End If
-            If LblUsr3.Text.Trim <> String.Empty Or LblUsr3.Text.Trim <> "-" Then
+            If LblUsr3.Text.Trim <> String.Empty And LblUsr3.Text.Trim <> "-" Then
                 TxtVdtusr3.Text = Normalizar(Cargarodt("VDT", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr3.Text = Normalizar(CDbl(Cargarefe("VDT", "EFECTIVO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr3.Text.Trim)))
                 TxtChqusr3.Text = Normalizar(CDbl(Cargarefe("VDT", "CHEQUES", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr3.Text.Trim)))
@@ -190,7 +191,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr3.Text = Normalizar(CDbl(Cargarefe("VDT", "TAR. CREDITO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr3.Text.Trim)))
                 TxtTrausr3.Text = Normalizar(CDbl(Cargarefe("VDT", "TRANSFERENCIA", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr3.Text.Trim)))
             End If
-            If LblUsr4.Text.Trim <> String.Empty Or LblUsr4.Text.Trim <> "-" Then
+            If LblUsr4.Text.Trim <> String.Empty And LblUsr4.Text.Trim <> "-" Then
                 TxtVdtusr4.Text = Normalizar(Cargarodt("VDT", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr4.Text = Normalizar(CDbl(Cargarefe("VDT", "EFECTIVO", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr4.Text.Trim)))
                 TxtChqusr4.Text = Normalizar(CDbl(Cargarefe("VDT", "CHEQUES", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr4.Text.Trim)))
@@ -199,7 +200,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrausr4.Text = Normalizar(CDbl(Cargarefe("VDT", "TRANSFERENCIA", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr4.Text.Trim)))
             End If
             Rangocerti()
-            If LblUsr1.Text.Trim <> String.Empty Or LblUsr1.Text.Trim <> "-" Then
+            If LblUsr1.Text.Trim <> String.Empty And LblUsr1.Text.Trim <> "-" Then
                 TxtCrtusr1.Text = Normalizar(Cargarodt("CRT", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr1.Text = Normalizar(CDbl(Cargarefe("CRT", "EFECTIVO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr1.Text.Trim)))
                 TxtChqusr1.Text = Normalizar(CDbl(Cargarefe("CRT", "CHEQUES", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr1.Text.Trim)))
@@ -207,7 +208,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr1.Text = Normalizar(CDbl(Cargarefe("CRT", "TAR. CREDITO", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr1.Text.Trim)))
                 TxtTrausr1.Text = Normalizar(CDbl(Cargarefe("CRT", "TRANSFERENCIA", LblUsr1.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr1.Text.Trim)))
             End If
-            If LblUsr2.Text.Trim <> String.Empty Or LblUsr2.Text.Trim <> "-" Then
+            If LblUsr2.Text.Trim <> String.Empty And LblUsr2.Text.Trim <> "-" Then
                 TxtCrtusr2.Text = Normalizar(Cargarodt("CRT", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr2.Text = Normalizar(CDbl(Cargarefe("CRT", "EFECTIVO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr2.Text.Trim)))
                 TxtChqusr2.Text = Normalizar(CDbl(Cargarefe("CRT", "CHEQUES", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr2.Text.Trim)))
@@ -215,7 +216,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr2.Text = Normalizar(CDbl(Cargarefe("CRT", "TAR. CREDITO", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr2.Text.Trim)))
                 TxtTrausr2.Text = Normalizar(CDbl(Cargarefe("CRT", "TRANSFERENCIA", LblUsr2.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr2.Text.Trim)))
             End If
-            If LblUsr3.Text.Trim <> String.Empty Or LblUsr3.Text.Trim <> "-" Then
+            If LblUsr3.Text.Trim <> String.Empty And LblUsr3.Text.Trim <> "-" Then
                 TxtCrtusr3.Text = Normalizar(Cargarodt("CRT", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr3.Text = Normalizar(CDbl(Cargarefe("CRT", "EFECTIVO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr3.Text.Trim)))
                 TxtChqusr3.Text = Normalizar(CDbl(Cargarefe("CRT", "CHEQUES", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr3.Text.Trim)))
@@ -223,7 +224,7 @@ Partial Public Class FrmCierrePrin
                 TxtTrjusr3.Text = Normalizar(CDbl(Cargarefe("CRT", "TAR. CREDITO", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrjusr3.Text.Trim)))
                 TxtTrausr3.Text = Normalizar(CDbl(Cargarefe("CRT", "TRANSFERENCIA", LblUsr3.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtTrausr3.Text.Trim)))
             End If
-            If LblUsr4.Text.Trim <> String.Empty Or LblUsr4.Text.Trim <> "-" Then
+            If LblUsr4.Text.Trim <> String.Empty And LblUsr4.Text.Trim <> "-" Then
                 TxtCrtusr4.Text = Normalizar(Cargarodt("CRT", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim))
                 TxtEfeUsr4.Text = Normalizar(CDbl(Cargarefe("CRT", "EFECTIVO", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtEfeUsr4.Text.Trim)))
                 TxtChqusr4.Text = Normalizar(CDbl(Cargarefe("CRT", "CHEQUES", LblUsr4.Text.Trim, capodtini.Trim, capodtfinal.Trim)) + CDbl(Decimal.Parse(TxtChqusr4.Text.Trim)))
@@ -286,6 +287,7 @@ Partial Public Class FrmCierrePrin
             ' The error text is shown and the connection closed here. Wikclose is then called
             ' again from the Finally block.
             MessageBox.Show(ex.Message)
+            BtnCargadat.Enabled = True
             Wikclose()
         Finally
             If IsDBNull(mainframe) = False Then
