@@ -273,12 +273,12 @@ Partial Public Class FrmCierrePrin
         Try
             Wikonex()
             textcapodt = String.Empty
-            ' The date is joined into the SQL text in the current culture's format, so SQL Server
-            ' must be able to read that format. Only a lower bound is set, so every expense from
-            ' that moment on counts.
-            textcapodt = "SELECT gsttotal FROM dbo.tbdsGastos WHERE gstfecha>='" & fechagasto & "' AND gstusr=@usuario"
+            ' The date is passed as a typed parameter, so its format does not depend on the
+            ' culture. Only the day is sent, so every expense of that day and after counts.
+            textcapodt = "SELECT gsttotal FROM dbo.tbdsGastos WHERE gstfecha>=@fecha AND gstusr=@usuario"
             cmdodtfin = Nothing
             cmdodtfin = New SqlCommand(textcapodt, mainframe)
+            cmdodtfin.Parameters.AddWithValue("@fecha", fechagasto.Date)
             cmdodtfin.Parameters.AddWithValue("@usuario", usuario.Trim)
             lectorodtfin = cmdodtfin.ExecuteReader
             While lectorodtfin.Read
@@ -305,10 +305,11 @@ Partial Public Class FrmCierrePrin
             Wikonex()
             textcapodt = String.Empty
             ' Only advances that are still PENDIENTE and of type ADELANTO count. The date is
-            ' joined as text, as in Sumargastos.
-            textcapodt = "SELECT SUM(adltotal) AS totaladelanto FROM dbo.tbdsAdelFalta WHERE adlfecha>='" & fechaadela & "' AND adlusr=@usuario AND adlest='PENDIENTE' AND adltipo='ADELANTO'"
+            ' passed as a parameter, as in Sumargastos.
+            textcapodt = "SELECT SUM(adltotal) AS totaladelanto FROM dbo.tbdsAdelFalta WHERE adlfecha>=@fecha AND adlusr=@usuario AND adlest='PENDIENTE' AND adltipo='ADELANTO'"
             cmdodtfin = Nothing
             cmdodtfin = New SqlCommand(textcapodt, mainframe)
+            cmdodtfin.Parameters.AddWithValue("@fecha", fechaadela.Date)
             cmdodtfin.Parameters.AddWithValue("@usuario", usuar.Trim)
             lectorodtfin = cmdodtfin.ExecuteReader
             While lectorodtfin.Read
