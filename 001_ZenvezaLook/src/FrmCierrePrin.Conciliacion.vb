@@ -372,6 +372,7 @@ Partial Public Class FrmCierrePrin
             ' current culture throws FormatException.
             dife1 = Decimal.Parse(TxtEUsr1.Text.Trim()) - Decimal.Parse(TxtTotalusr1.Text.Trim())
             LblFinUsr1.Text = Normalizar(dife1)
+            Dim imagenAnterior As Image = PctTotalusr1.BackgroundImage
             If dife1 < 0 Then
                 LblFinUsr1.ForeColor = Color.Red
                 ' The file is loaded again on every change from the folder Raiz() returns. The
@@ -385,6 +386,7 @@ Partial Public Class FrmCierrePrin
                 LblFinUsr1.ForeColor = Color.Green
                 PctTotalusr1.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctTotalusr1.BackgroundImage Then imagenAnterior.Dispose()
         End If
     End Sub
     Private Sub TxtEUsr2_TextChanged(sender As Object, e As EventArgs) Handles TxtEUsr2.TextChanged
@@ -466,11 +468,13 @@ Partial Public Class FrmCierrePrin
             ' match needs both sides formatted the same way, not just equal in value.
             TxtCUsr1.Text = Normalizar(TxtCUsr1.Text.Trim)
 
+            Dim imagenAnterior As Image = PctChqusr1.BackgroundImage
             If TxtChqusr1.Text.Trim = TxtCUsr1.Text.Trim Then
                 PctChqusr1.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctChqusr1.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctChqusr1.BackgroundImage Then imagenAnterior.Dispose()
         End If
         ' 46 is '.' and 44 is ','. A rejected key was already turned into Chr(0), and Enter is 13,
         ' so only the two separator keys get here.
