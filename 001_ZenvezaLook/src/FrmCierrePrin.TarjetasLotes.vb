@@ -25,12 +25,14 @@ Partial Public Class FrmCierrePrin
 
             ' The match is a plain string comparison of trimmed text, so both boxes must use the
             ' same format. "1500,00" and "1500,0" count as different.
+            Dim anterior As Image = PctChqusr4.BackgroundImage
             If TxtChqusr4.Text.Trim = TxtCUsr4.Text.Trim Then
                 ' Image.FromFile throws FileNotFoundException if the icon is missing under Raiz().
                 PctChqusr4.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctChqusr4.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         ' Runs only for '.' (46) or ',' (44) and turns either one into a trailing comma, so "150"
@@ -90,11 +92,13 @@ Partial Public Class FrmCierrePrin
 
             TxtTUsr1.Text = Normalizar(TxtTUsr1.Text.Trim)
 
+            Dim anterior As Image = PctTrjusr1.BackgroundImage
             If TxtTrjusr1.Text.Trim = TxtTUsr1.Text.Trim Then
                 PctTrjusr1.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrjusr1.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -137,11 +141,13 @@ Partial Public Class FrmCierrePrin
 
             TxtTUsr2.Text = Normalizar(TxtTUsr2.Text.Trim)
 
+            Dim anterior As Image = PctTrjusr2.BackgroundImage
             If TxtTrjusr2.Text.Trim = TxtTUsr2.Text.Trim Then
                 PctTrjusr2.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrjusr2.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -181,11 +187,13 @@ Partial Public Class FrmCierrePrin
 
             TxtTUsr3.Text = Normalizar(TxtTUsr3.Text.Trim)
 
+            Dim anterior As Image = PctTrjusr3.BackgroundImage
             If TxtTrjusr3.Text.Trim = TxtTUsr3.Text.Trim Then
                 PctTrjusr3.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrjusr3.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -225,11 +233,13 @@ Partial Public Class FrmCierrePrin
 
             TxtTUsr4.Text = Normalizar(TxtTUsr4.Text.Trim)
 
+            Dim anterior As Image = PctTrjusr4.BackgroundImage
             If TxtTrjusr4.Text.Trim = TxtTUsr4.Text.Trim Then
                 PctTrjusr4.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrjusr4.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -269,11 +279,13 @@ Partial Public Class FrmCierrePrin
 
             TxtFUsr1.Text = Normalizar(TxtFUsr1.Text.Trim)
 
+            Dim anterior As Image = PctTrausr1.BackgroundImage
             If TxtTrausr1.Text.Trim = TxtFUsr1.Text.Trim Then
                 PctTrausr1.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrausr1.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -313,11 +325,13 @@ Partial Public Class FrmCierrePrin
 
             TxtFUsr2.Text = Normalizar(TxtFUsr2.Text.Trim)
 
+            Dim anterior As Image = PctTrausr2.BackgroundImage
             If TxtTrausr2.Text.Trim = TxtFUsr2.Text.Trim Then
                 PctTrausr2.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrausr2.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -357,11 +371,13 @@ Partial Public Class FrmCierrePrin
 
             TxtFUsr3.Text = Normalizar(TxtFUsr3.Text.Trim)
 
+            Dim anterior As Image = PctTrausr3.BackgroundImage
             If TxtTrausr3.Text.Trim = TxtFUsr3.Text.Trim Then
                 PctTrausr3.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrausr3.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
@@ -401,11 +417,13 @@ Partial Public Class FrmCierrePrin
 
             TxtFUsr4.Text = Normalizar(TxtFUsr4.Text.Trim)
 
+            Dim anterior As Image = PctTrausr4.BackgroundImage
             If TxtTrausr4.Text.Trim = TxtFUsr4.Text.Trim Then
                 PctTrausr4.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctTrausr4.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If anterior IsNot Nothing Then anterior.Dispose()
         End If
 
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
