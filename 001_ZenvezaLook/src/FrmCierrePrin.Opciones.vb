@@ -105,6 +105,7 @@ Partial Public Class FrmCierrePrin
 
         End If
 
+        Dim imgPrev As Image = PctLote.BackgroundImage
         If TxtValote.Text.Trim = TxtTtrj.Text.Trim Then
             ' The image is loaded from disk each time the text changes, so a missing file throws
             ' here.
@@ -117,6 +118,7 @@ Partial Public Class FrmCierrePrin
             TxtCierre.ReadOnly = True
             BtnSalir.Enabled = False
         End If
+        If imgPrev IsNot Nothing Then imgPrev.Dispose()
     End Sub
 
     Private Sub LblFinUsr1_TextChanged(sender As Object, e As EventArgs) Handles LblFinUsr1.TextChanged
