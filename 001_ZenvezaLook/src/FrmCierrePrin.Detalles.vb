@@ -70,9 +70,11 @@ Partial Public Class FrmCierrePrin
                                         WHERE d.tdetpgusr=@usr AND (d.tdetacrom='CRT' OR d.tdetacrom='EXA') AND d.tdetpgfecha>=@fecha ORDER BY d.tdetpgdocu"
                     ElseIf tiporepor.Trim = "VDT" Then
                         ' Sales details list order lines, so column 2 holds the line description
-                        ' and column 10 the line total instead of the payment value.
+                        ' and column 10 the part of the line total covered by that payment row.
                         textdetalles = "SELECT d.odtdetord, o.tdetpgusr, d.odtdetdescrip, o.tdetpgformpag, o.tdetpgmedpag, o.tdetpgbancocta, o.tdetpglote, 
-                                           o.tdetpgrefer, o.tdetpgtippg, o.tdetpgplazo, d.odtdettotal  from dbo.tbdsOrdDetalle d 
+                                           o.tdetpgrefer, o.tdetpgtippg, o.tdetpgplazo,
+                                           COALESCE(d.odtdettotal * o.tdetpgvalor / NULLIF((SELECT SUM(x.tdetpgvalor) FROM dbo.tbdsOrdDetPag x
+                                             WHERE x.tdetpgdocu=o.tdetpgdocu AND x.tdetacrom=o.tdetacrom), 0), 0) AS odtdettotal  from dbo.tbdsOrdDetalle d 
                                         INNER JOIN dbo.tbdsOrdDetPag o ON d.odtdetord=o.tdetpgdocu  
                                         WHERE o.tdetpgusr=@usr AND o.tdetacrom=@tipo AND o.tdetpgfecha>=@fecha ORDER BY o.tdetpgdocu"
                     End If
@@ -128,7 +130,9 @@ Partial Public Class FrmCierrePrin
                                         WHERE (d.tdetacrom='CRT' OR d.tdetacrom='EXA') AND d.tdetpgfecha>=@fecha ORDER BY d.tdetpgdocu"
                     ElseIf tiporepor.Trim = "VDT" Then
                         textdetalles = "SELECT d.odtdetord, o.tdetpgusr, d.odtdetdescrip, o.tdetpgformpag, o.tdetpgmedpag, o.tdetpgbancocta, o.tdetpglote, 
-                                           o.tdetpgrefer, o.tdetpgtippg, o.tdetpgplazo, d.odtdettotal  from dbo.tbdsOrdDetalle d 
+                                           o.tdetpgrefer, o.tdetpgtippg, o.tdetpgplazo,
+                                           COALESCE(d.odtdettotal * o.tdetpgvalor / NULLIF((SELECT SUM(x.tdetpgvalor) FROM dbo.tbdsOrdDetPag x
+                                             WHERE x.tdetpgdocu=o.tdetpgdocu AND x.tdetacrom=o.tdetacrom), 0), 0) AS odtdettotal  from dbo.tbdsOrdDetalle d 
                                         INNER JOIN dbo.tbdsOrdDetPag o ON d.odtdetord=o.tdetpgdocu  
                                         WHERE o.tdetacrom=@tipo AND o.tdetpgfecha>=@fecha ORDER BY o.tdetpgdocu"
                     End If
