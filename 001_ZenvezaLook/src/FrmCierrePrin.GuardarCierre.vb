@@ -108,10 +108,10 @@ Partial Public Class FrmCierrePrin
                     .AddWithValue("@ciepcrt", Puntos(Decimal.Parse(TxtCrtusr1.Text.Trim)))
                     .AddWithValue("@ciepgst", Puntos(Decimal.Parse(TxtGstusr1.Text.Trim)))
                     .AddWithValue("@ciepadel", Puntos(Decimal.Parse(TxtAdeusr1.Text.Trim)))
-                    ' This is an exact text match: COMPLETO is chosen only when the label reads
-                    ' "0,00". A negative value means the cash was short and a positive one means
+                    ' COMPLETO is chosen when the label reads "0,00" or any other text that parses
+                    ' to zero. A negative value means the cash was short and a positive one means
                     ' it was over. Each branch sets falta, sobra and obs together.
-                    If LblFinUsr1.Text.Trim = "0,00" Then
+                    If LblFinUsr1.Text.Trim = "0,00" OrElse Decimal.Parse(LblFinUsr1.Text.Trim) = 0 Then
                         .AddWithValue("@ciepfalta", 0)
                         .AddWithValue("@ciepsobra", 0)
                         .AddWithValue("@ciepobs", "COMPLETO")
@@ -162,7 +162,7 @@ Partial Public Class FrmCierrePrin
                     .AddWithValue("@ciepcrt", Puntos(Decimal.Parse(TxtCrtusr2.Text.Trim)))
                     .AddWithValue("@ciepgst", Puntos(Decimal.Parse(TxtGstusr2.Text.Trim)))
                     .AddWithValue("@ciepadel", Puntos(Decimal.Parse(TxtAdeusr2.Text.Trim)))
-                    If LblFinUsr2.Text.Trim = "0,00" Then
+                    If LblFinUsr2.Text.Trim = "0,00" OrElse Decimal.Parse(LblFinUsr2.Text.Trim) = 0 Then
                         .AddWithValue("@ciepfalta", 0)
                         .AddWithValue("@ciepsobra", 0)
                         .AddWithValue("@ciepobs", "COMPLETO")
@@ -207,7 +207,7 @@ Partial Public Class FrmCierrePrin
                     .AddWithValue("@ciepcrt", Puntos(Decimal.Parse(TxtCrtusr3.Text.Trim)))
                     .AddWithValue("@ciepgst", Puntos(Decimal.Parse(TxtGstusr3.Text.Trim)))
                     .AddWithValue("@ciepadel", Puntos(Decimal.Parse(TxtAdeusr3.Text.Trim)))
-                    If LblFinUsr3.Text.Trim = "0,00" Then
+                    If LblFinUsr3.Text.Trim = "0,00" OrElse Decimal.Parse(LblFinUsr3.Text.Trim) = 0 Then
                         .AddWithValue("@ciepfalta", 0)
                         .AddWithValue("@ciepsobra", 0)
                         .AddWithValue("@ciepobs", "COMPLETO")
@@ -253,7 +253,7 @@ Partial Public Class FrmCierrePrin
                     .AddWithValue("@ciepcrt", Puntos(Decimal.Parse(TxtCrtusr4.Text.Trim)))
                     .AddWithValue("@ciepgst", Puntos(Decimal.Parse(TxtGstusr4.Text.Trim)))
                     .AddWithValue("@ciepadel", Puntos(Decimal.Parse(TxtAdeusr4.Text.Trim)))
-                    If LblFinUsr4.Text.Trim = "0,00" Then
+                    If LblFinUsr4.Text.Trim = "0,00" OrElse Decimal.Parse(LblFinUsr4.Text.Trim) = 0 Then
                         .AddWithValue("@ciepfalta", 0)
                         .AddWithValue("@ciepsobra", 0)
                         .AddWithValue("@ciepobs", "COMPLETO")
