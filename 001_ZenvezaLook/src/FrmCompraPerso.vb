@@ -76,6 +76,9 @@ Public Class FrmCompraPerso
             lectoremploy.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            lblUsuario.Text = String.Empty
+            GroupBox1.Enabled = False
+            GroupBox3.Enabled = False
             Wikclose()
         Finally
             If IsDBNull(mainframe) = False Then
@@ -275,6 +278,7 @@ Public Class FrmCompraPerso
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            Exit Sub
         Finally
             If IsDBNull(mainframe) = False Then
                 Wikclose()
