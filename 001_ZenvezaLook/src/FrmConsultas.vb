@@ -227,15 +227,19 @@ Public Class FrmConsultas
         End Try
 
         ' Leaves only the SLC checkbox column editable.
-        With DtgvPacientes
+        If DtgvPacientes.Columns.Count > 5 Then
 
-            .Columns(1).ReadOnly = True
-            .Columns(2).ReadOnly = True
-            .Columns(3).ReadOnly = True
-            .Columns(4).ReadOnly = True
-            .Columns(5).ReadOnly = True
+            With DtgvPacientes
 
-        End With
+                .Columns(1).ReadOnly = True
+                .Columns(2).ReadOnly = True
+                .Columns(3).ReadOnly = True
+                .Columns(4).ReadOnly = True
+                .Columns(5).ReadOnly = True
+
+            End With
+
+        End If
 
 
     End Sub
