@@ -299,15 +299,15 @@ Public Class FrmEmpresa
             TxtCode8.Text = "0"
         End If
 
-        If TxtMail.Text.Trim Is String.Empty Then
-            TxtMail.Text = "-"
-        End If
-
         If TxtKey.Text.Trim Is String.Empty And TxtMail.Text.Trim <> String.Empty Then
             Blanco() : Exit Sub
         End If
         If TxtKey.Text.Trim Is String.Empty And TxtMail.Text.Trim Is String.Empty Then
             TxtKey.Text = "-"
+        End If
+
+        If TxtMail.Text.Trim Is String.Empty Then
+            TxtMail.Text = "-"
         End If
 
         If TxtFonoa.Text.Trim Is String.Empty Then
@@ -395,14 +395,23 @@ Public Class FrmEmpresa
         rutaimg = String.Empty
 
         If cargarfirma.ShowDialog = Windows.Forms.DialogResult.OK Then
-            PicSignatu.Image = Image.FromFile(cargarfirma.FileName)
+            CargarImagen(cargarfirma.FileName)
             PicSignatu.SizeMode = PictureBoxSizeMode.StretchImage
         Else
             rutaimg = pathfotosemploy + "Blanco.jpg"
-            PicSignatu.Image = Image.FromFile(rutaimg)
+            CargarImagen(rutaimg)
             PicSignatu.SizeMode = PictureBoxSizeMode.StretchImage
         End If
         BtnSignature.Enabled = True
+    End Sub
+    Private Sub CargarImagen(ruta As String)
+        Dim anterior As Image = PicSignatu.Image
+        Using img As Image = Image.FromFile(ruta)
+            PicSignatu.Image = New Bitmap(img)
+        End Using
+        If anterior IsNot Nothing Then
+            anterior.Dispose()
+        End If
     End Sub
     'Boton Registro de Firma
     Private Sub BtnSignature_Click(sender As Object, e As EventArgs) Handles BtnSignature.Click
