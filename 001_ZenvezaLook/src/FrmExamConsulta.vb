@@ -56,6 +56,7 @@ Public Class FrmExamConsulta
             cmdpaciente = New SqlCommand(textpaciente, mainframe)
             cmdpaciente.Parameters.AddWithValue("@pctcod", TxtPaciente.Text.Trim())
             lectorpaciente = cmdpaciente.ExecuteReader()
+            TxtApelcli.Clear()
             While lectorpaciente.Read
                 TxtApelcli.Text = lectorpaciente.Item("pctapel") & " " & lectorpaciente.Item("pctnom")
                 BtnBuscli.Enabled = False
@@ -414,8 +415,8 @@ Public Class FrmExamConsulta
         Next
         textexamen = String.Empty
         examset.Clear()
-        ' An exam appears only when General, RxFi, RxAn, Agv, Autoref, RxPa and RxTo all have a
-        ' row with its number for this patient, and the patient has at least one Kerat row.
+        ' An exam appears only when General, RxFi, RxAn, Agv, Autoref, RxPa, RxTo and Kerat all
+        ' have a row with its number for this patient.
         textexamen = "SELECT DISTINCT exanumisto, exacodpaci, exaedad, pctalia, pctcod, pctprf, pctfena,   
 						exafechisto, exampc, exaante, exasinto, exasignos, 
 						atrodesf, atrodcyl, atrodeje, atroiesf, atroicyl, atroieje, 
@@ -433,7 +434,7 @@ Public Class FrmExamConsulta
                         AND agvcodpaci='" & paciente & "' AND atrcodpaci = '" & paciente & "' AND rxpcodpaci='" & paciente & "' 
                         AND rxtcodpaci='" & paciente & "' AND kercodpaci='" & paciente & "' AND pctcod='" & paciente & "'
                         AND exanumisto=rxfnumisto AND exanumisto=rxanumisto AND exanumisto=agvnumisto AND exanumisto=atrnumisto AND exanumisto=rxpnumisto 
-						AND exanumisto=rxtnumisto
+						AND exanumisto=rxtnumisto AND exanumisto=kernumisto
                       ORDER BY exanumisto DESC"
         If Findpaciente(textexamen) Then
             ' The checked name must match the table Findpaciente fills. An empty result writes no
