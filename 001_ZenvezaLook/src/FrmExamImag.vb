@@ -6,4 +6,10 @@ Partial Public Class FrmExamImag
         Me.Icon = My.Resources.logo
     End Sub
 
+    Private Sub FrmExamImag_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim img As Image = Me.BackgroundImage
+        Me.BackgroundImage = Nothing
+        If img IsNot Nothing Then img.Dispose()
+    End Sub
+
 End Class
