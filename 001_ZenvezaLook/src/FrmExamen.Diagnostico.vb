@@ -34,10 +34,14 @@ Partial Public Class FrmExamen
         ' empty box or a lone degree sign would leave nothing to convert, so both become 0°.
         If RxfodEje.Text.Trim = "°" Or RxfodEje.Text.Trim Is String.Empty Then
             RxfodEje.Text = "0°"
+        ElseIf Not RxfodEje.Text.Trim.EndsWith("°") Then
+            RxfodEje.Text = RxfodEje.Text.Trim & "°"
         End If
 
         If RxfoiEje.Text.Trim = "°" Or RxfoiEje.Text.Trim Is String.Empty Then
             RxfoiEje.Text = "0°"
+        ElseIf Not RxfoiEje.Text.Trim.EndsWith("°") Then
+            RxfoiEje.Text = RxfoiEje.Text.Trim & "°"
         End If
 
         '___________________________________________________________________
@@ -128,8 +132,8 @@ Partial Public Class FrmExamen
             If RxfodCyl.Text.Trim <> String.Empty Then
                 longinum = Len(RxfodEje.Text.Trim)
                 ' Drops the last character, expected to be the degree sign, and lets VB convert
-                ' the rest to Integer, so "90°" gives 90. The last character goes whatever it is,
-                ' so "90" without the sign gives 9.
+                ' the rest to Integer, so "90°" gives 90. A missing sign was added at the start,
+                ' so "90" is read as "90°".
                 capeje = Strings.Left(RxfodEje.Text.Trim, longinum - 1)
                 If RxfAdd.Text.Trim Is String.Empty Then
                     ' And binds tighter than Or, so this reads (0 to 22) or (157 to 180). The
