@@ -27,16 +27,19 @@ Partial Public Class FrmExamen
         ElseIf RxfoiEsf.Text.Trim <> String.Empty And RxfoiCyl.Text.Trim = String.Empty Then
             capesfs = Puntos2(Trim(Mid(RxfoiEsf.Text.Trim, 2, 6)))
             capcyls = "0"
+        Else
+            capesfs = "0"
+            capcyls = "0"
         End If
 
         captotrxoi = CInt(Double.Parse((capesfs)) + Double.Parse((capcyls)))
-        If captotrxod <= 1 And captotrxoi <= 1 Then
+        If captotrxod <= 1 And captotrxoi <= 1 And Not (captotrxod = 0 And captotrxoi = 0 And RxfAdd.Text.Trim <> String.Empty) Then
             TxtTrata.Text = "Uso de corrección óptica en tareas de concentración visual."
         ElseIf captotrxod >= 1 And captotrxoi >= 1 Then
             TxtTrata.Text = "Uso de corrección óptica permanente."
         ElseIf captotrxod = 0 And captotrxoi = 0 And RxfAdd.Text.Trim <> String.Empty Then
             TxtTrata.Text = "Uso de corrección óptica en tareas de visión cercana."
-        ElseIf captotrxod >= 1 And captotrxoi <= 0 Then
+        ElseIf captotrxod >= 1 Or captotrxoi >= 1 Then
             TxtTrata.Text = "Uso de corrección óptica permanente."
         End If
 
@@ -168,6 +171,12 @@ Partial Public Class FrmExamen
             Wikonex()
             TxtLenOdx.Clear()
             TxtLenOix.Clear()
+            RxfaodEsfS.Text = String.Empty
+            RxfaodCylS.Text = String.Empty
+            RxfaodEjeS.Text = String.Empty
+            RxfaoiEsfS.Text = String.Empty
+            RxfaoiCylS.Text = String.Empty
+            RxfaoiEjeS.Text = String.Empty
             texthistorial = String.Empty
             texthistorial = "SELECT s.sltnesf, s.sltncyl, s.sltneje, s.sltnlente, s.sltubica FROM dbo.tbdsOrdTrabajo o
                                     INNER JOIN dbo.tbdsSolicitud s ON o.ordnum=s.sltnumord 
@@ -230,6 +239,10 @@ Partial Public Class FrmExamen
                     End If
                 End While
                 lectorhistorial.Close()
+            Else
+                TxtLenOdx.Visible = True
+                TxtLenOix.Visible = True
+                TxtAnterior.Visible = False
             End If
             'FIN---PERFIL ORIGINAL
         Catch ex As Exception
