@@ -20,6 +20,7 @@ Partial Public Class FrmExamen
         PictureBox13.BackgroundImage = Image.FromFile(Logotipo())
         ' These shared values are reset each time the form opens, so no earlier exam carries over.
         longinum = 0
+        capcode = String.Empty
         opcionimg = "NO SOLICITA"
         opcitime = "-"
         numhistory = String.Empty
@@ -83,8 +84,8 @@ Partial Public Class FrmExamen
     End Sub
 
     Private Sub TxtBuscapaci_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscapaci.TextChanged
-        ' This only checks that the password box holds text, not that a user was matched.
-        If TxtBuscapaci.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty Then
+        ' This checks that the password box holds text and that a user was matched.
+        If TxtBuscapaci.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty And LblUsuario.Text.Trim <> String.Empty Then
             BtnBuscli.Enabled = True
         Else
             BtnBuscli.Enabled = False
@@ -102,7 +103,7 @@ Partial Public Class FrmExamen
         codipacy = Microsoft.VisualBasic.Right(codipacy, 8)
         TxtPaciente.Clear()
         ' Setting the text raises TxtPaciente_TextChanged, which enables BtnBuscar if the password
-        ' box is not empty.
+        ' box is not empty and a user was matched.
         TxtPaciente.Text = codipacy.Trim
         codepacyglobal = String.Empty
         codepacyglobal = codipacy.Trim
@@ -128,7 +129,7 @@ Partial Public Class FrmExamen
     End Sub
 
     Private Sub TxtPaciente_TextChanged(sender As Object, e As EventArgs) Handles TxtPaciente.TextChanged
-        If TxtPaciente.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty Then
+        If TxtPaciente.Text.Trim <> String.Empty And TxtPass.Text.Trim <> String.Empty And LblUsuario.Text.Trim <> String.Empty Then
             BtnBuscar.Enabled = True
         Else
             BtnBuscar.Enabled = False
