@@ -6,10 +6,10 @@ Partial Public Class FrmExamen
     Inherits Form
 
     Private Sub TxtFecnac_TextChanged(sender As Object, e As EventArgs) Handles TxtFecnac.TextChanged
-        If TxtFecnac.Text.Trim <> String.Empty Then
-            ' This runs on every change of the text, so any non-blank text must already be a date
-            ' CDate can convert in the current culture. Blank text is skipped and leaves TxtEdad
-            ' as it was.
+        If IsDate(TxtFecnac.Text.Trim) Then
+            ' This runs on every change of the text, so only text that is already a date CDate
+            ' can convert in the current culture is used. Blank or partial text is skipped and
+            ' leaves TxtEdad as it was.
             fechanac = CDate(TxtFecnac.Text.Trim)
 
             TxtEdad.Clear()
