@@ -399,7 +399,7 @@ Partial Public Class FrmExamen
             If ojito.Trim() Is String.Empty Then
                 RxtoiEje.Text = "0°"
             Else
-                RxtoiEje.Text = ojito & "°"
+                RxtoiEje.Text = ojito.TrimEnd("°"c) & "°"
             End If
             RxtoiAv.Focus()
         End If
@@ -487,7 +487,7 @@ Partial Public Class FrmExamen
         End If
         If e.KeyChar = Chr(13) Then
             e.Handled = True
-            RxtAdd.Focus()
+            RxtAlt.Focus()
         End If
     End Sub
 
