@@ -203,8 +203,8 @@ Partial Public Class FrmExamen
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                ' Enter goes to RxpAdd, the same target RxpAlt uses.
-                RxpAdd.Focus()
+                ' Enter goes to RxpAlt, which then moves on to RxpAdd.
+                RxpAlt.Focus()
             End If
         End If
     End Sub
