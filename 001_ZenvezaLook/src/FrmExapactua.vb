@@ -54,8 +54,7 @@ Public Class FrmExapactua
             TxtNom.Text = lectorpaciente("pctnom")
             TxtApel.Text = lectorpaciente("pctapel")
             ' Setting this raises TxtFecna_TextChanged, which runs CDate on the stored text. If
-            ' the text cannot be parsed, the exception lands in this method's Catch and the
-            ' remaining fields are not filled.
+            ' the text cannot be parsed, the picker keeps its current value.
             TxtFecna.Text = lectorpaciente("pctfena")
             TxtCedu.Text = lectorpaciente("pctced")
             TxtCity.Text = lectorpaciente("pctciu")
@@ -139,11 +138,12 @@ Public Class FrmExapactua
     End Sub
 
     ''' <summary>
-    ''' Appends to whatever CmbOcupa already holds. Only the Load handler clears this list. The
+    ''' Clears CmbOcupa before reloading it. The
     ''' 'OCP' filter must match the code that BtnOcupa_Click passes to sp_anexos.
     ''' </summary>
     Private Sub Cargaocupas()
         textcombos = String.Empty
+        CmbOcupa.Items.Clear()
         Try
             Wikonex()
             textcombos = "SELECT optnom FROM dbo.tbdsAnexos WHERE optsg='OCP' ORDER BY optnom"
@@ -163,7 +163,7 @@ Public Class FrmExapactua
     End Sub
 
     ''' <summary>
-    ''' Unlike Cargaocupas, this clears CmbProfe itself before reloading. 'PRF' must match the code
+    ''' Like Cargaocupas, this clears CmbProfe itself before reloading. 'PRF' must match the code
     ''' that BtnProfe_Click passes to sp_anexos.
     ''' </summary>
     Private Sub Cargaprofes()
@@ -202,6 +202,7 @@ Public Class FrmExapactua
         If TxtEstado.Text.Trim Is String.Empty And CmbEstado.Text.Trim Is String.Empty Then Blanco() : Exit Sub
         If TxtGene.Text.Trim Is String.Empty Then Blanco() : Exit Sub
         If TxtDisca.Text.Trim Is String.Empty Then Blanco() : Exit Sub
+        If Not CmbOcupa.Text.Trim = String.Empty Then TxtOcupa.Text = CmbOcupa.Text.Trim
         If TxtOcupa.Text.Trim Is String.Empty And CmbOcupa.Text.Trim Is String.Empty Then Blanco() : Exit Sub
         ' Profession defaults to "NINGUNA". Mail, phones and company default to "-", the same
         ' marker the load code treats as no value.
@@ -304,7 +305,7 @@ Public Class FrmExapactua
     Private Sub TxtFecna_TextChanged(sender As Object, e As EventArgs) Handles TxtFecna.TextChanged
         ' An empty value or "-" means no birth date. BtnFecna is enabled so one can be picked.
         If TxtFecna.Text.Trim Is String.Empty Or TxtFecna.Text.Trim = "-" Then BtnFecna.Enabled = True : BtnFecna.Focus() : Exit Sub
-        Dtpfecna.Value = CDate(TxtFecna.Text.Trim)
+        If IsDate(TxtFecna.Text.Trim) Then Dtpfecna.Value = CDate(TxtFecna.Text.Trim)
     End Sub
 
     Private Sub BtnFecna_Click(sender As Object, e As EventArgs) Handles BtnFecna.Click
@@ -486,9 +487,9 @@ Public Class FrmExapactua
         ' entry.
         TxtNocupa.ReadOnly = True
         CmbOcupa.Enabled = False
-        ' The typed name is inserted only while TxtOcupa is "-". Otherwise the combo is just
-        ' re-enabled and the typed text is not stored.
-        If TxtOcupa.Text.Trim = "-" Then
+        ' The typed name is inserted whenever it is not blank. Otherwise the combo is just
+        ' re-enabled.
+        If Not TxtNocupa.Text.Trim = String.Empty Then
             Try
                 Wikonex()
                 cmdanexos = Nothing
@@ -530,8 +531,8 @@ Public Class FrmExapactua
         BtnProfe.Enabled = False
         TxtNprofe.ReadOnly = True
         CmbProfe.Enabled = False
-        ' Same rule as occupations: the new profession is inserted only while TxtProfe is "-".
-        If TxtProfe.Text.Trim = "-" Then
+        ' Same rule as occupations: the new profession is inserted whenever its name is not blank.
+        If Not TxtNprofe.Text.Trim = String.Empty Then
             Try
                 Wikonex()
                 cmdanexos = Nothing
@@ -593,6 +594,10 @@ Public Class FrmExapactua
 
     Private Sub CmbGenero_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbGenero.SelectedIndexChanged
         If Not CmbGenero.Text.Trim = String.Empty Then TxtGene.Text = CmbGenero.Text.Trim
+    End Sub
+
+    Private Sub CmbDisca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbDisca.SelectedIndexChanged
+        If Not CmbDisca.Text.Trim = String.Empty Then TxtDisca.Text = CmbDisca.Text.Trim
     End Sub
 
     Private Sub Dtpfecna_TextChanged(sender As Object, e As EventArgs) Handles Dtpfecna.TextChanged
