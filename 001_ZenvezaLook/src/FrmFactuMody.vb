@@ -176,9 +176,9 @@ Public Class FrmFactuMody
         ' nets.
         newsaldo = Normalizar(newsaldo / porcevaliva)
         ' Rounding each line separately can leave the sum of the line nets one cent away from the
-        ' rounded net total, so the first line takes a +0.01 adjustment.
+        ' rounded net total, so the first line takes up the difference.
         If newsaldo <> cmpodt Then
-            FrmFactura.DtgvDetalle.Rows(0).Cells(6).Value = Normalizar(FrmFactura.DtgvDetalle.Rows(0).Cells(6).Value + 0.01)
+            FrmFactura.DtgvDetalle.Rows(0).Cells(6).Value = Normalizar(FrmFactura.DtgvDetalle.Rows(0).Cells(6).Value + (newsaldo - cmpodt))
         End If
         Me.Close()
     End Sub
