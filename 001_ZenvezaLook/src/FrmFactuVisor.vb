@@ -12,12 +12,20 @@ Public Class FrmFactuVisor
         Me.Text = Titulos() & Titulodos()
         Me.Icon = My.Resources.logo
     End Sub
+    Private Sub FrmFactuVisor_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            If File.Exists(directorioArchivo) Then
+                File.Delete(directorioArchivo)
+            End If
+        Catch ex As IOException
+        End Try
+    End Sub
     Private Sub BytesArchivo(bytes As Byte(), path As String)
         Try
             ' UBound returns the last index, so k is the byte count. For example, a 1,024-byte
             ' array gives UBound 1023 and k 1024.
             k = UBound(bytes) + 1
-            Dim stream As New FileStream(path, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim stream As New FileStream(path, FileMode.Create, FileAccess.Write)
             stream.Write(bytes, 0, k)
             stream.Close()
         Catch ex As Exception
@@ -45,9 +53,7 @@ Public Class FrmFactuVisor
                         bytes = lectorvpdf("docPdf")
                         BytesArchivo(bytes, directorioArchivo)
                         VisorPdf.src = directorioArchivo
-                        ' The temporary copy is deleted as soon as its path is handed to the
-                        ' viewer.
-                        My.Computer.FileSystem.DeleteFile(directorioArchivo)
+                        ' The temporary copy is deleted when the window closes.
                     End While
                 End If
             Catch ex As Exception
