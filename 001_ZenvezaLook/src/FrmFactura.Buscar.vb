@@ -3,11 +3,18 @@ Imports RestSharp
 Partial Public Class FrmFactura
     Inherits System.Windows.Forms.Form
 
+    Private errorMostrado As Boolean
+    Private datosObtenidos As Boolean
+
     ''' <summary>
     ''' Activated fires each time the form regains focus, so company, tax and credential settings
-    ''' are reloaded every time.
+    ''' are reloaded every time, except on the activation that follows closing an error message.
     ''' </summary>
     Private Sub FrmFactura_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If errorMostrado Then
+            errorMostrado = False
+            Exit Sub
+        End If
         Try
             Wikonex()
             textauxiliar = String.Empty
@@ -85,6 +92,7 @@ Partial Public Class FrmFactura
             ruc = lectorauxiliar("empruc")
             lectorauxiliar.Close()
         Catch ex As Exception
+            errorMostrado = True
             Windows.Forms.MessageBox.Show(ex.Message)
             Wikclose()
         Finally
@@ -127,12 +135,11 @@ Partial Public Class FrmFactura
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
-            ' The box keeps the encrypted text, so pressing Enter a second time sends that text
-            ' through Encriptar again.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
+            ' The box keeps the typed text; only the encrypted copy is looked up.
+            Dim claveCifrada As String = Encriptar(TxtPass.Text.Trim)
             capcode = String.Empty
 
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(claveCifrada)
 
             ' An empty code means no employee matched. From the returned data, index 0 goes to the
             ' label and index 5 to codelectro.
@@ -221,6 +228,7 @@ Partial Public Class FrmFactura
         capcodepacy = TxtOrden.Text.Trim
         tipobuscar = "Orden"
         Obtenerdatos()
+        If Not datosObtenidos Then Exit Sub
 
         TxtPaciente.ReadOnly = True
         TxtVenta.ReadOnly = True
@@ -312,6 +320,7 @@ Partial Public Class FrmFactura
         capcodepacy = TxtVenta.Text.Trim
         tipobuscar = "Venta"
         Obtenerdatos()
+        If Not datosObtenidos Then Exit Sub
 
         TxtPaciente.ReadOnly = True
         TxtOrden.ReadOnly = True
@@ -327,6 +336,7 @@ Partial Public Class FrmFactura
     End Sub
 
     Private Sub Obtenerdatos()
+        datosObtenidos = False
         Try
             Wikonex()
             textauxiliar = String.Empty
@@ -432,6 +442,7 @@ Partial Public Class FrmFactura
                 .Columns(1).HeaderText = "Fecha"
                 .Columns(1).Visible = False
             End With
+            datosObtenidos = True
         Catch ex As Exception
             Windows.Forms.MessageBox.Show(ex.Message)
             Wikclose()
