@@ -26,14 +26,17 @@ Partial Public Class FrmFactura
         If TxtPaciente.Text.Trim <> TxtNombres.Text.Trim And optpacynew = 1 Then
             If TxtNombres.Text.Trim Is String.Empty Or TxtNombres.Text.Trim = "-" Then
                 MdlMessage.Blanco()
+                BtnFacElec.Enabled = True
                 Exit Sub
             Else
                 If TxtRuc.Text.Trim Is String.Empty Then
                     MdlMessage.Blanco()
+                    BtnFacElec.Enabled = True
                     Exit Sub
                 Else
                     If TxtDire.Text.Trim Is String.Empty Then
                         MdlMessage.Blanco()
+                        BtnFacElec.Enabled = True
                         Exit Sub
                     Else
                         ' Empty mail and phone are stored as "-".
@@ -86,6 +89,7 @@ Partial Public Class FrmFactura
                         Catch ex As Exception ' Atrapamos la excepcion que salte
                             MessageBox.Show(ex.Message) ' Mostramos el texto de la excepcion.
                             Wikclose() ' Desconectamos al usuario (por si se produce la excepcion a mitad de la consulta).
+                            Exit Sub
                         Finally
                             ' IsDBNull is True only for DBNull.Value, so this passes for any
                             ' connection object. Wikclose therefore runs here even after the Catch
@@ -310,6 +314,7 @@ Partial Public Class FrmFactura
                 codenorepeat = Trim(DtgvDetalle.Rows.Item(numfila).Cells(2).Value)
                 numfila += 1
                 sumvalrepear = 0
+                costoconfir = 0
                 cantirepeat = 0
                 conficantidad = 0
                 numfilaconfi = 0
@@ -374,11 +379,21 @@ Partial Public Class FrmFactura
                 numfila += 1
                 cantirepeat = 0
                 conficantidad = 0
+                costoconfir = 0
                 numfilaconfi = 0
             Next
         Catch ex As Exception ' Atrapamos la excepcion que salte.
             MessageBox.Show(ex.Message) ' Mostramos el texto de la excepcion.
+            ' The 10-character identification is put back before leaving, as after the tax steps.
+            If newruccli <> String.Empty Then
+                cmdcmbruc = New SqlCommand("UPDATE dbo.tbdsPacientes SET pctced=@pctced WHERE pctcod=@pctcod", mainframe)
+                cmdcmbruc.Parameters.AddWithValue("@pctced", Mid(TxtRuc.Text.Trim, 1, 10))
+                cmdcmbruc.Parameters.AddWithValue("@pctcod", capcodepacy.Trim)
+                cmdcmbruc.ExecuteNonQuery()
+                newruccli = String.Empty
+            End If
             Wikclose() ' Desconectamos al usuario (por si se produce la excpecion a mitad de la querie).
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then ' Si la variable conexion contiene un objeto de conexiones...
                 Wikclose() ' Desconectamos al usuario.
@@ -491,9 +506,8 @@ Partial Public Class FrmFactura
                 '//AUTORIZACION DE COMPROBANTE EN SRI
                 autorizacionDTO.ClaveAcceso = acceso.Trim
                 answerAutoriza = conectarr.Autorizacion(autorizacionDTO).RespuestaAutorizacion
-                ' On this last attempt any non-empty answer, not only "AUTORIZADO", generates the
-                ' PDF and sets filecopypdf.
-                If answerAutoriza <> String.Empty Or answerAutoriza <> Nothing Then
+                ' On this last attempt only "AUTORIZADO" generates the PDF and sets filecopypdf.
+                If answerAutoriza <> Nothing AndAlso answerAutoriza.Trim = "AUTORIZADO" Then
                     MdlMessage.facelecsi()
                     '//GENERACION DE PDF DEL COMPROBANTE AUTORIZADO
                     pdfDTO.ClaveAcceso = acceso.Trim
@@ -530,14 +544,14 @@ Partial Public Class FrmFactura
             If filecopypdf = 1 Then
                 pdfPath = ElectronicaMail & keysri.Trim & ".pdf"
                 Dim fs As New FileStream(pdfPath, FileMode.Open, FileAccess.Read)
-                ' VB array bounds are upper bounds, so this array holds fs.Length + 1 bytes and
-                ' its last byte stays 0.
-                Dim fileData(fs.Length) As Byte
+                ' VB array bounds are upper bounds, so the bound is fs.Length - 1 to hold
+                ' exactly fs.Length bytes.
+                Dim fileData(fs.Length - 1) As Byte
                 fs.Read(fileData, 0, fs.Length)
                 fs.Close()
                 xmlPath = ElectronicaMail & keysri.Trim & ".xml"
                 Dim fsx As New FileStream(xmlPath, FileMode.Open, FileAccess.Read)
-                Dim fileDatax(fsx.Length) As Byte
+                Dim fileDatax(fsx.Length - 1) As Byte
                 fsx.Read(fileDatax, 0, fsx.Length)
                 fsx.Close()
                 capcodepacyele = Microsoft.VisualBasic.Right(TxtPaciente.Text.Trim, 8)
