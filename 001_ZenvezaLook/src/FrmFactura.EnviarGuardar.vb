@@ -15,7 +15,7 @@ Partial Public Class FrmFactura
             capmail = TxtMail.Text.Trim
             ' Confirmed address: send. Rejected address: offer to replace it. Declined
             ' replacement: show the PDF instead.
-            If capmail.Trim <> "-" Then
+            If capmail.Trim <> "-" And capmail.Trim <> String.Empty Then
                 resmens = MsgBox("El correo electrónico registrado es: " & capmail.Trim, MsgBoxStyle.YesNo, "Verificación del correo electrónico")
                 If resmens = MsgBoxResult.Yes Then
                     Enviafactura()
@@ -24,7 +24,7 @@ Partial Public Class FrmFactura
                     resmens = MsgBox("¿Desea actualizar el correo electrónico?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Correo Electrónico")
                     If resmens = MsgBoxResult.Yes Then
                         newmail = InputBox("Ingrese el correo electrónico", "Correo Electrónico", "Escriba un correo electrónico válido")
-                        If Not newmail.Trim = String.Empty Then
+                        If Not newmail.Trim = String.Empty And newmail.Trim <> "Escriba un correo electrónico válido" Then
                             textmail = "UPDATE dbo.tbdsPacientes SET pctmail=@pctmail WHERE pctcod=@pctcod"
                             cmdmail = Nothing
                             cmdmail = New SqlClient.SqlCommand(textmail, mainframe)
@@ -40,11 +40,11 @@ Partial Public Class FrmFactura
                         Exit Sub
                     End If
                 End If
-            ElseIf (capmail.Trim Is String.Empty Or capmail.Trim = "-") And TxtRuc.Text.Trim <> "9999999999" Then
-                resmens = MsgBox("El Paciente no registra correo electrónico." & vbNewLine & " ¿Desea registrar el correo electrónico? ", MsgBoxStyle.YesNo, MsgBoxStyle.Question)
+            ElseIf (capmail.Trim = String.Empty Or capmail.Trim = "-") And TxtRuc.Text.Trim <> "9999999999" Then
+                resmens = MsgBox("El Paciente no registra correo electrónico." & vbNewLine & " ¿Desea registrar el correo electrónico? ", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Correo Electrónico")
                 If resmens = MsgBoxResult.Yes Then
                     newmail = InputBox("Ingrese el correo electrónico", "Correo Electrónico", "Escriba un correo electrónico válido")
-                    If Not newmail.Trim = String.Empty Then
+                    If Not newmail.Trim = String.Empty And newmail.Trim <> "Escriba un correo electrónico válido" Then
                         textmail = "UPDATE dbo.tbdsPacientes SET pctmail=@pctmail WHERE pctcod=@pctcod"
                         cmdmail = Nothing
                         cmdmail = New SqlClient.SqlCommand(textmail, mainframe)
@@ -59,7 +59,7 @@ Partial Public Class FrmFactura
                     Visorpdf()
                     Exit Sub
                 End If
-            ElseIf capmail.Trim = "-" And TxtRuc.Text.Trim = "9999999999" Then
+            ElseIf (capmail.Trim = String.Empty Or capmail.Trim = "-") And TxtRuc.Text.Trim = "9999999999" Then
                 Visorpdf()
                 Exit Sub
             End If
@@ -131,10 +131,13 @@ Partial Public Class FrmFactura
                 Next
             End With
             ' enviomail runs only after Send returns. A failed send skips it.
-            Smtp_Server.Send(e_mail)
-            enviomail()
-            e_mail.To.Clear()
-            e_mail.Dispose()
+            Try
+                Smtp_Server.Send(e_mail)
+                enviomail()
+            Finally
+                e_mail.To.Clear()
+                e_mail.Dispose()
+            End Try
             Smtp_Server.Dispose()
         End If
     End Sub
