@@ -2,12 +2,17 @@ Imports System.Data.SqlClient
 
 Public Class FrmFacturaProve
    Dim cmdfactura As New SqlCommand
+   Private avisoprovee As Boolean
 
    ''' <summary>
    ''' Activated fires each time the form regains focus, so the list is cleared first to avoid
    ''' duplicate entries.
    ''' </summary>
    Private Sub FrmFacturaProve_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+      If avisoprovee Then
+         avisoprovee = False
+         Exit Sub
+      End If
       Try
          Call Wikonex()
          CmbProve.Items.Clear()
@@ -23,6 +28,7 @@ Public Class FrmFacturaProve
          lectorprovee.Close()
 
       Catch ex As Exception
+         avisoprovee = True
          MessageBox.Show(ex.Message)
          Call Wikclose()
       Finally
@@ -38,12 +44,20 @@ Public Class FrmFacturaProve
       Icon = My.Resources.logo
    End Sub
 
+   Private Sub FrmFacturaProve_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+      Dim fondo As Image = BackgroundImage
+      BackgroundImage = Nothing
+      If fondo IsNot Nothing Then fondo.Dispose()
+   End Sub
+
    Private Sub CmbProve_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbProve.SelectedIndexChanged
       If CmbProve.Text.Trim <> String.Empty Then
          capcodepro = String.Empty
          ' Combo items read "prvemp - prvcod", so the code is taken as the last 8 characters; this
          ' assumes prvcod is 8 characters long.
          capcodepro = Microsoft.VisualBasic.Right(CmbProve.Text.Trim, 8)
+         TxtRuc.Clear()
+         TxtSecu.Clear()
          Try
             Call Wikonex()
 
