@@ -115,7 +115,7 @@ Public Class FrmGarantia
                 With DtgvDetal
                     .Columns(0).HeaderText = "Categoría"
                     .Columns(1).HeaderText = "Código"
-                    .Columns(2).HeaderText = "Marca"
+                    .Columns(2).HeaderText = "Descripción"
                     .Columns(3).HeaderText = "Precio"
                     .Columns(4).HeaderText = "Marca"
                     .Columns(2).Width = 145
@@ -199,6 +199,7 @@ Public Class FrmGarantia
                 textodtm = String.Empty
                 variamarca = 0
                 CmbArmmarca.Items.Clear()
+                TxtMarca.Clear()
                 textodtm = "SELECT prdmar FROM dbo.tbdsProductos WHERE prdcode=@code AND prdcate='ARMAZONES'"
                 cmdodtm = Nothing
                 cmdodtm = New SqlClient.SqlCommand(textodtm, mainframe)
@@ -214,7 +215,7 @@ Public Class FrmGarantia
                 If variamarca > 1 Then
                     Call MdlMessage.Marcasodt()
                     CmbArmmarca.Enabled = True
-                Else
+                ElseIf variamarca = 1 Then
                     CmbArmmarca.SelectedIndex = 0
                     CmbArmmarca.Enabled = False
                     TxtMarca.Text = CmbArmmarca.Text.Trim
@@ -320,7 +321,7 @@ Public Class FrmGarantia
             With cmdproducto.Parameters
                 .AddWithValue("@capcodigo", capcodiante.Trim)
                 .AddWithValue("@capmarca", capmarcas.Trim)
-                .AddWithValue("@cantidad", 0)
+                .AddWithValue("@cantidad", 1)
             End With
             cmdproducto.ExecuteNonQuery()
             '** Tomamos el último valor de cantidad de Stock por ODT
@@ -351,7 +352,7 @@ Public Class FrmGarantia
                 ' The group is the first character of the code, e.g. "A1234" gives "A".
                 .AddWithValue("@krdgrupo", Mid(capcodiante.Trim, 1, 1))
                 .AddWithValue("@krdcode", capcodiante.Trim)
-                .AddWithValue("@krding", "0")
+                .AddWithValue("@krding", "1")
                 .AddWithValue("@krdegr", "0")
                 .AddWithValue("@krdtotal", cantiante)
             End With
