@@ -22,6 +22,7 @@ Public Class FrmKardex
     Dim capstocksalida As Integer
     Dim capstockingresa As Integer
     Dim capgrupo As String
+    Dim omitiractivar As Boolean
 
     ''' <summary>
     ''' This runs every time the form regains focus, including after its own message boxes close.
@@ -29,6 +30,7 @@ Public Class FrmKardex
     ''' added elsewhere.
     ''' </summary>
     Private Sub FrmKardex_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If omitiractivar Then omitiractivar = False : Exit Sub
         Try
             Wikonex()
             CmbArmmarca.Items.Clear()
@@ -41,6 +43,7 @@ Public Class FrmKardex
             End While
             lectorfindmark.Close()
         Catch ex As Exception
+            omitiractivar = True
             MessageBox.Show(ex.Message)
             Wikclose()
         Finally
@@ -494,10 +497,10 @@ Public Class FrmKardex
                     krdcmd.Parameters.AddWithValue("@prdscode", TxtTcodigo.Text.Trim)
                     krdcmd.Parameters.AddWithValue("@prdslocal", CmbTingresa.Text.Trim)
                     krdcmd.ExecuteNonQuery()
-                    ' Clearing the group here makes the loading step further down skip. The new
-                    ' row already holds the transferred unit, so adding it again would count the
-                    ' frame twice.
-                    capgrupo = String.Empty
+                    ' Setting the destination quantity here makes the loading step further down
+                    ' skip. The new row already holds the transferred unit, so adding it again
+                    ' would count the frame twice.
+                    capstockingresa = 1
                     krdcmd = Nothing
                     krdcmd = New SqlCommand("sp_kardexin", mainframe)
                     krdcmd.CommandType = CommandType.StoredProcedure
@@ -554,7 +557,7 @@ Public Class FrmKardex
                 krdcmd.ExecuteNonQuery()
 
                 'CARGAR STOCK EN INGRESO
-                If capgrupo.Trim <> String.Empty Then
+                If capgrupo.Trim <> String.Empty And capstockingresa = 0 Then
                     textkardex = String.Empty
                     textkardex = "SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode=@prdscode AND prdsmarca=@prdsmarca AND prdslocal=@prdslocal"
                     krdcmd = Nothing
