@@ -1,12 +1,18 @@
 Imports System.Data.SqlClient
 Partial Public Class FrmNCredito
     Inherits System.Windows.Forms.Form
+    Private omitiractivar As Boolean
 
     ''' <summary>
     ''' Activated fires every time the form regains focus, so company, tax and credential settings
     ''' are reloaded on each return to the form.
     ''' </summary>
     Private Sub FrmNCredito_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' The activation that follows closing an error message is skipped once.
+        If omitiractivar Then
+            omitiractivar = False
+            Exit Sub
+        End If
         Try
             Wikonex()
             textauxiliar = String.Empty
@@ -72,6 +78,7 @@ Partial Public Class FrmNCredito
             ruc = lectorauxiliar.Item("empruc")
             lectorauxiliar.Close()
         Catch ex As Exception
+            omitiractivar = True
             MessageBox.Show(ex.Message)
             Wikclose()
         Finally
@@ -108,12 +115,11 @@ Partial Public Class FrmNCredito
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
-            ' The box is overwritten with the encrypted text before the lookup, and Keyuser
-            ' receives that encrypted value, not the typed one. A second Enter would encrypt it
-            ' again.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
+            ' Keyuser receives the encrypted value, not the typed one, and the box keeps the typed
+            ' text.
+            Dim clave As String = Encriptar(TxtPass.Text.Trim)
             capcode = String.Empty
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(clave)
             ' An empty code means no employee matched; the box is cleared and focused for another
             ' try.
             If capcode <> String.Empty Then
@@ -227,10 +233,10 @@ Partial Public Class FrmNCredito
             cmdauxiliar = New SqlClient.SqlCommand(textauxiliar, mainframe)
             cmdauxiliar.Parameters.AddWithValue("@ordcodcli", capcodepacy.Trim)
             lectorauxiliar = cmdauxiliar.ExecuteReader
-            ' If the patient has no work order, reading the column throws. The catch shows the
-            ' message, and the grid and company box are not refreshed.
-            lectorauxiliar.Read()
-            capcedus = lectorauxiliar.Item("ordcedcli")
+            ' If the patient has no work order, capcedus stays empty.
+            If lectorauxiliar.Read() Then
+                capcedus = lectorauxiliar.Item("ordcedcli")
+            End If
             lectorauxiliar.Close()
 
             textauxiliar = String.Empty
