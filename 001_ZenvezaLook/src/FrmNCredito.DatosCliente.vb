@@ -206,8 +206,8 @@ Partial Public Class FrmNCredito
         Try
             Wikonex()
             textfactura = String.Empty
-            TxtRuc.Clear()
             TxtDire.Clear()
+            TxtRuc.Clear()
             TxtTelef.Clear()
             TxtMail.Clear()
             optpacynew = 0
