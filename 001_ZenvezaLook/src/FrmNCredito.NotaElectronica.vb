@@ -45,8 +45,7 @@ Partial Public Class FrmNCredito
             End If
         End If
 
-        ' Takes the next credit-note number. An error here is only shown, and the method carries
-        ' on with whatever TxtFacturar already holds.
+        ' Takes the next credit-note number. An error here is shown and the issue stops.
         Try
             Wikonex()
             textfactura = String.Empty
@@ -70,6 +69,7 @@ Partial Public Class FrmNCredito
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then
                 Wikclose()
@@ -145,6 +145,8 @@ Partial Public Class FrmNCredito
                     cmdcmbruc.ExecuteNonQuery()
                     newruccli = String.Empty
                     newruccli = 1
+                Else
+                    newruccli = String.Empty
                 End If
             End If
 
@@ -250,6 +252,7 @@ Partial Public Class FrmNCredito
                 codenorepeat = Trim(DtgvDetalle.Rows(numfila).Cells(2).Value)
                 numfila += 1
                 sumvalrepear = 0
+                costoconfir = 0.0
                 cantirepeat = 0
                 conficantidad = 0
                 numfilaconfi = 0
@@ -311,10 +314,12 @@ Partial Public Class FrmNCredito
                 cantirepeat = 0
                 conficantidad = 0
                 numfilaconfi = 0
+                costoconfir = 0.0
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then
                 Wikclose()
@@ -412,13 +417,12 @@ Partial Public Class FrmNCredito
                     answerAutoriza = "COMPLETADO"
                 End If
             ElseIf answerAutoriza = Nothing Or answerAutoriza Is String.Empty Then
-                ' After two empty replies Noautorizado runs and a third request is made. Any
-                ' non-empty answer to that request builds the PDF without checking for
-                ' "AUTORIZADO".
+                ' After two empty replies Noautorizado runs and a third request is made. Only an
+                ' "AUTORIZADO" answer to that request builds the PDF.
                 Noautorizado()
                 AutoriDTO.ClaveAcceso = acceso.Trim()
                 answerAutoriza = CallLibreria.Autorizacion(AutoriDTO).RespuestaAutorizacion
-                If answerAutoriza <> String.Empty Or answerAutoriza <> Nothing Then
+                If (answerAutoriza <> String.Empty Or answerAutoriza <> Nothing) AndAlso answerAutoriza.Trim() = "AUTORIZADO" Then
                     facelecsi()
                     PdfDTO.ClaveAcceso = acceso.Trim()
                     PdfDTO.RucEmpresa = ruc.Trim()
