@@ -24,7 +24,7 @@ Partial Public Class FrmNCredito
                             ' InputBox returns an empty string on Cancel. That case writes nothing
                             ' and sends nothing.
                             newmail = InputBox("Ingrese el correo electrónico", "Correo Electrónico", "Escriba un correo electrónico válido")
-                            If newmail.Trim <> String.Empty Then
+                            If newmail.Trim <> String.Empty AndAlso newmail.Trim <> "Escriba un correo electrónico válido" Then
                                 textmail = "UPDATE dbo.tbdsPacientes SET pctmail=@pctmail WHERE pctcod=@pctcod"
                                 cmdmail = Nothing
                                 cmdmail = New SqlClient.SqlCommand(textmail, mainframe)
@@ -47,10 +47,10 @@ Partial Public Class FrmNCredito
                 ' When TxtRuc is exactly 9999999999, no e-mail is offered. Only the viewer is
                 ' opened.
                 If (capmail.Trim = String.Empty Or capmail.Trim = "-") And TxtRuc.Text.Trim <> "9999999999" Then
-                    resmens = MsgBox("El Paciente no registra correo electrónico." + vbCrLf + " ¿Desea registrar un correo electrónico? ", MsgBoxStyle.YesNo, vbQuestion)
+                    resmens = MsgBox("El Paciente no registra correo electrónico." + vbCrLf + " ¿Desea registrar un correo electrónico? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Correo Electrónico")
                     If resmens = MsgBoxResult.Yes Then
                         newmail = InputBox("Ingrese el correo electrónico", "Correo Electrónico", "Escriba un correo electrónico válido")
-                        If newmail.Trim <> String.Empty Then
+                        If newmail.Trim <> String.Empty AndAlso newmail.Trim <> "Escriba un correo electrónico válido" Then
                             textmail = "UPDATE dbo.tbdsPacientes SET pctmail=@pctmail WHERE pctcod=@pctcod"
                             cmdmail = Nothing
                             cmdmail = New SqlClient.SqlCommand(textmail, mainframe)
@@ -132,7 +132,12 @@ Partial Public Class FrmNCredito
                     e_mail.Attachments.Add(archivo)
                 End If
             Next
-            Smtp_Server.Send(e_mail)
+            Try
+                Smtp_Server.Send(e_mail)
+            Catch
+                e_mail.Dispose()
+                Throw
+            End Try
             ' Ingresos runs only after Send returns. If Send throws, the exception reaches the
             ' caller's Catch, and the print prompt is skipped.
             Ingresos()
