@@ -100,6 +100,7 @@ Partial Public Class FrmOrdenCcaja
         valorder = 0
         valtotal = 0
         valabono = 0
+        condiodt = String.Empty
 
         For Each row As DataGridViewRow In DtgvOrdenes.Rows
             DtgvOrdenes.EndEdit()
@@ -117,9 +118,9 @@ Partial Public Class FrmOrdenCcaja
                 valorder += Decimal.Parse(fila.Cells(9).Value)
                 valtotal += Decimal.Parse(fila.Cells(7).Value)
                 valabono += Decimal.Parse(fila.Cells(8).Value)
-                ' condiodt ends up holding the value from the last ticked row only. If no row is
-                ' ticked it keeps whatever it held before this click.
-                condiodt = fila.Cells(6).Value
+                ' condiodt keeps "NO SOLICITAR" once any ticked row has it. If no row is
+                ' ticked it stays empty.
+                If condiodt.Trim <> "NO SOLICITAR" Then condiodt = fila.Cells(6).Value
                 numfila += 1
             Else
                 numfila += 1
@@ -218,6 +219,7 @@ Partial Public Class FrmOrdenCcaja
                         If Decimal.Parse(TxtRecibe.Text.Trim) > Decimal.Parse(TxtValodt.Text.Trim) Then
                             Valormal()
                             TxtEfectivo.Text = "0,00"
+                            TxtEfectivo.ReadOnly = False
                             BtnElimefec.Enabled = False
                             Sumarpagos()
                             TxtEfectivo.SelectionStart = 0
@@ -226,10 +228,15 @@ Partial Public Class FrmOrdenCcaja
                             Exit Sub
                         End If
                         ' A String compared with Nothing is compared with "", so with no employee
-                        ' in TxtUsuario the payment is not saved and nothing is shown.
+                        ' in TxtUsuario the payment is not saved and the amount is cleared.
                         If Decimal.Parse(TxtRecibe.Text.Trim) <= Decimal.Parse(TxtValodt.Text.Trim) And TxtUsuario.Text.Trim <> Nothing Then
 
                             Detallespagos(acrom.Trim, TxtUsuario.Text.Trim, codipacyc.Trim, "EFECTIVO", "-", "-", "-", "-", "-", "-", "0", TxtEfectivo.Text.Trim)
+                        Else
+                            Noempleado()
+                            TxtEfectivo.Text = "0,00"
+                            TxtEfectivo.ReadOnly = False
+                            Sumarpagos()
                         End If
                     End If
                 End If
@@ -425,12 +432,13 @@ Partial Public Class FrmOrdenCcaja
                     TxtTransfer.Focus()
                     Exit Sub
                 End If
-                If Decimal.Parse(TxtRecibe.Text.Trim) <= Decimal.Parse(TxtValodt.Text.Trim) And TxtUsuario.Text.Trim <> Nothing Then
+                If TxtTransfer.ReadOnly = False And Decimal.Parse(TxtTransfer.Text.Trim) > 0 And Decimal.Parse(TxtRecibe.Text.Trim) <= Decimal.Parse(TxtValodt.Text.Trim) And TxtUsuario.Text.Trim <> Nothing Then
                     valorpago = String.Empty
                     valorpago = Puntos(Decimal.Parse(TxtTransfer.Text.Trim))
                     ' The bank comes from CmbTransfer and the reference from TxtNtrans. The amount
                     ' is sent as the text in the box.
                     Detallespagos(acrom.Trim, TxtUsuario.Text.Trim, codipacyc.Trim, "TRANSFERENCIA", "-", CmbTransfer.Text.Trim, "-", TxtNtrans.Text.Trim, "-", "-", "0", TxtTransfer.Text.Trim)
+                    TxtTransfer.ReadOnly = True
 
                 End If
             End If
