@@ -22,7 +22,9 @@ Partial Public Class FrmOrdenCcaja
         ' Both separators end up as a comma. The key is not marked handled, so after the text is
         ' rewritten with a trailing comma the typed character still lands in the box. The queued
         ' backspace removes it, and End returns the caret to the end.
-        If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtPagos.Text, ",") > 0 Then
+            e.Handled = True
+        ElseIf Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtPagos.Text
             longinum = Len(capnumer)
             TxtPagos.Clear()
@@ -37,13 +39,16 @@ Partial Public Class FrmOrdenCcaja
     Private Sub TxtPagos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPagos.TextChanged
         If TxtPagos.Text.Trim Is String.Empty Then
             TxtPagos.Text = "0,00"
-            TxtPagos.SelectedText = 0
+            TxtPagos.SelectionStart = 0
             TxtPagos.SelectionLength = TxtPagos.TextLength
             TxtPagos.Focus()
             Exit Sub
         End If
-        If Val(TxtPagos.Text.Trim) > 0 Then
+        Dim montoPago As Decimal
+        If Decimal.TryParse(TxtPagos.Text.Trim, montoPago) AndAlso montoPago > 0 Then
             BtnPagos.Enabled = True
+        Else
+            BtnPagos.Enabled = False
         End If
     End Sub
 
@@ -73,7 +78,7 @@ Partial Public Class FrmOrdenCcaja
             Call Sumarpagos()
             ' On rejection the amount just added is subtracted again, so TxtCheque holds only
             ' accepted cheques.
-            If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+            If Decimal.Parse(TxtDiferencia.Text.Trim) > 0 Then
                 Call Cobroexed()
                 valcheques = 0
                 valcheques = Decimal.Parse(TxtCheque.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
@@ -134,7 +139,7 @@ Partial Public Class FrmOrdenCcaja
             ' Acceptance runs only while TxtPagos is editable, and it is set read-only after a
             ' card payment is recorded.
             If TxtPagos.ReadOnly = False Then
-                If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+                If Decimal.Parse(TxtDiferencia.Text.Trim) > 0 Then
                     Call Cobroexed()
                     valcheques = 0
                     valcheques = Decimal.Parse(TxtTarCred.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
@@ -184,7 +189,7 @@ Partial Public Class FrmOrdenCcaja
             TxtTarDeb.Text = Normalizar(valcheques)
             Call Sumarpagos()
             If TxtPagos.ReadOnly = False Then
-                If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+                If Decimal.Parse(TxtDiferencia.Text.Trim) > 0 Then
                     Call Cobroexed()
                     valcheques = 0
                     valcheques = Decimal.Parse(TxtTarDeb.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
@@ -290,8 +295,8 @@ Partial Public Class FrmOrdenCcaja
                 Exit Sub
             End If
             ' A negative balance, from paying more than is owed, gives a negative percentage.
-            ' Neither branch then runs, so the labels keep their previous state.
-            If valporce >= 0 And valporce <= 50 Then
+            ' It is then treated like any balance of half or less.
+            If valporce <= 50 Then
                 LblPorce.ForeColor = Color.Blue
                 ChkAutorizado.Enabled = False
                 LblEntrega.Visible = True
