@@ -20,13 +20,13 @@ Partial Public Class FrmOrdenCcaja
             Else
                 comprobox = Filesxml() & "comprobantecaja.xml"
                 cmdprincompro.WriteXml(comprobox, XmlWriteMode.WriteSchema)
+                rptiComprobanteCaja.Close()
+                rptiComprobanteCaja.Update()
+                rptiComprobanteCaja.Refresh()
+                rptiComprobanteCaja.CrystalReportViewer1.RefreshReport()
+                rptiComprobanteCaja.ShowDialog()
             End If
         End If
-        rptiComprobanteCaja.Close()
-        rptiComprobanteCaja.Update()
-        rptiComprobanteCaja.Refresh()
-        rptiComprobanteCaja.CrystalReportViewer1.RefreshReport()
-        rptiComprobanteCaja.ShowDialog()
         ' ShowDialog blocks until the report closes, so the XML exists only while it is open.
         Dim filesborra() As String = IO.Directory.GetFiles(Filesxml())
         For Each nombre As String In filesborra
