@@ -317,6 +317,7 @@ Public Class FrmOrdenConsul
                     RxfAddV.Text = RxfAdd.Text.Trim
                     LblEstadoV.Text = LblEstado.Text.Trim
                 End While
+                lectormedidas.Close()
                 BtnCaja.Enabled = True
                 ' The balance is compared as text. Delivery is enabled only when the work status
                 ' is "POR ENTREGAR" and the balance cell converts to exactly "0,00".
