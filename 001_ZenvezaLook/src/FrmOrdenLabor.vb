@@ -12,11 +12,16 @@ Public Class FrmOrdenLabor
     Dim credusr As String
     Dim credkey As String
     Dim notificar As String
+    Dim errorMostrado As Boolean
     ''' <summary>
     ''' Activated fires each time the form regains focus, so company data and mail credentials are
     ''' reread then. Only the first tbdsCompany row is used.
     ''' </summary>
     Private Sub FrmOrdenLabor_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If errorMostrado Then
+            errorMostrado = False
+            Exit Sub
+        End If
         Try
             Wikonex()
             'INFORMACION DE LA EMPRESA
@@ -67,6 +72,7 @@ Public Class FrmOrdenLabor
             credkey = lectorauxiliar.Item("empkey")
             lectorauxiliar.Close()
         Catch ex As Exception
+            errorMostrado = True
             MessageBox.Show(ex.Message)
             WikClose()
         Finally
@@ -242,10 +248,10 @@ Public Class FrmOrdenLabor
             .From = New MailAddress(credusr.Trim)
             .To.Add(txtMail.Text.Trim)
             .Subject = "Notificación de Lente Terminado"
-            ' TxtPacy holds the alias, " / " and the code. The name line keeps all but its last 9
-            ' characters, and text shorter than 9 characters makes Mid throw.
+            ' TxtPacy holds the alias, " / " and the code. The name line keeps all but its last 11
+            ' characters, and text shorter than 11 characters makes Mid throw.
             .Body = "<p>Sr.Sra.Srita.</p>
-                                <p>" & Mid(TxtPacy.Text.Trim, 1, Len(TxtPacy.Text.Trim) - 9) & "</p>
+                                <p>" & Mid(TxtPacy.Text.Trim, 1, Len(TxtPacy.Text.Trim) - 11) & "</p>
                                 <p>              Por medio del presente, reciba un cordial saludo de " & nameprise.Trim & ".</p>
                                 <p>" & notificar.Trim & "
                                    Para lo cual se puede acercar a la óptica en nuestro horario habitual de 9:00 de la mañana hasta las 7:00 de la noche.</p>                                
