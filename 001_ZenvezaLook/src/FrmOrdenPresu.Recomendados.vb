@@ -523,7 +523,7 @@ Partial Public Class FrmOrdenPresu
 
     ''' <summary>
     ''' This runs on every character typed, so both queries run per keystroke, and a partial code
-    ''' without a price row shows an error message.
+    ''' without a price row shows zero prices.
     ''' </summary>
     Private Sub TxtCode_TextChanged(sender As Object, e As EventArgs) Handles TxtCode.TextChanged
         pvpm = Nothing
@@ -534,7 +534,7 @@ Partial Public Class FrmOrdenPresu
                 Wikonex()
                 textproducto = String.Empty
                 ' ARMESTUCHE and CERTIFICADO products are excluded. If no row matches, TxtDescrip
-                ' and TxtCodeId keep their earlier values; with several rows the last one wins.
+                ' and TxtCodeId are left blank; with several rows the last one wins.
                 textproducto = "SELECT p.prdId, p.prdcate, p.prdcode,  prdnomdis, p.prdmar " &
                                 "FROM dbo.tbdsProductos p " &
                                 "WHERE p.prdcode = @prdcode AND " & vbCrLf &
@@ -543,6 +543,8 @@ Partial Public Class FrmOrdenPresu
                 cmdproducto = New SqlCommand(textproducto, mainframe)
                 cmdproducto.Parameters.AddWithValue("@prdcode", TxtCode.Text.Trim())
                 lectorproducto = cmdproducto.ExecuteReader()
+                TxtDescrip.Clear()
+                TxtCodeId.Clear()
                 While lectorproducto.Read
                     TxtDescrip.Text = "ARMAZON " & lectorproducto("prdmar")
                     TxtCodeId.Text = lectorproducto("prdId")
@@ -559,12 +561,13 @@ Partial Public Class FrmOrdenPresu
                 cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
                 cmdauxiliar.Parameters.AddWithValue("@prdvcode", TxtCode.Text.Trim())
                 lectorauxiliar = cmdauxiliar.ExecuteReader
-                ' Read's result is not checked: when no price row matches, reading prdvpreven
-                ' throws, the Catch shows the message, and TxtPvpN and TxtPvpM keep their earlier
-                ' text even though pvpn and pvpm were reset.
-                lectorauxiliar.Read()
-                pvpn = Decimal.Parse(lectorauxiliar("prdvpreven"))
-                pvpm = Decimal.Parse(lectorauxiliar("prdvpremin"))
+                ' When no price row matches, both prices stay at zero and are shown as such.
+                If lectorauxiliar.Read() Then
+                    pvpn = Decimal.Parse(lectorauxiliar("prdvpreven"))
+                    pvpm = Decimal.Parse(lectorauxiliar("prdvpremin"))
+                Else
+                    pvpm = 0
+                End If
                 lectorauxiliar.Close()
                 ' Both prices are scaled by porcevaliva to include tax, e.g. a 50.00 base with a
                 ' factor of 1.15 gives 57.50 before Normalizar.
