@@ -14,11 +14,13 @@ Partial Public Class FrmOrdenPresu
             cmdauxiliar = Nothing
             cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
             lectorauxiliar = cmdauxiliar.ExecuteReader()
-            While lectorauxiliar.Read
-                ' Items are appended without clearing the list first, so each activation adds the
-                ' options again.
-                CmbAdicion2.Items.Add(lectorauxiliar("adscode") & " - " & lectorauxiliar("adsprod"))
-            End While
+            ' The list is filled only while it is empty, so each activation keeps the options
+            ' and their checks instead of adding them again.
+            If CmbAdicion2.Items.Count = 0 Then
+                While lectorauxiliar.Read
+                    CmbAdicion2.Items.Add(lectorauxiliar("adscode") & " - " & lectorauxiliar("adsprod"))
+                End While
+            End If
             lectorauxiliar.Close()
             codederlejos = String.Empty
             codeizqlejos = String.Empty
@@ -63,10 +65,12 @@ Partial Public Class FrmOrdenPresu
                     If buscafinal.Trim <> "-" Then
                         lentefinal = String.Empty
                         addfinal = String.Empty
+                        TxtCad1.Clear()
                         textlenfinal = String.Empty
                         capcatelenfinal = String.Empty
                         capladolenfinal = String.Empty
                         preciolenfinal = Nothing
+                        precioadiz = Nothing
                         textlenfinal = "SELECT odtdetcate, odtdetcode, odtdetdescrip, odtdetlado FROM tbdsOrdDetalle WHERE odtdetord=@odtdetord"
                         cmdlenfinal = Nothing
                         cmdlenfinal = New SqlCommand(textlenfinal, mainframe)
@@ -289,6 +293,7 @@ Partial Public Class FrmOrdenPresu
                     OptMulti.Enabled = False
                     OptLconta.Enabled = False
                     TxtPass.Focus()
+                    Exit Sub
                 End If
                 TxtPass.ReadOnly = True
                 Deleproduser(TxtUsrp.Text.Trim, "-")
