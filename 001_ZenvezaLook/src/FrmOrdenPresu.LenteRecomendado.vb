@@ -88,10 +88,10 @@ Partial Public Class FrmOrdenPresu
                     recprotir = lectorexamen.Item("lenprotA")
                     codeizqpre = Normalizar(lectorexamen.Item("valprecio") * porcevaliva)
 
-                    recdise = recdisedr.Trim
-                    recmater = recmaterdr.Trim
-                    reccolor = reccolordr.Trim
-                    recprot = recprotdr.Trim
+                    recdise = recdiseir.Trim
+                    recmater = recmaterir.Trim
+                    reccolor = reccolorir.Trim
+                    recprot = recprotir.Trim
                 End If
                 lectorexamen.Close()
             End If
