@@ -425,10 +425,12 @@ Partial Public Class FrmOrdenPresu
             ' The old colour A condition is cleared before the lists are reloaded, so it is never
             ' kept alongside a new pick.
             Ftextcolora.Clear()
-            ' Every pick list that Cargacombos fills is reloaded from the database on each colour
-            ' A pick, before the colour A condition is set. Cargacombos does not load the material
-            ' or colour A lists.
-            Cargacombos()
+            ' Every pick list that Cargacombos fills is loaded from the database on a colour A pick
+            ' only while those lists are still empty, so earlier picks are kept. Cargacombos does
+            ' not load the material or colour A lists.
+            If CmbSubdise.Items.Count = 0 AndAlso CmbProve.Items.Count = 0 Then
+                Cargacombos()
+            End If
             Ftextcolora.Text = "lencolorA='" & CmbColA.Text.Trim.Replace("'", "''") & "'"
         Else
             Ftextcolora.Clear()
