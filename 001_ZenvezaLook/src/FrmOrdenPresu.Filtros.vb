@@ -201,12 +201,12 @@ Partial Public Class FrmOrdenPresu
 
                 ' Each description ends in " // $ " plus the normalized price, e.g. "MONOFOCALES -
                 ' ... - condi // $ 120 ".
-                capnombrelen = recdise.Trim & " - " & recmater.Trim & " - " & reccolor.Trim & " - " & reccolorb.Trim & " - " & reccolorc.Trim & " - " & recprot.Trim & " - " & recprotb.Trim & rectipo.Trim & " - " & recalt.Trim &
+                capnombrelen = recdise.Trim & " - " & recmater.Trim & " - " & reccolor.Trim & " - " & reccolorb.Trim & " - " & reccolorc.Trim & " - " & recprot.Trim & " - " & recprotb.Trim & " - " & rectipo.Trim & " - " & recalt.Trim &
                     " - " & recmark.Trim & " - " & recname.Trim & " - " & recclase.Trim & " - " & recindi.Trim & " - " & recsubdi.Trim & " - " & recprov.Trim & " - " & reccondi.Trim & " // $ " & Normalizar(recprec.Trim) & " "
 
             ElseIf CmbDise.Text.Trim = "BIFOCALES" Then
 
-                capnombrelen = recdise.Trim & " - " & recmater.Trim & " - " & reccolor.Trim & " - " & reccolorb.Trim & " - " & reccolorc.Trim & " - " & rectipo.Trim & " - " & recprot.Trim & " - " & recprotb.Trim & recalt.Trim &
+                capnombrelen = recdise.Trim & " - " & recmater.Trim & " - " & reccolor.Trim & " - " & reccolorb.Trim & " - " & reccolorc.Trim & " - " & rectipo.Trim & " - " & recprot.Trim & " - " & recprotb.Trim & " - " & recalt.Trim &
                     " - " & recmark.Trim & " - " & recname.Trim & " - " & recclase.Trim & " - " & recindi.Trim & " - " & recsubdi.Trim & " - " & recprov.Trim & " - " & reccondi.Trim & " -  // $ " & Normalizar(recprec.Trim) & " "
 
             ElseIf CmbDise.Text.Trim = "PROGRESIVOS" Then
