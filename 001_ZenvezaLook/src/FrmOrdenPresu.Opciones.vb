@@ -23,9 +23,9 @@ Partial Public Class FrmOrdenPresu
                     ' The add-on text is 4-character codes joined by "*", e.g. "AD01*AD09". At x=4
                     ' the first code is registered once. Each "*" found at x registers the 4
                     ' characters after it, so x=5 gives Mid(text, 6, 4) = "AD09". The loop stops
-                    ' at Len-1, so a trailing "*" registers nothing, and text shorter than 4
-                    ' characters registers nothing.
-                    For x = 1 To Len(TxtCad2.Text.Trim) - 1
+                    ' at Len-1 (at 4 for a single 4-character code), so a trailing "*" registers
+                    ' nothing, and text shorter than 4 characters registers nothing.
+                    For x = 1 To If(Len(TxtCad2.Text.Trim) = 4, 4, Len(TxtCad2.Text.Trim) - 1)
                         If x = 4 And Mid(TxtCad2.Text.Trim, 1, 4) = "AD09" Then
                             ' AD09 is the only add-on with a measured quantity. The right eye
                             ' takes it from RxfodValp and the left eye from RxfoiValp. If
@@ -56,7 +56,7 @@ Partial Public Class FrmOrdenPresu
                 Registraproducto("LENTES", TxtIdi2.Text.Trim, TxtCodi2.Text.Trim, TxtOpci2.Text.Trim, "IZQUIERDO", TxtInvi2.Text.Trim)
                 '\ADICION I
                 If Not TxtCad22.Text.Trim = String.Empty Then
-                    For x = 1 To Len(TxtCad22.Text.Trim) - 1
+                    For x = 1 To If(Len(TxtCad22.Text.Trim) = 4, 4, Len(TxtCad22.Text.Trim) - 1)
                         If x = 4 And Mid(TxtCad22.Text.Trim, 1, 4) = "AD09" Then
                             cantisda = Decimal.Parse(Puntos2(RxfoiValp.Text.Trim))
                             Registraproducto("ADICIONALES", TxtIad22.Text.Trim, Mid(TxtCad22.Text.Trim, 1, 4), "-", "IZQUIERDO", "-")
@@ -107,7 +107,7 @@ Partial Public Class FrmOrdenPresu
                 Registraproducto("LENTES", TxtIdd3.Text.Trim, TxtCodd3.Text.Trim, TxtOpcd3.Text.Trim, "DERECHO", TxtInvd3.Text.Trim)
                 '\ADICION D
                 If Not TxtCad3.Text.Trim = String.Empty Then
-                    For x = 1 To Len(TxtCad3.Text.Trim) - 1
+                    For x = 1 To If(Len(TxtCad3.Text.Trim) = 4, 4, Len(TxtCad3.Text.Trim) - 1)
                         If x = 4 And Mid(TxtCad3.Text.Trim, 1, 4) = "AD09" Then
                             cantisda = Decimal.Parse(Puntos2(RxfodValp.Text.Trim))
                             Registraproducto("ADICIONALES", TxtIad3.Text.Trim, Mid(TxtCad3.Text.Trim, 1, 4), "-", "DERECHO", "-")
@@ -131,7 +131,7 @@ Partial Public Class FrmOrdenPresu
                 Registraproducto("LENTES", TxtIdi3.Text.Trim, TxtCodi3.Text.Trim, TxtOpci3.Text.Trim, "IZQUIERDO", TxtInvi3.Text.Trim)
                 '\ADICION I
                 If Not TxtCad33.Text.Trim = String.Empty Then
-                    For x = 1 To Len(TxtCad33.Text.Trim) - 1
+                    For x = 1 To If(Len(TxtCad33.Text.Trim) = 4, 4, Len(TxtCad33.Text.Trim) - 1)
                         If x = 4 And Mid(TxtCad33.Text.Trim, 1, 4) = "AD09" Then
                             cantisda = Decimal.Parse(Puntos2(RxfoiValp.Text.Trim))
                             Registraproducto("ADICIONALES", TxtIad33.Text.Trim, Mid(TxtCad33.Text.Trim, 1, 4), "-", "IZQUIERDO", "-")
