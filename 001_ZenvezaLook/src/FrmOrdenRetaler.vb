@@ -154,6 +154,7 @@ Public Class FrmOrdenRetaler
                 TxtCelu.Text = lectoretiron("pcttelc")
             End While
             lectoretiron.Close()
+            Call TxtMail_TextChanged(TxtMail, EventArgs.Empty)
             BtnNotificar.Enabled = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -185,6 +186,7 @@ Public Class FrmOrdenRetaler
         BtnSalir.Enabled = False
         GroupBox1.Enabled = False
         GroupBox2.Enabled = False
+        Try
         mailpacy = String.Empty
         mailpacy = TxtMail.Text.Trim
         If mailpacy.Trim <> "-" Then
@@ -233,6 +235,14 @@ Public Class FrmOrdenRetaler
             BtnNotificar.Enabled = True
             BtnNotificar.Focus()
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            BtnSalir.Enabled = True
+            GroupBox1.Enabled = True
+            GroupBox2.Enabled = True
+            BtnMail.Enabled = True
+            BtnNotificar.Enabled = True
+        End Try
     End Sub
     Private Sub BtnNotificar_Click(sender As Object, e As EventArgs) Handles BtnNotificar.Click
         ' Stays disabled until another row is clicked, so one click gives one update.
