@@ -2,10 +2,13 @@ Imports System.Data.SqlClient
 Partial Public Class FrmOrdenTerapia
     Inherits System.Windows.Forms.Form
 
+    Private errorCarga As Boolean
+
     ' Handles Me.Activated
     Private Sub FrmOrdenTerapia_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Runs on every activation, so the next order number and the lists refresh when the user
         ' returns from another window.
+        If errorCarga Then errorCarga = False : Exit Sub
         Cargardatosterapia()
     End Sub
 
@@ -78,6 +81,7 @@ Partial Public Class FrmOrdenTerapia
             lectorterapia.Close()
 
         Catch ex As Exception
+            errorCarga = True
             MessageBox.Show(ex.Message)
             Wikclose()
             Exit Sub
@@ -165,6 +169,7 @@ Partial Public Class FrmOrdenTerapia
 
     ' Handles LstEjer.Click
     Private Sub LstEjer_Click(sender As Object, e As EventArgs) Handles LstEjer.Click
+        If LstEjer.SelectedItem Is Nothing Then Exit Sub
         ' Clearing first makes TextChanged fire again even when the same therapy is picked twice,
         ' so its details always reload. Items are built as code, space, name, so the code is
         ' assumed to be 5 characters wide and character 6 is the separating space.
@@ -213,9 +218,12 @@ Partial Public Class FrmOrdenTerapia
             cmdimagen = Nothing : cmdimagen = New SqlCommand(textbusima, mainframe) : cmdimagen.Parameters.AddWithValue("@code", TxtCoter.Text.Trim) : lectorimagen = cmdimagen.ExecuteReader() : lectorimagen.Read()
             ' A NULL picture comes back as DBNull, so this cast throws. The message box then
             ' shows, after the other lists are already filled.
+            Dim imagenAnterior As Image = PcbIma.Image : PcbIma.Image = Nothing
+            If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
+            If ms IsNot Nothing Then ms.Dispose()
             imageBuffer = CType(lectorimagen.Item("trpima"), Byte())
-            ' ms stays in a field and is not disposed, because GDI+ needs the source stream open
-            ' for as long as the image is in use.
+            ' ms stays in a field and is not disposed while its image is shown, because GDI+ needs
+            ' the source stream open for as long as the image is in use.
             ms = New System.IO.MemoryStream(imageBuffer) : PcbIma.Image = Nothing : PcbIma.Image = Image.FromStream(ms)
             PcbIma.SizeMode = PictureBoxSizeMode.StretchImage
             lectorimagen.Close()
