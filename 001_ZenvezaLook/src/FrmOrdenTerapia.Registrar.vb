@@ -301,34 +301,33 @@ Partial Public Class FrmOrdenTerapia
                     cmdterapia = New SqlCommand(texterapia, mainframe)
                     cmdterapia.Parameters.AddWithValue("@trpcode", caphistera.Trim)
                     lectorterapia = cmdterapia.ExecuteReader
-                    ' The Read result is not checked. With no header row, or with a NULL column,
-                    ' the reads below throw and the Catch shows the message, leaving the fields
-                    ' filled up to that point.
-                    lectorterapia.Read()
-                    AgvOdl.Text = lectorterapia("agvodvl")
-                    AgvOil.Text = lectorterapia("agvoivl")
-                    AgvOdc.Text = lectorterapia("agvodvc")
-                    AgvOic.Text = lectorterapia("agvoivc")
+                    ' With no header row every field is emptied, and a NULL column empties its
+                    ' field, so no value from the previous selection remains.
+                    Dim hayFila As Boolean = lectorterapia.Read()
+                    AgvOdl.Text = If(hayFila, lectorterapia("agvodvl").ToString, String.Empty)
+                    AgvOil.Text = If(hayFila, lectorterapia("agvoivl").ToString, String.Empty)
+                    AgvOdc.Text = If(hayFila, lectorterapia("agvodvc").ToString, String.Empty)
+                    AgvOic.Text = If(hayFila, lectorterapia("agvoivc").ToString, String.Empty)
                     'DESVIACION VERTICAL ODVSOD
-                    DsvOdm.Text = lectorterapia("dsvodmed")
-                    DsvOde.Text = lectorterapia("dsvodeje")
-                    DsvOdb.Text = lectorterapia("dsvodbase")
-                    DsvOim.Text = lectorterapia("dsvoimed")
-                    DsvOie.Text = lectorterapia("dsvoieje")
-                    DsvOib.Text = lectorterapia("dsvoibase")
+                    DsvOdm.Text = If(hayFila, lectorterapia("dsvodmed").ToString, String.Empty)
+                    DsvOde.Text = If(hayFila, lectorterapia("dsvodeje").ToString, String.Empty)
+                    DsvOdb.Text = If(hayFila, lectorterapia("dsvodbase").ToString, String.Empty)
+                    DsvOim.Text = If(hayFila, lectorterapia("dsvoimed").ToString, String.Empty)
+                    DsvOie.Text = If(hayFila, lectorterapia("dsvoieje").ToString, String.Empty)
+                    DsvOib.Text = If(hayFila, lectorterapia("dsvoibase").ToString, String.Empty)
                     'RETINOSCOPIA
-                    RsOd.Text = lectorterapia("rsod")
-                    OsOd.Text = lectorterapia("osod")
-                    RtOd.Text = lectorterapia("rtod")
-                    OiOd.Text = lectorterapia("oiod")
-                    RiOd.Text = lectorterapia("riod")
-                    RsOi.Text = lectorterapia("rsoi")
-                    OsOi.Text = lectorterapia("osoi")
-                    RtOi.Text = lectorterapia("rtoi")
-                    OiOi.Text = lectorterapia("oioi")
-                    RiOi.Text = lectorterapia("rioi")
+                    RsOd.Text = If(hayFila, lectorterapia("rsod").ToString, String.Empty)
+                    OsOd.Text = If(hayFila, lectorterapia("osod").ToString, String.Empty)
+                    RtOd.Text = If(hayFila, lectorterapia("rtod").ToString, String.Empty)
+                    OiOd.Text = If(hayFila, lectorterapia("oiod").ToString, String.Empty)
+                    RiOd.Text = If(hayFila, lectorterapia("riod").ToString, String.Empty)
+                    RsOi.Text = If(hayFila, lectorterapia("rsoi").ToString, String.Empty)
+                    OsOi.Text = If(hayFila, lectorterapia("osoi").ToString, String.Empty)
+                    RtOi.Text = If(hayFila, lectorterapia("rtoi").ToString, String.Empty)
+                    OiOi.Text = If(hayFila, lectorterapia("oioi").ToString, String.Empty)
+                    RiOi.Text = If(hayFila, lectorterapia("rioi").ToString, String.Empty)
                     'LECTURA PROGRESO
-                    TxtProgre.Text = lectorterapia("trpprog")
+                    TxtProgre.Text = If(hayFila, lectorterapia("trpprog").ToString, String.Empty)
                     lectorterapia.Close()
                     ' Assigned values pass through the TextChanged handlers, which turn empty
                     ' values into default marks.
