@@ -94,6 +94,7 @@ Partial Public Class FrmOrdenTrabajo
                 Try
                     Call Wikonex()
                     textauxiliar = String.Empty
+                    porcemprev = Nothing
                     ' With three or more qualifying rows, every row in the grid gets the ARMALEN
                     ' percentage, including rows outside those categories. Below three, each row
                     ' uses the percentage agreed for its own category.
@@ -366,6 +367,7 @@ Partial Public Class FrmOrdenTrabajo
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
+                If TxtTransfer.ReadOnly = True Then Exit Sub
                 TxtTransfer.Text = Normalizar(TxtTransfer.Text.Trim)
                 TxtTransfer.SelectionStart = 0
                 TxtTransfer.SelectionLength = TxtTransfer.TextLength
@@ -390,6 +392,7 @@ Partial Public Class FrmOrdenTrabajo
                             codipacy = "PC:" & Codpaciente(TxtHistoria.Text.Trim)
                         End If
                         Call Detallespagos(acrom.Trim, TxtUsuario.Text.Trim, codipacy.Trim, "TRANSFERENCIA", "-", CmbTransfer.Text.Trim, "-", TxtNtrans.Text.Trim, "-", "-", "0", TxtTransfer.Text.Trim)
+                        TxtTransfer.ReadOnly = True
                     End If
                 End If
             End If
@@ -468,7 +471,7 @@ Partial Public Class FrmOrdenTrabajo
     ''' TxtTraspaso means no carry-over.
     ''' </summary>
     Private Sub TraspasoOdt()
-        If TxtTraspaso.Text.Trim <> "-" Then
+        If TxtTraspaso.Text.Trim <> "-" And TxtTraspaso.Text.Trim <> String.Empty Then
             ' The KeyPress filter allows digits only, so the value here is a whole number of zero
             ' or more.
             If Integer.Parse(TxtTraspaso.Text.Trim) >= 1 Then
