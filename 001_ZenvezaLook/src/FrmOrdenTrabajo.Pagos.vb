@@ -149,12 +149,13 @@ Partial Public Class FrmOrdenTrabajo
     End Sub
     'Durante la captura de valores en "valor a pagar" suceden las siguientes opciones
     Private Sub TxtPagos_TextChanged(sender As Object, e As EventArgs) Handles TxtPagos.TextChanged
+        Dim montopago As Decimal
         If TxtPagos.Text.Trim Is String.Empty Then
             TxtPagos.Text = "0,00"
             TxtPagos.SelectionStart = 0
             TxtPagos.SelectionLength = TxtPagos.TextLength
             TxtPagos.Focus()
-        ElseIf Decimal.Parse(TxtPagos.Text.Trim) > 0D Then 'VALORES MAYORES A CERO
+        ElseIf Decimal.TryParse(TxtPagos.Text.Trim, montopago) AndAlso montopago > 0D Then 'VALORES MAYORES A CERO
             BtnPagos.Enabled = True
         End If
     End Sub
@@ -183,7 +184,7 @@ Partial Public Class FrmOrdenTrabajo
                 valcheques += Decimal.Parse(TxtPagos.Text.Trim)
                 TxtCheque.Text = Normalizar(valcheques)
                 Call Sumarpagos()
-                If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+                If Decimal.Parse(TxtDiferencia.Text.Trim) > 0D Then
                     Call Cobroexed()
                     valcheques = Nothing
                     valcheques = Decimal.Parse(TxtCheque.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
@@ -247,7 +248,7 @@ Partial Public Class FrmOrdenTrabajo
                 ' Detallespagos is reached only while TxtPagos is editable. The amount is added to
                 ' TxtTarCred above in either case.
                 If TxtPagos.ReadOnly = False Then
-                    If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+                    If Decimal.Parse(TxtDiferencia.Text.Trim) > 0D Then
                         Call Cobroexed()
                         valcheques = Nothing
                         valcheques = Decimal.Parse(TxtTarCred.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
@@ -297,7 +298,7 @@ Partial Public Class FrmOrdenTrabajo
                 TxtTarDeb.Text = Normalizar(valcheques)
                 Call Sumarpagos()
                 If TxtPagos.ReadOnly = False Then
-                    If Decimal.Parse(TxtDiferencia.Text.Trim) > Decimal.Parse(TxtRecibe.Text.Trim) Then
+                    If Decimal.Parse(TxtDiferencia.Text.Trim) > 0D Then
                         Call Cobroexed()
                         valcheques = Nothing
                         valcheques = Decimal.Parse(TxtTarDeb.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
