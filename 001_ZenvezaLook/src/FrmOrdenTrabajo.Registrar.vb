@@ -18,8 +18,8 @@ Partial Public Class FrmOrdenTrabajo
             Nocobrado()
             Exit Sub
         End If
-        ' Disabled so a second click cannot start another registration while this one runs. Only
-        ' the missing-optics exit below re-enables it in this method.
+        ' Disabled so a second click cannot start another registration while this one runs. The
+        ' input-check exits below re-enable it in this method.
         BtnRegistrar.Enabled = False
         ' An external exam (exaexterno = 1) with a lens type chosen must name the optics. The user
         ' is sent back to the first tab to fill it in.
@@ -43,6 +43,7 @@ Partial Public Class FrmOrdenTrabajo
         ' numbered.
         If ChkVinculo.Checked = True And (CmbEmprevin.Text.Trim() = String.Empty Or TxtNomvinc.Text.Trim() = String.Empty) Then
             Blanco()
+            BtnRegistrar.Enabled = True
             Exit Sub
         End If
 
@@ -168,15 +169,12 @@ Partial Public Class FrmOrdenTrabajo
             estaodt = "-"
         End If
 
-        ' Locks the input groups so the values being saved cannot change during the save.
-        GroupBox1.Enabled = False : GroupBox2.Enabled = False : GroupBox3.Enabled = False : GroupBox4.Enabled = False : GroupBox5.Enabled = False : GroupBox6.Enabled = False
-        grpRxFi.Enabled = False : GroupBox7.Enabled = False : GroupBox8.Enabled = False : GroupBox17.Enabled = False
-
         valorsubto = String.Empty : valordestos = String.Empty : valorbases = String.Empty : valorivas = String.Empty : valortotales = String.Empty : valorabono = String.Empty : saldo = String.Empty
 
-        ' These parses run outside the Try. Empty or non-numeric totals throw here before any
-        ' database write, with the groups already locked. Decimal.Parse follows the current
+        ' Empty or non-numeric totals stop here before any database write and before the groups
+        ' are locked, and the register button is enabled again. Decimal.Parse follows the current
         ' culture, which matches the "0,00" comma format used throughout.
+        Try
         valorsubto = Puntos(Decimal.Parse(TxtSubto.Text.Trim)) 'ESTA ES LA VARIBLE QUE VA A LA BASE DE DATOS
         valordestos = Puntos(Decimal.Parse(TxtDescu.Text.Trim)) 'AQUI ESTA LA VARIABLE QUE VA A LA BASE DE DATOS DEL DESCUENTO
         valorbases = Puntos(Decimal.Parse(TxtBase.Text.Trim)) 'ESTA ES LA VARIUABLE QUE VA A LA BASE DE DATOS PARA LA BASE
@@ -184,6 +182,15 @@ Partial Public Class FrmOrdenTrabajo
         valortotales = Puntos(Decimal.Parse(TxtTotal.Text.Trim)) 'ESTO ES EL TOTAL A LA BASE DE DATOS
         valorabono = Puntos(Decimal.Parse(TxtRecibe.Text.Trim))
         saldo = Puntos(Decimal.Parse(TxtSaldo.Text.Trim))
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+            BtnRegistrar.Enabled = True
+            Exit Sub
+        End Try
+
+        ' Locks the input groups so the values being saved cannot change during the save.
+        GroupBox1.Enabled = False : GroupBox2.Enabled = False : GroupBox3.Enabled = False : GroupBox4.Enabled = False : GroupBox5.Enabled = False : GroupBox6.Enabled = False
+        grpRxFi.Enabled = False : GroupBox7.Enabled = False : GroupBox8.Enabled = False : GroupBox17.Enabled = False
 
         'TERMINA DE CONVERTIR A PUNTOS PARA ENVIAR A LA BASE DE DATOS
         Try
