@@ -43,25 +43,26 @@ Partial Public Class FrmOrdenTrabajo
 
             textprinorden = String.Empty
             cmdprinorden.Clear()
+            Dim ordenxml As Integer = 0
 
             If OptVenta.Checked = True And nopacys = 1 Then
                 textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                              "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-                             "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
-                             "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim & "'; " &
+                             "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                             "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
                              "SELECT * FROM dbo.tbdsCompany ; " &
-                             "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim & "'; " &
-                             "SELECT * FROM dbo.tbdsExaLentecon WHERE ktmcodpaci='" & codipacy.Trim & "' AND ktmnumisto='" & TxtHistoria.Text.Trim & "';"
+                             "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                             "SELECT * FROM dbo.tbdsExaLentecon WHERE ktmcodpaci='" & codipacy.Trim & "' AND ktmnumisto='" & TxtHistoria.Text.Trim.Replace("'", "''") & "';"
             End If
 
             If nopacys = 0 Then
                 textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                          "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-                         "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
-                         "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim & "'; " &
+                         "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                         "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
                          "SELECT * FROM dbo.tbdsCompany ; " &
-                         "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim & "'; " &
-                         "SELECT * FROM dbo.tbdsExaLentecon WHERE ktmcodpaci='" & codipacy.Trim & "' AND ktmnumisto='" & TxtHistoria.Text.Trim & "';"
+                         "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                         "SELECT * FROM dbo.tbdsExaLentecon WHERE ktmcodpaci='" & codipacy.Trim & "' AND ktmnumisto='" & TxtHistoria.Text.Trim.Replace("'", "''") & "';"
             End If
 
             If Findordentrab(textprinorden) Then
@@ -70,6 +71,7 @@ Partial Public Class FrmOrdenTrabajo
                 Else
                     ordentrab = Filesxml() & "ordendetalle.xml"
                     cmdprinorden.WriteXml(ordentrab, XmlWriteMode.WriteSchema)
+                    ordenxml += 1
                 End If
             End If
 
@@ -78,15 +80,15 @@ Partial Public Class FrmOrdenTrabajo
             If OptVenta.Checked = True And nopacys = 1 Then
                 textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                             "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-                            "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
-                            "SELECT * FROM dbo.tbdsEmpleados WHERE trbusr= '" & TxtUsuario.Text.Trim & "';"
+                            "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                            "SELECT * FROM dbo.tbdsEmpleados WHERE trbusr= '" & TxtUsuario.Text.Trim.Replace("'", "''") & "';"
             End If
 
             If nopacys = 0 Then
                 textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                             "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-                            "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
-                            "SELECT * FROM dbo.tbdsEmpleados WHERE trbusr= '" & TxtUsuario.Text.Trim & "';"
+                            "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                            "SELECT * FROM dbo.tbdsEmpleados WHERE trbusr= '" & TxtUsuario.Text.Trim.Replace("'", "''") & "';"
             End If
             If Findordenretiro(textprinorden) Then
                 If cmdprinorden.Tables("dbo.tbdsOrdTrabajo").Rows.Count = 0 Then
@@ -94,35 +96,38 @@ Partial Public Class FrmOrdenTrabajo
                 Else
                     ordentrab = Filesxml() & "ordenretiro.xml"
                     cmdprinorden.WriteXml(ordentrab, XmlWriteMode.WriteSchema)
+                    ordenxml += 1
                 End If
             End If
-            rptiOrdendeTrabajo.Close()
-            rptiOrdendeTrabajo.Update()
-            rptiOrdendeTrabajo.Refresh()
-            rptiOrdendeTrabajo.CrystalReportViewer1.RefreshReport()
-            rptiOrdendeTrabajo.ShowDialog()
+            If ordenxml = 2 Then
+                rptiOrdendeTrabajo.Close()
+                rptiOrdendeTrabajo.Update()
+                rptiOrdendeTrabajo.Refresh()
+                rptiOrdendeTrabajo.CrystalReportViewer1.RefreshReport()
+                rptiOrdendeTrabajo.ShowDialog()
 
-            rptiOrdendeTrabajo3.Close()
-            rptiOrdendeTrabajo3.Update()
-            rptiOrdendeTrabajo3.Refresh()
-            rptiOrdendeTrabajo3.CrystalReportViewer1.RefreshReport()
-            rptiOrdendeTrabajo3.ShowDialog()
+                rptiOrdendeTrabajo3.Close()
+                rptiOrdendeTrabajo3.Update()
+                rptiOrdendeTrabajo3.Refresh()
+                rptiOrdendeTrabajo3.CrystalReportViewer1.RefreshReport()
+                rptiOrdendeTrabajo3.ShowDialog()
 
-            rptiOrdendeTrabajo2.Close()
-            rptiOrdendeTrabajo2.Update()
-            rptiOrdendeTrabajo2.Refresh()
-            rptiOrdendeTrabajo2.CrystalReportViewer1.RefreshReport()
-            rptiOrdendeTrabajo2.ShowDialog()
+                rptiOrdendeTrabajo2.Close()
+                rptiOrdendeTrabajo2.Update()
+                rptiOrdendeTrabajo2.Refresh()
+                rptiOrdendeTrabajo2.CrystalReportViewer1.RefreshReport()
+                rptiOrdendeTrabajo2.ShowDialog()
+            End If
         ElseIf capcodepro.Trim = "EXACM" Or capcodepro.Trim = "EXASM" Or capcodepro.Trim = "EXAN" Then 'EL CERTIFICADO OFTALMOLOGICO EXACM
 
             textprinorden = String.Empty
             cmdprinorden.Clear()
             textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                        "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-                       "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
-                       "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim & "'; " &
+                       "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
+                       "SELECT * FROM dbo.tbdsVtaTempi WHERE odtdetord= '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
                        "SELECT * FROM dbo.tbdsCompany ; " &
-                       "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim & "'; " &
+                       "SELECT * FROM dbo.tbdsOrdMedidas WHERE odtmednum='" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
                        "SELECT * FROM dbo.tbdsSignaPrint WHERE rfsUsr='" & LblOptometra.Text.Trim & "';"
 
             If Findordentrab(textprinorden) Then
@@ -137,7 +142,7 @@ Partial Public Class FrmOrdenTrabajo
             cmdprinorden.Clear()
             textprinorden = "SELECT * FROM dbo.tbdsOrdTrabajo a " &
                "INNER JOIN dbo.tbdsPacientes b ON a.ordcodcli = b.pctcod " &
-               "WHERE a.ordnum = '" & TxtOrden.Text.Trim & "'; " &
+               "WHERE a.ordnum = '" & TxtOrden.Text.Trim.Replace("'", "''") & "'; " &
                "SELECT * FROM dbo.tbdsExaGeneral WHERE exacodpaci='" & codipacy.Trim & "' AND exanumisto= '" & numrxfinhistory.Trim & "'; " &
                "SELECT * FROM dbo.tbdsCompany ; " &
                "SELECT * FROM dbo.tbdsExaRxFi WHERE rxfnumisto='" & numrxfinhistory.Trim & "' AND rxfcodpaci='" & codipacy.Trim & "'; " &
