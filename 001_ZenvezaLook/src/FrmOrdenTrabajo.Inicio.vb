@@ -145,8 +145,8 @@ Partial Public Class FrmOrdenTrabajo
                     lectorusuario.Read()
                     ' Read() is called without checking its result, so this assumes the user row
                     ' exists. A value of 1 stops the sign-in below, while any other value is
-                    ' overwritten with 1. A second sign-in for the same user is therefore refused
-                    ' until usraut is set back.
+                    ' overwritten with 1, except for the two shared sales accounts refused below. A
+                    ' second sign-in for the same user is therefore refused until usraut is set back.
                     capusuario = lectorusuario("usraut")
                     lectorusuario.Close()
 
@@ -155,7 +155,7 @@ Partial Public Class FrmOrdenTrabajo
                         TxtPass.Clear()
                         TxtPass.Focus()
                         Exit Sub
-                    Else
+                    ElseIf TxtUsuario.Text.Trim <> "VENTASUNO" And TxtUsuario.Text.Trim <> "VENTASDOS" Then
                         textusuario = String.Empty
                         textusuario = "UPDATE dbo.tbdsUsuarios SET usraut=1 WHERE usremp=@usremp"
                         cmdusuario = Nothing
@@ -169,6 +169,9 @@ Partial Public Class FrmOrdenTrabajo
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                     Wikclose()
+                    TxtPass.Clear()
+                    TxtPass.Focus()
+                    Exit Sub
                 Finally
                     If Not IsDBNull(mainframe) Then
                         Wikclose()
@@ -176,7 +179,7 @@ Partial Public Class FrmOrdenTrabajo
                 End Try
 
                 ' These two user names get the same reset as an unknown key and cannot go on. The
-                ' usraut step above has already run for them by this point.
+                ' usraut step above skips the update for them.
                 If TxtUsuario.Text.Trim = "VENTASUNO" Or TxtUsuario.Text.Trim = "VENTASDOS" Then
                     Noempleado()
 
@@ -184,7 +187,7 @@ Partial Public Class FrmOrdenTrabajo
                     TxtApelploy.Clear()
                     TxtNomploy.Clear()
                     fotoced = String.Empty
-                    PtbFoto.BackgroundImage = Image.FromFile(pathfotosemploy & "blanco.jpg")
+                    Cambiafoto(pathfotosemploy & "blanco.jpg")
 
                     Label45.Visible = False
 
@@ -203,9 +206,12 @@ Partial Public Class FrmOrdenTrabajo
                 TxtNomploy.Text = dataemploy(3)
                 fotoced = dataemploy(4)
 
-                ' Image.FromFile throws if the photo file is missing, and this call is outside the
-                ' Try block.
-                PtbFoto.BackgroundImage = Image.FromFile(pathfotosemploy & fotoced & ".jpg")
+                ' A missing photo file falls back to the blank image.
+                If IO.File.Exists(pathfotosemploy & fotoced & ".jpg") Then
+                    Cambiafoto(pathfotosemploy & fotoced & ".jpg")
+                Else
+                    Cambiafoto(pathfotosemploy & "blanco.jpg")
+                End If
                 Label45.Visible = True
 
                 Buscabanco(TxtBancos)
@@ -236,7 +242,7 @@ Partial Public Class FrmOrdenTrabajo
                 TxtApelploy.Clear()
                 TxtNomploy.Clear()
                 fotoced = String.Empty
-                PtbFoto.BackgroundImage = Image.FromFile(pathfotosemploy & "blanco.jpg")
+                Cambiafoto(pathfotosemploy & "blanco.jpg")
 
                 Label45.Visible = False
 
@@ -540,6 +546,12 @@ Partial Public Class FrmOrdenTrabajo
             BtnPaciente.Enabled = False
         End If
 
+    End Sub
+
+    Private Sub Cambiafoto(ruta As String)
+        Dim anterior As Image = PtbFoto.BackgroundImage
+        PtbFoto.BackgroundImage = Image.FromFile(ruta)
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
 
 End Class
