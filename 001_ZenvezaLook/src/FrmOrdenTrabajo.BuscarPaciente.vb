@@ -183,7 +183,7 @@ Partial Public Class FrmOrdenTrabajo
                 TxtNomvinc.Visible = True
                 ' Drops the last 10 characters of the picked text and appends the ID number. For
                 ' example, a 30-character entry keeps its first 20 characters.
-                TxtNomvinc.Text = Mid(TxtPaciente.Text.Trim, 1, Len(TxtPaciente.Text.Trim) - 10) + " / " + TxtCedula.Text.Trim
+                TxtNomvinc.Text = Mid(TxtPaciente.Text.Trim, 1, Math.Max(0, Len(TxtPaciente.Text.Trim) - 10)) + " / " + TxtCedula.Text.Trim
                 CmbEmprevin.SelectedIndex = -1
                 CmbEmprevin.Enabled = False
                 BtnVinculo.Enabled = False
