@@ -71,7 +71,7 @@ Partial Public Class FrmOrdenTrabajo
                 cmdexamen = New SqlCommand(textexamen, mainframe)
                 cmdexamen.Parameters.AddWithValue("@codpaci", codipacy.Trim)
                 lectorexamen = cmdexamen.ExecuteReader
-                lectorexamen.Read()
+                If lectorexamen.Read() Then
                 RxfaodEsf.Text = Trim(lectorexamen("rxaodesf"))
                 RxfaodCyl.Text = Trim(lectorexamen("rxaodcyl"))
                 RxfaodEje.Text = Trim(lectorexamen("rxaodeje"))
@@ -84,6 +84,7 @@ Partial Public Class FrmOrdenTrabajo
                 RxfaoiAvc.Text = Trim(lectorexamen("rxaoiavc"))
                 RxfaDp.Text = Trim(lectorexamen("rxadp"))
                 RxfaAdd.Text = Trim(lectorexamen("rxaadd"))
+                End If
                 lectorexamen.Close()
                 'Fecha de los exámenes del paciente
                 textexamen = ""
