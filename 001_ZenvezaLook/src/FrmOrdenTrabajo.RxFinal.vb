@@ -239,8 +239,9 @@ Partial Public Class FrmOrdenTrabajo
         Else
             archivo = "_PC_" + TxtCedula.Text.Trim + ".txt"
         End If
-        ' The name is appended to Rutashamir() with no separator added. A missing file makes
-        ' FileOpen throw before any box is touched, and nothing here catches it.
+        ' The name is appended to Rutashamir() with no separator added. A missing file ends the
+        ' load with a message before any box is touched.
+        Try
         FileOpen(Apunt, Rutashamir() & archivo.Trim, OpenMode.Input, OpenAccess.Read)
         Do While Not EOF(Apunt)
             Texto = LineInput(Apunt)
@@ -253,9 +254,10 @@ Partial Public Class FrmOrdenTrabajo
             'Inicio calculo del Nasal
             'Distancia interpupilar derecha
             If Mid(Lineas.Text.Trim, 1, 3) = "IPD" Then
-                ' Text before the first ";" is appended, one character at a time, to what
-                ' TxtNasleder already holds. Everything after the ";" replaces TxtNasleizq. A line
+                ' Text before the first ";" is appended, one character at a time, to TxtNasleder,
+                ' which is emptied first. Everything after the ";" replaces TxtNasleizq. A line
                 ' without ";" leaves TxtNasleizq unchanged.
+                TxtNasleder.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -271,6 +273,7 @@ Partial Public Class FrmOrdenTrabajo
             End If
             If Mid(Lineas.Text.Trim, 1, 3) = "NPD" Then
                 ' Same split as the IPD line, into TxtNasceder and TxtNasceizq.
+                TxtNasceder.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -294,6 +297,7 @@ Partial Public Class FrmOrdenTrabajo
             If Mid(Lineas.Text.Trim, 1, 6) = "SEGDHT" Then
                 ' Same split as the IPD line. These two boxes are copied to mpodalt and mpoialt
                 ' after the file is read.
+                TxtAltmder.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -310,6 +314,7 @@ Partial Public Class FrmOrdenTrabajo
             'Fin Altura de la montura
             'Inicio del diametro pupilar
             If Mid(Lineas.Text.Trim, 1, 5) = "SEGHT" Then
+                TxtAltcder.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -336,8 +341,9 @@ Partial Public Class FrmOrdenTrabajo
                 TxtPuente.Text = Mid(Lineas.Text.Trim, 5, logespe)
             End If
             If Mid(Lineas.Text.Trim, 1, 4) = "HBOX" Then
-                ' Only the text before the first ";" is kept, appended to TxtHbox's current text.
+                ' Only the text before the first ";" is kept, appended to TxtHbox after it is emptied.
                 ' The rest of the line is ignored.
+                TxtHbox.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -351,6 +357,7 @@ Partial Public Class FrmOrdenTrabajo
                 Next
             End If
             If Mid(Lineas.Text.Trim, 1, 4) = "VBOX" Then
+                TxtVbox.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -364,6 +371,7 @@ Partial Public Class FrmOrdenTrabajo
                 Next
             End If
             If Mid(Lineas.Text.Trim, 1, 3) = "FED" Then
+                TxtDiam.Text = String.Empty
                 sep = String.Empty
                 logespe = 0
                 logespe = Len(Lineas.Text.Trim)
@@ -398,7 +406,11 @@ Partial Public Class FrmOrdenTrabajo
             End If
             'Fin del diametro pupilar
         Loop
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
         FileClose(Apunt)
+        End Try
         ' These are copied after the loop so they hold the file's SEGDHT values. If the file had
         ' no such line, they carry whatever the boxes already held.
         mpodalt = TxtAltmder.Text.Trim
