@@ -340,6 +340,7 @@ Partial Public Class FrmOrdenTrabajo
                 cmdpaciente = Nothing
                 cmdpaciente = New SqlCommand(textpaciente, mainframe)
                 cmdpaciente.Parameters.AddWithValue("@pctced", TxtCedula.Text.Trim)
+                TxtCliente.Clear()
                 lectorpaciente = cmdpaciente.ExecuteReader
                 ' If the same ID returns several rows, the last row wins.
                 While lectorpaciente.Read
@@ -472,6 +473,7 @@ Partial Public Class FrmOrdenTrabajo
             ' so the size follows whatever icon iconosi supplies.
             DtgvProductos.Rows(e.RowIndex).Height = icono.Height + 10
             DtgvProductos.Columns(e.ColumnIndex).Width = icono.Width + 20
+            icono.Dispose()
 
             ' Setting Handled stops the grid from painting over the icon.
             e.Handled = True
