@@ -170,9 +170,10 @@ Partial Public Class FrmOrdenTrabajo
                     CmbArmmarca.Focus()
                 ElseIf valicantimarca = 1 Then
                     ' Setting SelectedIndex from -1 to 0 raises CmbArmmarca_SelectedIndexChanged.
-                    ' Validararmazon and Registro therefore also run from that handler, before the
-                    ' calls below.
+                    ' Validararmazon and Registro therefore run from that handler and are not
+                    ' called again below.
                     CmbArmmarca.SelectedIndex = 0
+                    If CmbArmmarca.Text.Trim <> String.Empty Then Exit Sub
                 End If
 
                 '//////////////////////////////////////////////////////////////////
@@ -271,6 +272,7 @@ Partial Public Class FrmOrdenTrabajo
                     auxcanti = lectorproducto("prdscanti")
                 End While
                 lectorproducto.Close()
+                textproducto = String.Empty
                 If auxcanti >= 1 Then
                     response = MsgBox("EL CODIGO DEL ARMAZON EXISTE SIN DESCUENTO" & vbCrLf & vbCrLf & "¿DESEA APLICAR EL DESCUENTO AL ARMAZON?",
                                       MsgBoxStyle.Question + MsgBoxStyle.YesNo,
@@ -321,6 +323,7 @@ Partial Public Class FrmOrdenTrabajo
         End Try
     End Sub
     Private Sub Registro()
+        If String.IsNullOrEmpty(textproducto) Then Exit Sub
         Try
             Wikonex()
             cmdproducto = Nothing
@@ -378,16 +381,17 @@ Partial Public Class FrmOrdenTrabajo
             Try
                 Wikonex()
                 ' The match is on exact description, and only the first returned code is used.
-                ' With no match the column read throws, and the error is shown by the handler
-                ' below.
+                ' With no match nothing is filled in.
                 textproducto = "SELECT prdcode FROM dbo.tbdsProductos WHERE prdnomdis = @descrip"
                 cmdproducto = Nothing
                 cmdproducto = New SqlCommand(textproducto, mainframe)
                 cmdproducto.Parameters.AddWithValue("@descrip", TxtDescrip.Text.Trim)
                 lectorrepuesto = cmdproducto.ExecuteReader()
-                lectorrepuesto.Read()
-                vrproducto = lectorrepuesto("prdcode")
+                If lectorrepuesto.Read() Then
+                    vrproducto = lectorrepuesto("prdcode")
+                End If
                 lectorrepuesto.Close()
+                If vrproducto.Trim = String.Empty Then Exit Sub
                 '/////////////////////////////////////////////////////////////////////////// 
                 TxtProducto.Text = vrproducto.Trim
                 TxtProducto.Focus()
