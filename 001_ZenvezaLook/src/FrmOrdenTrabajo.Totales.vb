@@ -268,7 +268,7 @@ Partial Public Class FrmOrdenTrabajo
             sumidias += 1
         End If
         validardia = DateAdd(DateInterval.Day, sumidias, Now)
-        diadomingo = validardia.ToString("dddd")
+        diadomingo = validardia.ToString("dddd").ToLower()
         ' Delivery never falls on Sunday or Monday. Sunday moves 2 days and Monday moves 1, both
         ' to Tuesday. For example, 5 days from a Wednesday lands on Monday and becomes 6, which is
         ' Tuesday.
@@ -377,10 +377,10 @@ Partial Public Class FrmOrdenTrabajo
         ' A '.' or ',' appends a comma. The typed key is still inserted afterwards, and the queued
         ' Backspace removes it, so a single comma remains as the decimal separator.
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
-            capnumer = TxtPreucambi.Text.Trim
+            capnumer = DirectCast(sender, TextBox).Text.Trim
             longinum = Len(capnumer)
-            TxtPreucambi.Clear()
-            TxtPreucambi.Text = Mid(capnumer, 1, longinum) & ","
+            DirectCast(sender, TextBox).Clear()
+            DirectCast(sender, TextBox).Text = Mid(capnumer, 1, longinum) & ","
             SendKeys.Send("{BKSP}")
             SendKeys.Send("{END}")
             longinum = 0
@@ -392,7 +392,7 @@ Partial Public Class FrmOrdenTrabajo
     Private Sub TxtPreucambi_TextChanged(sender As Object, e As EventArgs) Handles TxtPreucambi.TextChanged, TxtPreuor.TextChanged, TxtPremeno.TextChanged, TxtCangrilla.TextChanged
         If TxtPreucambi.Text.Trim Is String.Empty Then
             TxtPreucambi.Clear()
-            TxtDescu.Clear()
+            TxtDestocambi.Text = "0,00"
             TxtTotacambi.Clear()
             BtnCambi.Enabled = False
         End If
