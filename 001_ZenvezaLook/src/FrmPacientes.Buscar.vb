@@ -137,6 +137,7 @@ Partial Public Class FrmPacientes
         codepacyp = 0
         espacio = 0
         codepacyp = Len(TxtBuscar.Text.Trim) - 7
+        If codepacyp < 1 Then codepacyp = 1
         TxtHistoria.Text = Mid(TxtBuscar.Text.Trim, codepacyp, 8)
 
         CmbEstado.SelectedIndex = -1
@@ -183,6 +184,7 @@ Partial Public Class FrmPacientes
                         End If
                     End If
                 Next
+                If espacio = 1 Then apeli = Mid(apeli, Len(TxtApelcli.Text) + 1)
                 TxtNomcli.Text = apeli
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -346,11 +348,11 @@ Partial Public Class FrmPacientes
                 End While
                 lectorexamen.Close()
                 ' A stored numhistoria of "1" leaves the label hidden. A larger value shows the
-                ' date from the first exam row the server returns. A missing row is created with
+                ' date of the latest exam row. A missing row is created with
                 ' "1".
                 If LblUlt.Text.Trim <> String.Empty And LblUlt.Text.Trim <> "1" Then
                     textexamen = Nothing
-                    textexamen = "SELECT exafechisto FROM dbo.tbdsExaGeneral WHERE exacodpaci=@exacodpaci"
+                    textexamen = "SELECT exafechisto FROM dbo.tbdsExaGeneral WHERE exacodpaci=@exacodpaci ORDER BY exafechisto DESC"
                     cmdexamen = Nothing
                     cmdexamen = New SqlCommand(textexamen, mainframe)
                     cmdexamen.Parameters.AddWithValue("@exacodpaci", TxtHistoria.Text.Trim)
