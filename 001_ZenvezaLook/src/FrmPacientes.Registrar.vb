@@ -3,6 +3,7 @@ Partial Public Class FrmPacientes
     Inherits System.Windows.Forms.Form
 
     Dim nacimi As Date
+    Dim empresaprevia As Boolean
 
     ''' <summary>
     ''' Checks a cédula or passport against existing patients, rejects duplicates, and otherwise
@@ -51,6 +52,12 @@ Partial Public Class FrmPacientes
                         grpdats.Enabled = True
                         grpLabores.Enabled = True
                         ImgVisto.BackgroundImage = Image.FromFile(mdlFormularios.Imgok())
+                        If empresaprevia Then
+                            TxtNomcli.Clear()
+                            TxtApelcli.Clear()
+                            TxtEmpresa.Clear()
+                            empresaprevia = False
+                        End If
                         textempresa = "SELECT nmcnom, nmcapel, nmcced, nmccod, nmcest, ecvcod, ecvemp FROM dbo.tbdsEmpConNom p INNER JOIN dbo.tbdsEmpCon e ON p.nmccod = e.ecvcod WHERE nmcced=@nmcced"
                         cmdempresa = Nothing
                         cmdempresa = New SqlCommand(textempresa, mainframe)
@@ -63,6 +70,7 @@ Partial Public Class FrmPacientes
                             TxtNomcli.Text = lectorempresa("nmcnom")
                             TxtApelcli.Text = lectorempresa("nmcapel")
                             TxtEmpresa.Text = lectorempresa("ecvemp") & " / " & lectorempresa("nmcest")
+                            empresaprevia = True
                         End While
                         lectorempresa.Close()
                         ' Focus moves to surname only when no employer was found.
@@ -393,7 +401,7 @@ Partial Public Class FrmPacientes
         If Me.TxtEmpresa.Text.Trim = String.Empty Then
             TxtEmpresa.Text = "-"
         End If
-        ' Locks the form while saving. The Close at the end runs whether or not the insert
+        ' Locks the form while saving. The Close at the end runs only when the insert
         ' succeeded.
         grpDatos.Enabled = False
         grpdats.Enabled = False
@@ -402,9 +410,9 @@ Partial Public Class FrmPacientes
         ' The history code is always stored with the "PC:" prefix.
         TxtHistoria.Text = "PC:" & mdlRutinas.Codpaciente(Me.TxtHistoria.Text.Trim)
         ' Builds a "yyyy/MM/dd" string that VB converts to Date implicitly. It relies on mesnumer
-        ' from whichever date handler ran last, and runs before the Try.
-        nacimi = CmbAnio.Text.Trim & "/" & mesnumer.Trim & "/" & CmbDia.Text.Trim
+        ' from whichever date handler ran last, and runs inside the Try.
         Try
+            nacimi = CmbAnio.Text.Trim & "/" & mesnumer.Trim & "/" & CmbDia.Text.Trim
             Wikonex()
             cmdpaciente = Nothing
             cmdpaciente = New SqlCommand("sp_patients", mainframe) With {
@@ -461,6 +469,12 @@ Partial Public Class FrmPacientes
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            grpDatos.Enabled = True
+            grpdats.Enabled = True
+            grpLabores.Enabled = True
+            BtnSalir.Enabled = True
+            BtnAceptar.Enabled = True
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then
                 mdlConexion.Wikclose()
