@@ -87,7 +87,7 @@ Partial Public Class FrmPacientes
                         .AddWithValue("@pctmail", (Me.TxtMail.Text.Trim + Me.CmbMail.Text.Trim))
                     ElseIf Me.CmbMail.Text.Trim = "otros" Then
                         .AddWithValue("@pctmail", (Me.TxtMail.Text.Trim + Me.TxtMaild.Text.Trim))
-                    ElseIf Me.CmbMail.Text.Trim = String.Empty And Me.TxtMail.Text.Trim <> String.Empty And Me.TxtMaild.Text.Trim <> String.Empty Then
+                    Else
                         .AddWithValue("@pctmail", (Me.TxtMail.Text.Trim + Me.TxtMaild.Text.Trim))
                     End If
                 End If
