@@ -56,19 +56,19 @@ Partial Public Class FrmPedirLunas
                 lunacmd = New SqlCommand(textpedirluna.Trim, mainframe)
                 lunacmd.Parameters.AddWithValue("@orden", caporden.Trim)
                 lectorluna = lunacmd.ExecuteReader
-                ' A right request sets the count to 1 and each left request adds 1. Only a total
-                ' of exactly 2 ticks the row.
+                ' A right request sets bit 1 and a left request sets bit 2. Only both bits
+                ' together tick the row.
                 Do While lectorluna.Read
                     caplado = lectorluna("sltubica")
                     If caplado.Trim = "DERECHO" Then
-                        verifi = 1
+                        verifi = verifi Or 1
                     End If
                     If caplado.Trim = "IZQUIERDO" Then
-                        verifi += 1
+                        verifi = verifi Or 2
                     End If
                 Loop
                 lectorluna.Close()
-                If verifi = 2 Then
+                If verifi = 3 Then
                     DtgvOrden.Rows(numfila).Cells("Column1").Value = True
                 End If
                 numfila += 1
@@ -81,9 +81,11 @@ Partial Public Class FrmPedirLunas
                 Wikclose()
             End If
         End Try
-        DtgvOrden.Columns(1).HeaderText = "Nº ORDEN"
-        ' The supplier column is hidden but still holds the value Colores reads.
-        DtgvOrden.Columns(2).Visible = False
+        If DtgvOrden.Columns.Count > 2 Then
+            DtgvOrden.Columns(1).HeaderText = "Nº ORDEN"
+            ' The supplier column is hidden but still holds the value Colores reads.
+            DtgvOrden.Columns(2).Visible = False
+        End If
 
         Colores()
 
