@@ -60,7 +60,11 @@ Partial Public Class FrmPedirLunas
         LblInvi.Text = String.Empty
 
         ' Sits outside the Try, so a failure loading this image is not handled by the catch below.
-        ImgShamir.BackgroundImage = Image.FromFile(pathfotosemploy + "blanco.jpg")
+        Dim oldShamir As Image = ImgShamir.BackgroundImage
+        Using tmpShamir As Image = Image.FromFile(pathfotosemploy + "blanco.jpg")
+            ImgShamir.BackgroundImage = New Bitmap(tmpShamir)
+        End Using
+        If oldShamir IsNot Nothing Then oldShamir.Dispose()
         BtnSolicitarD.Enabled = True
         BtnSolicitarI.Enabled = True
         Sid.Visible = False
@@ -169,7 +173,7 @@ Partial Public Class FrmPedirLunas
                         RxfoiEsf.Text = lectorluna.Item("odtmedrxfoiesf")
                         RxfoiCyl.Text = lectorluna.Item("odtmedrxfoicyl")
                         TxtAddI.Text = lectorluna.Item("odtmedrxfadd")
-                    ElseIf LblTipo.Text = "Visión Cercana" Then
+                    ElseIf LblTipo.Text.Trim() = "Visión Cercana" Then
                         RxfoiEsf.Text = lectorluna.Item("odtmedrxfoiesfc")
                         RxfoiCyl.Text = lectorluna.Item("odtmedrxfoicylc")
                         TxtAddI.Text = "-"
