@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Partial Public Class FrmPedirLunas
     Inherits Form
+    Private solicitado As Boolean
 
     ' PROCEDIMIENTOS PARA OBTENER STOCK DE LENTES SEGUN NUMERACION
     Private Sub Buscamedidas()
@@ -196,8 +197,7 @@ Partial Public Class FrmPedirLunas
         End If
 
         ' This runs after ObjHabilitar so the supplier prefix decides GroupBox17 here. A later
-        ' ObjHabilitar call, for example from LblPass changing, can enable it again for any
-        ' supplier.
+        ' ObjHabilitar call, for example from LblPass changing, applies the same prefix rule.
         If Mid(CmbProve.Text.Trim, 1, 5) = "ELENS" Then
             GroupBox17.Enabled = True
         Else
@@ -257,7 +257,7 @@ Partial Public Class FrmPedirLunas
         If LblPass.Text.Trim <> String.Empty And CmbProve.Text.Trim <> String.Empty And TxtRepre.Text.Trim <> String.Empty Then
             GroupBox4.Enabled = True
             GroupBox2.Enabled = True
-            GroupBox17.Enabled = True
+            GroupBox17.Enabled = Mid(CmbProve.Text.Trim, 1, 5) = "ELENS"
         Else
             GroupBox4.Enabled = False
             GroupBox2.Enabled = False
@@ -486,7 +486,7 @@ Partial Public Class FrmPedirLunas
     ' SOLICITAR LENTES
     Private Sub BtnSolicitarD_Click(sender As Object, e As EventArgs) Handles BtnSolicitarD.Click
         ' The button is disabled before the insert, so a second click cannot send a duplicate
-        ' request. It stays disabled even if Solicitar fails.
+        ' request. It is enabled again if Solicitar fails to save the request.
         BtnSolicitarD.Enabled = False
         ' usrpedido is only overwritten here. Without an earlier request it keeps whatever value
         ' it already had.
@@ -494,6 +494,10 @@ Partial Public Class FrmPedirLunas
             usrpedido = "RE-SOLICITADO POR: " & LblPass.Text.Trim
         End If
         Solicitar("DERECHO", RxfodEsf.Text.Trim, RxfodCyl.Text.Trim, RxfodEje.Text.Trim, TxtLenteD.Text.Trim, TxtAdd1.Text.Trim)
+        If Not solicitado Then
+            BtnSolicitarD.Enabled = True
+            Exit Sub
+        End If
         Sid.Visible = True
         marcar = 1
 
@@ -504,10 +508,16 @@ Partial Public Class FrmPedirLunas
     End Sub
     Private Sub BtnSolicitarI_Click(sender As Object, e As EventArgs) Handles BtnSolicitarI.Click
         BtnSolicitarI.Enabled = False
-        If LblSoliA.Text.Trim <> String.Empty Then
+        If LblSoliB.Text.Trim <> String.Empty Then
             usrpedido = "RE-SOLICITADO POR: " & LblPass.Text.Trim
+        Else
+            usrpedido = "PEDIDO NORMAL"
         End If
         Solicitar("IZQUIERDO", RxfoiEsf.Text.Trim, RxfoiCyl.Text.Trim, RxfoiEje.Text.Trim, TxtLenteI.Text.Trim, TxtAdd2.Text.Trim)
+        If Not solicitado Then
+            BtnSolicitarI.Enabled = True
+            Exit Sub
+        End If
         Sil.Visible = True
         marcar = 2
 
@@ -516,6 +526,7 @@ Partial Public Class FrmPedirLunas
         End If
     End Sub
     Private Sub Solicitar(Ubicado As String, valesfera As String, valcylindro As String, valeje As String, valente As String, adicion As String)
+        solicitado = False
         Try
             Wikonex()
             lunacmd = Nothing
@@ -556,6 +567,7 @@ Partial Public Class FrmPedirLunas
 
             End With
             lunacmd.ExecuteNonQuery()
+            solicitado = True
 
             ' The order observation is rewritten only when an annex was typed. The new value is
             ' TxtOberva, then " // ", then TxtAnexo.
