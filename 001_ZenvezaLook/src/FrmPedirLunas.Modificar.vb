@@ -112,7 +112,7 @@ Partial Public Class FrmPedirLunas
         Try
             Wikonex()
             ' validar and newsaldo are reset on each lookup so a previous prescription's stock is
-            ' not reused. valexis is not reset: when no row matches, it keeps its previous value.
+            ' not reused. When no row matches, valexis is set to "NO".
             textbodega = String.Empty
             validar = String.Empty
             newsaldo = 0
@@ -129,7 +129,7 @@ Partial Public Class FrmPedirLunas
             End While
             lectorbode.Close()
             If validar.Trim = String.Empty Then
-
+                valexis = "NO"
             Else
                 ' The stock must parse as a whole number. A value such as "2.5" throws, and the
                 ' catch shows the message.
