@@ -16,9 +16,10 @@ Public Class FrmPerMensajes
             cmdopciones = Nothing
             cmdopciones = New System.Data.SqlClient.SqlCommand(textopciones, mainframe)
             lectoropcion = cmdopciones.ExecuteReader()
-            lectoropcion.Read()
-            textControl = lectoropcion("msjcontrol")
-            textCumple = lectoropcion("msjcumples")
+            If lectoropcion.Read() Then
+                textControl = lectoropcion("msjcontrol").ToString()
+                textCumple = lectoropcion("msjcumples").ToString()
+            End If
             lectoropcion.Close()
             OptControl.Enabled = True
             OptCumples.Enabled = True
@@ -75,7 +76,11 @@ Public Class FrmPerMensajes
                     textopciones = "UPDATE dbo.tbdsMensajesPer " &
                                    "SET msjcumples=@texto"
                 Else
-                    'no hacer nada
+                    'sin opcion elegida: habilitar de nuevo y salir
+                    GroupBox1.Enabled = True
+                    TxtTexto.Enabled = True
+                    BtnRegis.Enabled = True
+                    Exit Sub
                 End If
             End If
             cmdopciones = Nothing
