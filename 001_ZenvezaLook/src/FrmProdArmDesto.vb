@@ -23,7 +23,7 @@ Public Class FrmProdArmDesto
     End Sub
 
     ''' <summary>
-    ''' Changing mode only moves focus; the code already shown is not looked up again.
+    ''' Changing to update mode only moves focus; first-time mode looks up the code shown again.
     ''' </summary>
     Private Sub OptActu_Click(sender As Object, e As EventArgs) Handles OptActu.Click
         If OptActu.Checked = True Then
@@ -34,6 +34,7 @@ Public Class FrmProdArmDesto
 
     Private Sub OptDesto_Click(sender As Object, e As EventArgs) Handles OptDesto.Click
         If OptDesto.Checked = True Then
+            TxtArmcod_TextChanged(TxtArmcod, EventArgs.Empty)
             REM ********  ENFOCA A BUSQUEDA DE ARMAZON
             TxtArmcod.Focus()
         End If
@@ -109,6 +110,12 @@ Public Class FrmProdArmDesto
                 Else
                     REM *****      LIMPIEZA DE HISTORIAL DE SEARCH
                     textarmadesto = String.Empty
+                    TxtMarca.Clear()
+                    TxtModel.Clear()
+                    TxtMater.Clear()
+                    TxtGrupo.Clear()
+                    TxtPrecio.Text = "0,00"
+                    TxtNprecio.Text = "0,00"
                     REM *********   BUSCA DATOS DEL ARMAZON PARA CONTROL INICIAL PARA EL DESCUENTO PRIMER NIVEL
                     textarmadesto = "SELECT prdgrupo, prdmar, prdmode, prdmater FROM dbo.tbdsProductos WHERE " & _
                                     "prdcode=@prdcode AND prdcate<>'ARMESTUCHE'"
@@ -123,7 +130,7 @@ Public Class FrmProdArmDesto
                         TxtModel.Text = lectoramrdesto.Item("prdmode")
                         TxtMarca.Text = lectoramrdesto.Item("prdmar")
                         TxtMater.Text = lectoramrdesto.Item("prdmater")
-                        ' With no matching row, these boxes keep whatever text they already had.
+                        ' With no matching row, these boxes stay empty.
                         TxtGrupo.Text = lectoramrdesto.Item("prdgrupo")
                     End While
                     REM ************** CIERRRE DEL LECTORAMRDESTO
@@ -161,6 +168,7 @@ Public Class FrmProdArmDesto
                         REM *****  GRUPOS DE CAJAS DESHABILITADAS
                         GroupBox2.Enabled = False
                         GroupBox3.Enabled = False
+                        btnCambiar.Enabled = False
                         REM  **********  ENFOCA A BUSQUEDA DE ARMAZON
                         TxtArmcod.Focus()
                     End If
