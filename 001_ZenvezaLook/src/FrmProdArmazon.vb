@@ -204,6 +204,7 @@ Public Class FrmProdArmazon
     Private Sub BtnArmmarca_Click(sender As Object, e As EventArgs) Handles BtnArmmarca.Click
         BtnArmmarca.Enabled = False
         buscador = String.Empty
+        newletra = String.Empty
         Try
             Call Wikonex()
             If TxtArmmarca.Text.Trim <> String.Empty Then
@@ -237,10 +238,11 @@ Public Class FrmProdArmazon
                     cmdproducto.Parameters.AddWithValue("@prdmrk", TxtArmmarca.Text.Trim)
                     cmdproducto.Parameters.AddWithValue("@prdsgl", TxtLetra.Text.Trim)
                     cmdproducto.ExecuteNonQuery()
-                    ' TxtArmmarca is cleared below, so the letter block after this If sees an
-                    ' empty brand box and takes its second branch, which uses CmbArmmarca.Text.
+                    ' TxtArmmarca and TxtLetra are cleared below, as the letter is already paired
+                    ' with the new brand, so the letter block after this If takes neither branch.
                     Call Ingresos()
                     TxtArmmarca.Clear()
+                    TxtLetra.Clear()
                     CmbArmmarca.Items.Clear()
                     textfindmark = "SELECT * FROM dbo.tbdsProdDetalle WHERE prdcate='ARM' AND prdcode='MRK' ORDER BY prdnombre"
                     cmdfindmark = Nothing
@@ -705,12 +707,11 @@ Public Class FrmProdArmazon
     End Sub
 
     ''' <summary>
-    ''' findprove is only set here, and only when model and material are already chosen at the
-    ''' moment the supplier changes. BtnAceptar_Click passes it to ProductosA as it stands. If no
-    ''' supplier row matches, it stays empty.
+    ''' findprove is only set here, whenever a supplier is chosen. BtnAceptar_Click passes it to
+    ''' ProductosA as it stands. If no supplier row matches, it stays empty.
     ''' </summary>
     Private Sub CmbArmProvee_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbArmProvee.SelectedIndexChanged
-        If CmbArmmodelo.Text.Trim <> String.Empty And CmbArmMater.Text.Trim <> String.Empty And CmbArmProvee.Text.Trim <> String.Empty Then
+        If CmbArmProvee.Text.Trim <> String.Empty Then
             Try
                 Call Wikonex()
                 findprove = String.Empty
@@ -729,7 +730,7 @@ Public Class FrmProdArmazon
             Finally
                 If IsDBNull(mainframe) = False Then Call Wikclose()
             End Try
-            TxtCantidad.Focus()
+            If CmbArmmodelo.Text.Trim <> String.Empty And CmbArmMater.Text.Trim <> String.Empty Then TxtCantidad.Focus()
         End If
     End Sub
 
@@ -864,12 +865,11 @@ Public Class FrmProdArmazon
     End Sub
 
     ''' <summary>
-    ''' The button and the detail group are disabled before validation, so a double click cannot
-    ''' register twice.
+    ''' The button is disabled before validation and the detail group after it, so a double click
+    ''' cannot register twice.
     ''' </summary>
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
         BtnAceptar.Enabled = False
-        GroupBox1.Enabled = False
         If ChkAdicional.Checked = False Then
             adicional = "NO"
         ElseIf ChkAdicional.Checked = True Then
@@ -925,6 +925,7 @@ Public Class FrmProdArmazon
         End If
         ' This is the same rule as the quantity box: a quantity of 0 is stored as 1.
         If TxtCantidad.Text.Trim = "0" Then TxtCantidad.Text = 1
+        GroupBox1.Enabled = False
         prevensiva = 0
         prevminsiva = 0
         ' Entered prices include tax, and dividing by porcevaliva gives the figure without it. For
