@@ -270,22 +270,24 @@ Public Class FrmProdLenBode
                 Wikclose()
             End If
         End Try
-        With DtgvStock
-            .Columns(0).HeaderText = "PROTECCION"
-            .Columns(1).HeaderText = "ESFERA"
-            .Columns(2).HeaderText = "CYLINDRO"
-            .Columns(3).HeaderText = "STOCK ACTUAL"
-            .Columns(4).HeaderText = "LIMITE"
-            .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(1).Width = 80
-            .Columns(2).Width = 80
-            .Columns(3).Width = 80
-            .Columns(4).Width = 70
-        End With
+        If DtgvStock.Columns.Count > 4 Then
+            With DtgvStock
+                .Columns(0).HeaderText = "PROTECCION"
+                .Columns(1).HeaderText = "ESFERA"
+                .Columns(2).HeaderText = "CYLINDRO"
+                .Columns(3).HeaderText = "STOCK ACTUAL"
+                .Columns(4).HeaderText = "LIMITE"
+                .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(1).Width = 80
+                .Columns(2).Width = 80
+                .Columns(3).Width = 80
+                .Columns(4).Width = 70
+            End With
+        End If
     End Sub
 
     Private Sub BtnRepo_Click(sender As Object, e As EventArgs) Handles BtnRepo.Click
