@@ -3,7 +3,13 @@ Imports System.Data.SqlClient
 Partial Public Class FrmProdLenMody
     Inherits System.Windows.Forms.Form
 
+    Private recargando As Boolean
+
     Private Sub FrmProdLenMody_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' Closing an error box activates the form again; that activation must not reload and fail
+        ' again while this one is still running.
+        If recargando Then Return
+        recargando = True
         Try
             Wikonex()
             textlentes = String.Empty
@@ -34,6 +40,7 @@ Partial Public Class FrmProdLenMody
             MessageBox.Show(ex.Message())
             Wikclose()
         Finally
+            recargando = False
             If Not IsDBNull(mainframe) Then
                 Wikclose()
             End If
