@@ -507,6 +507,7 @@ Partial Public Class FrmProdLenMody
     ''' Capturar los datos de la cuadricula e insertarlos en los txt
     ''' </summary>
     Private Sub DtgvTipos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DtgvTipos.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         Me.TxtDise.Text = Trim(Me.DtgvTipos.Rows(e.RowIndex).Cells(1).Value)
         Me.TxtMater.Text = Trim(Me.DtgvTipos.Rows(e.RowIndex).Cells(2).Value) 'materiales
         Me.TxtColora.Text = Trim(Me.DtgvTipos.Rows(e.RowIndex).Cells(3).Value) 'colores
