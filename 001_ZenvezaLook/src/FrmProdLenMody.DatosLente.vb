@@ -22,12 +22,23 @@ Partial Public Class FrmProdLenMody
                 cmdcondi = New SqlCommand(textcondicion, mainframe)
                 cmdcondi.Parameters.AddWithValue("@medcode", TxtCode.Text.Trim)
                 lectorcondi = cmdcondi.ExecuteReader()
-                ' If no row matches, the boxes are not cleared and keep the previous product's
-                ' values. If several rows match, the last row read wins.
+                ' The boxes are cleared first, so if no row matches they stay empty. If several
+                ' rows match, the last row read wins.
+                TxtEsflmi.Text = String.Empty
+                TxtEsflma.Text = String.Empty
+                TxtEscylmi.Text = String.Empty
+                TxtEscylma.Text = String.Empty
+                TxtCylmi.Text = String.Empty
+                TxtCylma.Text = String.Empty
+                TxtAddlmi.Text = String.Empty
+                TxtAddlma.Text = String.Empty
+                TxtTlmi.Text = String.Empty
+                TxtTlma.Text = String.Empty
+                TxtPrisma.Text = String.Empty
                 While lectorcondi.Read()
                     ' The Object-to-String conversion throws InvalidCastException on a DBNull
-                    ' column. The Catch below reports it, and the remaining boxes keep their old
-                    ' values.
+                    ' column. The Catch below reports it, and the remaining boxes stay
+                    ' empty.
                     TxtEsflmi.Text = (lectorcondi("medesflmi"))
                     TxtEsflma.Text = (lectorcondi("medesflma"))
                     TxtEscylmi.Text = (lectorcondi("medesfcylmi"))
@@ -52,6 +63,9 @@ Partial Public Class FrmProdLenMody
                 lectorcondi = cmdcondi.ExecuteReader()
                 ' These three boxes show amounts with porcevaliva applied, not the raw stored
                 ' columns. Code that saves them back must account for that.
+                TxtCosto.Text = String.Empty
+                TxtVenta.Text = String.Empty
+                TxtMini.Text = String.Empty
                 While lectorcondi.Read()
                     ' The stored value is multiplied by porcevaliva before display. For example, a
                     ' cost of 100 with porcevaliva at 1.19 gives 119 before Normalizar. CStr and
@@ -194,7 +208,7 @@ Partial Public Class FrmProdLenMody
         TxtVindi.Text = TxtInlim.Text.Trim
     End Sub
 
-    Private Sub TxtTipo_GotFocus(sender As Object, e As EventArgs) Handles TxtTipo.GotFocus, TxtIndice.Click
+    Private Sub TxtTipo_GotFocus(sender As Object, e As EventArgs) Handles TxtTipo.Click, TxtTipo.GotFocus
         TxtTipo.SelectionStart = 0
         TxtTipo.SelectionLength = TxtTipo.TextLength
     End Sub
