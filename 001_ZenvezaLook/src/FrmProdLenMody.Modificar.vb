@@ -199,8 +199,8 @@ Partial Public Class FrmProdLenMody
             If TxtProta.Text.Trim = String.Empty Then
                 TxtProta.Text = "-"
             End If
-            If TxtIndi.Text.Trim = String.Empty Then
-                TxtIndi.Text = "-"
+            If TxtNindi.Text.Trim = String.Empty Then
+                TxtNindi.Text = "-"
             End If
             If TxtVindi.Text.Trim = String.Empty Then
                 TxtVindi.Text = "-"
@@ -549,12 +549,12 @@ Partial Public Class FrmProdLenMody
                 milsiva = 0
                 ' Each amount is divided by porcevaliva, so the table holds values without tax.
                 ' For example, with a divisor of 1.12, an entry of 112 is stored as 100.
-                ' Decimal.Parse follows the current culture, so the comma is read as a decimal
-                ' separator only where that culture uses one. A box holding only a separator
+                ' The comma is swapped for the current culture's decimal separator before
+                ' Decimal.Parse, so it is always read as the decimal mark. A box holding only a separator
                 ' cannot be parsed, and the save ends in the Catch message.
-                colsiva = Normalizar(Decimal.Parse(TxtCosto.Text.Trim) / porcevaliva)
-                prlsiva = Normalizar(Decimal.Parse(TxtVenta.Text.Trim) / porcevaliva)
-                milsiva = Normalizar(Decimal.Parse(TxtMini.Text.Trim) / porcevaliva)
+                colsiva = Normalizar(Decimal.Parse(TxtCosto.Text.Trim.Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)) / porcevaliva)
+                prlsiva = Normalizar(Decimal.Parse(TxtVenta.Text.Trim.Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)) / porcevaliva)
+                milsiva = Normalizar(Decimal.Parse(TxtMini.Text.Trim.Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)) / porcevaliva)
                 ' Puntos prepares each tax-free amount before it is passed as a parameter.
                 sqlcoslen = Puntos(colsiva)
                 sqlprelen = Puntos(prlsiva)
@@ -620,6 +620,8 @@ Partial Public Class FrmProdLenMody
         TxtEsflma.Clear()
         TxtEscylmi.Clear()
         TxtEscylma.Clear()
+        TxtCylmi.Clear()
+        TxtCylma.Clear()
         TxtAddlmi.Clear()
         TxtAddlma.Clear()
         TxtTlmi.Clear()
