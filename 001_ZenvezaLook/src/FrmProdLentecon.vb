@@ -5,9 +5,9 @@ Imports LibreriaFacturacionElectronica
 Public Class FrmProdLentecon
 
     ''' <summary>
-    ''' Activated is raised each time the form becomes active again, and these loops add to the
-    ''' combo boxes without clearing them first. Each reader must be closed before the next
-    ''' ExecuteReader on the same connection.
+    ''' Activated is raised each time the form becomes active again, so each loop adds only the
+    ''' names its combo box does not hold yet, and a chosen item stays selected. Each reader must
+    ''' be closed before the next ExecuteReader on the same connection.
     ''' </summary>
     Private Sub FrmProdLentecon_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
@@ -18,7 +18,7 @@ Public Class FrmProdLentecon
             cmdprovee = New SqlCommand(textprovee, mainframe)
             lectorprovee = cmdprovee.ExecuteReader
             Do While lectorprovee.Read
-                CmbLencprove.Items.Add(lectorprovee("prvemp"))
+                If Not CmbLencprove.Items.Contains(lectorprovee("prvemp")) Then CmbLencprove.Items.Add(lectorprovee("prvemp"))
             Loop
             lectorprovee.Close()
             'BUSCA LAS MARCAS
@@ -27,7 +27,7 @@ Public Class FrmProdLentecon
             cmdfindmark = New SqlCommand(textfindmark, mainframe)
             lectorfindmark = cmdfindmark.ExecuteReader
             Do While lectorfindmark.Read
-                CmbLencmarca.Items.Add(lectorfindmark("prdnombre"))
+                If Not CmbLencmarca.Items.Contains(lectorfindmark("prdnombre")) Then CmbLencmarca.Items.Add(lectorfindmark("prdnombre"))
             Loop
             lectorfindmark.Close()
             'BUSCA LOS COLORES
@@ -36,7 +36,7 @@ Public Class FrmProdLentecon
             cmdfindcolor = New SqlCommand(textfindcolor, mainframe)
             lectorfindcolor = cmdfindcolor.ExecuteReader
             Do While lectorfindcolor.Read
-                CmbLenccolor.Items.Add(lectorfindcolor("prdnombre"))
+                If Not CmbLenccolor.Items.Contains(lectorfindcolor("prdnombre")) Then CmbLenccolor.Items.Add(lectorfindcolor("prdnombre"))
             Loop
             lectorfindcolor.Close()
             'BUSCA LOS TIPOS
@@ -45,7 +45,7 @@ Public Class FrmProdLentecon
             cmdfindcolor = New SqlCommand(textfindcolor, mainframe)
             lectorfindcolor = cmdfindcolor.ExecuteReader
             Do While lectorfindcolor.Read
-                CmbLentipo.Items.Add(lectorfindcolor("prdnombre"))
+                If Not CmbLentipo.Items.Contains(lectorfindcolor("prdnombre")) Then CmbLentipo.Items.Add(lectorfindcolor("prdnombre"))
             Loop
             lectorfindcolor.Close()
             'BUSCA EL PORCENTAJE DE IVA
@@ -610,11 +610,6 @@ Public Class FrmProdLentecon
     End Sub
     '---------------------------------------------------------------------------------------------------------------------------- GUARDADO
     Private Sub BtnLencaceptar_Click(sender As Object, e As EventArgs) Handles BtnLencaceptar.Click
-        BtnLencaceptar.Enabled = False
-        ' The save button and the whole details group are disabled before validation. In this
-        ' method only the Yes branch at the end enables GroupBox2 again.
-        GroupBox2.Enabled = False
-
         If TxtLenccode.Text.Trim = String.Empty Then
             Blanco()
             Exit Sub
@@ -680,6 +675,11 @@ Public Class FrmProdLentecon
                 End If
             End If
         End If
+
+        BtnLencaceptar.Enabled = False
+        ' The save button and the whole details group are disabled once validation passes. In this
+        ' method only the Yes branch at the end and a failed save enable GroupBox2 again.
+        GroupBox2.Enabled = False
 
         'GRABACION SIN IVA
         prevensiva = 0.0
@@ -758,11 +758,11 @@ Public Class FrmProdLentecon
             With cmdproducto.Parameters
                 .AddWithValue("@valcode", TxtLenccode.Text.Trim)
                 .AddWithValue("@valcosto", "0")
-                ' sp_lencostos gets the typed prices divided by the literal 1.12 and passed
-                ' through Puntos, while @valcosto is sent as "0". For example, 11,20 / 1.12 =
-                ' 10,00.
-                .AddWithValue("@valprecio", Puntos(Decimal.Parse(TxtLencprecio.Text.Trim) / 1.12))
-                .AddWithValue("@valmini", Puntos(Decimal.Parse(TxtLencmini.Text.Trim) / 1.12))
+                ' sp_lencostos gets the typed prices divided by 1 + porceiva/100 and passed
+                ' through Puntos, while @valcosto is sent as "0". For example, with porceiva 12,
+                ' 11,20 / 1.12 = 10,00.
+                .AddWithValue("@valprecio", Puntos(Decimal.Parse(TxtLencprecio.Text.Trim) / (1 + (porceiva / 100))))
+                .AddWithValue("@valmini", Puntos(Decimal.Parse(TxtLencmini.Text.Trim) / (1 + (porceiva / 100))))
                 cmdproducto.ExecuteNonQuery()
             End With
             'GRABADO DE LAS MEDIDAS DEL LENTE
@@ -783,7 +783,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medesflmin", Mid(TxtEsflmi.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medesflmin", TxtEsflmi.Text.Trim)
                         End If
                     End If
@@ -797,7 +797,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medesflman", Mid(TxtEsflma.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medesflman", TxtEsflma.Text.Trim)
                         End If
                     End If
@@ -816,7 +816,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medesfcylmin", Mid(TxtEscylmi.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medesfcylmin", TxtEscylmi.Text.Trim)
                         End If
                     End If
@@ -830,7 +830,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medesfcylman", Mid(TxtEscylma.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medesfcylman", TxtEscylma.Text.Trim)
                         End If
                     End If
@@ -844,7 +844,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medcylmin", Mid(TxtCylmi.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medcylmin", TxtCylmi.Text.Trim)
                         End If
                     End If
@@ -858,7 +858,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medcylman", Mid(TxtCylma.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medcylman", TxtCylma.Text.Trim)
                         End If
                     End If
@@ -874,7 +874,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medaddlmin", Mid(TxtAddlmi.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medaddlmin", TxtAddlmi.Text.Trim)
                         End If
                     End If
@@ -887,7 +887,7 @@ Public Class FrmProdLentecon
                     If signo = "+" Then
                         .AddWithValue("@medaddlman", Mid(TxtAddlma.Text.Trim, 2, 6))
                     Else
-                        If signo = "-" Then
+                        If signo <> "+" Then
                             .AddWithValue("@medaddlman", TxtAddlma.Text.Trim)
                         End If
                     End If
@@ -906,14 +906,17 @@ Public Class FrmProdLentecon
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            BtnLencaceptar.Enabled = True
+            GroupBox2.Enabled = True
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then
                 Wikclose()
             End If
         End Try
 
-        ' Reached after the Try block whether or not the stored procedures succeeded, because the
-        ' Catch only shows the message and closes the connection.
+        ' Reached only when the stored procedures succeeded, because the Catch shows the message,
+        ' enables saving again and leaves the method.
         Ingresos()
         response = MsgBox("¿DESEA INGRESAR OTRO PRODUCTO?", MsgBoxStyle.YesNo, Titulos() & " - " & "PREGUNTA")
         If response = MsgBoxResult.Yes Then
