@@ -15,9 +15,10 @@ Partial Public Class FrmProdLentes
             cmdprovee = New SqlCommand(textprovee, mainframe)
             lectorprovee = cmdprovee.ExecuteReader
             ' Each supplier name is added as the raw value of the prvemp column, in the order the
-            ' query sorts them.
+            ' query sorts them. A name already in the list is not added again, so the chosen supplier
+            ' stays selected.
             Do While lectorprovee.Read = True
-                CmbProve.Items.Add(lectorprovee.Item("prvemp"))
+                If Not CmbProve.Items.Contains(lectorprovee.Item("prvemp")) Then CmbProve.Items.Add(lectorprovee.Item("prvemp"))
             Loop
             lectorprovee.Close()
         Catch ex As Exception
