@@ -237,8 +237,8 @@ Partial Public Class FrmProdLentes
             'actualizamos las marcas 
             Actualizarmarks()
 
-            'verificamos los terminados
-            If CmbCondi.Text.Trim = "TERMINADOS" Then
+            'verificamos los tallados
+            If CmbCondi.Text.Trim = "TALLADOS" Then
                 grpTalla.Enabled = True
             Else
                 grpTalla.Enabled = False
