@@ -176,16 +176,18 @@ Partial Public Class FrmProdLentes
             TxtCode.Text = codprov + "." + coddis + "." + codmat + "." + codcol + "." + codprot
         End If
 
+        Dim tran As SqlTransaction = Nothing
         Try
             Wikonex()
+            tran = mainframe.BeginTransaction()
             seekcodelen = String.Empty
             ' tbdsProLenCodes keeps the last sequence used for each base code, without the suffix.
             ' If several rows match, the loop keeps the values of the last one.
             findcodelen = "SELECT codigo, secuencia " & _
-                    "FROM dbo.tbdsProLenCodes " & _
+                    "FROM dbo.tbdsProLenCodes WITH (UPDLOCK, HOLDLOCK) " & _
                     "WHERE codigo=@codigo"
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand(findcodelen, mainframe)
+            cmdlentes = New SqlCommand(findcodelen, mainframe, tran)
             cmdlentes.Parameters.AddWithValue("@codigo", TxtCode.Text.Trim)
             lectorlente = cmdlentes.ExecuteReader
             Do While lectorlente.Read
@@ -200,7 +202,7 @@ Partial Public Class FrmProdLentes
                 textlentes = "INSERT INTO dbo.tbdsProLenCodes (codigo,secuencia) VALUES " & _
                     "(@codigo,'1')"
                 cmdlentes = Nothing
-                cmdlentes = New SqlCommand(textlentes, mainframe)
+                cmdlentes = New SqlCommand(textlentes, mainframe, tran)
                 cmdlentes.Parameters.AddWithValue("@codigo", TxtCode.Text.Trim)
                 cmdlentes.ExecuteNonQuery()
                 ' coddis now only holds the base code. Its design letter is already part of
@@ -216,7 +218,7 @@ Partial Public Class FrmProdLentes
                     "SET secuencia=@secuencia " & _
                     "WHERE codigo=@codigo"
                 cmdlentes = Nothing
-                cmdlentes = New SqlCommand(textlentes, mainframe)
+                cmdlentes = New SqlCommand(textlentes, mainframe, tran)
                 ' The sequence is sent as text, the same way the insert above writes '1'.
                 cmdlentes.Parameters.AddWithValue("@secuencia", CStr(secucodelen))
                 cmdlentes.Parameters.AddWithValue("@codigo", TxtCode.Text.Trim)
@@ -231,7 +233,7 @@ Partial Public Class FrmProdLentes
             ' inserted again.
             textlentes = "SELECT nomlen FROM dbo.tbdsProLenNom WHERE nomlen=@nomlen"
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand(textlentes, mainframe)
+            cmdlentes = New SqlCommand(textlentes, mainframe, tran)
             cmdlentes.Parameters.AddWithValue("@nomlen", TxtNombre.Text.Trim)
             lectorlente = cmdlentes.ExecuteReader
             Do While lectorlente.Read
@@ -243,7 +245,7 @@ Partial Public Class FrmProdLentes
                 textlentes = "INSERT INTO dbo.tbdsProLenNom (nomlen) VALUES " & _
                     "(@nomlen)"
                 cmdlentes = Nothing
-                cmdlentes = New SqlCommand(textlentes, mainframe)
+                cmdlentes = New SqlCommand(textlentes, mainframe, tran)
                 cmdlentes.Parameters.AddWithValue("@nomlen", TxtNombre.Text.Trim)
                 cmdlentes.ExecuteNonQuery()
             End If
@@ -270,14 +272,14 @@ Partial Public Class FrmProdLentes
             ' not checked, so an empty table makes the column read throw, and Catch shows that
             ' message.
             queryId = "SELECT xprodus FROM dbo.tbdsCadenas"
-            cmdId = New SqlCommand(queryId, mainframe)
+            cmdId = New SqlCommand(queryId, mainframe, tran)
             Dim lectorid = cmdId.ExecuteReader
             lectorid.Read()
             idprenda = lectorid("xprodus") + 1
             lectorid.Close()
 
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand("sp_productosC", mainframe)
+            cmdlentes = New SqlCommand("sp_productosC", mainframe, tran)
             cmdlentes.CommandType = CommandType.StoredProcedure
             With cmdlentes.Parameters
                 .AddWithValue("@lenid", idprenda)
@@ -377,9 +379,13 @@ Partial Public Class FrmProdLentes
                 ' below.
                 .AddWithValue("@lenprecio", Puntos(decimal.Parse("0")))
                 ' A blank index ends the save here through Blanco(). The code counter and the name
-                ' have already been written, but nothing from sp_productosC onward runs.
+                ' written so far are rolled back, and nothing from sp_productosC onward runs.
                 If CmbIndice.Text.Trim Is String.Empty Then
+                    tran.Rollback()
                     Blanco()
+                    BtnAceptar.Enabled = True
+                    BtnNuevo.Enabled = True
+                    BtnSalir.Enabled = True
                     Return
                 End If
                 If CmbIndice.Text.Trim <> String.Empty Then
@@ -464,7 +470,7 @@ Partial Public Class FrmProdLentes
             If TxtPrisma.Text.Trim Is String.Empty Then
                 TxtPrisma.Text = "-"
             End If
-            ' A numeric copy below is added only when the value starts with "+" or "-". Rewriting
+            ' A numeric copy below is added for every value; only a leading "+" is dropped. Rewriting
             ' an exact "0.00" as "-0.00" keeps a zero limit on that path.
             If TxtEsflmi.Text.Trim = "0.00" Then
                 TxtEsflmi.Text = "-0.00"
@@ -498,7 +504,7 @@ Partial Public Class FrmProdLentes
             End If
 
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand("sp_lenmed", mainframe)
+            cmdlentes = New SqlCommand("sp_lenmed", mainframe, tran)
             cmdlentes.CommandType = CommandType.StoredProcedure
             With cmdlentes.Parameters
                 .AddWithValue("@medcode", TxtCode.Text.Trim)
@@ -514,7 +520,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtEsflmi.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medesflmin", Mid(TxtEsflmi.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medesflmin", TxtEsflmi.Text.Trim)
                     End If
                 Else
@@ -525,7 +531,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtEsflma.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medesflman", Mid(TxtEsflma.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medesflman", TxtEsflma.Text.Trim)
                     End If
                 Else
@@ -542,7 +548,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtEscylmi.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medesfcylmin", Mid(TxtEscylmi.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medesfcylmin", TxtEscylmi.Text.Trim)
                     End If
                 Else
@@ -553,7 +559,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtEscylma.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medesfcylman", Mid(TxtEscylma.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medesfcylman", TxtEscylma.Text.Trim)
                     End If
                 Else
@@ -564,7 +570,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtCylmi.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medcylmin", Mid(TxtCylmi.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medcylmin", TxtCylmi.Text.Trim)
                     End If
                 Else
@@ -575,7 +581,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtCylma.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medcylman", Mid(TxtCylma.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medcylman", TxtCylma.Text.Trim)
                     End If
                 Else
@@ -588,7 +594,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtAddlmi.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medaddlmin", Mid(TxtAddlmi.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medaddlmin", TxtAddlmi.Text.Trim)
                     End If
                 Else
@@ -599,7 +605,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtAddlma.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medaddlman", Mid(TxtAddlma.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medaddlman", TxtAddlma.Text.Trim)
                     End If
                 Else
@@ -612,7 +618,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtTlmi.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medtlmin", Mid(TxtTlmi.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medtlmin", TxtTlmi.Text.Trim)
                     End If
                 Else
@@ -623,7 +629,7 @@ Partial Public Class FrmProdLentes
                     signos = Mid(TxtTlma.Text.Trim, 1, 1)
                     If signos = "+" Then
                         .AddWithValue("@medtlman", Mid(TxtTlma.Text.Trim, 2, 6))
-                    ElseIf signos = "-" Then
+                    Else
                         .AddWithValue("@medtlman", TxtTlma.Text.Trim)
                     End If
                 Else
@@ -655,7 +661,7 @@ Partial Public Class FrmProdLentes
             sqlprelenmi = Puntos(decimal.Parse(milsiva))
 
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand("sp_lencostos", mainframe)
+            cmdlentes = New SqlCommand("sp_lencostos", mainframe, tran)
             cmdlentes.CommandType = CommandType.StoredProcedure
             With cmdlentes.Parameters
                 .AddWithValue("@valcode", TxtCode.Text.Trim)
@@ -668,7 +674,7 @@ Partial Public Class FrmProdLentes
             ' Every new product starts with a stock of zero, under the same category as the
             ' product and with group "-".
             cmdlentes = Nothing
-            cmdlentes = New SqlCommand("sp_lenstok", mainframe)
+            cmdlentes = New SqlCommand("sp_lenstok", mainframe, tran)
             cmdlentes.CommandType = CommandType.StoredProcedure
             With cmdlentes.Parameters
                 .AddWithValue("@prdscate", tipodise.Trim)
@@ -678,6 +684,7 @@ Partial Public Class FrmProdLentes
             End With
             cmdlentes.ExecuteNonQuery()
 
+            tran.Commit()
             ' This point is reached only when every command above succeeded. The form is then
             ' reset for the next entry, and BtnAceptar is not enabled here.
             Ingresos()
@@ -693,9 +700,13 @@ Partial Public Class FrmProdLentes
             CmbProve.Focus()
         Catch ex As Exception
             ' A failure at any step shows the message and closes the connection. Rows written
-            ' before that step stay in the database.
+            ' before that step are rolled back.
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
             MessageBox.Show(ex.Message)
             Wikclose()
+            BtnAceptar.Enabled = True
+            BtnNuevo.Enabled = True
+            BtnSalir.Enabled = True
         Finally
             ' Finally closes the connection on both paths, so after an exception it is closed a
             ' second time.
