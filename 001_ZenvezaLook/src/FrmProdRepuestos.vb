@@ -87,8 +87,12 @@ Public Class FrmProdRepuestos
 
     Private Sub TxtRepcode_TextChanged(sender As Object, e As EventArgs) Handles TxtRepcode.TextChanged
 
-        ' Clearing the code locks the name again, so a name can only be typed after a fresh
-        ' lookup.
+        ' Any edit to the code clears and locks the name again, so a name can only be typed
+        ' after a fresh lookup.
+        Me.TxtRepnombre.Clear()
+
+        Me.TxtRepnombre.ReadOnly = True
+
         If Me.TxtRepcode.Text.Trim = String.Empty Then
 
             Me.TxtRepnombre.ReadOnly = True
@@ -185,12 +189,6 @@ Public Class FrmProdRepuestos
 
     Private Sub BtnRepaceptar_Click(sender As Object, e As EventArgs) Handles BtnRepaceptar.Click
 
-        ' Both are disabled before validation so a second click cannot start another insert while
-        ' this one runs.
-        Me.BtnRepaceptar.Enabled = False
-
-        Me.GroupBox7.Enabled = False
-
         If Me.TxtRepcode.Text.Trim = String.Empty Then
 
             Blanco()
@@ -223,6 +221,12 @@ Public Class FrmProdRepuestos
             Exit Sub
 
         End If
+
+        ' Both are disabled after validation so a second click cannot start another insert while
+        ' this one runs.
+        Me.BtnRepaceptar.Enabled = False
+
+        Me.GroupBox7.Enabled = False
 
         preventa = Puntos(Decimal.Parse(Me.TxtRepprecio.Text.Trim))
 
