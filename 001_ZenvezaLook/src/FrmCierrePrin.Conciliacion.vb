@@ -396,6 +396,7 @@ Partial Public Class FrmCierrePrin
             dife2 = Decimal.Parse(TxtEUsr2.Text.Trim()) - Decimal.Parse(TxtTotalusr2.Text.Trim())
             LblFinUsr2.Text = Normalizar(dife2)
 
+            Dim imagenAnterior As Image = PctTotalusr2.BackgroundImage
             If dife2 < 0 Then
                 LblFinUsr2.ForeColor = Color.Red
                 PctTotalusr2.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
@@ -406,6 +407,7 @@ Partial Public Class FrmCierrePrin
                 LblFinUsr2.ForeColor = Color.Green
                 PctTotalusr2.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctTotalusr2.BackgroundImage Then imagenAnterior.Dispose()
         End If
     End Sub
     Private Sub TxtEUsr3_TextChanged(sender As Object, e As EventArgs) Handles TxtEUsr3.TextChanged
@@ -415,6 +417,7 @@ Partial Public Class FrmCierrePrin
             dife3 = Decimal.Parse(TxtEUsr3.Text.Trim()) - Decimal.Parse(TxtTotalusr3.Text.Trim())
             LblFinUsr3.Text = Normalizar(dife3)
 
+            Dim imagenAnterior As Image = PctTotalusr3.BackgroundImage
             If dife3 < 0 Then
                 LblFinUsr3.ForeColor = Color.Red
                 PctTotalusr3.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
@@ -425,6 +428,7 @@ Partial Public Class FrmCierrePrin
                 LblFinUsr3.ForeColor = Color.Green
                 PctTotalusr3.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctTotalusr3.BackgroundImage Then imagenAnterior.Dispose()
         End If
     End Sub
     Private Sub TxtEUsr4_TextChanged(sender As Object, e As EventArgs) Handles TxtEUsr4.TextChanged
@@ -434,6 +438,7 @@ Partial Public Class FrmCierrePrin
             dife4 = Decimal.Parse(TxtEUsr4.Text.Trim()) - Decimal.Parse(TxtTotalusr4.Text.Trim())
             LblFinUsr4.Text = Normalizar(dife4)
 
+            Dim imagenAnterior As Image = PctTotalusr4.BackgroundImage
             If dife4 < 0 Then
                 LblFinUsr4.ForeColor = Color.Red
                 PctTotalusr4.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
@@ -444,6 +449,7 @@ Partial Public Class FrmCierrePrin
                 LblFinUsr4.ForeColor = Color.Green
                 PctTotalusr4.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctTotalusr4.BackgroundImage Then imagenAnterior.Dispose()
         End If
     End Sub
 
@@ -523,11 +529,13 @@ Partial Public Class FrmCierrePrin
 
             e.Handled = True
             TxtCUsr2.Text = Normalizar(TxtCUsr2.Text.Trim)
+            Dim imagenAnterior As Image = PctChqusr2.BackgroundImage
             If TxtChqusr2.Text.Trim = TxtCUsr2.Text.Trim Then
                 PctChqusr2.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctChqusr2.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctChqusr2.BackgroundImage Then imagenAnterior.Dispose()
         End If
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
 
@@ -569,11 +577,13 @@ Partial Public Class FrmCierrePrin
             e.Handled = True
             TxtCUsr3.Text = Normalizar(TxtCUsr3.Text.Trim)
 
+            Dim imagenAnterior As Image = PctChqusr3.BackgroundImage
             If TxtChqusr3.Text.Trim = TxtCUsr3.Text.Trim Then
                 PctChqusr3.BackgroundImage = Image.FromFile(Raiz() & "accept.png")
             Else
                 PctChqusr3.BackgroundImage = Image.FromFile(Raiz() & "decline.png")
             End If
+            If imagenAnterior IsNot Nothing AndAlso imagenAnterior IsNot PctChqusr3.BackgroundImage Then imagenAnterior.Dispose()
         End If
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
 
