@@ -123,6 +123,7 @@ Public Class FrmTurnos
                                 e.CellBounds.Top + 3)
             DtgvPacientes.Rows(e.RowIndex).Height = cealias.Height + 10
             DtgvPacientes.Columns(e.ColumnIndex).Width = cealias.Width + 20
+            cealias.Dispose()
             ' Without this, default painting would draw over the icon.
             e.Handled = True
 
