@@ -655,10 +655,12 @@ Public Class SrptCierre
                                         WHERE d.tdetpgusr=@usr AND (d.tdetacrom='CRT' OR d.tdetacrom='EXA') AND " & rangos.Trim
                     ElseIf tiporepor.Trim = "VDT" Then
                         ' Sales return order detail lines, so column 2 is the item description and
-                        ' column 10 is odtdettotal, not the payment value. The shared headers
-                        ' below cover both shapes.
+                        ' column 10 is the part of odtdettotal that each payment row covers. The shared
+                        ' headers below cover both shapes.
                         textdetalles = "SELECT o.odtdetord, d.tdetpgusr, o.odtdetdescrip, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
-                                               d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo, o.odtdettotal FROM dbo.tbdsOrdDetalle o 
+                                               d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo,
+                                               COALESCE(o.odtdettotal * d.tdetpgvalor / NULLIF((SELECT SUM(x.tdetpgvalor) FROM dbo.tbdsOrdDetPag x
+                                                 WHERE x.tdetpgdocu=d.tdetpgdocu AND x.tdetacrom=d.tdetacrom), 0), 0) AS odtdettotal FROM dbo.tbdsOrdDetalle o 
                                         INNER JOIN dbo.tbdsOrdDetPag d ON o.odtdetord=d.tdetpgdocu  
                                         WHERE d.tdetpgusr=@usr AND d.tdetacrom=@tipo AND " & rangos.Trim
                     End If
@@ -688,7 +690,9 @@ Public Class SrptCierre
                                         WHERE (d.tdetacrom='CRT' OR d.tdetacrom='EXA') AND " & rangos.Trim
                     ElseIf tiporepor.Trim = "VDT" Then
                         textdetalles = "SELECT o.odtdetord, d.tdetpgusr, o.odtdetdescrip, d.tdetpgformpag, d.tdetpgmedpag, d.tdetpgbancocta, d.tdetpglote, 
-                                               d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo, o.odtdettotal FROM dbo.tbdsOrdDetalle o 
+                                               d.tdetpgrefer, d.tdetpgtippg, d.tdetpgplazo,
+                                               COALESCE(o.odtdettotal * d.tdetpgvalor / NULLIF((SELECT SUM(x.tdetpgvalor) FROM dbo.tbdsOrdDetPag x
+                                                 WHERE x.tdetpgdocu=d.tdetpgdocu AND x.tdetacrom=d.tdetacrom), 0), 0) AS odtdettotal FROM dbo.tbdsOrdDetalle o 
                                         INNER JOIN dbo.tbdsOrdDetPag d ON o.odtdetord=d.tdetpgdocu  
                                         WHERE d.tdetacrom=@tipo AND " & rangos.Trim
                     End If
