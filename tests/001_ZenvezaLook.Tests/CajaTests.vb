@@ -216,6 +216,27 @@ Public Class CajaTests
         Assert.Equal("1", Ventas.Fila("SELECT count(*) FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE"))
         Assert.Equal("0.00|0.00|COMPLETO", Ventas.Fila("SELECT p.ciepodt, p.ciepgst, p.ciepobs FROM dbo.tbdsCierrePerso p INNER JOIN dbo.tbdsCierrePrin c ON c.cienum=p.ciepnum WHERE c.ciefec=CURRENT_DATE AND p.ciepusr='PRUEBAVEN'"))
     End Sub
+    <Fact>
+    Public Sub SalesDetailOfTheClosingCountsASaleOnceWhenItWasPaidInTwoForms()
+        Ventas.Limpiar()
+        PrepararCierre()
+        Ventas.Detalle("VDT:99032", "ARMAZON", "Z99032", "ARMAZON PRUEBA", 1, 60D, "ARMAZON PRUEBA")
+        Ventas.Detalle("VDT:99032", "ACCESORIO", "Z99033", "ESTUCHE PRUEBA", 1, 20D, "ESTUCHE PRUEBA")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdDetPag (tdetacrom,tdetpgtipo,tdetpgdocu,tdetpgusr,tdetpgfecha,tdetpgformpag,tdetpgmedpag,tdetpgbancocta,tdetpgnumche,tdetpglote,tdetpgrefer,tdetpgtippg,tdetpgplazo,tdetpgvalor) VALUES " &
+                    "('VDT','VDT:99032','VDT:99032','PRUEBAVEN',CURRENT_DATE,'EFECTIVO','-','-','-','-','-','CONTADO','-',50), ('VDT','VDT:99032','VDT:99032','PRUEBAVEN',CURRENT_DATE,'TAR. CREDITO','VISA','-','-','201','-','CONTADO','-',30)")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton1.Enabled = True
+                               p.ToolStripButton1.PerformClick()
+                               Dim f As FrmCierrePrin = p.MdiChildren.OfType(Of FrmCierrePrin)().Single()
+                               Dim n As Integer = Puesto(f)
+                               Assert.True(n > 0)
+                               Ventas.Pulsar(f.Controls.Find("OptUsr" & n, True).Single())
+                               Ventas.Pulsar(f.OptVdt)
+                               Assert.Equal("80,00", f.LblTotal.Text)
+                               Assert.Equal("50,00", f.LblEfectivo.Text)
+                               Assert.Equal("30,00", f.LblTarjetas.Text)
+                           End Sub)
+    End Sub
 End Class
 
 ''' <summary>Main window, test rows (patients PC:99xxx, orders ...:99xxx, users PRUEBA*), clicks and mails for the sales tests.</summary>
