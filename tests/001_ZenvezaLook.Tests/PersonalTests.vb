@@ -417,6 +417,40 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub CompanyWithoutMailOrKeyIsRegisteredWithDashes()
+        Entorno.Sql("DROP TABLE IF EXISTS dbo.znomina_company")
+        Entorno.Sql("CREATE TABLE dbo.znomina_company AS SELECT * FROM dbo.tbdsCompany")
+        Try
+            Entorno.Sql("DELETE FROM dbo.tbdsCompany")
+            Entorno.EnPantalla(Sub()
+                                   Dim p As MdiPrincipal = Personal.Principal()
+                                   Try
+                                       p.MnuEmprise.PerformClick()
+                                       Dim f As FrmEmpresa = p.MdiChildren.OfType(Of FrmEmpresa)().Single()
+                                       f.TxtEmpresa.Text = "ZNOMINA VISION"
+                                       f.TxtGerente.Text = "LUIS ZNOMINA"
+                                       Personal.Pulsar(f.OptCedula)
+                                       f.TxtRuc.Text = "1600000002"
+                                       f.TxtDireccion.Text = "AV. ALFARO"
+                                       f.TxtCiudad.Text = "PUYO"
+                                       f.TxtFonoa.Text = "2885001"
+                                       Entorno.Teclear(f.TxtFonoa, ChrW(13))
+                                       f.BtnRegistrar.PerformClick()
+                                       Assert.DoesNotContain("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                       Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Finally
+                                       p.Dispose()
+                                   End Try
+                               End Sub)
+            Assert.Equal("ZNOMINA VISION|-|-", Personal.Fila("SELECT empname, empmail, empkey FROM dbo.tbdsCompany"))
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsCompany")
+            Entorno.Sql("INSERT INTO dbo.tbdsCompany SELECT * FROM dbo.znomina_company")
+            Entorno.Sql("DROP TABLE dbo.znomina_company")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AgreementCompanyIsRegisteredWithDiscountsAndStaffThenListedEditedAndTrimmed()
         Personal.Limpiar()
         Entorno.EnPantalla(Sub()
