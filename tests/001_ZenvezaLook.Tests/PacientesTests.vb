@@ -232,6 +232,35 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub NextAgendaContactDoesNotTakeTheWebsiteOfThePreviousOne()
+        Clinica.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.MnuAgenda.PerformClick()
+                                   Dim f As FrmAgenda = p.MdiChildren.OfType(Of FrmAgenda)().Single()
+                                   f.TabControl1.SelectTab(1)
+                                   f.CmbAgenda.SelectedIndex = 1
+                                   f.TxtEmpresa.Text = "PRUEBA WEB"
+                                   f.TxtCity.Text = "PUYO"
+                                   f.TxtWebsite.Text = "www.pruebaweb.ec"
+                                   f.TxtDescri.Text = "CON PAGINA"
+                                   f.BtnAgrega.PerformClick()
+                                   f.TabControl1.SelectTab(1)
+                                   f.CmbAgenda.SelectedIndex = 1
+                                   f.TxtEmpresa.Text = "PRUEBA SINWEB"
+                                   f.TxtCity.Text = "PUYO"
+                                   f.TxtDescri.Text = "SIN PAGINA"
+                                   f.BtnAgrega.PerformClick()
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("www.pruebaweb.ec", Ventas.Fila("SELECT agdweb FROM dbo.tbdsAgenda WHERE agdemp='PRUEBA WEB'"))
+        Assert.Equal("", Ventas.Fila("SELECT agdweb FROM dbo.tbdsAgenda WHERE agdemp='PRUEBA SINWEB'"))
+    End Sub
+
+    <Fact>
     Public Sub ExamIsRecordedAndShownInTheHistory()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97010", "1750000666", "PRUEBAPAC CANO", "LIDIA")
