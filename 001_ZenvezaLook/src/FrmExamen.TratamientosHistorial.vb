@@ -307,7 +307,7 @@ Partial Public Class FrmExamen
                                         AND agvcodpaci='" & codpaci & "' AND atrcodpaci = '" & codpaci & "' AND rxpcodpaci='" & codpaci & "' 
                                         AND rxtcodpaci='" & codpaci & "' AND kercodpaci='" & codpaci & "' AND pctcod='" & codpaci & "'
                                         AND exanumisto=rxfnumisto AND exanumisto=rxanumisto AND exanumisto=agvnumisto AND exanumisto=atrnumisto AND exanumisto=rxpnumisto 
-							                AND exanumisto=rxtnumisto
+							                AND exanumisto=rxtnumisto AND exanumisto=kernumisto
                                 ORDER BY exanumisto DESC"
         If Findpaciente(textexamen) Then
             If examset.Tables("dbo.tbdsPacientes").Rows.Count = 0 Then
