@@ -161,7 +161,7 @@ Partial Public Class FrmPedirLunas
                         AND agvcodpaci='" & codigopaci & "' AND atrcodpaci = '" & codigopaci & "' AND rxpcodpaci='" & codigopaci & "' 
                         AND rxtcodpaci='" & codigopaci & "' AND kercodpaci='" & codigopaci & "' AND pctcod='" & codigopaci & "'
                         AND exanumisto=rxfnumisto AND exanumisto=rxanumisto AND exanumisto=agvnumisto AND exanumisto=atrnumisto AND exanumisto=rxpnumisto 
-						AND exanumisto=rxtnumisto
+						AND exanumisto=rxtnumisto AND exanumisto=kernumisto
                       ORDER BY exanumisto DESC"
         If Findpaciente(textexamen) Then
             If examset.Tables("dbo.tbdsPacientes").Rows.Count = 0 Then
