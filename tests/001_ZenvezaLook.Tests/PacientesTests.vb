@@ -343,6 +343,61 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub DisabilityAndTypedOccupationAreSavedFromTheExam()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97031", "1750000366", "PRUEBAPAC NIETO", "SARA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton4.PerformClick()
+                                   Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+                                   x.TxtPass.Text = "opt2024"
+                                   Entorno.Teclear(x.TxtPass, ChrW(13))
+                                   x.TxtBuscapaci.Text = "PRUEBAPAC NIETO SARA / PC:97031"
+                                   Entorno.EnVentana = Sub(v)
+                                                           Dim a As FrmExapactua = v
+                                                           a.CmbDisca.SelectedItem = "VISUAL"
+                                                           a.CmbOcupa.Text = "ARTESANA"
+                                                           a.BtnActualiza.PerformClick()
+                                                           a.BtnSalir.PerformClick()
+                                                       End Sub
+                                   x.BtnBuscli.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("VISUAL|ARTESANA", Ventas.Fila("SELECT pctdis, pctocp FROM dbo.tbdsPacientes WHERE pctcod='PC:97031'"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientSearchWaitsForTheOptometristsKey()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97032", "1750000374", "PRUEBAPAC PAZ", "OLGA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton4.PerformClick()
+                                   Dim x As FrmExamen = p.MdiChildren.OfType(Of FrmExamen)().Single()
+                                   x.TxtPass.Text = "opt2024"
+                                   x.TxtPaciente.Text = "PC:97032"
+                                   x.TxtBuscapaci.Text = "PRUEBAPAC PAZ OLGA / PC:97032"
+                                   Assert.False(x.BtnBuscar.Enabled)
+                                   Assert.False(x.BtnBuscli.Enabled)
+                                   Entorno.Teclear(x.TxtPass, ChrW(13))
+                                   Assert.True(x.BtnBuscli.Enabled)
+                                   x.TxtPaciente.Clear()
+                                   x.TxtPaciente.Text = "PC:97032"
+                                   Assert.True(x.BtnBuscar.Enabled)
+                                   x.BtnBuscar.PerformClick()
+                                   Assert.Equal("OLGA", x.TxtNomcli.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExamWithoutDiagnosisIsNotSaved()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97011", "1750000555", "PRUEBAPAC RIOS", "IVAN")
@@ -423,6 +478,32 @@ Public Class PacientesTests
                                End Try
                            End Sub)
         Assert.EndsWith("PC97004-1.jpg", CStr(Entorno.Sql("SELECT exaimg FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97004'")))
+    End Sub
+
+    <Fact>
+    Public Sub FullHistoryShowsEachExamWithItsOwnKeratometry()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97033", "1750000382", "PRUEBAPAC SOSA", "ELENA")
+        Clinica.Examen("PC:97033", "HS:0001", New Date(2025, 3, 10))
+        Clinica.Examen("PC:97033", "HS:0002", New Date(2025, 9, 10))
+        Entorno.Sql("UPDATE dbo.tbdsExaKerat SET kerodhori=CASE kernumisto WHEN 'HS:0001' THEN '43.00' ELSE '44.50' END WHERE kercodpaci='PC:97033'")
+        Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97033', 3)")
+        Dim historias As New List(Of String)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97033")
+                                   Ventas.Presionar(x.BtnTodohist)
+                                   historias.Add(Clinica.Queratometrias(Clinica.Reporte("rptiExaConsulta").Single()))
+                                   Ventas.Presionar(x.BtnModifica)
+                                   Dim c As FrmExamConsulta = p.MdiChildren.OfType(Of FrmExamConsulta)().Single()
+                                   c.BtnTodohist.PerformClick()
+                                   historias.Add(Clinica.Queratometrias(Clinica.Reporte("rptiExaConsulta").Single()))
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal({"HS:0002=44.50|HS:0001=43.00", "HS:0002=44.50|HS:0001=43.00"}, historias)
     End Sub
 
     <Fact>
@@ -650,6 +731,11 @@ Friend Module Clinica
     ''' <summary>The first row's value of the column whose name ends with the text.</summary>
     Function Columna(tabla As DataTable, final As String) As String
         Return CStr(tabla.Rows(0)(tabla.Columns.Cast(Of DataColumn)().First(Function(c) c.ColumnName.EndsWith(final)).ColumnName)).Trim()
+    End Function
+
+    ''' <summary>Each row of the full history as exam=right-eye horizontal keratometry, in the report's order.</summary>
+    Function Queratometrias(tabla As DataTable) As String
+        Return String.Join("|", tabla.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("exanumisto")).Trim() & "=" & CStr(r("kerodhori")).Trim()))
     End Function
 
     ''' <summary>The tables a report window of the program showed (its viewer's grids), by the window's name.</summary>
