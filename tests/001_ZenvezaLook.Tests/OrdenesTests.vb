@@ -211,7 +211,7 @@ Public Class OrdenesTests
                           Ventas.Fila("SELECT grtobs FROM dbo.tbdsGarantias WHERE grtodt=@a", orden))
         Assert.Equal("2", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9961'"))
         Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GAREGR- " & orden))
-        Assert.Equal("Z9960|0|4", Ventas.Fila("SELECT krdcode, krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GARING- " & orden))
+        Assert.Equal("Z9960|1|5", Ventas.Fila("SELECT krdcode, krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GARING- " & orden))
     End Sub
     <Fact>
     Public Sub VoidingAnArrivedNearVisionOrderKeepsItsLensesForReuse()
