@@ -452,6 +452,28 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub FrameTransferToABranchWithoutItsRowKeepsTheGroupOnBothKardexLines()
+        Catalogo.Limpiar()
+        Catalogo.Armazon("Z-T12014", "T12 RAYO", "Z", 100D, 2, "Principal")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem32.PerformClick()
+                                   Dim f As FrmKardex = p.MdiChildren.OfType(Of FrmKardex)().Single()
+                                   f.TbcTablero.SelectTab(1)
+                                   f.TxtTcodigo.Text = "Z-T12014"
+                                   f.BtnTcodigo.PerformClick()
+                                   Entorno.Respuesta = DialogResult.Yes
+                                   f.BtnTtransferir.PerformClick()
+                                   Assert.Contains("LA TRANSFERENCIA SE HA REALIZADO SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("2", Catalogo.Fila("SELECT count(*) FROM dbo.tbdsKardex WHERE krdcode='Z-T12014' AND krddocu='TRANSFERENCIA' AND krdgrupo='Z'"))
+    End Sub
+
+    <Fact>
     Public Sub TransferOfAFrameWithoutStockIsRefused()
         Catalogo.Limpiar()
         Catalogo.Armazon("Z-T12013", "T12 RAYO", "Z", 100D, 0, "Principal")
