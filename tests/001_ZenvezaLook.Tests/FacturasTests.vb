@@ -84,6 +84,31 @@ Public Class FacturasTests
         Assert.DoesNotContain("LENTE PRUEBA", visor)
     End Sub
     <Fact>
+    Public Sub TwoProductsOfSeveralUnitsAreStoredWithTheirOwnLineValues()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        Ventas.Paciente("PC:99044", "1710034065", "PEREZ ANA", "ana.lineas@localhost")
+        Ventas.Orden("ODT:99044", "PC:99044", "1710034065", 123.2D, 123.2D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle("ODT:99044", "ARMAZONES", "Z9944", "ARMAZON PRUEBA", 2, 28D, "ARMAZON")
+        Ventas.Detalle("ODT:99044", "LENTES", "Z9945", "LENTE PRUEBA", 2, 33.6D, "MONOFOCAL")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmFactura = Facturar(p, "99044")
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        ' The stored authorized XML reads back whole, and each product keeps its own unit value and total.
+        Dim guardado As Byte() = CType(Entorno.Sql("SELECT docxml FROM dbo.tbdsElectroDocs WHERE doccode='ODT:99044'"), Byte())
+        Dim autorizado As Xml.Linq.XDocument = Xml.Linq.XDocument.Load(New IO.MemoryStream(guardado))
+        Dim factura As Xml.Linq.XDocument = Xml.Linq.XDocument.Parse(autorizado.Descendants("comprobante").Single().Value)
+        Dim lineas As String() = factura.Descendants("detalle").Select(Function(d) d.Element("codigoPrincipal").Value & "|" & d.Element("cantidad").Value & "|" &
+                                                                      d.Element("precioUnitario").Value & "|" & d.Element("precioTotalSinImpuesto").Value).OrderBy(Function(l) l).ToArray()
+        Assert.Equal({"Z9944|2.00|25.00|50.00", "Z9945|2.00|30.00|60.00"}, lineas)
+    End Sub
+    <Fact>
     Public Sub CreditNoteOnAnInvoicedOrderIsAuthorizedMailedAndNumberedOnItsOwnCounter()
         Ventas.Limpiar()
         Ventas.Servicios()
