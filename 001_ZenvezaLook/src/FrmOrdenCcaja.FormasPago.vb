@@ -243,7 +243,9 @@ Partial Public Class FrmOrdenCcaja
 
             End If
             'ACTIVAR EL PUNTO O LA COMA
-            If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
+            If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtEfectivo.Text, ",") > 0 Then
+                e.Handled = True
+            ElseIf Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
                 ' Mid(capnumer, 1, longinum) is the whole current text, so this appends a comma.
                 ' The SendKeys strokes are queued and run after this handler returns.
                 capnumer = TxtEfectivo.Text
@@ -443,7 +445,9 @@ Partial Public Class FrmOrdenCcaja
                 End If
             End If
             'ACTIVAR EL PUNTO O LA COMA
-            If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
+            If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtTransfer.Text, ",") > 0 Then
+                e.Handled = True
+            ElseIf Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
 
                 capnumer = TxtTransfer.Text
                 longinum = Len(capnumer)
