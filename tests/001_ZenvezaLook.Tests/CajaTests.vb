@@ -134,6 +134,54 @@ Public Class CajaTests
                            End Sub)
     End Sub
 
+    ''' <summary>An order of 120,00 with 20,00 paid, loaded in the cash screen (100,00 due).</summary>
+    Private Shared Function CajaCargada(p As MdiPrincipal, orden As String) As FrmOrdenCcaja
+        Ventas.Paciente("PC:" & orden, "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:" & orden, "PC:" & orden, "1710034065", 120D, 20D, "TERMINADO")
+        p.MnuOrdenCaja.PerformClick()
+        Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+        f.TxtPass.Text = "ven2024"
+        Entorno.Teclear(f.TxtPass, ChrW(13))
+        f.TxtFindOdt.Text = orden
+        f.BtnOdt.PerformClick()
+        Ventas.Celda(f.DtgvOrdenes, 1, 0)
+        f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+        f.BtnCargadat.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ChequeAboveTheAmountDueIsRefusedAndNotRecorded()
+        Ventas.Limpiar()
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenCcaja = CajaCargada(p, "99004")
+                               Ventas.Pulsar(f.ChkCheque)
+                               f.TxtBancos.Text = "BANCO PICHINCHA"
+                               f.TxtNcheque.Text = "1234"
+                               f.TxtPagos.Text = "150,00"
+                               Ventas.Presionar(f.BtnPagos)
+                               Assert.Contains(Entorno.Mensajes, Function(m) m.StartsWith("EL VALOR A COBRAR EXCEDE EL MONTO TOTAL."))
+                               Assert.Equal("0,00", f.TxtCheque.Text)
+                           End Sub)
+        Assert.Equal(0, CInt(Entorno.Sql("SELECT count(*) FROM dbo.tbdsOrdDetPag WHERE tdetpgusr='PRUEBAVEN' AND tdetpgformpag='CHEQUES'")))
+    End Sub
+
+    <Fact>
+    Public Sub TransferAcceptedTwiceWithEnterIsRecordedOnce()
+        Ventas.Limpiar()
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenCcaja = CajaCargada(p, "99005")
+                               f.CmbTransfer.SelectedIndex = 0
+                               f.TxtNtrans.Text = "5566"
+                               Entorno.Teclear(f.TxtNtrans, ChrW(13))
+                               f.TxtTransfer.Text = "40,00"
+                               Entorno.Teclear(f.TxtTransfer, ChrW(13))
+                               Entorno.Teclear(f.TxtTransfer, ChrW(13))
+                               Assert.Equal("40,00", f.TxtRecibe.Text)
+                           End Sub)
+        Assert.Equal("1|40.00", Ventas.Fila("SELECT count(*), sum(tdetpgvalor) FROM dbo.tbdsOrdDetPag WHERE tdetpgusr='PRUEBAVEN' AND tdetpgformpag='TRANSFERENCIA'"))
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")

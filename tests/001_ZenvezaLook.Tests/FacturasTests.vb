@@ -143,6 +143,35 @@ Public Class FacturasTests
         Assert.Equal(2, correo.Item3)
     End Sub
     <Fact>
+    Public Sub CreditNoteLinesOfTwoItemsSoldByTheTwoKeepTheirOwnAmounts()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        Ventas.Paciente("PC:99044", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99044", "PC:99044", "1710034065", 112D, 112D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle("ODT:99044", "ARMAZONES", "Z9944", "ARMAZON PRUEBA", 2, 33.6D, "ARMAZON")
+        Ventas.Detalle("ODT:99044", "LENTES", "Z9945", "LENTE PRUEBA", 2, 22.4D, "MONOFOCAL")
+        Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
+                    "VALUES ('001-002-000099044',99044,CURRENT_DATE,'PC:99044','ODT:99044','PEREZ ANA / PC:99044','1710034065','CALLE 1','0999999999','-','EFECTIVO','PRUEBAVEN','-','-','-','-','-','-')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem30.PerformClick()
+                               Dim f As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99044"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Entorno.Respuesta = DialogResult.No
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        Dim xml As String = Text.Encoding.UTF8.GetString(DirectCast(Entorno.Sql("SELECT docxml FROM dbo.tbdsElectroDocs WHERE doccode='ODT:99044'"), Byte()))
+        Assert.Matches("Z9944</codigoInterno>.*?<precioTotalSinImpuesto>60.00<", xml.Replace(vbCr, "").Replace(vbLf, ""))
+        Assert.Matches("Z9945</codigoInterno>.*?<precioTotalSinImpuesto>40.00<", xml.Replace(vbCr, "").Replace(vbLf, ""))
+    End Sub
+    <Fact>
     Public Sub OrderMadeOnTheScreensIsInvoicedAndCreditNotedAsItStands()
         TrabajoTests.PacienteConExamen("PC:99043", "Z9943")
         Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctmail='ana.pantalla@localhost' WHERE pctcod='PC:99043'")
