@@ -98,6 +98,29 @@ Public Class OrdenesTests
     End Sub
 
     <Fact>
+    Public Sub CollectionAlertMailsASecondDueOrderOfTheSamePatient()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        Ventas.Paciente("PC:99123", "1710034065", "PEREZ ANA", "ana.cuotas@localhost")
+        Ventas.Orden("ODT:99123", "PC:99123", "1710034065", 150D, 50D, "ENTREGADO", tipo:="Ord. Crédito")
+        Ventas.Orden("ODT:99124", "PC:99123", "1710034065", 90D, 30D, "ENTREGADO", tipo:="Ord. Crédito")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdRetirosC (retord, retfecp, retesta) VALUES ('ODT:99123', CURRENT_DATE, 'PENDIENTE'), ('ODT:99124', CURRENT_DATE, 'PENDIENTE')")
+        Dim antes As Integer = Ventas.Correos().Count
+        mdlVariables.iniciando = 0
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenRetaler = p.MdiChildren.OfType(Of FrmOrdenRetaler)().Single()
+                               Application.DoEvents()
+                               For Each orden As String In {"ODT:99123", "ODT:99124"}
+                                   Dim fila As Integer = f.DtgvOrden.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = orden).Index
+                                   Ventas.Celda(f.DtgvOrden, 0, fila)
+                                   Ventas.Presionar(f.BtnMail)
+                               Next
+                           End Sub)
+        Assert.Equal(2, Ventas.Correos().Skip(antes).Count(Function(c) c.Item1 = "Notificación de Cuota Pendiente" AndAlso c.Item2 = "ana.cuotas@localhost"))
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdRetirosC WHERE retord IN ('ODT:99123', 'ODT:99124')")
+    End Sub
+
+    <Fact>
     Public Sub VoidingAnOrderReturnsItsFrameToStock()
         Ventas.Limpiar()
         Ventas.Paciente("PC:99017", "1710034065", "PEREZ ANA", "-")

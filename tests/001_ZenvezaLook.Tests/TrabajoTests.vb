@@ -47,6 +47,51 @@ Public Class TrabajoTests
         Assert.Equal("PRC0001", Ventas.Fila("SELECT trpprode FROM dbo.tbdsOrdEjerPro WHERE trpcode=@a", numero))
         Assert.Equal(numero, CStr(tablas("dbo.tbdsOrdTerEjer").Rows(0)("trdcode")))
     End Sub
+
+    <Fact>
+    Public Sub PastTherapyWithoutMeasurementsDoesNotShowThePreviousTherapysValues()
+        Ventas.Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdTerapia WHERE trppaci='PC:99071'")
+        Entorno.Sql("DELETE FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:99071'")
+        Entorno.Sql("DELETE FROM dbo.tbdsExaRxFi WHERE rxfcodpaci='PC:99071'")
+        Ventas.Paciente("PC:99071", "1710034065", "PEREZ ANA", "-")
+        Entorno.Sql("INSERT INTO dbo.tbdsExaGeneral (exacodpaci,exanumisto,exausr,exafechisto,exadiagod,exadiagoi,exacieod,exacieoi,examoti) VALUES ('PC:99071','1','PRUEBAOPT',CURRENT_DATE,'INSUF. CONVERGENCIA','INSUF. CONVERGENCIA','H51.1','H51.1','ORTO')")
+        Entorno.Sql("INSERT INTO dbo.tbdsExaRxFi (rxfcodpaci,rxfnumisto,rxfodesf,rxfodcyl,rxfodeje,rxfodav,rxfodavc,rxfoiesf,rxfoicyl,rxfoieje,rxfoiav,rxfoiavc) VALUES ('PC:99071','1','+0.50','-','-','20/20','20/20','+0.50','-','-','20/20','20/20')")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdTerapia (trpcode,trppaci,trpfec,trpfecx,agvodvl,agvoivl,agvodvc,agvoivc,dsvodmed,dsvodeje,dsvodbase,dsvoimed,dsvoieje,dsvoibase," &
+                    "rsod,osod,rtod,oiod,riod,rsoi,osoi,rtoi,oioi,rioi,trpprog) VALUES ('TRP:9971','PC:99071',LOCALTIMESTAMP,CURRENT_DATE,'20/40','20/40','20/30','20/30'," &
+                    "'2','90','UP','2','90','UP','-','-','-','-','-','-','-','-','-','-','MEJORA')")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdTerapia (trpcode,trppaci,trpfec,trpfecx) VALUES ('TRP:9972','PC:99071',LOCALTIMESTAMP,CURRENT_DATE)")
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripButton11.PerformClick()
+                                   Dim f As FrmOrdenTerapia = p.MdiChildren.OfType(Of FrmOrdenTerapia)().Single()
+                                   f.TxtNomcli.Text = "PEREZ ANA / PC:99071"
+                                   f.BtnBuscli.Enabled = True
+                                   f.BtnBuscli.PerformClick()
+                                   For Each terapia As String In {"TRP:9971", "TRP:9972"}
+                                       f.LstTera.SelectedIndex = f.LstTera.Items.Cast(Of Object)().ToList().FindIndex(Function(i) CStr(i).StartsWith(terapia))
+                                       Ventas.Pulsar(f.LstTera)
+                                       If terapia = "TRP:9971" Then Assert.Equal("20/40", f.AgvOdl.Text)
+                                   Next
+                                   Assert.Equal("-", f.AgvOdl.Text)
+                                   Assert.NotEqual("MEJORA", f.TxtProgre.Text)
+                               End Sub)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsOrdTerapia WHERE trppaci='PC:99071'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClickingTheBlankSpaceOfTheTherapyListPicksNothing()
+        Ventas.Limpiar()
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton11.PerformClick()
+                               Dim f As FrmOrdenTerapia = p.MdiChildren.OfType(Of FrmOrdenTerapia)().Single()
+                               f.LstEjer.SelectedIndex = -1
+                               Ventas.Pulsar(f.LstEjer)
+                               Assert.Equal(String.Empty, f.TxtCoter.Text)
+                           End Sub)
+    End Sub
     ''' <summary>A patient with one exam (history 1, far vision) and a frame Z9980 of 57,50 + VAT in stock at Principal.</summary>
     Friend Shared Sub PacienteConExamen(paciente As String, Optional armazon As String = "Z9980")
         Ventas.Limpiar()
