@@ -322,4 +322,71 @@ Public Class TrabajoTests
         Assert.Equal("ODT:99085", CStr(tablas("dbo.tbdsOrdTrabajo").Rows(0)("ordnum")))
         Assert.Equal("Z9985", CStr(tablas("dbo.tbdsOrdTrabajo1").Rows(0)("odtdetcode")).Trim())
     End Sub
+    <Fact>
+    Public Sub SharedSalesAccountIsRefusedWithoutStayingSignedIn()
+        Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'")
+        Entorno.Sql("DELETE FROM dbo.tbdsEmpresa WHERE emplog='VENTASUNO'")
+        Entorno.Sql("DELETE FROM dbo.tbdsEmpleados WHERE trbusr='VENTASUNO'")
+        Entorno.Sql("INSERT INTO dbo.tbdsEmpleados (trbusr,trbced,trbnom,trbapel,trbgen) VALUES ('VENTASUNO','0990000019','VENTAS','UNO','Masculino')")
+        Entorno.Sql("INSERT INTO dbo.tbdsEmpresa (emplog,empced,empcrg) VALUES ('VENTASUNO','0990000019','Vendedor')")
+        Entorno.Sql("INSERT INTO dbo.tbdsUsuarios (usremp,usrswt,usraut) VALUES ('VENTASUNO',@a,0)", mdlRutinas.Encriptar("vtauno2024"))
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripButton2.PerformClick()
+                                   Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
+                                   f.TxtPass.Text = "vtauno2024"
+                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   Assert.Contains("CLAVE DE ACCESO NO REGISTRADA O EMPLEADO NO REGISTRADO", Entorno.Mensajes)
+                                   Assert.False(f.GroupBox18.Enabled)
+                               End Sub)
+            Assert.Equal("0", Ventas.Fila("SELECT usraut FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'"))
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'")
+            Entorno.Sql("DELETE FROM dbo.tbdsEmpresa WHERE emplog='VENTASUNO'")
+            Entorno.Sql("DELETE FROM dbo.tbdsEmpleados WHERE trbusr='VENTASUNO'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChequeAboveTheOrderTotalIsRefusedAndNotRecorded()
+        PacienteConExamen("PC:99086", "Z9986")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99086", "Z9986")
+                               Assert.Equal("64,40", f.TxtTotal.Text)
+                               Ventas.Pulsar(f.ChkCheque)
+                               f.TxtBancos.Text = "BANCO PICHINCHA"
+                               f.TxtNcheque.Text = "1234"
+                               f.TxtPagos.Text = "100,00"
+                               Ventas.Presionar(f.BtnPagos)
+                               Assert.Contains("EL VALOR A COBRAR EXCEDE EL MONTO TOTAL." & vbCrLf & "POR FAVOR VERIFICAR VALORES DIGITADOS", Entorno.Mensajes)
+                               Assert.Equal("0,00", f.TxtCheque.Text)
+                               Ventas.Presionar(f.BtnSalir)
+                           End Sub)
+        Assert.Equal("0", Ventas.Fila("SELECT count(*) FROM dbo.tbdsOrdDetPag WHERE tdetpgusr='PRUEBAVEN' AND tdetpgformpag='CHEQUES'"))
+    End Sub
+
+    <Fact>
+    Public Sub CentringFileLoadedTwiceKeepsTheMeasuresOfTheFile()
+        PacienteConExamen("PC:99088", "Z9988")
+        Entorno.Sql("UPDATE dbo.tbdsExaGeneral SET exatpvis='Multifocal' WHERE exacodpaci='PC:99088'")
+        IO.Directory.CreateDirectory("C:/PDFs")
+        IO.File.WriteAllLines("C:/PDFs/_PC_99088.txt", {"IPD=31.5;32.0", "NPD=30.0;30.5", "SEGDHT=18.2;18.4", "SEGHT=20.0;20.1", "HBOX=52.1;52.3", "VBOX=38.0;38.2", "FED=55.0;55.1"})
+        Ventas.EnPrincipal(Sub(p)
+                               Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
+                               p.ToolStripButton2.PerformClick()
+                               Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.optPrin.Checked = True
+                               Ventas.Pulsar(f.OptOrden)
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99088"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Pulsar(f.OptMla)
+                               Ventas.Presionar(f.BtnCargalente)
+                               Ventas.Presionar(f.BtnCargalente)
+                               Assert.Equal("31.5|32.0|60.5|18.2|20.0|52.1|38.0|55.0",
+                                            String.Join("|", f.TxtNasleder.Text, f.TxtNasleizq.Text, f.TxtInterce.Text, f.TxtAltmder.Text, f.TxtAltcder.Text, f.TxtHbox.Text, f.TxtVbox.Text, f.TxtDiam.Text))
+                               Ventas.Presionar(f.BtnSalir)
+                           End Sub)
+    End Sub
 End Class
