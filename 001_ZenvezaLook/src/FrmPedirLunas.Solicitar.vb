@@ -488,10 +488,12 @@ Partial Public Class FrmPedirLunas
         ' The button is disabled before the insert, so a second click cannot send a duplicate
         ' request. It is enabled again if Solicitar fails to save the request.
         BtnSolicitarD.Enabled = False
-        ' usrpedido is only overwritten here. Without an earlier request it keeps whatever value
-        ' it already had.
+        ' usrpedido is set here for this eye: a re-request note when it had an earlier request,
+        ' else the normal note, whatever the other eye's request left in it.
         If LblSoliA.Text.Trim <> String.Empty Then
             usrpedido = "RE-SOLICITADO POR: " & LblPass.Text.Trim
+        Else
+            usrpedido = "PEDIDO NORMAL"
         End If
         Solicitar("DERECHO", RxfodEsf.Text.Trim, RxfodCyl.Text.Trim, RxfodEje.Text.Trim, TxtLenteD.Text.Trim, TxtAdd1.Text.Trim)
         If Not solicitado Then
