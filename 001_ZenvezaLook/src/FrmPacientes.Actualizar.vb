@@ -140,13 +140,15 @@ Partial Public Class FrmPacientes
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Wikclose()
+            Me.BtnActualiza.Enabled = True
+            Exit Sub
         Finally
             If Not IsDBNull(mainframe) Then
                 Wikclose()
             End If
         End Try
-        ' The form closes whether the save succeeded or failed. Only the validation exits above
-        ' leave it open.
+        ' The form closes only when the save succeeded. A failed save and the validation exits
+        ' above leave it open.
         Me.Close()
     End Sub
     Private Sub TxtNocupa_GotFocus(sender As Object, e As EventArgs) Handles _
