@@ -39,6 +39,23 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub ShortSearchOfOneSurnameAndOneNameFillsBothBoxes()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PAZ ANA"
+                                   f.BtnBuscar.PerformClick()
+                                   Assert.Equal("PAZ", f.TxtApelcli.Text.Trim())
+                                   Assert.Equal("ANA", f.TxtNomcli.Text.Trim())
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NewPatientIsNamedByTheIdCardRegistry()
         Clinica.Limpiar()
         Dim consultas As Integer = CInt(Entorno.Sql("SELECT xapicedu FROM dbo.tbdsCadenas"))

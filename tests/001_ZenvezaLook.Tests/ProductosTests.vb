@@ -189,6 +189,55 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub SparePartCodeChangedAfterItsLookupIsLookedUpAgain()
+        Catalogo.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsProductos (prdcate,prdgrupo,prdcode,prdnomdis,prdmar,prdmode,prdmater,prdprove) VALUES ('REPUESTOS','-','T12RP2','TORNILLO','-','-','-','-')")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuRepuesto.PerformClick()
+                                   Dim f As FrmProdRepuestos = p.MdiChildren.OfType(Of FrmProdRepuestos)().Single()
+                                   f.TxtRepcode.Text = "T12RP3"
+                                   Entorno.Teclear(f.TxtRepcode, ChrW(13))
+                                   f.TxtRepnombre.Text = "PLAQUETA SILICONA"
+                                   f.TxtRepcode.Text = "T12RP2"
+                                   f.TxtRepprecio.Text = "2,30"
+                                   Entorno.Teclear(f.TxtRepprecio, ChrW(13))
+                                   f.BtnRepaceptar.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   Assert.True(f.BtnRepaceptar.Enabled)
+                                   Assert.True(f.GroupBox7.Enabled)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("1", Catalogo.Fila("SELECT count(*) FROM dbo.tbdsProductos WHERE prdcode='T12RP2'"))
+        Assert.Null(Catalogo.Fila("SELECT prdscode FROM dbo.tbdsProdStock WHERE prdscode='T12RP2'"))
+    End Sub
+
+    <Fact>
+    Public Sub FrameAlreadyDiscountedIsRefusedWhenFirstDiscountModeIsChosenAfterIt()
+        Catalogo.Limpiar()
+        Catalogo.Armazon("Z-T12004", "T12 RAYO", "Z", 100D, 1, "Principal")
+        Entorno.Sql("INSERT INTO dbo.tbdsProduDesto (prdcated,prdcoded,prdmard,prdpred) VALUES ('ARMAZONES','Z-T12004','T12 RAYO -25 % Dscto.',75)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem22.PerformClick()
+                                   Dim f As FrmProdArmDesto = p.MdiChildren.OfType(Of FrmProdArmDesto)().Single()
+                                   Catalogo.Pulsar(f.OptActu)
+                                   f.TxtArmcod.Text = "Z-T12004"
+                                   f.CmbDesto.SelectedItem = "35 %"
+                                   Catalogo.Pulsar(f.OptDesto)
+                                   Assert.Equal(String.Empty, f.TxtArmcod.Text)
+                                   Assert.False(f.btnCambiar.Enabled)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ServiceKeepsItsDeliveryDays()
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
