@@ -220,22 +220,24 @@ Public Class FrmProdLenBode
         End Try
         ' Rebinding the grid regenerates its columns, so headers and widths have to be set again
         ' after every load.
-        With DtgvStock
-            .Columns(0).HeaderText = "PROTECCION"
-            .Columns(1).HeaderText = "ESFERA"
-            .Columns(2).HeaderText = "CYLINDRO"
-            .Columns(3).HeaderText = "STOCK ACTUAL"
-            .Columns(4).HeaderText = "LIMITE"
-            .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(1).Width = 80
-            .Columns(2).Width = 80
-            .Columns(3).Width = 80
-            .Columns(4).Width = 80
-        End With
+        If DtgvStock.Columns.Count > 4 Then
+            With DtgvStock
+                .Columns(0).HeaderText = "PROTECCION"
+                .Columns(1).HeaderText = "ESFERA"
+                .Columns(2).HeaderText = "CYLINDRO"
+                .Columns(3).HeaderText = "STOCK ACTUAL"
+                .Columns(4).HeaderText = "LIMITE"
+                .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns(1).Width = 80
+                .Columns(2).Width = 80
+                .Columns(3).Width = 80
+                .Columns(4).Width = 80
+            End With
+        End If
         TxtEsf.Clear()
         TxtCyl.Clear()
         TxtStok.Clear()
