@@ -59,6 +59,61 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub LensWithASphereLimitTypedWithoutSignIsSavedWithItsRanges()
+        Lentes.Limpiar()
+        Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenCat (lenctg,sglctg) VALUES ('T12 DISENO','pdso'),('T12 ORGANICO','mtr')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenMrk (nommrk,sglmrk) VALUES ('T12 VISTA','mrkA')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenCol (nomcol,sglcol) VALUES ('T12 BLANCO','prclr')")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem16.PerformClick()
+                                   Dim f As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
+                                   f.CmbProve.SelectedItem = "T12 LABORATORIO"
+                                   f.CmbDiseno.SelectedItem = "T12 DISENO"
+                                   f.CmbCondi.SelectedItem = "TERMINADOS"
+                                   f.CmbMarcaA.SelectedItem = "T12 VISTA"
+                                   f.TxtNombre.Text = "T12 LENTE SIN SIGNO"
+                                   f.CmbMaterial.SelectedItem = "T12 ORGANICO"
+                                   f.CmbColorA.SelectedItem = "T12 BLANCO"
+                                   f.CmbIndice.SelectedItem = "NORMAL / 1.498 - 1.53"
+                                   f.TxtEsflmi.Text = "-6.00"
+                                   f.TxtEsflma.Text = "4.00"
+                                   f.TxtCosto.Text = "22,40"
+                                   f.TxtVenta.Text = "56,00"
+                                   Entorno.Teclear(f.TxtVenta, ChrW(13))
+                                   f.BtnAceptar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Dim codigo As String = Catalogo.Fila("SELECT lencode FROM dbo.tbdsProduLentes WHERE lennombre='T12 LENTE SIN SIGNO'")
+        Assert.Equal("-6.00|4.00|-6.00|4.00", Catalogo.Fila("SELECT medesflmi, medesflma, medesflmin, medesflman FROM dbo.tbdsProLenMed WHERE medcode=@a", codigo))
+        Assert.Equal("20.00|50.00", Catalogo.Fila("SELECT valcosto, valprecio FROM dbo.tbdsProLenValo WHERE valcode=@a", codigo))
+    End Sub
+
+    <Fact>
+    Public Sub LensScreenActivatedAgainListsEachSupplierOnceAndKeepsTheChosenOne()
+        Lentes.Limpiar()
+        Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem16.PerformClick()
+                                   Dim f As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
+                                   f.CmbProve.SelectedItem = "T12 LABORATORIO"
+                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Assert.Equal(1, f.CmbProve.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 LABORATORIO"))
+                                   Assert.Equal("T12 LABORATORIO", f.CmbProve.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LensFoundByHeightIsEditedWithNetPrices()
         Lentes.Limpiar()
         Lentes.Lente("T12.L.1", "T12 LENTE DOS", "18", 40D)

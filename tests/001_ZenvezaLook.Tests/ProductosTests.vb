@@ -135,6 +135,43 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub ContactLensWithAnAdditionTypedWithoutSignIsSavedWithItsRanges()
+        Catalogo.Limpiar()
+        Catalogo.Proveedor("PR.19813", "T12 LENTICON")
+        For Each d As String() In {New String() {"MRK", "T12 ACUVUE"}, New String() {"CLR", "T12 AZUL"}, New String() {"TPO", "T12 MENSUAL"}}
+            Entorno.Sql("INSERT INTO dbo.tbdsProdDetalle (prdcate,prdcode,prdnombre) VALUES ('LCT',@a,@b)", d(0), d(1))
+        Next
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuLcontacto.PerformClick()
+                                   Dim f As FrmProdLentecon = p.MdiChildren.OfType(Of FrmProdLentecon)().Single()
+                                   f.TxtLenccode.Text = "T12LC2"
+                                   Entorno.Teclear(f.TxtLenccode, ChrW(13))
+                                   f.TxtLencdiseno.Text = "MULTIFOCAL T12"
+                                   f.CmbLencmarca.SelectedItem = "T12 ACUVUE"
+                                   f.CmbLenccolor.SelectedItem = "T12 AZUL"
+                                   f.CmbLentipo.SelectedItem = "T12 MENSUAL"
+                                   f.CmbLencprove.SelectedItem = "T12 LENTICON"
+                                   f.TxtLencprecio.Text = "44,80"
+                                   Entorno.Teclear(f.TxtLencprecio, ChrW(13))
+                                   f.TxtLencmini.Text = "33,60"
+                                   Entorno.Teclear(f.TxtLencmini, ChrW(13))
+                                   f.TxtCaja.Text = "6"
+                                   Entorno.Teclear(f.TxtCaja, ChrW(13))
+                                   f.TxtEsflma.Text = "+6.00"
+                                   f.TxtEsflmi.Text = "-10.00"
+                                   f.TxtAddlmi.Text = "1.00"
+                                   f.TxtAddlma.Text = "2.50"
+                                   f.BtnLencaceptar.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("1.00|2.50|1.00|2.50", Catalogo.Fila("SELECT medaddlmi, medaddlma, medaddlmin, medaddlman FROM dbo.tbdsProLenMed WHERE medcode='T12LC2'"))
+    End Sub
+
+    <Fact>
     Public Sub ReadingGlassesKeepTheirWholeBrandInPricesAndStock()
         Catalogo.Limpiar()
         Catalogo.Proveedor("PR.19814", "T12 LECTORES")
