@@ -172,11 +172,10 @@ Partial Public Class FrmProdLenMody
     End Sub
 
     ''' <summary>
-    ''' Both buttons are disabled before the prompt. Answering No closes the form without saving.
+    ''' Both buttons are disabled once the required fields are filled. Answering No closes the form
+    ''' without saving.
     ''' </summary>
     Private Sub BtnMody_Click(sender As Object, e As EventArgs) Handles BtnMody.Click
-        BtnMody.Enabled = False
-        BtnEli.Enabled = False
         responselen = MsgBox("LOS CAMBIOS A REALIZAR NO PODRAN REGRESAR A SU ESTADO ANTERIOR" & vbNewLine & "¿ESTA SEGURO DE MODIFICAR?", vbInformation + vbYesNo, Titulos & " - Informa")
         If responselen = MsgBoxResult.Yes Then
             ' The required fields are design, material, colour A, supplier, condition, category,
@@ -307,6 +306,8 @@ Partial Public Class FrmProdLenMody
                 Blanco()
                 Exit Sub
             End If
+            BtnMody.Enabled = False
+            BtnEli.Enabled = False
 
             ' The three UPDATEs run in order: lens details, prescription ranges, then prices. All
             ' of them match the same trimmed TxtCode. An exception in any step skips the rest and
@@ -580,6 +581,8 @@ Partial Public Class FrmProdLenMody
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Wikclose()
+                BtnMody.Enabled = True
+                BtnEli.Enabled = True
             Finally
                 If Not IsDBNull(mainframe) Then
                     Wikclose()
