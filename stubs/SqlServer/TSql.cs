@@ -185,7 +185,9 @@ static class TSql
             {
                 var k = t[i];
                 int p = Prev(i, from), n = Next(i, to);
-                if (k.Kind == K.Word && n < to && t[n].Text == "(" && Call(Up(i), n, to, out var call, out var close))
+                if (k.Kind == K.Word && Up(i) == "WITH" && n < to && t[n].Text == "(" && Up(Next(n, to)) is "UPDLOCK" or "HOLDLOCK" or "ROWLOCK" or "NOLOCK")
+                    i = Close(n, to);   // table hints: PostgreSQL has none
+                else if (k.Kind == K.Word && n < to && t[n].Text == "(" && Call(Up(i), n, to, out var call, out var close))
                 {
                     sb.Append(call);
                     i = close;
