@@ -11,44 +11,18 @@ Public Class LentesTests
 
     <Fact>
     Public Sub LensIsRegisteredWithItsRangesNetPricesAndStockAndNewClassesAndColoursShowInTheirLists()
-        Lentes.Limpiar()
-        Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
-        Entorno.Sql("INSERT INTO dbo.tbdsProLenCat (lenctg,sglctg) VALUES ('T12 DISENO','pdso'),('T12 ORGANICO','mtr')")
-        Entorno.Sql("INSERT INTO dbo.tbdsProLenMrk (nommrk,sglmrk) VALUES ('T12 VISTA','mrkA')")
-        Entorno.Sql("INSERT INTO dbo.tbdsProLenCol (nomcol,sglcol) VALUES ('T12 BLANCO','prclr')")
-        Entorno.EnPantalla(Sub()
-                               Dim p As MdiPrincipal = Catalogo.Principal()
-                               Try
-                                   p.ToolStripMenuItem16.PerformClick()
-                                   Dim f As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
-                                   f.CmbProve.SelectedItem = "T12 LABORATORIO"
-                                   f.CmbDiseno.SelectedItem = "T12 DISENO"
-                                   f.CmbCondi.SelectedItem = "TERMINADOS"
-                                   f.CmbMarcaA.SelectedItem = "T12 VISTA"
-                                   f.TxtNombre.Text = "T12 LENTE UNO"
-                                   f.CmbMaterial.SelectedItem = "T12 ORGANICO"
-                                   f.TxtClase.Text = "T12 CLASE"
-                                   f.BtnClase.PerformClick()
-                                   Assert.Contains("T12 CLASE", f.CmbClase.Items.Cast(Of Object).Select(Function(o) CStr(o)))
-                                   f.CmbColorA.SelectedItem = "T12 BLANCO"
-                                   f.TxtColorB.Text = "T12 VERDE"
-                                   f.BtnColorB.PerformClick()
-                                   Assert.Contains("T12 VERDE", f.CmbColorB.Items.Cast(Of Object).Select(Function(o) CStr(o)))
-                                   f.CmbClase.SelectedItem = "T12 CLASE"
-                                   f.CmbColorA.SelectedItem = "T12 BLANCO"
-                                   f.CmbColorB.SelectedItem = "T12 VERDE"
-                                   f.CmbIndice.SelectedItem = "NORMAL / 1.498 - 1.53"
-                                   f.TxtEsflmi.Text = "-6.00"
-                                   f.TxtEsflma.Text = "+4.00"
-                                   f.TxtCosto.Text = "22,40"
-                                   f.TxtVenta.Text = "56,00"
-                                   Entorno.Teclear(f.TxtVenta, ChrW(13))
-                                   f.BtnAceptar.PerformClick()
-                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
-                               Finally
-                                   p.Dispose()
-                               End Try
-                           End Sub)
+        RegistraLente("T12 LENTE UNO", "+4.00", Sub(f)
+                                                    f.TxtClase.Text = "T12 CLASE"
+                                                    f.BtnClase.PerformClick()
+                                                    Assert.Contains("T12 CLASE", f.CmbClase.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                                    f.CmbColorA.SelectedItem = "T12 BLANCO"
+                                                    f.TxtColorB.Text = "T12 VERDE"
+                                                    f.BtnColorB.PerformClick()
+                                                    Assert.Contains("T12 VERDE", f.CmbColorB.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                                    f.CmbClase.SelectedItem = "T12 CLASE"
+                                                    f.CmbColorA.SelectedItem = "T12 BLANCO"
+                                                    f.CmbColorB.SelectedItem = "T12 VERDE"
+                                                End Sub)
         Dim codigo As String = Catalogo.Fila("SELECT lencode FROM dbo.tbdsProduLentes WHERE lennombre='T12 LENTE UNO'")
         Assert.StartsWith("L.D.M.CL.-.", codigo)
         Assert.Equal("LENTES|T12 DISENO|T12 VISTA|T12 CLASE|T12 BLANCO|T12 VERDE|NORMAL|NORMAL / 1.498",
@@ -60,6 +34,14 @@ Public Class LentesTests
 
     <Fact>
     Public Sub LensWithASphereLimitTypedWithoutSignIsSavedWithItsRanges()
+        RegistraLente("T12 LENTE SIN SIGNO", "4.00", Nothing)
+        Dim codigo As String = Catalogo.Fila("SELECT lencode FROM dbo.tbdsProduLentes WHERE lennombre='T12 LENTE SIN SIGNO'")
+        Assert.Equal("-6.00|4.00|-6.00|4.00", Catalogo.Fila("SELECT medesflmi, medesflma, medesflmin, medesflman FROM dbo.tbdsProLenMed WHERE medcode=@a", codigo))
+        Assert.Equal("20.00|50.00", Catalogo.Fila("SELECT valcosto, valprecio FROM dbo.tbdsProLenValo WHERE valcode=@a", codigo))
+    End Sub
+
+    ' Registers a T12 lens through its screen with the given upper sphere limit; mas runs after the material is chosen.
+    Private Shared Sub RegistraLente(nombre As String, esferamax As String, mas As Action(Of FrmProdLentes))
         Lentes.Limpiar()
         Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
         Entorno.Sql("INSERT INTO dbo.tbdsProLenCat (lenctg,sglctg) VALUES ('T12 DISENO','pdso'),('T12 ORGANICO','mtr')")
@@ -74,12 +56,13 @@ Public Class LentesTests
                                    f.CmbDiseno.SelectedItem = "T12 DISENO"
                                    f.CmbCondi.SelectedItem = "TERMINADOS"
                                    f.CmbMarcaA.SelectedItem = "T12 VISTA"
-                                   f.TxtNombre.Text = "T12 LENTE SIN SIGNO"
+                                   f.TxtNombre.Text = nombre
                                    f.CmbMaterial.SelectedItem = "T12 ORGANICO"
+                                   If mas IsNot Nothing Then mas(f)
                                    f.CmbColorA.SelectedItem = "T12 BLANCO"
                                    f.CmbIndice.SelectedItem = "NORMAL / 1.498 - 1.53"
                                    f.TxtEsflmi.Text = "-6.00"
-                                   f.TxtEsflma.Text = "4.00"
+                                   f.TxtEsflma.Text = esferamax
                                    f.TxtCosto.Text = "22,40"
                                    f.TxtVenta.Text = "56,00"
                                    Entorno.Teclear(f.TxtVenta, ChrW(13))
@@ -89,9 +72,6 @@ Public Class LentesTests
                                    p.Dispose()
                                End Try
                            End Sub)
-        Dim codigo As String = Catalogo.Fila("SELECT lencode FROM dbo.tbdsProduLentes WHERE lennombre='T12 LENTE SIN SIGNO'")
-        Assert.Equal("-6.00|4.00|-6.00|4.00", Catalogo.Fila("SELECT medesflmi, medesflma, medesflmin, medesflman FROM dbo.tbdsProLenMed WHERE medcode=@a", codigo))
-        Assert.Equal("20.00|50.00", Catalogo.Fila("SELECT valcosto, valprecio FROM dbo.tbdsProLenValo WHERE valcode=@a", codigo))
     End Sub
 
     <Fact>

@@ -96,36 +96,7 @@ Public Class ProductosTests
 
     <Fact>
     Public Sub ContactLensIsRegisteredInTheProductAndLensCataloguesWithoutVat()
-        Catalogo.Limpiar()
-        Catalogo.Proveedor("PR.19813", "T12 LENTICON")
-        For Each d As String() In {New String() {"MRK", "T12 ACUVUE"}, New String() {"CLR", "T12 AZUL"}, New String() {"TPO", "T12 MENSUAL"}}
-            Entorno.Sql("INSERT INTO dbo.tbdsProdDetalle (prdcate,prdcode,prdnombre) VALUES ('LCT',@a,@b)", d(0), d(1))
-        Next
-        Entorno.EnPantalla(Sub()
-                               Dim p As MdiPrincipal = Catalogo.Principal()
-                               Try
-                                   p.MnuLcontacto.PerformClick()
-                                   Dim f As FrmProdLentecon = p.MdiChildren.OfType(Of FrmProdLentecon)().Single()
-                                   f.TxtLenccode.Text = "T12LC1"
-                                   Entorno.Teclear(f.TxtLenccode, ChrW(13))
-                                   f.TxtLencdiseno.Text = "OASYS T12"
-                                   f.CmbLencmarca.SelectedItem = "T12 ACUVUE"
-                                   f.CmbLenccolor.SelectedItem = "T12 AZUL"
-                                   f.CmbLentipo.SelectedItem = "T12 MENSUAL"
-                                   f.CmbLencprove.SelectedItem = "T12 LENTICON"
-                                   f.TxtLencprecio.Text = "44,80"
-                                   Entorno.Teclear(f.TxtLencprecio, ChrW(13))
-                                   f.TxtLencmini.Text = "33,60"
-                                   Entorno.Teclear(f.TxtLencmini, ChrW(13))
-                                   f.TxtCaja.Text = "6"
-                                   Entorno.Teclear(f.TxtCaja, ChrW(13))
-                                   f.TxtEsflma.Text = "+6.00"
-                                   f.TxtEsflmi.Text = "-10.00"
-                                   f.BtnLencaceptar.PerformClick()
-                               Finally
-                                   p.Dispose()
-                               End Try
-                           End Sub)
+        RegistraLenteContacto("T12LC1", "OASYS T12", Nothing)
         Assert.Equal("OASYS T12|T12 ACUVUE|T12 MENSUAL|T12 AZUL|PR.19813", Catalogo.Fila("SELECT prdnomdis, prdmar, prdmode, prdcolor, prdprove FROM dbo.tbdsProductos WHERE prdcode='T12LC1' AND prdcate='L. CONTACTO'"))
         Assert.Equal("+6.00|-10.00|6", Catalogo.Fila("SELECT prdesfmax, prdesfmin, prdcaja FROM dbo.tbdsProduLenConta WHERE prdcode='T12LC1'"))
         Assert.Equal("40.00|30.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12LC1'"))
@@ -136,6 +107,15 @@ Public Class ProductosTests
 
     <Fact>
     Public Sub ContactLensWithAnAdditionTypedWithoutSignIsSavedWithItsRanges()
+        RegistraLenteContacto("T12LC2", "MULTIFOCAL T12", Sub(f)
+                                                              f.TxtAddlmi.Text = "1.00"
+                                                              f.TxtAddlma.Text = "2.50"
+                                                          End Sub)
+        Assert.Equal("1.00|2.50|1.00|2.50", Catalogo.Fila("SELECT medaddlmi, medaddlma, medaddlmin, medaddlman FROM dbo.tbdsProLenMed WHERE medcode='T12LC2'"))
+    End Sub
+
+    ' Registers a T12 contact lens through its screen; mas fills more boxes before saving.
+    Private Shared Sub RegistraLenteContacto(codigo As String, diseno As String, mas As Action(Of FrmProdLentecon))
         Catalogo.Limpiar()
         Catalogo.Proveedor("PR.19813", "T12 LENTICON")
         For Each d As String() In {New String() {"MRK", "T12 ACUVUE"}, New String() {"CLR", "T12 AZUL"}, New String() {"TPO", "T12 MENSUAL"}}
@@ -146,9 +126,9 @@ Public Class ProductosTests
                                Try
                                    p.MnuLcontacto.PerformClick()
                                    Dim f As FrmProdLentecon = p.MdiChildren.OfType(Of FrmProdLentecon)().Single()
-                                   f.TxtLenccode.Text = "T12LC2"
+                                   f.TxtLenccode.Text = codigo
                                    Entorno.Teclear(f.TxtLenccode, ChrW(13))
-                                   f.TxtLencdiseno.Text = "MULTIFOCAL T12"
+                                   f.TxtLencdiseno.Text = diseno
                                    f.CmbLencmarca.SelectedItem = "T12 ACUVUE"
                                    f.CmbLenccolor.SelectedItem = "T12 AZUL"
                                    f.CmbLentipo.SelectedItem = "T12 MENSUAL"
@@ -161,14 +141,12 @@ Public Class ProductosTests
                                    Entorno.Teclear(f.TxtCaja, ChrW(13))
                                    f.TxtEsflma.Text = "+6.00"
                                    f.TxtEsflmi.Text = "-10.00"
-                                   f.TxtAddlmi.Text = "1.00"
-                                   f.TxtAddlma.Text = "2.50"
+                                   If mas IsNot Nothing Then mas(f)
                                    f.BtnLencaceptar.PerformClick()
                                Finally
                                    p.Dispose()
                                End Try
                            End Sub)
-        Assert.Equal("1.00|2.50|1.00|2.50", Catalogo.Fila("SELECT medaddlmi, medaddlma, medaddlmin, medaddlman FROM dbo.tbdsProLenMed WHERE medcode='T12LC2'"))
     End Sub
 
     <Fact>
