@@ -137,12 +137,16 @@ Public Class FrmProduCambio
                 lectorprodus = cmdprodus.ExecuteReader
                 ' Each row overwrites the label, so when several rows match, the last one read is
                 ' shown.
+                LblGrupoa.Text = "-"
                 Do While lectorprodus.Read()
                     LblGrupoa.Text = lectorprodus("prdgrupo")
                 Loop
                 lectorprodus.Close()
-                If LblGrupoa.Text.Trim <> String.Empty Then
+                If LblGrupoa.Text.Trim <> "-" Then
                     CmbGrupo.Enabled = True
+                Else
+                    CmbGrupo.SelectedIndex = -1
+                    CmbGrupo.Enabled = False
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -162,10 +166,12 @@ Public Class FrmProduCambio
         capgrupo = CmbGrupo.Text.Trim
         BtnNuevo.Enabled = False
         BtnSalir.Enabled = False
-        ' The statements run one by one without a transaction, so an exception part way leaves the
-        ' earlier updates in place.
+        ' The statements run in one transaction, so an exception part way rolls back the earlier
+        ' updates.
+        Dim tran As SqlTransaction = Nothing
         Try
             Wikonex()
+            tran = mainframe.BeginTransaction()
             If OptIndi.Checked = True Then
                 ' New code = new group letter + characters 2 to 14 of the old code, e.g. group "C"
                 ' and "A1234" give "C1234". Mid takes at most 13 characters, like
@@ -175,7 +181,7 @@ Public Class FrmProduCambio
                 ' Matches on the old code only, without the brand filter used in the lookup.
                 textprodus = "UPDATE dbo.tbdsProductos SET prdcode=@codigo, prdgrupo=@grupo WHERE prdcode=@codant AND prdcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@grupo", capgrupo.Trim)
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
@@ -185,7 +191,7 @@ Public Class FrmProduCambio
                 ' Case rows take the frame's new code, but their group column is left as it was.
                 textprodus = "UPDATE dbo.tbdsProductos SET prdcode=@codigo WHERE prdcode=@codant AND prdcate='ARMESTUCHE'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
@@ -193,7 +199,7 @@ Public Class FrmProduCambio
                 textprodus = String.Empty
                 textprodus = "UPDATE dbo.tbdsProdStock SET prdscode=@codigo, prdsgrupo=@grupo WHERE prdscode=@codant AND prdscate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@grupo", capgrupo.Trim)
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
@@ -202,7 +208,7 @@ Public Class FrmProduCambio
                 textprodus = String.Empty
                 textprodus = "UPDATE dbo.tbdsProdStock SET prdscode=@codigo WHERE prdscode=@codant AND prdscate='ARMESTUCHE'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
@@ -210,11 +216,11 @@ Public Class FrmProduCambio
                 textprodus = String.Empty
                 textprodus = "UPDATE dbo.tbdsProdCostos SET prdvcode=@codigo, prdvgrupo=@grupo, prdvpreven=@preven, prdvpremin=@premin WHERE prdvcode=@codant AND prdvcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@grupo", capgrupo.Trim)
-                ' capcosmay and capcosmin come from CmbGrupo_SelectedIndexChanged, so the group
-                ' must be chosen through the list before this runs.
+                ' capcosmay and capcosmin come from CmbGrupo_SelectedIndexChanged, which runs on a
+                ' list selection or on Enter in the group box.
                 cmdprodus.Parameters.AddWithValue("@preven", Puntos(capcosmay))
                 cmdprodus.Parameters.AddWithValue("@premin", Puntos(capcosmin))
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
@@ -223,7 +229,7 @@ Public Class FrmProduCambio
                 textprodus = String.Empty
                 textprodus = "UPDATE dbo.tbdsProdCostos SET prdvcode=@codigo WHERE prdvcode=@codant AND prdvcate='ARMESTUCHE'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@codigo", capcodigo.Trim)
                 cmdprodus.Parameters.AddWithValue("@codant", TxtCodigo.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
@@ -235,7 +241,7 @@ Public Class FrmProduCambio
                 textprodus = String.Empty
                 textprodus = "UPDATE dbo.tbdsProductos SET prdgrupo=@grupo WHERE prdmar=@marca AND prdcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@grupo", capgrupo.Trim)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
@@ -244,45 +250,45 @@ Public Class FrmProduCambio
                 ' Sets prdsgrupo before it is used to build the new stock codes.
                 textprodus = "UPDATE s SET s.prdsgrupo=@grupo FROM dbo.tbdsProdStock s INNER JOIN dbo.tbdsProductos p ON s.prdscode=p.prdcode WHERE p.prdmar=@marca AND s.prdscate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@grupo", capgrupo.Trim)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
                 textprodus = String.Empty
                 ' Runs while product codes are still old, so the join can still find these rows.
-                textprodus = "UPDATE s SET s.prdscode=CONCAT(p.prdgrupo, (SUBSTRING(s.prdscode,2,13))) FROM dbo.tbdsProdStock s INNER JOIN dbo.tbdsProductos p ON s.prdscode=p.prdcode WHERE p.prdmar=@marca AND s.prdscate='ARMESTUCHE'"
+                textprodus = "UPDATE s SET s.prdscode=CONCAT(p.prdgrupo, (SUBSTRING(s.prdscode,2,13))) FROM dbo.tbdsProdStock s INNER JOIN dbo.tbdsProductos p ON s.prdscode=p.prdcode WHERE p.prdmar=@marca AND p.prdcate='ARMAZONES' AND s.prdscate='ARMESTUCHE'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
                 textprodus = String.Empty
                 textprodus = "UPDATE s SET s.prdscode=CONCAT(prdsgrupo, (SUBSTRING(prdscode,2,13))) FROM dbo.tbdsProdStock s INNER JOIN dbo.tbdsProductos p ON s.prdscode=p.prdcode WHERE p.prdmar=@marca AND s.prdscate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
                 textprodus = String.Empty
                 ' Must run before the statement that builds cost codes from prdvgrupo.
-                textprodus = "UPDATE c SET c.prdvgrupo=p.prdgrupo FROM dbo.tbdsProdCostos c INNER JOIN dbo.tbdsProductos p ON c.prdvcode=p.prdcode WHERE p.prdmar=@marca and c.prdvcate='ARMAZONES'"
+                textprodus = "UPDATE c SET c.prdvgrupo=p.prdgrupo FROM dbo.tbdsProdCostos c INNER JOIN dbo.tbdsProductos p ON c.prdvcode=p.prdcode WHERE p.prdmar=@marca AND p.prdcate='ARMAZONES' and c.prdvcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
                 textprodus = String.Empty
-                textprodus = "UPDATE c SET c.prdvcode=CONCAT(p.prdgrupo, (SUBSTRING(prdvcode,2,13))) FROM dbo.tbdsProdCostos c INNER JOIN dbo.tbdsProductos p ON c.prdvcode=p.prdcode WHERE p.prdmar=@marca AND c.prdvcate='ARMESTUCHE'"
+                textprodus = "UPDATE c SET c.prdvcode=CONCAT(p.prdgrupo, (SUBSTRING(prdvcode,2,13))) FROM dbo.tbdsProdCostos c INNER JOIN dbo.tbdsProductos p ON c.prdvcode=p.prdcode WHERE p.prdmar=@marca AND p.prdcate='ARMAZONES' AND c.prdvcate='ARMESTUCHE'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
                 textprodus = String.Empty
                 textprodus = "UPDATE c SET c.prdvcode=CONCAT(prdvgrupo, (SUBSTRING(prdvcode,2,13))), c.prdvpreven=@preven, c.prdvpremin=@premin FROM dbo.tbdsProdCostos c INNER JOIN dbo.tbdsProductos p ON c.prdvcode=p.prdcode WHERE p.prdmar=@marca AND c.prdvcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@preven", Puntos(capcosmay))
                 cmdprodus.Parameters.AddWithValue("@premin", Puntos(capcosmin))
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
@@ -293,7 +299,7 @@ Public Class FrmProduCambio
                 ' DISTINCT subquery returns one value.
                 textprodus = "UPDATE dbo.tbdsProductos SET prdcode=CONCAT((SELECT DISTINCT s.prdgrupo FROM dbo.tbdsProductos s WHERE s.prdmar=@marca AND prdcate='ARMAZONES'), SUBSTRING(prdcode,2,13)) WHERE prdcate='ARMESTUCHE' AND prdmar=@marca"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
 
@@ -301,15 +307,17 @@ Public Class FrmProduCambio
                 ' Frame codes are renamed last, after all joins on the old codes have run.
                 textprodus = "UPDATE dbo.tbdsProductos SET prdcode=CONCAT(prdgrupo, (SUBSTRING(prdcode,2,13))) WHERE prdmar=@marca AND prdcate='ARMAZONES'"
                 cmdprodus = Nothing
-                cmdprodus = New SqlCommand(textprodus, mainframe)
+                cmdprodus = New SqlCommand(textprodus, mainframe, tran)
                 cmdprodus.Parameters.AddWithValue("@marca", CmbProductos.Text.Trim)
                 cmdprodus.ExecuteNonQuery()
             End If
+            tran.Commit()
             Modificado()
             BtnNuevo.Enabled = True
             BtnSalir.Enabled = True
             BtnSalir.Focus()
         Catch ex As Exception
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
             MessageBox.Show(ex.Message)
             Wikclose()
         Finally
@@ -335,7 +343,7 @@ Public Class FrmProduCambio
                 cmdprodus.Parameters.AddWithValue("@grupo", CmbGrupo.Text.Trim)
                 lectorprodus = cmdprodus.ExecuteReader
                 ' If the group has no price row, reading the fields raises an exception. The Catch
-                ' shows it, and both prices stay empty.
+                ' shows it, both prices stay empty and BtnCambiado is disabled.
                 lectorprodus.Read()
                 ' Price-list values are divided by 1.12 before they are stored, e.g. 112 becomes
                 ' 100. Puntos converts them when they are written.
@@ -343,6 +351,7 @@ Public Class FrmProduCambio
                 capcosmin = Normalizar(lectorprodus("pacmin") / 1.12)
                 lectorprodus.Close()
             Catch ex As Exception
+                BtnCambiado.Enabled = False
                 MessageBox.Show(ex.Message)
                 Wikclose()
             Finally
@@ -359,9 +368,8 @@ Public Class FrmProduCambio
         e.KeyChar = UCase(e.KeyChar)
         If e.KeyChar = ChrW(13) Then
             e.Handled = True
-            ' Enables Cambiar without reloading the prices; they stay as loaded by the last
-            ' selection change.
-            BtnCambiado.Enabled = True
+            ' Loads the prices for the typed group, which also enables or disables Cambiar.
+            CmbGrupo_SelectedIndexChanged(CmbGrupo, EventArgs.Empty)
             BtnCambiado.Focus()
         End If
     End Sub
