@@ -2,11 +2,10 @@ Imports System.Data.SqlClient
 
 Public Class FrmProveFactus
     ''' <summary>
-    ''' Activated fires each time the form regains focus. The list is cleared first so that
-    ''' reloading does not duplicate suppliers.
+    ''' Activated fires each time the form regains focus. Only suppliers not yet in the list are
+    ''' added, so reloading neither duplicates them nor loses the chosen one.
     ''' </summary>
     Private Sub FrmProveFactus_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        CmbProve.Items.Clear()
         Try
             Call Wikonex()
             textprovee = String.Empty
@@ -17,7 +16,7 @@ Public Class FrmProveFactus
             While lectorprovee.Read
                 ' The "name / code" format of each entry is parsed back by
                 ' CmbProve_SelectedIndexChanged.
-                Me.CmbProve.Items.Add(lectorprovee("prvemp") & " / " & lectorprovee("prvcod"))
+                If Not CmbProve.Items.Contains(lectorprovee("prvemp") & " / " & lectorprovee("prvcod")) Then Me.CmbProve.Items.Add(lectorprovee("prvemp") & " / " & lectorprovee("prvcod"))
             End While
             lectorprovee.Close()
         Catch ex As Exception
@@ -348,6 +347,7 @@ Public Class FrmProveFactus
 
 #Region "RUTINA PARA REGISTRO DE PAGOS"
     Private Sub DtgvFacturas_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DtgvFacturas.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         DtgvDetalle.DataSource = Nothing
         ' capfila is the clicked row, and its invoice number selects the order lines shown below.
         capfila = e.RowIndex
@@ -445,11 +445,16 @@ Public Class FrmProveFactus
         End If
         ' TxtValor holds the amount of this single entry. If both boxes are non-zero, the cheque
         ' value wins because it is assigned second.
+        TxtValor.Text = String.Empty
         If TxtEfectivo.Text.Trim <> "0,00" Then
             TxtValor.Text = TxtEfectivo.Text.Trim
         End If
         If TxtValche.Text.Trim <> "0,00" Then
             TxtValor.Text = TxtValche.Text.Trim
+        End If
+        If TxtValor.Text.Trim = String.Empty Then
+            Call Blanco()
+            Exit Sub
         End If
 
         ' The running total of entries may never exceed the amount to pay. Example: to pay 100,
