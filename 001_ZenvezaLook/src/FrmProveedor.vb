@@ -187,9 +187,10 @@ Public Class FrmProveedor
             cmdcity = Nothing : cmdcity = New SqlCommand(textcity, mainframe)
             cmdcity.Parameters.AddWithValue("@ecuciu", TxtCiudad.Text.Trim)
             lectorcity = cmdcity.ExecuteReader
+            TxtRegion.Clear() : TxtProvis.Clear()
             While lectorcity.Read
-                ' Region and province are only overwritten on a match. With no match they keep
-                ' their previous text, and with several rows the last one wins.
+                ' Region and province are cleared first and only filled on a match. With several
+                ' rows the last one wins.
                 TxtRegion.Text = lectorcity("ecureg") : TxtProvis.Text = lectorcity("ecupro")
             End While
             lectorcity.Close()
@@ -363,6 +364,7 @@ Public Class FrmProveedor
             cmdprovee.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message) : Wikclose()
+            Return
         Finally
             If Not IsDBNull(mainframe) Then Wikclose()
         End Try
