@@ -89,21 +89,22 @@ Public Class FrmTurnos
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Wikclose()
+                Exit Sub
 
             Finally
                 If IsDBNull(mainframe) = False Then Wikclose()
             End Try
 
-            ' This runs even when the procedure failed, because the Catch only shows the message.
+            ' This runs only when the procedure succeeded, because the Catch leaves the sub.
             With FrmExamen
                 .TxtBuscapaci.Text = Trim(Trim(DtgvPacientes.Rows(e.RowIndex).Cells(3).Value) & " / " & Trim(DtgvPacientes.Rows(e.RowIndex).Cells(2).Value))
                 .MdiParent = MdiPrincipal
                 .Show()
                 .TxtPass.Focus()
             End With
+            ' This closes the form only after a content click on the button.
+            Me.Close()
         End If
-        ' This closes the form after a content click in any column, not only the button.
-        Me.Close()
     End Sub
 
     Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click
