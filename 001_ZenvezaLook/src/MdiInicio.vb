@@ -68,7 +68,7 @@ Public Class MdiInicio
                     ' A non-empty photo name means the code exists, so the password box opens and
                     ' the photo is loaded from pathfotosemploy plus the name plus ".jpg".
                     If images.Trim <> String.Empty Then
-                        Me.Espejo.BackgroundImage = Image.FromFile(pathfotosemploy & images.Trim & ".jpg")
+                        CambiarFoto(pathfotosemploy & images.Trim & ".jpg")
                         TxtFinal.ReadOnly = False
                         Me.Etiqueta.Clear()
                         Me.TxtFinal.Clear()
@@ -77,7 +77,7 @@ Public Class MdiInicio
                         ' An unknown code resets both boxes, shows the locker image and keeps the
                         ' password box read-only.
                         Noempleado() 'Msgbox de alerta de ingreso no autorizado
-                        Me.Espejo.BackgroundImage = Image.FromFile(pathfotosemploy & "Locker.png")
+                        CambiarFoto(pathfotosemploy & "Locker.png")
                         TxtInicio.Clear()
                         Me.Etiqueta.Clear()
                         TxtFinal.Clear()
@@ -113,8 +113,8 @@ Public Class MdiInicio
     End Sub
 
     Private Sub BtnSistema_Click(sender As Object, e As EventArgs) Handles BtnSistema.Click
-        ' Disabled first so a second click cannot repeat the login; it is enabled again only by
-        ' pressing Enter in TxtFinal.
+        ' Disabled first so a second click cannot repeat the login; it is enabled again by pressing
+        ' Enter in TxtFinal, or when reading the role fails.
         Me.BtnSistema.Enabled = False
         Dim file As String()
         verfal = String.Empty
@@ -142,6 +142,8 @@ Public Class MdiInicio
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Wikclose()
+                Me.BtnSistema.Enabled = True
+                Exit Sub
             Finally
                 'Cerrar Conección
                 If (Not (IsDBNull(mainframe))) Then
@@ -291,13 +293,19 @@ Public Class MdiInicio
             ' A wrong password clears both boxes and unlocks the code box so the user can start
             ' again from the code.
             Noempleado() 'Msgbox de alerta de ingreso no autorizado
-            Me.Espejo.BackgroundImage = Image.FromFile(pathfotosemploy & "Locker.png")
+            CambiarFoto(pathfotosemploy & "Locker.png")
             Me.Etiqueta.Clear()
             TxtFinal.Clear()
             TxtInicio.Clear()
             TxtInicio.ReadOnly = False
             TxtInicio.Focus()
         End If
+    End Sub
+
+    Private Sub CambiarFoto(ruta As String)
+        Dim anterior As Image = Me.Espejo.BackgroundImage
+        Me.Espejo.BackgroundImage = Image.FromFile(ruta)
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
 
     Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click
