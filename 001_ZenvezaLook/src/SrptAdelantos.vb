@@ -22,11 +22,10 @@ Public Class SrptAdelantos
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
-            ' The key is replaced in the box by its encrypted form and the lookup uses that text,
-            ' so pressing Enter again encrypts the already encrypted value.
-            TxtPass.Text = mdlRutinas.Encriptar(TxtPass.Text.Trim)
+            ' The lookup uses the encrypted form of the key while the box keeps the typed text,
+            ' so pressing Enter again looks up the same key.
             capcode = String.Empty
-            capcode = mdlFunciones.Keyuser(TxtPass.Text.Trim)
+            capcode = mdlFunciones.Keyuser(mdlRutinas.Encriptar(TxtPass.Text.Trim))
             If capcode <> String.Empty Then '11
                 dataemploy = CType(mdlFunciones.Dataemployers(capcode), String())
                 LblEmployer.Text = dataemploy(0)
@@ -34,9 +33,6 @@ Public Class SrptAdelantos
                 TxtApelploy.Text = dataemploy(2)
                 TxtNomploy.Text = dataemploy(3)
                 fotoced = dataemploy(4)
-                ' This runs before the Try, so a missing photo file throws here without being
-                ' caught.
-                PtbFoto.BackgroundImage = Image.FromFile(pathfotosemploy & fotoced & ".jpg")
                 Try '111
                     mdlConexion.Wikonex()
                     'Carga Data Adelantos
@@ -73,6 +69,9 @@ Public Class SrptAdelantos
                         ' it.
                         LblTotal.Text = Normalizar(CStr(Decimal.Add(Decimal.Parse(LblTotal.Text.Trim), Decimal.Parse(CStr(miFila.Cells(4).Value)))))
                     Next
+                    ' The photo loads after the advances, so a missing photo file is caught
+                    ' below without blocking the grid.
+                    PtbFoto.BackgroundImage = Image.FromFile(pathfotosemploy & fotoced & ".jpg")
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                     Wikclose()
