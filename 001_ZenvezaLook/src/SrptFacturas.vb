@@ -79,15 +79,16 @@ Public Class SrptFacturas
             cmdfactura.Parameters.AddWithValue("@codigo", codipacy.Trim)
             lectorfactu = cmdfactura.ExecuteReader
             ' The header fields come from the first invoice row the query returns.
-            lectorfactu.Read()
-            TxtFecha.Text = Format(lectorfactu.Item("facfecha"), "Long Date")
-            TxtFactura.Text = lectorfactu.Item("facnum")
-            TxtNombres.Text = lectorfactu.Item("facnom")
-            TxtCedula.Text = lectorfactu.Item("facced")
-            TxtTelef.Text = lectorfactu.Item("facfono")
-            TxtDire.Text = lectorfactu.Item("facdir")
-            TxtMail.Text = lectorfactu.Item("facmail")
-            TxtDocum.Text = lectorfactu.Item("facorden")
+            If lectorfactu.Read() Then
+                TxtFecha.Text = Format(lectorfactu.Item("facfecha"), "Long Date")
+                TxtFactura.Text = lectorfactu.Item("facnum")
+                TxtNombres.Text = lectorfactu.Item("facnom")
+                TxtCedula.Text = lectorfactu.Item("facced")
+                TxtTelef.Text = lectorfactu.Item("facfono")
+                TxtDire.Text = lectorfactu.Item("facdir")
+                TxtMail.Text = lectorfactu.Item("facmail")
+                TxtDocum.Text = lectorfactu.Item("facorden")
+            End If
             lectorfactu.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -142,7 +143,7 @@ Public Class SrptFacturas
         Try
             Call Wikonex()
             textfactura = String.Empty
-            textfactura = "SELECT facnom FROM dbo.tbdsFactura WHERE facorden=@orden"
+            textfactura = "SELECT facnom, faccode FROM dbo.tbdsFactura WHERE facorden=@orden"
             cmdfactura = Nothing
             cmdfactura = New SqlCommand(textfactura, mainframe)
             cmdfactura.Parameters.AddWithValue("@orden", caporden.Trim)
@@ -152,6 +153,7 @@ Public Class SrptFacturas
                 ' Setting this text raises TxtPaciente_TextChanged, which disables the order
                 ' search group and enables BtnPaciente.
                 TxtPaciente.Text = lectorfactu.Item("facnom")
+                codipacy = lectorfactu.Item("faccode")
             End While
             lectorfactu.Close()
             ' The order search is only reachable while TxtPaciente is empty, so an empty box here
@@ -163,8 +165,6 @@ Public Class SrptFacturas
                 TxtNorden.Focus()
                 Exit Sub
             End If
-            codipacy = String.Empty
-            codipacy = Strings.Right(TxtPaciente.Text.Trim, 8)
             textfactura = String.Empty
             Cargarordenes()
         Catch ex As Exception
@@ -258,8 +258,9 @@ Public Class SrptFacturas
                 cmdfactura = New SqlCommand(textfactura, mainframe)
                 cmdfactura.Parameters.AddWithValue("@orden", TxtDocum.Text.Trim)
                 lectorfactu = cmdfactura.ExecuteReader
-                lectorfactu.Read()
-                keysri = lectorfactu.Item("docfile")
+                If lectorfactu.Read() Then
+                    keysri = lectorfactu.Item("docfile")
+                End If
                 lectorfactu.Close()
                 ' An order without a stored electronic document calls Noceduruc and stops here.
                 If keysri.Trim = String.Empty Then
