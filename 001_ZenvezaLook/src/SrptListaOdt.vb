@@ -47,7 +47,7 @@ Public Class SrptListaOdt
             textlistado = "SELECT p.pctalia, p.pctciu, p.pcttela, p.pcttelc, o.ordnum, o.ordfec, o.ordtotal, o.ordabono, o.ordsaldo 
                            FROM dbo.tbdsOrdTrabajo o 
                            INNER JOIN dbo.tbdsPacientes p ON o.ordcodcli=p.pctcod 
-                           WHERE (DATEADD(DAY,45,o.ordfec)=@fecha) AND ordtip='Ord. Trabajo' AND ordcondi='PENDIENTE'"
+                           WHERE (DATEDIFF(DAY,o.ordfec,@fecha)=45) AND ordtip='Ord. Trabajo' AND ordcondi='PENDIENTE'"
 
 
             adplistado = New SqlDataAdapter(textlistado, mainframe)
@@ -89,7 +89,9 @@ Public Class SrptListaOdt
 
         ' Grilla runs after the Finally block and needs both grids bound with their columns in
         ' place.
-        Grilla()
+        If DtgvLista45.Columns.Count > 0 AndAlso DtgvLista60.Columns.Count > 0 Then
+            Grilla()
+        End If
 
     End Sub
 
