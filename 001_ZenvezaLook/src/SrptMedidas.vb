@@ -135,7 +135,7 @@ Public Class SrptMedidas
         Try
             'INICIAR LA BUSQUEDA GENERAL DEL PACIENTE
             Wikonex()
-            textpaciente = "SELECT exacodpaci, exanumisto, exausr, exafechisto FROM dbo.tbdsExaGeneral WHERE exacodpaci=@codpaci"
+            textpaciente = "SELECT exacodpaci, exanumisto, exausr, exafechisto FROM dbo.tbdsExaGeneral WHERE exacodpaci=@codpaci ORDER BY exanumisto DESC"
             cmdpaciente = Nothing
             cmdpaciente = New SqlClient.SqlCommand(textpaciente, mainframe)
             cmdpaciente.Parameters.AddWithValue("@codpaci", codipacymed.Trim)
