@@ -69,7 +69,7 @@ Public Class SrptProveedor
     Private Sub TxtBuscar_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscar.TextChanged
         ' Quotes are doubled so a typed apostrophe cannot end the literal. The trailing % makes a
         ' prefix match: "AC" becomes prvali Like 'AC%', and empty text lists every row.
-        filtros2.RowFilter = $"prvali Like '{TxtBuscar.Text.Trim().Replace("'", "''")}%'"
+        filtros2.RowFilter = $"prvali Like '{EscapaLike(TxtBuscar.Text.Trim())}%'"
 
     End Sub
     Private Sub Buscar()
@@ -299,7 +299,7 @@ Public Class SrptProveedor
             If TxtTelefb.Text <> String.Empty Then
                 TxtTelefb.Text = Telefono(TxtTelefb.Text, TxtCiudad.Text)
             End If
-            TxtTelefb.Focus()
+            TxtCelu.Focus()
         End If
     End Sub
     Private Sub TxtCelu_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtCelu.KeyPress
@@ -427,6 +427,7 @@ Public Class SrptProveedor
             ' editable.
             TxtEmpresa.ReadOnly = True
             TxtRepre.ReadOnly = True
+            TxtPais.ReadOnly = True
             TxtDiremp.ReadOnly = True
             TxtMail.ReadOnly = True
             ' Clearing TxtCiudaded fires its TextChanged, but the blank text skips the lookup.

@@ -518,6 +518,20 @@ Module mdlFunciones
     End Function
 #End Region
 #Region "Tratamiento de cadenas de caracteres"
+    ''' <summary>Text for a DataView Like filter: [ ] * % are bracketed as literals, quotes doubled.</summary>
+    Public Function EscapaLike(valor As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In valor
+            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            ElseIf c = "'"c Then
+                sb.Append("''")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
     Public Function Ojitos(ByVal valeje As String) As String
         ' Blank or whitespace-only input is returned untouched, without a degree sign.
         If valeje.Trim = String.Empty Then Return valeje
