@@ -5,11 +5,15 @@ Public Class SrptSoliLenteElens
     Dim sumfactus As Decimal
     Dim subto, baseimp, iva, total As Decimal
     Dim numelens As String
+    Dim cargado As Boolean
     ''' <summary>
-    ''' Activated fires every time the form regains focus. It reloads the order list each time,
-    ''' which drops any ticks already made.
+    ''' Activated fires every time the form regains focus. The order list is loaded the first time
+    ''' and again after the user has been on another screen, so ticks already made are kept while
+    ''' only a message box takes the focus.
     ''' </summary>
     Private Sub SrptSoliLenteElens_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+        If cargado Then Exit Sub
+        cargado = True
         Try
             Wikonex()
             CmbProve.Items.Clear()
@@ -58,6 +62,19 @@ Public Class SrptSoliLenteElens
         Me.Text = Titulos() & Titulodos()
         Me.BackgroundImage = System.Drawing.Image.FromFile(Base)
         Icon = My.Resources.logo
+        If MdiParent IsNot Nothing Then AddHandler MdiParent.MdiChildActivate, AddressOf OtraPantalla
+    End Sub
+
+    ''' <summary>
+    ''' Another screen may receive or invoice orders, so the list loads again when the user comes
+    ''' back.
+    ''' </summary>
+    Private Sub OtraPantalla(sender As Object, e As EventArgs)
+        If MdiParent IsNot Nothing AndAlso MdiParent.ActiveMdiChild IsNot Me Then cargado = False
+    End Sub
+
+    Private Sub SrptSoliLenteElens_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If MdiParent IsNot Nothing Then RemoveHandler MdiParent.MdiChildActivate, AddressOf OtraPantalla
     End Sub
 
     Private Sub CmbProve_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbProve.SelectedIndexChanged
@@ -177,6 +194,7 @@ Public Class SrptSoliLenteElens
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            BtnRegistra.Enabled = True
             Wikclose()
         Finally
             If Not IsDBNull(mainframe) Then Wikclose()
@@ -247,10 +265,10 @@ Public Class SrptSoliLenteElens
         ElseIf e.KeyChar = Chr(13) Then
             e.Handled = True
             subto = 0
-            ' Transport is added on top of the displayed total, after VAT, so it is not taxed. For
+            ' Transport is added on top of the computed total, after VAT, so it is not taxed. For
             ' example 112,00 + 5,00 = 117,00. Any later change to TxtSubto recomputes TxtTotal
             ' without it, so transport must be entered after the selection is loaded.
-            subto = Decimal.Parse(TxtTotal.Text.Trim) + Decimal.Parse(TxtTrans.Text.Trim)
+            subto = total + Decimal.Parse(TxtTrans.Text.Trim)
             TxtTotal.Text = Normalizar(subto)
             TxtTotal.Focus()
         End If
