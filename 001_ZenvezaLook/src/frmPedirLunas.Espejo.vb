@@ -289,6 +289,7 @@ Partial Public Class FrmPedirLunas
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Wikclose()
+                Exit Sub
             Finally
                 If Not IsDBNull(mainframe) Then
                     Wikclose()
@@ -300,12 +301,15 @@ Partial Public Class FrmPedirLunas
             archivo = String.Empty
             ' Only client codes starting with PC produce a file name. For example, the code
             ' "PC-123456" gives "_PC_123456.txt", skipping the third character. For any other code
-            ' archivo stays empty and FileOpen receives only the path from Rutashamir().
+            ' no file is read.
             If Mid(pacyespejo.Trim, 1, 2) = "PC" Then
                 archivo = "_PC_" & Mid(pacyespejo.Trim, 4, 6) & ".txt"
+            Else
+                Exit Sub
             End If
 
             FileOpen(Apunt, Rutashamir() & archivo.Trim, OpenMode.Input, OpenAccess.Read)
+            Try
             Do While Not EOF(Apunt)
                 Texto = LineInput(Apunt) 'Leo la linea del archivo
                 ' Every tag test below runs on every line. Fields filled by assignment keep the
@@ -352,7 +356,7 @@ Partial Public Class FrmPedirLunas
                     Next
                     ' The total is the sum of the two values read from the NPD line. For example,
                     ' 31 and 32.0 give 63. A value that Double.Parse cannot read throws here,
-                    ' outside any Try.
+                    ' and the load stops with a message.
                     TxtInterce.Text = Puntos(Double.Parse(Puntos2(TxtNasceder.Text.Trim)) + Double.Parse(Puntos2(TxtNasceizq.Text.Trim)))
                 End If
                 'SEGDHT 26" ";" SEGHT 35"
@@ -469,7 +473,12 @@ Partial Public Class FrmPedirLunas
                 End If
 
             Loop
-            FileClose(Apunt)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            Finally
+                FileClose(Apunt)
+            End Try
             ' The loaded fitting heights are kept in mpodalt and mpoialt after the file is closed.
             mpodalt = TxtAltmder.Text.Trim
             mpoialt = TxtAltmizq.Text.Trim
