@@ -10,7 +10,8 @@ Module mdlBuscador
     Dim cmdfindcity As New SqlCommand()
     Dim adpfindcity As New SqlDataAdapter()
     Public Function Buscacitys() As AutoCompleteStringCollection
-        citytable = Ciudades()
+        citytable.Clear()
+        If Ciudades() Is Nothing Then Return New AutoCompleteStringCollection
         Dim listaprovee As New AutoCompleteStringCollection
         For Each rows As DataRow In citytable.Rows
             listaprovee.Add(Convert.ToString(rows.Item("ecuciu")))
@@ -75,7 +76,7 @@ Module mdlBuscador
         ' Fill appends rows to the table it is given, so the shared prodtable is emptied first.
         ' Clear removes rows but keeps the columns from any earlier query.
         prodtable.Clear()
-        prodtable = Datos()
+        If Datos() Is Nothing Then Return New AutoCompleteStringCollection
         Dim listaprodresult As New AutoCompleteStringCollection
         For Each rows As DataRow In prodtable.Rows
             ' Each entry reads "alias / code", built from pctalia and pctcod.
@@ -110,7 +111,7 @@ Module mdlBuscador
     ''' </summary>
     Public Function AutocompletarR() As AutoCompleteStringCollection
         prodtable.Clear()
-        prodtable = DatosR()
+        If DatosR() Is Nothing Then Return New AutoCompleteStringCollection
         Dim listaprodresult As New AutoCompleteStringCollection
         For Each rows As DataRow In prodtable.Rows
             ' Only prdnomdis is read. Columns left over from the patient query stay empty in these
@@ -145,6 +146,7 @@ Module mdlBuscador
     Public Function AutocompletarL() As AutoCompleteStringCollection
         ' DatosL builds a new local table, so unlike prodtable nothing carries over between calls.
         Dim dataprodlen As DataTable = DatosL()
+        If dataprodlen Is Nothing Then Return New AutoCompleteStringCollection
         Dim listaprodresult As New AutoCompleteStringCollection
         For Each rows As DataRow In dataprodlen.Rows
             listaprodresult.Add(Convert.ToString(rows.Item("nomlen")))
