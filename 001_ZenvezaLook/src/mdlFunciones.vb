@@ -542,7 +542,7 @@ Module mdlFunciones
         ' "90" gives "90°", "90°" stays "90°". The module-level ojito, valoreje and longinum hold
         ' the work, so calls must not overlap.
         For i = 1 To longinum
-            ojito = Mid(valeje, i, 1)
+            ojito = Mid(valeje.Trim, i, 1)
             If ojito.Trim = "°" Then
 
             Else
