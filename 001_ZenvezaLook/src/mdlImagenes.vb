@@ -6,7 +6,7 @@ Module mdlImagenes
         Dim ms As New System.IO.MemoryStream
         img.Save(ms, img.RawFormat)
 
-        Imagentobyte = ms.GetBuffer
+        Imagentobyte = ms.ToArray
 
 
     End Function
