@@ -8,7 +8,7 @@ Public Class rptiOrdenCertificado
         Me.Icon = My.Resources.logo
         Update()
         Refresh()
-        rptdOrdenCertificado1.Refresh()
+        rptdOrdenCertificado2.Refresh()
         CrystalReportViewer1.Refresh()
     End Sub
 
