@@ -55,6 +55,7 @@ Public Class rptiProveFactus
             ' supplier are not shown.
             dtgvFacturas.DataSource = Nothing
             dtgvDetalle.DataSource = Nothing
+            dtgvDetallep.DataSource = Nothing
             capcodepro = String.Empty
             ' The item text is built as name, " - ", code, so the last 8 characters are taken as
             ' the supplier code. For example, "NAME - 12345678" gives "12345678". This only yields
