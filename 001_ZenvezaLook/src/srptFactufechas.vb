@@ -7,14 +7,23 @@ Public Class srptFactufechas
     Dim tablefactus As New DataTable
     Dim totalfacmes As Decimal
     Dim numfactu As String
+    Dim fechasIniciadas As Boolean
 
     ''' <summary>
-    ''' Runs on every activation, so both pickers reset to the current date and time whenever the
-    ''' window regains focus.
+    ''' Sets both pickers to the current date and time on the first activation only, so the chosen
+    ''' range is kept whenever the window regains focus.
     ''' </summary>
     Private Sub srptFactufechas_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+        If fechasIniciadas Then Return
+        fechasIniciadas = True
         DtpIni.Value = Now
         DtpFin.Value = Now
+    End Sub
+
+    Private Sub srptFactufechas_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim fondo As Image = BackgroundImage
+        BackgroundImage = Nothing
+        If fondo IsNot Nothing Then fondo.Dispose()
     End Sub
 
     Private Sub srptFactufechas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -79,7 +88,7 @@ Public Class srptFactufechas
             setfactus.Tables.Clear()
 
             adpfactus = New SqlClient.SqlDataAdapter(textfactus, mainframe)
-            adpfactus.SelectCommand.Parameters.AddWithValue("@ini", DtpIni.Value)
+            adpfactus.SelectCommand.Parameters.AddWithValue("@ini", DtpIni.Value.Date)
             adpfactus.SelectCommand.Parameters.AddWithValue("@fin", DtpFin.Value)
             ' Both queries get all three parameters. numfactu stays Nothing until the first
             ' invoice search, so it falls back to an empty string.
