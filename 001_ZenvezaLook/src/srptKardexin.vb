@@ -4,10 +4,15 @@ Public Class srptKardexin
     Dim adpkar As New SqlDataAdapter
     Dim setkar As New DataSet
     Dim tablekar As New DataView
+    Dim omitirActivado As Boolean
 
     Private Sub srptKardexin_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Activated fires each time the form regains focus, so the whole table is re-queried every
-        ' time.
+        ' time, except the activation that follows closing a load error message.
+        If omitirActivado Then
+            omitirActivado = False
+            Return
+        End If
         Call buscatodo()
     End Sub
 
@@ -20,7 +25,7 @@ Public Class srptKardexin
     Private Sub TxtCode_TextChanged(sender As Object, e As EventArgs) Handles TxtCode.TextChanged
         ' Each box overwrites RowFilter, so only the box typed in last applies; the two filters
         ' never combine. Quotes are doubled so an apostrophe cannot break the filter expression.
-        tablekar.RowFilter = String.Format("krdcode Like '{0}%'", TxtCode.Text.Trim.Replace("'", "''"))
+        tablekar.RowFilter = String.Format("krdcode Like '{0}%'", EscapaLike(TxtCode.Text.Trim))
     End Sub
 
     Private Sub buscatodo()
@@ -67,6 +72,7 @@ Public Class srptKardexin
             End With
 
         Catch ex As Exception
+            omitirActivado = True
             MessageBox.Show(ex.Message)
             Call Wikclose()
         Finally
