@@ -218,7 +218,7 @@ Class MainWindow
         If File.Exists(v_CarpetaDatos & "\tmp\autobackup.log") Then
             File.Delete(v_CarpetaDatos & "\tmp\autobackup.log")
         End If
-        Dim Val_Path As String = Cl_carpeta.Text & "\ForceClose.bat"
+        Dim Val_Path As String = """" & Cl_carpeta.Text & "\ForceClose.bat"""
         If File.Exists(Cl_carpeta.Text & "\ForceClose.bat") Then
             ' Waiting keeps the next step from starting until the batch file has finished.
             Interaction.Shell(Val_Path, AppWinStyle.NormalFocus, True)
@@ -232,7 +232,7 @@ Class MainWindow
         If File.Exists(v_CarpetaDatos & "\tmp\autobackup.log") Then
             File.Delete(v_CarpetaDatos & "\tmp\autobackup.log")
         End If
-        Dim CmdSave As String = v_CarpetaExe & "\segurnet.exe comun=" & EmptoSave & " folderor=" & v_CarpetaDatos & " folderdt=" & v_CarpetaDatos & "\tmp"
+        Dim CmdSave As String = """" & v_CarpetaExe & "\segurnet.exe"" comun=" & EmptoSave & " folderor=""" & v_CarpetaDatos & """ folderdt=""" & v_CarpetaDatos & "\tmp"""
         Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         ' Shell waits for the backup to finish, and the log was deleted beforehand, so a log found
         ' now comes from this run and means failure.
@@ -243,7 +243,7 @@ Class MainWindow
     End Sub
 
     Public Sub S_ejecutar_auditoria(Emptosave As String)
-        Dim CmdSave As String = v_CarpetaExe & "\depurnet.exe comun=" & Emptosave & " folder=" & v_CarpetaDatos
+        Dim CmdSave As String = """" & v_CarpetaExe & "\depurnet.exe"" comun=" & Emptosave & " folder=""" & v_CarpetaDatos & """"
         Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
         If File.Exists(v_CarpetaDatos & "\autodepur.log") Then
             File.Delete(v_CarpetaDatos & "\autodepur.log")
@@ -264,7 +264,7 @@ Class MainWindow
         Dim ArrayRecalc() As String = Split(Cl_recalculos.Text & ".", ".")
         For iii As Integer = 0 To (ArrayRecalc.Count - 1)
             If Val(ArrayRecalc(iii)) > 0 Then
-                Dim CmdSave As String = v_CarpetaExe & "\recalc.exe comun=" & EMptosave & " r/" & Trim(ArrayRecalc(iii)) & " folder=" & v_CarpetaDatos
+                Dim CmdSave As String = """" & v_CarpetaExe & "\recalc.exe"" comun=" & EMptosave & " r/" & Trim(ArrayRecalc(iii)) & " folder=""" & v_CarpetaDatos & """"
                 AuditoriaSave("Recalculando .. Recalculando " & ArrayRecalc(iii))
                 Interaction.Shell(CmdSave, AppWinStyle.NormalFocus, True)
                 ' The log is deleted once before the loop, so its presence after a run marks that
