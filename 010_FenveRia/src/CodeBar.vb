@@ -33,39 +33,49 @@ Module CodeBar
         Dim Ruta As String = (PathD & "\" & FuenteC39)
         ' An empty code stops here, before the font is loaded or anything is drawn.
         If CodigoToGenerate.ToString = String.Empty Then
+            pic.Dispose()
             Exit Sub
         End If
 
         Dim fontC As New System.Drawing.Text.PrivateFontCollection()
-        ' The font is loaded from the data folder, so it need not be installed on the machine.
-        fontC.AddFontFile(Ruta) 'Añado la fuente al fichero
-        Dim ffC As FontFamily = fontC.Families(0) 'Recupero la fuente añadida
-        Fuente = New System.Drawing.Font(ffC, 36)      ' Creamos nueva fuente de FuenteC39
+        Try
+            ' The font is loaded from the data folder, so it need not be installed on the machine.
+            fontC.AddFontFile(Ruta) 'Añado la fuente al fichero
+            Dim ffC As FontFamily = fontC.Families(0) 'Recupero la fuente añadida
+            Fuente = New System.Drawing.Font(ffC, 36)      ' Creamos nueva fuente de FuenteC39
 
-        If Not Fuente Is Nothing Then
+            If Not Fuente Is Nothing Then
 
-            pic.Image = New Bitmap(300, 70)              ' Creamos bitmap donde dibujar
-            Dim newimage = pic.Image
-            Dim newGraphics As Graphics               ' Creamos nuevo control grafico
+                pic.Image = New Bitmap(300, 70)              ' Creamos bitmap donde dibujar
+                Dim newimage = pic.Image
+                Dim newGraphics As Graphics               ' Creamos nuevo control grafico
 
-            newGraphics = Graphics.FromImage(newimage)
-            With newGraphics
-                'en verdad es quito manchas o la hoja esta durty
-                Dim puntoaImprimir As New PointF(2, 2)
-                Dim newBrush As New SolidBrush(Color.White)
-                Dim newBrush2 As New SolidBrush(Color.Black)
-                .FillRectangle(newBrush, 0, 0, 300, 70)
-                .DrawString(FormatoCodigoBarras(CadenaCodigo), Fuente, newBrush2, puntoaImprimir)
-                ' If the folder does not exist, the user is warned and no image is written.
-                If Dir(RutaImagenes, vbDirectory) = "" Then
-                    MsgBox("Compruebe la configuración. La ruta para almacenar las imágenes de los códigos de barras no es correcta", vbOKOnly, Nothing)
-                    Exit Sub
-                Else
-                    newimage.Save((RutaImagenes & "\" & Trim(CodigoToGenerate.ToString) & ".png"), System.Drawing.Imaging.ImageFormat.Png)
+                newGraphics = Graphics.FromImage(newimage)
+                Using newGraphics
+                    With newGraphics
+                        'en verdad es quito manchas o la hoja esta durty
+                        Dim puntoaImprimir As New PointF(2, 2)
+                        Using newBrush As New SolidBrush(Color.White), newBrush2 As New SolidBrush(Color.Black)
+                            .FillRectangle(newBrush, 0, 0, 300, 70)
+                            .DrawString(FormatoCodigoBarras(CadenaCodigo), Fuente, newBrush2, puntoaImprimir)
+                            ' If the folder does not exist, the user is warned and no image is written.
+                            If Dir(RutaImagenes, vbDirectory) = "" Then
+                                MsgBox("Compruebe la configuración. La ruta para almacenar las imágenes de los códigos de barras no es correcta", vbOKOnly, Nothing)
+                                Exit Sub
+                            Else
+                                newimage.Save((RutaImagenes & "\" & Trim(CodigoToGenerate.ToString) & ".png"), System.Drawing.Imaging.ImageFormat.Png)
 
-                End If
-            End With
-        End If
+                            End If
+                        End Using
+                    End With
+                End Using
+            End If
+        Finally
+            If Fuente IsNot Nothing Then Fuente.Dispose()
+            fontC.Dispose()
+            If pic.Image IsNot Nothing Then pic.Image.Dispose()
+            pic.Dispose()
+        End Try
 
     End Sub
     ''' <summary>
