@@ -32,7 +32,7 @@ Partial Public Class PageEditClient
 
         Select Case LCase(sender.name)
             Case "textuser"
-                If IsOkReference(sender.ToString) = True Then
+                If IsOkReference(sender.Text) = True Then
                     sender.text = ""
                 End If
         End Select
@@ -167,26 +167,28 @@ Partial Public Class PageEditClient
         '/////////////////////////envio email
         Dim correo As New System.Net.Mail.MailMessage()
         Dim smtp As New System.Net.Mail.SmtpClient()
-        smtp.Credentials = New Net.NetworkCredential(_FromEmail, _PassE)     ' propio
-        smtp.Host = _SMTP
-        smtp.Port = _Puerto
-        smtp.EnableSsl = _SSL
-        smtp.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
-
-        correo.To.Add(_ToEmail)
-        correo.From = New System.Net.Mail.MailAddress(_FromEmail, _FromEmailName, System.Text.Encoding.UTF8)
-        correo.Subject = _Subject
-        correo.SubjectEncoding = System.Text.Encoding.UTF8
-        correo.Body = _Menssage
-        correo.BodyEncoding = System.Text.Encoding.UTF8
-        correo.Priority = System.Net.Mail.MailPriority.Normal
-        correo.IsBodyHtml = False
-
         Try
+            smtp.Credentials = New Net.NetworkCredential(_FromEmail, _PassE)     ' propio
+            smtp.Host = _SMTP
+            smtp.Port = _Puerto
+            smtp.EnableSsl = _SSL
+            smtp.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
+
+            correo.To.Add(_ToEmail)
+            correo.From = New System.Net.Mail.MailAddress(_FromEmail, _FromEmailName, System.Text.Encoding.UTF8)
+            correo.Subject = _Subject
+            correo.SubjectEncoding = System.Text.Encoding.UTF8
+            correo.Body = _Menssage
+            correo.BodyEncoding = System.Text.Encoding.UTF8
+            correo.Priority = System.Net.Mail.MailPriority.Normal
+            correo.IsBodyHtml = False
+
             smtp.Send(correo)
         Catch exs As System.Net.Mail.SmtpException
             'si llega al server smtp se responde con 200
             Return 200
+        Catch ex As Exception
+            Return ex.HResult
         End Try
 
         Return 0
@@ -205,11 +207,11 @@ Partial Public Class PageEditClient
             Dbf.Update()
         End If
 
-        Dbf.Update()
+        Dbf.CloseDB()
     End Sub
 
 
-    Public Async Function MessageBox(ByVal Title As String, ByVal Message As String, ByVal TipoMSG As Integer) As Task
+    Public Async Function MessageBox(ByVal Title As String, ByVal Message As String, ByVal TipoMSG As Integer) As Task(Of MessageDialogResult)
         Dim mySettings As New MetroDialogSettings()
         Dim otherSettings As New MetroDialogSettings()
         Dim metroWin As MetroWindow = TryCast(Window.GetWindow(Me), MetroWindow)
@@ -220,7 +222,7 @@ Partial Public Class PageEditClient
             Case 1
                 mySettings.AffirmativeButtonText = "SI"
                 mySettings.NegativeButtonText = "NO"
-                Dim answer As MessageDialogResult = Await DialogManager.ShowMessageAsync(metroWin, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
+                Return Await DialogManager.ShowMessageAsync(metroWin, Title, Message, MessageDialogStyle.AffirmativeAndNegative, mySettings)
         End Select
     End Function
 
@@ -230,7 +232,7 @@ Partial Public Class PageEditClient
         Dim Dbf As New WelraNex.NSFile
         Call Dbf.OpenFile(NameOfMyTable, Direc)
         Dbf.Filter("")
-        Call Dbf.Filter("\2\" & TextUser.Text)
+        Call Dbf.Filter("\2\" & ReferenCeTOEdiT)
         Dbf.MoveFirst()
         If Dbf.RecordCount > 0 Then Dbf.Delete(-1)
         Call Dbf.AddNew()
@@ -276,6 +278,7 @@ Partial Public Class PageEditClient
         Else
             planCta = DbfEnlace.Fields("plantilla cuenta")
             letraEnlace = DbfEnlace.Fields("enlace empresas")
+            DbfEnlace.CloseDB()
         End If
 
         Dim DbfEjercicio As New WelraNex.NSFile
@@ -331,10 +334,14 @@ Partial Public Class PageEditClient
 
         Next
 
-        Await MessageBox("Envio de Email", "¿Desea Notificar al Usuario en este momento la Activación del Servicio de Móvil?", 1)
+        Dim Respuesta As MessageDialogResult = Await MessageBox("Envio de Email", "¿Desea Notificar al Usuario en este momento la Activación del Servicio de Móvil?", 1)
 
 
-        Dim Anwser As Boolean = True
+        Dim Anwser As Boolean = (Respuesta = MessageDialogResult.Affirmative)
+        If Not Anwser Then
+            SalirFrame()
+            Exit Sub
+        End If
         Dim Lastnum As Integer
         Lastnum = SendEmailtoPass()
         If Lastnum <> 0 Then
@@ -364,6 +371,7 @@ Partial Public Class PageEditClient
                 cconfig.Fields("serie cuenta").ToString)
 
             Else
+                cconfig.CloseDB()
                 Await MessageBox("Atención", "No se puede activar un cliente sin aplicar una cuenta ", 0)
                 TextCode.Focus()
                 OptActiveUser.IsChecked = False
