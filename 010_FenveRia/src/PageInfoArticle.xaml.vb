@@ -199,8 +199,8 @@ Partial Public Class PageInfoArticle
         Dim Fila As Object = DtGrid.SelectedItem
         DatosBasmovil.ReferenceToEdit = Fila(0).ToString
         Dim Respuesta As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
-        ' Any answer other than an explicit NO deletes the record.
-        If Respuesta <> MessageDialogResult.Negative Then
+        ' Only an explicit SI deletes the record.
+        If Respuesta = MessageDialogResult.Affirmative Then
             Dim consult As New WelraNex.NSFile
             consult.OpenFile(DatosBasmovil.NameOfMyTable, DatosBasmovil.Direc)
             ' Filtering by type as well keeps the same code in the other list.
