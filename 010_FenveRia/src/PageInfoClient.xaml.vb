@@ -117,7 +117,7 @@ Public Class PageInfoClient
                 condicion = "1"
                 dg = RegisteredClientDataGrid
         End Select
-        If dg.SelectedItems.Count < 0 Then Exit Sub
+        If dg.SelectedItems.Count = 0 Then Exit Sub
         Dim a = dg.SelectedItem
         If dg.SelectedItems.Count > 0 Then
             ' Index 2 is the usuario column built in CargaDatos.
