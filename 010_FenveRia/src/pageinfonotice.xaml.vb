@@ -115,8 +115,8 @@ Public Class PageInfoNotice
         If Err.Number = 0 Then
             ' Type 1 shows a SI/NO dialog.
             Dim CONFIRMA As MessageDialogResult = Await Me.MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
-            ' Only a nonzero dialog result goes on to delete.
-            If CONFIRMA <> 0 Then
+            ' Only an affirmative dialog result goes on to delete.
+            If CONFIRMA = MessageDialogResult.Affirmative Then
                 Dim Records As WelraNex.NSFile = New WelraNex.NSFile()
                 Records.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
                 Records.Filter("referencia = " & DatosBasMovil.ReferenceToEdit)
