@@ -405,6 +405,58 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub BrandMovedToAnotherGroupRenamesTheCasesOfItsFramesWithTheNewGroup()
+        Catalogo.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsProductos (prdcate,prdgrupo,prdcode,prdnomdis,prdmar) VALUES ('ARMESTUCHE','Z','Z-T12010','-','T12 CAJA')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdStock (prdscate,prdsmarca,prdsgrupo,prdscode,prdscanti,prdslocal) VALUES ('ARMESTUCHE','T12 CAJA','Z','Z-T12010',1,'Principal')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdCostos (prdvcate,prdvmarca,prdvgrupo,prdvcode) VALUES ('ARMESTUCHE','T12 CAJA','Z','Z-T12010')")
+        Catalogo.Armazon("Z-T12010", "T12 CAJA", "Z", 100D, 1, "Principal")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem33.PerformClick()
+                                   Dim f As FrmProduCambio = p.MdiChildren.OfType(Of FrmProduCambio)().Single()
+                                   f.CmbProductos.SelectedItem = "T12 CAJA"
+                                   f.BtnBuscar.PerformClick()
+                                   Catalogo.Pulsar(f.OptGrupo)
+                                   f.CmbGrupo.SelectedItem = "X"
+                                   f.BtnCambiado.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("X-T12010", Catalogo.Fila("SELECT prdscode FROM dbo.tbdsProdStock WHERE prdscate='ARMESTUCHE' AND prdsmarca='T12 CAJA'"))
+        Assert.Equal("X-T12010", Catalogo.Fila("SELECT prdvcode FROM dbo.tbdsProdCostos WHERE prdvcate='ARMESTUCHE' AND prdvmarca='T12 CAJA'"))
+    End Sub
+
+    <Fact>
+    Public Sub SingleFrameChangeStaysLockedForAnotherBrandsCodeOrWithNoGroupChosen()
+        Catalogo.Limpiar()
+        Catalogo.Armazon("Z-T12011", "T12 SOLO", "Z", 100D, 1, "Principal")
+        Catalogo.Armazon("Z-T12012", "T12 AJENA", "Z", 100D, 1, "Principal")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem33.PerformClick()
+                                   Dim f As FrmProduCambio = p.MdiChildren.OfType(Of FrmProduCambio)().Single()
+                                   f.CmbProductos.SelectedItem = "T12 SOLO"
+                                   f.BtnBuscar.PerformClick()
+                                   Catalogo.Pulsar(f.OptIndi)
+                                   f.TxtCodigo.Text = "Z-T12012"
+                                   Entorno.Teclear(f.TxtCodigo, ChrW(13))
+                                   Assert.False(f.CmbGrupo.Enabled)
+                                   f.TxtCodigo.Text = "Z-T12011"
+                                   Entorno.Teclear(f.TxtCodigo, ChrW(13))
+                                   Assert.True(f.CmbGrupo.Enabled)
+                                   Entorno.Teclear(f.CmbGrupo, ChrW(13))
+                                   Assert.False(f.BtnCambiado.Enabled)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KardexReportShowsTheMovesAndTheStockOfABrand()
         Catalogo.Limpiar()
         Entorno.Sql("INSERT INTO dbo.tbdsProdDetalle (prdcate,prdcode,prdnombre) VALUES ('ARM','MRK','T12 KARDEX')")
