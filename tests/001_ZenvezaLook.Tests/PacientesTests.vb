@@ -177,6 +177,25 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub QueueClickOnAPatientsNameKeepsTheQueueOpen()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97001", "1710034065", "MORA", "LUIS")
+        mdlFunciones.Funturno("PC:97001", "MORA", "LUIS")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   p.ToolStripButton7.PerformClick()
+                                   Dim t As FrmTurnos = p.MdiChildren.OfType(Of FrmTurnos)().Single()
+                                   Dim fila As Integer = Clinica.FilaDe(t.DtgvPacientes, 2, "PC:97001")
+                                   GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.DtgvPacientes, New Object() {New DataGridViewCellEventArgs(3, fila)})
+                                   Assert.False(t.IsDisposed)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EmptyQueueOpensWithNoRows()
         Clinica.Limpiar()
         Entorno.Sql("DELETE FROM dbo.tbdsTurnos WHERE trnestado='EN TURNO'")
