@@ -97,6 +97,7 @@ salir:
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Call Wikclose()
+                Exit Sub
             Finally
                 If IsDBNull(mainframe) = False Then
                     Call Wikclose()
