@@ -64,7 +64,7 @@ Public Class SrptEmpleados
 
     Private Sub TxtBuscar_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscar.TextChanged
         ' "TO" lista los apellidos que empiezan con TO; vacío, todo el personal.
-        filtros.RowFilter = $"trbapel Like '{TxtBuscar.Text.Trim().Replace("'", "''")}%'"
+        filtros.RowFilter = $"trbapel Like '{EscapaLike(TxtBuscar.Text.Trim())}%'"
         LblTotal.Text = filtros.Count
     End Sub
 

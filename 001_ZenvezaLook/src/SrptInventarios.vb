@@ -52,7 +52,7 @@ Public Class SrptInventarios
         ' Each filter replaces the whole RowFilter, so code and brand never combine: the box typed
         ' in last decides the rows. Quotes are doubled so the text stays inside the literal, and
         ' the trailing % makes it a prefix match.
-        sprodutable.RowFilter = String.Format("prdcode Like '{0}%'", TxtArmcod.Text.Trim.Replace("'", "''"))
+        sprodutable.RowFilter = String.Format("prdcode Like '{0}%'", EscapaLike(TxtArmcod.Text.Trim))
         Sumarstock()
     End Sub
     Private Sub TxtArmmark_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtArmmark.KeyPress
@@ -60,7 +60,7 @@ Public Class SrptInventarios
     End Sub
     Private Sub TxtArmmark_TextChanged(sender As Object, e As EventArgs) Handles TxtArmmark.TextChanged
         ' Replaces the code filter set by TxtArmcod rather than adding to it.
-        sprodutable.RowFilter = String.Format("prdmar Like '{0}%'", TxtArmmark.Text.Trim.Replace("'", "''"))
+        sprodutable.RowFilter = String.Format("prdmar Like '{0}%'", EscapaLike(TxtArmmark.Text.Trim))
         Sumarstock()
     End Sub
     Private Sub OptRepar_Click(sender As Object, e As EventArgs) Handles OptRepar.Click

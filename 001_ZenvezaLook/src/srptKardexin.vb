@@ -86,7 +86,7 @@ Public Class srptKardexin
     ''' The box allows one character, so this matches the first letter of the group.
     ''' </summary>
     Private Sub txtProducto_TextChanged(sender As Object, e As EventArgs) Handles txtProducto.TextChanged
-        tablekar.RowFilter = String.Format("krdgrupo Like '{0}%'", txtProducto.Text.Trim.Replace("'", "''"))
+        tablekar.RowFilter = String.Format("krdgrupo Like '{0}%'", EscapaLike(txtProducto.Text.Trim))
     End Sub
 
 End Class
