@@ -37,6 +37,23 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub CityChangedToOneNotInTheTableClearsRegionAndProvince()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.sbmProveenew.PerformClick()
+                                   Dim f As FrmProveedor = p.MdiChildren.OfType(Of FrmProveedor)().Single()
+                                   f.TxtCiudad.Text = "QUITO"
+                                   Assert.Equal("SIERRA", f.TxtRegion.Text)
+                                   f.TxtCiudad.Text = "QUITOS"
+                                   Assert.Equal("|", f.TxtRegion.Text & "|" & f.TxtProvis.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SupplierWithARegisteredRucIsRefused()
         Proveedores.Limpiar()
         Catalogo.Proveedor("PR.19830", "T12 YA REGISTRADO", "1791212120001")
