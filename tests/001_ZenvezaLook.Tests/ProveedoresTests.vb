@@ -100,6 +100,24 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub SupplierListSearchTakesBracketsAsText()
+        Proveedores.Limpiar()
+        Catalogo.Proveedor("PR.19839", "T12 OPTICA [NORTE]")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.sbmProveelist.PerformClick()
+                                   Dim f As SrptProveedor = p.MdiChildren.OfType(Of SrptProveedor)().Single()
+                                   f.BtnBuscar.PerformClick()
+                                   f.TxtBuscar.Text = "T12 OPTICA [N"
+                                   Assert.Equal(1, f.DtgvProvee.Rows.Count)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SupplierIsDeletedFromTheListOnlyWithoutInvoices()
         Proveedores.Limpiar()
         Catalogo.Proveedor("PR.19832", "T12 SIN FACTURAS", "1790000000001")
