@@ -250,6 +250,36 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub CashEntryOfZeroRecordsNothingAndTheSupplierStaysChosen()
+        Proveedores.Limpiar()
+        Catalogo.Proveedor("PR.19840", "T12 CONTADO")
+        Proveedores.Factura("PR.19840", "001001000098051", 80D)
+        Dim f As FrmProveFactus = Nothing
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.sbmProvepagar.PerformClick()
+                                   f = p.MdiChildren.OfType(Of FrmProveFactus)().Single()
+                                   f.CmbProve.SelectedItem = "T12 CONTADO / PR.19840"
+                                   f.TxtValpago.Text = "80,00"
+                                   Entorno.Teclear(f.TxtValpago, ChrW(13))
+                                   For Each valor As String In {"30", "0"}
+                                       f.TxtEfectivo.Text = valor
+                                       Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                                       f.BtnCheque.PerformClick()
+                                   Next
+                                   Assert.Equal("30,00", f.LblCheque.Text)
+                                   p.sbmProveelist.PerformClick()
+                                   f.Activate()
+                                   Assert.Equal("T12 CONTADO / PR.19840", f.CmbProve.Text)
+                               Finally
+                                   Entorno.Sql("DELETE FROM dbo.tbdsCmpPagosDeta WHERE pgpprovi=@a", f.TxtProvi.Text)
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PaymentLargerThanTheBalanceIsRefused()
         Proveedores.Limpiar()
         Catalogo.Proveedor("PR.19837", "T12 PEQUENO")
