@@ -229,6 +229,27 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub AdvancesStayListedOnASecondEnterAndWithoutAPhoto()
+        Personal.Limpiar()
+        Personal.Empleado("ANOMINA03", "1750000259", "ZNOMINA RIO", "ANA", "Vendedor", 500D, "NO", "NO", "NO", "clv259")
+        IO.File.Delete(IO.Path.Combine(IO.Directory.GetCurrentDirectory(), mdlVariables.pathfotosemploy & "1750000259.jpg"))
+        Personal.Adelanto("ANOMINA03", Today.AddDays(-1), "ADELANTO", 12D)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem2.PerformClick()
+                                   Dim s As SrptAdelantos = p.MdiChildren.OfType(Of SrptAdelantos)().Single()
+                                   s.TxtPass.Text = "clv259"
+                                   Entorno.Teclear(s.TxtPass, ChrW(13))
+                                   Entorno.Teclear(s.TxtPass, ChrW(13))
+                                   Assert.Equal({"ZNOMINA RIO", "12,00"}, {s.TxtApelploy.Text, s.LblTotal.Text})
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AdvanceWithAnUnknownKeyIsRefused()
         Personal.Limpiar()
         Entorno.EnPantalla(Sub()
