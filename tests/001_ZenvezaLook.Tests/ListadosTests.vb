@@ -111,4 +111,21 @@ Public Class ListadosTests
                            End Sub)
         Assert.Contains("FACTURA 001-002-000099053", visor)
     End Sub
+
+    <Fact>
+    Public Sub InvoiceSearchByOrderListsThePatientsOrdersWhenTheNameHoldsNoCode()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99054", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99054", "PC:99054", "1710034065", 112D, 112D, "ENTREGADO", condicion:="CANCELADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
+                    "VALUES ('001-002-000099054',99054,CURRENT_DATE,'PC:99054','ODT:99054','PEREZ ANA','1710034065','CALLE 1','-','-','EFECTIVO','PRUEBAVEN','-','JUAN PEREZ','-','-','-','-')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem26.PerformClick()
+                               Dim f As SrptFacturas = p.MdiChildren.OfType(Of SrptFacturas)().Single()
+                               f.TxtNorden.Text = "99054"
+                               f.BtnOrden.PerformClick()
+                               Assert.Equal("ODT:99054", CStr(f.DtgvLista.Rows(0).Cells(0).Value))
+                               Assert.Equal("001-002-000099054", f.TxtFactura.Text)
+                           End Sub)
+    End Sub
 End Class
