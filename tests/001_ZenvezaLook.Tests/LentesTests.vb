@@ -426,6 +426,50 @@ Public Class LentesTests
         Assert.Equal("PR.30013|001-002|000097009|50.00|6.00|56.00|56.00|PENDIENTE", Catalogo.Fila("SELECT cmpcod, cmpcfac, cmpnfac, cmpsub, cmpiva, cmptot, cmpsld, cmpest FROM dbo.tbdsCmpFac WHERE cmpnum='001002000097009'"))
         Assert.Equal("2", Catalogo.Fila("SELECT count(*) FROM dbo.tbdsSolicitud WHERE sltnumord='ODT:97009' AND sltfactu='001002000097009'"))
     End Sub
+
+    <Fact>
+    Public Sub MeasuresOfAPatientWithTwoExamsShowTheLastExamBesideItsPrescription()
+        Lentes.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsPacientes (pctid,pctcod,pctced,pctapel,pctnom,pctalia) VALUES ('97002','PZ:97002','1804567905','T12','EVA','T12 EVA')")
+        Entorno.Sql("INSERT INTO dbo.tbdsExaGeneral (exacodpaci,exanumisto,exausr,exafechisto) VALUES ('PZ:97002','1','PRUEBAVEN','2026-10-02'), ('PZ:97002','2','PRUEBAOPT','2026-11-02')")
+        Entorno.Sql("INSERT INTO dbo.tbdsExaRxFi (rxfcodpaci,rxfnumisto,rxfodesf) VALUES ('PZ:97002','1','-1.00'), ('PZ:97002','2','-2.25')")
+        Lentes.Rellenar("tbdsExaRxFi", "rxfcodpaci='PZ:97002'")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem7.PerformClick()
+                                   Dim f As SrptMedidas = p.MdiChildren.OfType(Of SrptMedidas)().Single()
+                                   f.TxtPaciente.Text = "T12 EVA / PZ:97002"
+                                   f.BtnPaciente.PerformClick()
+                                   Assert.Equal({"2", "PRUEBAOPT", "-2.25"}, {f.TxtHistoria.Text, f.LblRev.Text, f.RxfodEsf.Text})
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TransportIsAddedOnceToTheLensInvoiceTotal()
+        Lentes.Limpiar()
+        Lentes.Solicitud("ODT:97010", "DERECHO", "ELENS / PR.30013", Today, "-2.00", "-0.75", "EL-T12-3", 50D)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem12.PerformClick()
+                                   Dim f As SrptSoliLenteElens = p.MdiChildren.OfType(Of SrptSoliLenteElens)().Single()
+                                   For Each r As DataGridViewRow In f.DtgvOrden.Rows
+                                       r.Cells(0).Value = CStr(r.Cells(1).Value) = "EL-T12-3"
+                                   Next
+                                   f.BtnCarga.PerformClick()
+                                   f.TxtTrans.Text = "5,00"
+                                   Entorno.Teclear(f.TxtTrans, ChrW(13))
+                                   Entorno.Teclear(f.TxtTrans, ChrW(13))
+                                   Assert.Equal("61,00", f.TxtTotal.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
 End Class
 
 ''' <summary>Test rows of the lens tests.</summary>
