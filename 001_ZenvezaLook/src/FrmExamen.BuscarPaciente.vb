@@ -49,11 +49,10 @@ Partial Public Class FrmExamen
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
-            ' The box now holds the encrypted text, and the user lookup is made with that value,
-            ' not the typed one.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
+            ' The user lookup is made with the encrypted text while the box keeps the typed one,
+            ' so pressing Enter again looks up the same key.
             capcode = String.Empty
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(Encriptar(TxtPass.Text.Trim))
             If capcode.Trim <> String.Empty Then
                 LblUsuario.Text = capcode.Trim
                 BtnBuscli.Enabled = True
