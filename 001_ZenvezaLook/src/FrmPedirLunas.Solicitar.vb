@@ -223,12 +223,10 @@ Partial Public Class FrmPedirLunas
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
-            ' The box is overwritten with the encoded value before the lookup, so Keyuser receives
-            ' the encoded text, not what was typed.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
-
+            ' Keyuser receives the encoded text while the box keeps what was typed, so pressing
+            ' Enter again looks up the same key.
             capcode = String.Empty
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(Encriptar(TxtPass.Text.Trim))
             If capcode <> String.Empty Then
                 dataemploy = Dataemployers(capcode.Trim)
                 ' A non-empty LblPass is what ObjHabilitar treats as a signed-in employee.
