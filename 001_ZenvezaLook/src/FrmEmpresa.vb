@@ -422,7 +422,7 @@ Public Class FrmEmpresa
             textemprise = "UPDATE dbo.tbdsCompany SET empsigna =@empsigna"
             cmdemprise = Nothing
             cmdemprise = New SqlCommand(textemprise, mainframe)
-            cmdemprise.Parameters.Add("@empsigna", SqlDbType.Image).Value = MS.GetBuffer
+            cmdemprise.Parameters.Add("@empsigna", SqlDbType.Image).Value = MS.ToArray
             cmdemprise.ExecuteNonQuery()
 
             Ingresos()

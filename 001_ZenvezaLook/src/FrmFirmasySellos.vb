@@ -176,7 +176,7 @@ Public Class FrmFirmasySellos
                 .AddWithValue("@rfsUsr", LblUsuario.Text.Trim)
                 .AddWithValue("@rfsNomi", TxtUsuario.Text.Trim)
                 .AddWithValue("@rfsTitu", TxtTitulo.Text.Trim)
-                .Add("@rfsSigna", SqlDbType.Image).Value = MSfir.GetBuffer() : .Add("@rfsPrint", SqlDbType.Image).Value = MSsel.GetBuffer()
+                .Add("@rfsSigna", SqlDbType.Image).Value = MSfir.ToArray() : .Add("@rfsPrint", SqlDbType.Image).Value = MSsel.ToArray()
                 cmdfirsel.ExecuteNonQuery()
             End With
             Ingresos()
