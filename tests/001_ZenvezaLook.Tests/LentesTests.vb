@@ -306,6 +306,37 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub DeviceFileWithAnNpdLineWithoutSemicolonIsReportedAndClosedSoTheCorrectedFileLoads()
+        Lentes.Limpiar()
+        Catalogo.Proveedor("PR.19824", "ELENS T12")
+        Lentes.Orden("ODT:97010", "PC:97010")
+        IO.Directory.CreateDirectory("C:/PDFs")
+        IO.File.WriteAllLines("C:/PDFs/_PC_97010.txt", {"IPD=31.5;32.0", "NPD=30.0"})
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem8.PerformClick()
+                                   Dim f As FrmPedirLunas = p.MdiChildren.OfType(Of FrmPedirLunas)().Single()
+                                   f.TxtOrden.Text = "97010"
+                                   f.BtnBuscar.PerformClick()
+                                   f.CmbProve.SelectedItem = "ELENS T12 / PR.19824"
+                                   f.TxtRepre.Text = "ANA"
+                                   f.TxtPass.Text = "ven2024"
+                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   f.BtnEspejo.PerformClick()
+                                   Assert.Single(Entorno.Mensajes)
+                                   Assert.Equal("CARGAR DATOS", f.BtnEspejo.Text)
+                                   IO.File.WriteAllLines("C:/PDFs/_PC_97010.txt", {"IPD=31.5;32.0", "NPD=30.0;30.5"})
+                                   f.BtnEspejo.PerformClick()
+                                   Assert.Equal("60.5", f.TxtInterce.Text)
+                                   Assert.Equal("ACEPTAR DATOS", f.BtnEspejo.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PendingRequestsOfTodayAreFoundByPrescription()
         Lentes.Limpiar()
         Lentes.Orden("ODT:97004", "PC:97004")
