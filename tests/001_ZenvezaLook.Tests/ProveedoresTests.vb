@@ -37,12 +37,18 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
-    Public Sub CityChangedToOneNotInTheTableClearsRegionAndProvince()
+    Public Sub CityBoxOffersEachCityOnceAndACityNotInTheTableClearsRegionAndProvince()
+        Dim ciudades As String = Catalogo.Fila("SELECT count(*) FROM dbo.tbdsPais")
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.sbmProveenew.PerformClick()
-                                   Dim f As FrmProveedor = p.MdiChildren.OfType(Of FrmProveedor)().Single()
+                                   Dim f As FrmProveedor = Nothing
+                                   For vez As Integer = 1 To 2
+                                       If f IsNot Nothing Then f.Close()
+                                       p.sbmProveenew.PerformClick()
+                                       f = p.MdiChildren.OfType(Of FrmProveedor)().Single()
+                                       Assert.Equal(ciudades, CStr(f.TxtCiudad.AutoCompleteCustomSource.Count))
+                                   Next
                                    f.TxtCiudad.Text = "QUITO"
                                    Assert.Equal("SIERRA", f.TxtRegion.Text)
                                    f.TxtCiudad.Text = "QUITOS"
