@@ -112,9 +112,26 @@ Public Class MainWindowTests
         w.S_ejecutar_recalculos("03")
 
         Assert.Equal({"comun=03 r/3 folder=" & dir, "comun=03 r/7 folder=" & dir}, File.ReadAllLines(Path.Combine(dir, "llamadas.txt")))
-        Assert.Contains("Error. Recáculo 7 . " & exe & "\recalc.exe comun=03 r/7", File.ReadAllText(Path.Combine(dir, "LKServices_" & Date.Now.Year & ".con")))
+        Assert.Contains("Error. Recáculo 7 . """ & exe & "\recalc.exe"" comun=03 r/7", File.ReadAllText(Path.Combine(dir, "LKServices_" & Date.Now.Year & ".con")))
     End Sub
 
+
+    <Fact>
+    Public Sub AuditGetsADataFolderWithASpaceAsOneArgument()
+        Dim exe As String = Carpeta()
+        Dim dir As String = Path.Combine(Carpeta(), "mis datos")
+        Directory.CreateDirectory(dir)
+        ' depurnet.exe notes each argument it gets on a line of its own.
+        Programa(exe, "depurnet.exe", "printf '%s\n' ""$@"" > """ & dir & "/llamadas.txt""")
+        Dim w As New MainWindow
+        w.Cl_carpeta.Text = dir
+        Directory.SetCurrentDirectory(exe)
+        w.S_cerrar_ejecutables()
+
+        w.S_ejecutar_auditoria("03")
+
+        Assert.Equal({"comun=03", "folder=" & dir}, File.ReadAllLines(Path.Combine(dir, "llamadas.txt")))
+    End Sub
 
     <Fact>
     Public Sub FailedBackupStopsTheRunBeforeAuditAndLaterCompanies()
