@@ -179,8 +179,8 @@ Public Class PageInfoClient
         Dim Fielddatos As String = a(2).ToString
 
         Dim Result As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
-        ' Only an explicit NO cancels the delete. Any other result goes on to delete.
-        If Result = MessageDialogResult.Negative Then
+        ' Only an explicit SI goes on to delete. Any other result cancels it.
+        If Result <> MessageDialogResult.Affirmative Then
             Exit Sub
         End If
 

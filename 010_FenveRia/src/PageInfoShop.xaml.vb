@@ -87,9 +87,9 @@ Public Class PageInfoShop
         DatosBasMovil.ReferenceToEdit = objselected(0).ToString
 
         If Err.Number = 0 Then
-            ' Type 1 shows SI/NO. NO returns Negative and leaves before the file is opened.
+            ' Type 1 shows SI/NO. Any answer but SI leaves before the file is opened.
             Dim respo As MahApps.Metro.Controls.Dialogs.MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
-            If respo = MahApps.Metro.Controls.Dialogs.MessageDialogResult.Negative Then
+            If respo <> MahApps.Metro.Controls.Dialogs.MessageDialogResult.Affirmative Then
                 Exit Sub
             End If
                 

@@ -101,8 +101,8 @@ Public Class PageInfoEvent
         If Err.Number = 0 Then
             Dim resultQuestion As MessageDialogResult = Await MessageBox("Atención", "¿Desea Eliminar este registro?", 1)
 
-            ' Any result other than Negative counts as confirmation.
-            If resultQuestion <> MessageDialogResult.Negative Then
+            ' Only an Affirmative result counts as confirmation.
+            If resultQuestion = MessageDialogResult.Affirmative Then
                 Dim file As New WelraNex.NSFile
                 file.OpenFile(NameOfMyTable, Direc)
                 file.Filter("referencia = " & ReferenceToEdit)
