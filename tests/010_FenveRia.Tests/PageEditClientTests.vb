@@ -32,6 +32,7 @@ Public Class PageEditClientTests
         DatosBasMovil.NameOfMyTable = dir & "\clapp01.nsd"
         DatosBasMovil.ReferenceToEdit = "juanp"
         DialogManager.Mostrados.Clear()
+        DialogManager.Respuesta = MessageDialogResult.Affirmative
         Tabla("clapp01.nsd", "cuenta:K1" & vbTab & "nombre" & vbTab & "apellidos" & vbTab & "nif" & vbTab & "fecha nacimiento" & vbTab & "direccion" & vbTab & "poblacion" & vbTab & "provincia" & vbTab & "c.postal" & vbTab & "pais" & vbTab & "email" & vbTab & "telefonos" & vbTab & "usuario:K2" & vbTab & "clave" & vbTab & "activo",
               vbTab & "Juan" & vbTab & "Pérez" & vbTab & "X1" & vbTab & "01/02/90" & vbTab & "C/ Mayor 1" & vbTab & "Arrecife" & vbTab & "Las Palmas" & vbTab & "35500" & vbTab & "España" & vbTab & "juan@correo.es" & vbTab & "600100200" & vbTab & "juanp" & vbTab & "secreto" & vbTab & "0")
         Tabla("cfm0101.nsd", "empresa:K1" & vbTab & "ruta imagen" & vbTab & "serie cuenta" & vbTab & "plantilla cuenta" & vbTab & "enlace empresas",
@@ -109,6 +110,38 @@ Public Class PageEditClientTests
         Finally
             servidor.Stop()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SavingARenamedClientAnsweredNoReplacesItsRecordAndSendsNoMail()
+        Dim puerto As Integer = PuertoLibre()
+        Dim dir As String = Empresa("43", puerto)
+        Dim servidor As SimpleSmtpServer = SimpleSmtpServer.Start(puerto)
+        Try
+            Dim p = Abrir()
+            p.TextUser.Text = "juanperez"
+            p.OptActiveUser.IsChecked = True
+            DialogManager.Respuesta = MessageDialogResult.Negative
+
+            p.ButtonUpdateClient.PerformClick()
+
+            Dim clientes As String() = File.ReadAllLines(Path.Combine(dir, "clapp01.nsd"))
+            Assert.Equal(2, clientes.Length)
+            Assert.EndsWith(vbTab & "juanperez" & vbTab & "secreto" & vbTab & "1", clientes(1))
+            Assert.Equal(0, servidor.ReceivedEmailCount)
+            Assert.True(p.NavigationService.Volvio)
+        Finally
+            servidor.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SendEmailtoPassReportsAMalformedAddressInsteadOfThrowing()
+        Empresa("43", PuertoLibre())
+        Dim p = Abrir()
+        p.TextEmail.Text = "juan@@correo"
+
+        Assert.NotEqual(0, p.SendEmailtoPass())
     End Sub
 
     <Theory>
