@@ -206,8 +206,7 @@ Partial Public Class FrmCierrePrin
                 ' field was unlocked. On a mismatch the code is discarded and focus goes back to
                 ' the total.
                 If TxtTtrj.Text.Trim = TxtValote.Text.Trim Then
-                    TxtCierre.Text = Encriptar(TxtCierre.Text.Trim)
-                    capcode = Keyuser(TxtCierre.Text.Trim)
+                    capcode = Keyuser(Encriptar(TxtCierre.Text.Trim))
                     ' Only the decoded result of the encrypted code is compared here, so the typed
                     ' text is never matched directly. A match is the one path on this screen that
                     ' enables BtnSalir.

@@ -125,10 +125,10 @@ Public Class FrmGastos
 
             ' Codes shorter than five characters after trimming are ignored with no message.
             If Len(TxtUsr.Text.Trim) >= 5 Then
-                ' The box keeps the Encriptar result; Keyuser must return a non-empty name for the
+                ' Keyuser looks up the Encriptar result while the box keeps the typed code, so
+                ' Enter again looks up the same code; it must return a non-empty name for the
                 ' code to be accepted.
-                TxtUsr.Text = Encriptar(TxtUsr.Text.Trim)
-                lblUsuario.Text = Keyuser(TxtUsr.Text.Trim)
+                lblUsuario.Text = Keyuser(Encriptar(TxtUsr.Text.Trim))
 
                 If lblUsuario.Text <> String.Empty Then
 
