@@ -16,7 +16,8 @@ Public Class FrmProveFactus
             While lectorprovee.Read
                 ' The "name / code" format of each entry is parsed back by
                 ' CmbProve_SelectedIndexChanged.
-                If Not CmbProve.Items.Contains(lectorprovee("prvemp") & " / " & lectorprovee("prvcod")) Then Me.CmbProve.Items.Add(lectorprovee("prvemp") & " / " & lectorprovee("prvcod"))
+                Dim proveedor As String = lectorprovee("prvemp") & " / " & lectorprovee("prvcod")
+                If Not CmbProve.Items.Contains(proveedor) Then Me.CmbProve.Items.Add(proveedor)
             End While
             lectorprovee.Close()
         Catch ex As Exception

@@ -7,18 +7,6 @@ Public Class srptFactufechas
     Dim tablefactus As New DataTable
     Dim totalfacmes As Decimal
     Dim numfactu As String
-    Dim fechasIniciadas As Boolean
-
-    ''' <summary>
-    ''' Sets both pickers to the current date and time on the first activation only, so the chosen
-    ''' range is kept whenever the window regains focus.
-    ''' </summary>
-    Private Sub srptFactufechas_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
-        If fechasIniciadas Then Return
-        fechasIniciadas = True
-        DtpIni.Value = Now
-        DtpFin.Value = Now
-    End Sub
 
     Private Sub srptFactufechas_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Dim fondo As Image = BackgroundImage
@@ -30,6 +18,10 @@ Public Class srptFactufechas
         Text = Titulos() & Titulodos()
         BackgroundImage = Image.FromFile(Base)
         Icon = My.Resources.logo ' Se asigna el icono del formulario que procede de My.Resources (coleccion)
+        ' Both pickers start at the current date and time once, on load, so the chosen range is
+        ' kept whenever the window regains focus.
+        DtpIni.Value = Now
+        DtpFin.Value = Now
     End Sub
 
     Private Sub BtnFechas_Click(sender As Object, e As EventArgs) Handles BtnFechas.Click
