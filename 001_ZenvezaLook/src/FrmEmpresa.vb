@@ -62,7 +62,7 @@ Public Class FrmEmpresa
         End Try
     End Sub
 
-    Private Sub FrmInicio_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmEmpresa_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = Titulos()
         Me.Height = Altura()
         Me.Width = Anchura()
