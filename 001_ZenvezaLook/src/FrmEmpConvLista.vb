@@ -696,10 +696,10 @@ Public Class FrmEmpConvLista
     Private Sub BtnElimina_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnElimina.Click
 
         numfila = 0
-        For Each screen As DataGridViewRow In DtgvEmpleados.Rows
+        For Each fila As DataGridViewRow In DtgvEmpleados.Rows
             capapel = String.Empty
-            Dim itsTrue As Boolean = CType(screen.Cells("Column1").Value, Boolean)
-            If itsTrue Then
+            Dim marcada As Boolean = CType(fila.Cells("Column1").Value, Boolean)
+            If marcada Then
                 capapel = DtgvEmpleados.Rows(numfila).Cells(2).Value
                 Try
                     Wikonex()
@@ -766,10 +766,10 @@ Public Class FrmEmpConvLista
     Private Sub BtnEstado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnEstado.Click
 
         numfila = 0
-        For Each screen As DataGridViewRow In DtgvEmpleados.Rows
+        For Each fila As DataGridViewRow In DtgvEmpleados.Rows
             capapel = String.Empty
-            Dim itsTrue As Boolean = CType(screen.Cells("Column1").Value, Boolean)
-            If itsTrue Then
+            Dim marcada As Boolean = CType(fila.Cells("Column1").Value, Boolean)
+            If marcada Then
                 capapel = DtgvEmpleados.Rows(numfila).Cells(2).Value
                 Try
                     Wikonex()
