@@ -160,14 +160,14 @@ Public Class FrmFactuMody
 
         newsaldo = Nothing
         'NORMALIZANDO GRILLA FACTURA
-        For NewWi = 0 To FrmFactura.DtgvDetalle.Rows.Count - 1
+        For fila = 0 To FrmFactura.DtgvDetalle.Rows.Count - 1
             ' Turns the copied gross line amount into a net amount in place; with a divisor of
             ' 1.12, 11.20 becomes 10.00.
-            FrmFactura.DtgvDetalle.Rows(NewWi).Cells(6).Value = Normalizar(FrmFactura.DtgvDetalle.Rows(NewWi).Cells(6).Value / porcevaliva)
-            cmpodt += Normalizar(FrmFactura.DtgvDetalle.Rows(NewWi).Cells(6).Value)
+            FrmFactura.DtgvDetalle.Rows(fila).Cells(6).Value = Normalizar(FrmFactura.DtgvDetalle.Rows(fila).Cells(6).Value / porcevaliva)
+            cmpodt += Normalizar(FrmFactura.DtgvDetalle.Rows(fila).Cells(6).Value)
             ' The gross total is read from this form's grid by the same index, so both grids must
             ' hold the same rows in the same order.
-            newsaldo = newsaldo + Decimal.Parse(DtgvDetalleM.Rows(NewWi).Cells(6).Value)
+            newsaldo = newsaldo + Decimal.Parse(DtgvDetalleM.Rows(fila).Cells(6).Value)
         Next
         ' Both invoice totals are set from the gross sum, before it is converted to net.
         FrmFactura.TxtDabo.Text = Normalizar(Decimal.Parse(newsaldo))
