@@ -249,23 +249,14 @@ Partial Public Class FrmCierrePrin
     ''' One user's total across the four document kinds.
     ''' </summary>
     Public Function Sumatoriausuarios(odtusuario As Decimal, cmpusuario As Decimal, vdtusuario As Decimal, crtusuario As Decimal) As Decimal
-        Dim totalusr As Decimal = 0 : totalusr = 0
-        totalusr = odtusuario + cmpusuario + vdtusuario + crtusuario
-
-
-        Return totalusr
+        Return odtusuario + cmpusuario + vdtusuario + crtusuario
     End Function
     Public Function Sumatoriaitems(totusuarioa As Decimal, totusuariob As Decimal, totusuarioc As Decimal, totusuariod As Decimal) As Decimal
-        Dim totalitems As Decimal = 0
-        totalitems = totusuarioa + totusuariob + totusuarioc + totusuariod
-        Return totalitems
+        Return totusuarioa + totusuariob + totusuarioc + totusuariod
     End Function
 
     Public Function Sumafinal(totusra As Decimal, totusrb As Decimal, totusrc As Decimal, totusrd As Decimal) As Decimal
-        Dim totalgeneral As Decimal = 0
-        totalgeneral = totusra + totusrb + totusrc + totusrd
-
-        Return totalgeneral
+        Return totusra + totusrb + totusrc + totusrd
     End Function
 
     Public Function Sumargastos(usuario As String, fechagasto As DateTime) As Decimal
@@ -334,22 +325,15 @@ Partial Public Class FrmCierrePrin
     ''' Expenses plus pending advances make up one user's outflow.
     ''' </summary>
     Public Function Sumatoriaegreusr(totgasto As Decimal, totadelanto As Decimal) As Decimal
-        Dim devtotalsumaegreso As Decimal = 0 : devtotalsumaegreso = 0
-        devtotalsumaegreso = totgasto + totadelanto
-        Return devtotalsumaegreso
+        Return totgasto + totadelanto
     End Function
 
     Public Function Sumaegeitems(totusra As Decimal, totusrb As Decimal, totusrc As Decimal, totusrd As Decimal) As Decimal
-        Dim totalegreitem As Decimal = 0
-        totalegreitem = totusra + totusrb + totusrc + totusrd
-        Return totalegreitem
+        Return totusra + totusrb + totusrc + totusrd
     End Function
 
     Public Function Sumafinale(totusra As Decimal, totusrb As Decimal) As Decimal
-        Dim totalfinale As Decimal = 0
-        totalfinale = totusra + totusrb
-
-        Return totalfinale
+        Return totusra + totusrb
     End Function
 
 
@@ -393,23 +377,14 @@ Partial Public Class FrmCierrePrin
     ''' One user's total across cash, cheques, cards and transfers.
     ''' </summary>
     Public Function Sumarconcilusr(efeusuario As Decimal, chqusuario As Decimal, trjusuario As Decimal, trausuario As Decimal) As Decimal
-        Dim totalusr As Decimal = 0 : totalusr = 0
-        totalusr = efeusuario + chqusuario + trjusuario + trausuario
-
-
-        Return totalusr
+        Return efeusuario + chqusuario + trjusuario + trausuario
     End Function
     Public Function Sumaconlitems(concil1 As Decimal, concil2 As Decimal, concil3 As Decimal, concil4 As Decimal) As Decimal
-        Dim totalitems As Decimal = 0
-        totalitems = concil1 + concil2 + concil3 + concil4
-        Return totalitems
+        Return concil1 + concil2 + concil3 + concil4
     End Function
 
     Public Function Sumafinalc(efectivo As Decimal, cheques As Decimal, tarjetas As Decimal, transfe As Decimal) As Decimal
-        Dim totalgeneralc As Decimal = 0
-        totalgeneralc = efectivo + cheques + tarjetas + transfe
-
-        Return totalgeneralc
+        Return efectivo + cheques + tarjetas + transfe
     End Function
 
 #Region "Validaciones de enteros"
