@@ -319,7 +319,7 @@ Partial Public Class FrmCierrePrin
         With cmdfalta.Parameters
             .AddWithValue("@usuario", usuario.Trim)
             .AddWithValue("@fecha", Date.Now)
-            .AddWithValue("@faltante", Puntos(Decimal.Parse(faltante)))
+            .AddWithValue("@faltante", Puntos(faltante))
         End With
         cmdfalta.ExecuteNonQuery()
     End Sub

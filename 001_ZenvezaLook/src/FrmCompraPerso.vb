@@ -414,7 +414,7 @@ Public Class FrmCompraPerso
                     capsaldo -= capcuota
                     capcuotatot -= cuotaspagas
                     If capcuotatot = 1 Then
-                        capcuota = Decimal.Parse(capsaldo)
+                        capcuota = capsaldo
                     End If
                     ' The purchase is closed only when the balance reaches exactly zero.
                     If capsaldo = 0 Then
@@ -430,9 +430,9 @@ Public Class FrmCompraPerso
                         .AddWithValue("@usuario", lblUsuario.Text.Trim)
                         .AddWithValue("@empresa", capprise.Trim)
                         .AddWithValue("@factura", capfactu.Trim)
-                        .AddWithValue("@valcuota", Puntos(Decimal.Parse(capcuota)))
+                        .AddWithValue("@valcuota", Puntos(capcuota))
                         .AddWithValue("@newcuota", cuotaspagas)
-                        .AddWithValue("@newsaldo", Puntos(Decimal.Parse(capsaldo)))
+                        .AddWithValue("@newsaldo", Puntos(capsaldo))
                         .AddWithValue("@newestado", estadocta.Trim)
                     End With
                     cmdemploy.ExecuteNonQuery()

@@ -123,7 +123,7 @@ Public Class FrmFactuMody
         Dim totaluni As Integer = DtgvDetalleM.RowCount
         ' The grid does not allow added rows, so RowCount counts only real lines; with zero rows
         ' the loop does not run.
-        For i = 0 To Integer.Parse(totaluni.ToString - 1)
+        For i = 0 To totaluni - 1
             clie = DtgvDetalleM.Rows(i).Cells(0).Value
             cate = DtgvDetalleM.Rows(i).Cells(1).Value
             codigo = DtgvDetalleM.Rows(i).Cells(2).Value
@@ -170,8 +170,8 @@ Public Class FrmFactuMody
             newsaldo = newsaldo + Decimal.Parse(DtgvDetalleM.Rows(fila).Cells(6).Value)
         Next
         ' Both invoice totals are set from the gross sum, before it is converted to net.
-        FrmFactura.TxtDabo.Text = Normalizar(Decimal.Parse(newsaldo))
-        FrmFactura.TxtDodt.Text = Normalizar(Decimal.Parse(newsaldo))
+        FrmFactura.TxtDabo.Text = Normalizar(newsaldo)
+        FrmFactura.TxtDodt.Text = Normalizar(newsaldo)
         ' The net total is rounded once here and then compared with the sum of the rounded line
         ' nets.
         newsaldo = Normalizar(newsaldo / porcevaliva)

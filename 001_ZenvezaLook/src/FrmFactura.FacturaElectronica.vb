@@ -299,7 +299,7 @@ Partial Public Class FrmFactura
                             .AddWithValue("@productovalor", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows.Item(numfila).Cells(6).Value))))
                             .AddWithValue("@productocantidad", cantirepeat)
                         ElseIf conficantidad > cantirepeat Then
-                            .AddWithValue("@productovalor", Puntos(Decimal.Parse(costoconfir / conficantidad)))
+                            .AddWithValue("@productovalor", Puntos(costoconfir / conficantidad))
                             .AddWithValue("@productocantidad", conficantidad)
                         End If
                         If capcatecrt.Trim <> "CERTIFICADO" Then
@@ -352,7 +352,7 @@ Partial Public Class FrmFactura
                             .AddWithValue("@detallevvalor", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows(numfila).Cells(6).Value))))
                         ElseIf conficantidad > cantirepeat Then
                             .AddWithValue("@detallevcantidad", conficantidad)
-                            .AddWithValue("@detallevvalor", Puntos(Decimal.Parse(costoconfir) / conficantidad))
+                            .AddWithValue("@detallevvalor", Puntos(costoconfir / conficantidad))
                         End If
                         .AddWithValue("@detallevestado", "act")
                         If TxtEmpresa.Text.Trim <> "-" Then
@@ -369,7 +369,7 @@ Partial Public Class FrmFactura
                             ' and costoconfir itself otherwise.
                             .AddWithValue("@detallevtotal", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows.Item(numfila).Cells(6).Value)) * cantirepeat))
                         ElseIf conficantidad > cantirepeat Then
-                            .AddWithValue("@detallevtotal", Puntos(Decimal.Parse(costoconfir)))
+                            .AddWithValue("@detallevtotal", Puntos(costoconfir))
                         End If
                         .AddWithValue("@detallevdescuentoporc", "0.00")
                         cmdelectro.ExecuteNonQuery()
