@@ -17,7 +17,7 @@ Partial Public Class FrmExamen
             capcyls = "0"
         End If
 
-        captotrxod = CInt(Double.Parse((capesfs)) + Double.Parse((capcyls)))
+        captotrxod = CInt(Double.Parse(capesfs) + Double.Parse(capcyls))
         If RxfoiEsf.Text.Trim <> String.Empty And RxfoiCyl.Text.Trim <> String.Empty Then
             capesfs = Puntos2(Trim(Mid(RxfoiEsf.Text.Trim, 2, 6)))
             capcyls = Puntos2(Trim(Mid(RxfoiCyl.Text.Trim, 2, 6)))
@@ -32,7 +32,7 @@ Partial Public Class FrmExamen
             capcyls = "0"
         End If
 
-        captotrxoi = CInt(Double.Parse((capesfs)) + Double.Parse((capcyls)))
+        captotrxoi = CInt(Double.Parse(capesfs) + Double.Parse(capcyls))
         If captotrxod <= 1 And captotrxoi <= 1 And Not (captotrxod = 0 And captotrxoi = 0 And RxfAdd.Text.Trim <> String.Empty) Then
             TxtTrata.Text = "Uso de corrección óptica en tareas de concentración visual."
         ElseIf captotrxod >= 1 And captotrxoi >= 1 Then
