@@ -135,8 +135,6 @@ salir:
             ' over the icon.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
 
-            Dim valor = DtgvPacientes.Rows(e.RowIndex).Cells("Atendido")
-
             iconReservado = New Icon(iconosi)
             e.Graphics.DrawIcon(iconReservado, e.CellBounds.Left + 3, e.CellBounds.Top + 3)
 
