@@ -302,8 +302,9 @@ Public Class FrmAdelantos
     End Sub
 
     ''' <summary>
-    ''' Loads the employee's names and the four pending totals for the current month. Options are
-    ''' unchecked so the grid is not left showing another employee's rows.
+    ''' Loads the employee's names and the four pending totals for the current month. The grid is
+    ''' unbound and the advance, purchase and eyeglass options are unchecked; the shortage option is
+    ''' left as it was.
     ''' </summary>
     Private Sub TxtUsuario_TextChanged(sender As Object, e As EventArgs) Handles TxtUsuario.TextChanged
         ' An empty code skips all loading, and the previous values stay on screen.

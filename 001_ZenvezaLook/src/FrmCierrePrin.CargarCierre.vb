@@ -280,8 +280,8 @@ Partial Public Class FrmCierrePrin
             TxtTotalusr2.Text = Normalizar(Totalusuario(CDec(TxtEfeUsr2.Text.Trim), CDec(TxtToteUsr2.Text.Trim)))
             TxtTotalusr3.Text = Normalizar(Totalusuario(CDec(TxtEfeUsr3.Text.Trim), CDec(TxtToteUsr3.Text.Trim)))
             TxtTotalusr4.Text = Normalizar(Totalusuario(CDec(TxtEfeUsr4.Text.Trim), CDec(TxtToteUsr4.Text.Trim)))
-            ' The closing total sums the four per-cashier totals of cash minus or plus outgoing,
-            ' as computed by Totalusuario above.
+            ' The closing total sums the four per-cashier totals of cash minus outgoing, as
+            ' computed by Totalusuario above.
             TxtTotalCierre.Text = Normalizar(Totalcierre(CDec(TxtTotalusr1.Text.Trim), CDec(TxtTotalusr2.Text.Trim), CDec(TxtTotalusr3.Text.Trim), CDec(TxtTotalusr4.Text.Trim)))
         Catch ex As Exception
             ' The error text is shown and the connection closed here. Wikclose is then called

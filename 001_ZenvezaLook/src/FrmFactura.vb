@@ -80,8 +80,8 @@ Partial Public Class FrmFactura
     Private secuencia As String
     Private notificar As String
     ''' <summary>
-    ''' One MailMessage lives as long as the form. Recipients and attachments added to it stay until
-    ''' they are removed.
+    ''' Enviafactura replaces this message with a new one for each invoice and disposes it after the
+    ''' send attempt, so recipients and attachments do not carry over to the next invoice.
     ''' </summary>
     Private e_mail As New MailMessage
     Private keysri As String
