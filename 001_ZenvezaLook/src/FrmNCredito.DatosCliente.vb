@@ -61,11 +61,11 @@ Partial Public Class FrmNCredito
                     '--Resto el iva a la orden de detalle--'
                     capcatecrt = CType(DtgvDetalle.Rows(0).Cells(1).Value, String)
                     If capcatecrt.Trim <> "CERTIFICADO" Then
-                        For grip As Integer = 0 To DtgvDetalle.Rows.Count - 1
+                        For fila As Integer = 0 To DtgvDetalle.Rows.Count - 1
                             ' Only the line total (6) and discount (9) are divided by porcevaliva.
                             ' Cells 5 and 8 keep their loaded values.
-                            DtgvDetalle.Rows(grip).Cells(6).Value = Normalizar(DtgvDetalle.Rows(grip).Cells(6).Value / porcevaliva)
-                            DtgvDetalle.Rows(grip).Cells(9).Value = Normalizar(DtgvDetalle.Rows(grip).Cells(9).Value / porcevaliva)
+                            DtgvDetalle.Rows(fila).Cells(6).Value = Normalizar(DtgvDetalle.Rows(fila).Cells(6).Value / porcevaliva)
+                            DtgvDetalle.Rows(fila).Cells(9).Value = Normalizar(DtgvDetalle.Rows(fila).Cells(9).Value / porcevaliva)
                         Next
                     End If
                 End With
