@@ -323,43 +323,42 @@ Partial Public Class FrmOrdenCcaja
                 ' Columns are addressed by position, so sp_uploadorders must keep its column order
                 ' and return at least 11 columns. A reordered or shorter result set mislabels
                 ' columns or throws when an index goes past the column count.
-                Dim rdgvo = DtgvOrdenes
-                rdgvo.Columns(1).Width = 82
-                rdgvo.Columns(2).Width = 85
-                rdgvo.Columns(3).Width = 60
+                DtgvOrdenes.Columns(1).Width = 82
+                DtgvOrdenes.Columns(2).Width = 85
+                DtgvOrdenes.Columns(3).Width = 60
 
-                rdgvo.Columns(6).Width = 90
-                rdgvo.Columns(7).Width = 45
-                rdgvo.Columns(8).Width = 50
-                rdgvo.Columns(9).Width = 53
+                DtgvOrdenes.Columns(6).Width = 90
+                DtgvOrdenes.Columns(7).Width = 45
+                DtgvOrdenes.Columns(8).Width = 50
+                DtgvOrdenes.Columns(9).Width = 53
 
-                rdgvo.Columns(4).Visible = False
-                rdgvo.Columns(5).Visible = False
-                rdgvo.Columns(10).Visible = False
+                DtgvOrdenes.Columns(4).Visible = False
+                DtgvOrdenes.Columns(5).Visible = False
+                DtgvOrdenes.Columns(10).Visible = False
 
-                rdgvo.Columns(1).HeaderText = "Nº Orden"
-                rdgvo.Columns(2).HeaderText = "Fecha Orden"
-                rdgvo.Columns(3).HeaderText = "Hora"
-                rdgvo.Columns(4).HeaderText = "Código"
-                rdgvo.Columns(5).HeaderText = "Usuario"
-                rdgvo.Columns(6).HeaderText = "Estado"
-                rdgvo.Columns(7).HeaderText = "Total Orden"
-                rdgvo.Columns(8).HeaderText = "Abonos"
-                rdgvo.Columns(9).HeaderText = "Saldo"
-                rdgvo.Columns(10).HeaderText = "Condición"
+                DtgvOrdenes.Columns(1).HeaderText = "Nº Orden"
+                DtgvOrdenes.Columns(2).HeaderText = "Fecha Orden"
+                DtgvOrdenes.Columns(3).HeaderText = "Hora"
+                DtgvOrdenes.Columns(4).HeaderText = "Código"
+                DtgvOrdenes.Columns(5).HeaderText = "Usuario"
+                DtgvOrdenes.Columns(6).HeaderText = "Estado"
+                DtgvOrdenes.Columns(7).HeaderText = "Total Orden"
+                DtgvOrdenes.Columns(8).HeaderText = "Abonos"
+                DtgvOrdenes.Columns(9).HeaderText = "Saldo"
+                DtgvOrdenes.Columns(10).HeaderText = "Condición"
 
-                rdgvo.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                rdgvo.Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                rdgvo.Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                rdgvo.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                DtgvOrdenes.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                DtgvOrdenes.Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                DtgvOrdenes.Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                DtgvOrdenes.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-                rdgvo.Columns(1).ReadOnly = True
-                rdgvo.Columns(2).ReadOnly = True
-                rdgvo.Columns(3).ReadOnly = True
-                rdgvo.Columns(6).ReadOnly = True
-                rdgvo.Columns(7).ReadOnly = True
-                rdgvo.Columns(8).ReadOnly = True
-                rdgvo.Columns(9).ReadOnly = True
+                DtgvOrdenes.Columns(1).ReadOnly = True
+                DtgvOrdenes.Columns(2).ReadOnly = True
+                DtgvOrdenes.Columns(3).ReadOnly = True
+                DtgvOrdenes.Columns(6).ReadOnly = True
+                DtgvOrdenes.Columns(7).ReadOnly = True
+                DtgvOrdenes.Columns(8).ReadOnly = True
+                DtgvOrdenes.Columns(9).ReadOnly = True
 
                 totales = 0.0
 

@@ -81,14 +81,13 @@ Partial Public Class FrmOrdenPresu
             End If
             BtnSalir.Focus()
         ElseIf opcpresu = 2 Then
-            Dim frm = FrmExamen
-            frm.TxtLdcod.Text = TxtCodd2.Text.Trim
-            frm.TxtLicod.Text = TxtCodi2.Text.Trim
-            frm.TxtLder.Text = TxtOpcd2.Text.Trim
-            frm.TxtLizq.Text = TxtOpci2.Text.Trim
+            FrmExamen.TxtLdcod.Text = TxtCodd2.Text.Trim
+            FrmExamen.TxtLicod.Text = TxtCodi2.Text.Trim
+            FrmExamen.TxtLder.Text = TxtOpcd2.Text.Trim
+            FrmExamen.TxtLizq.Text = TxtOpci2.Text.Trim
             ' The add-on strings are copied whole, "*" separators included, not split into codes.
-            frm.TxtLdadd.Text = TxtCad2.Text.Trim
-            frm.TxtLiadd.Text = TxtCad22.Text.Trim
+            FrmExamen.TxtLdadd.Text = TxtCad2.Text.Trim
+            FrmExamen.TxtLiadd.Text = TxtCad22.Text.Trim
         End If
     End Sub
 
@@ -154,13 +153,12 @@ Partial Public Class FrmOrdenPresu
             End If
             BtnSalir.Focus()
         ElseIf opcpresu = 2 Then
-            Dim frm = FrmExamen
-            frm.TxtLdcod.Text = TxtCodd3.Text.Trim
-            frm.TxtLicod.Text = TxtCodi3.Text.Trim
-            frm.TxtLder.Text = TxtOpcd3.Text.Trim
-            frm.TxtLizq.Text = TxtOpci3.Text.Trim
-            frm.TxtLdadd.Text = TxtCad3.Text.Trim
-            frm.TxtLiadd.Text = TxtCad33.Text.Trim
+            FrmExamen.TxtLdcod.Text = TxtCodd3.Text.Trim
+            FrmExamen.TxtLicod.Text = TxtCodi3.Text.Trim
+            FrmExamen.TxtLder.Text = TxtOpcd3.Text.Trim
+            FrmExamen.TxtLizq.Text = TxtOpci3.Text.Trim
+            FrmExamen.TxtLdadd.Text = TxtCad3.Text.Trim
+            FrmExamen.TxtLiadd.Text = TxtCad33.Text.Trim
         End If
     End Sub
 
