@@ -313,11 +313,10 @@ Partial Public Class FrmOrdenCcaja
     End Sub
 
     Private Sub ChkAutorizado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAutorizado.Click
-        Dim Ck As Boolean = True
-        ' Ck = True is simply True, so the first branch runs when the box is now checked. CheckBox
-        ' toggles Checked before raising Click.
+        ' The first branch runs when the box is now checked. CheckBox toggles Checked before
+        ' raising Click.
         Select Case ChkAutorizado.Checked
-            Case Ck = True
+            Case True
                 Label68.Enabled = True
                 TxtKeyauthorized.Clear()
                 TxtKeyauthorized.ReadOnly = False

@@ -331,7 +331,6 @@ Partial Public Class FrmOrdenCcaja
     ''' attached.
     ''' </summary>
     Private Sub Mailgarantia()
-        Dim adjunto As String = String.Empty
         Dim laimagen As String = "" & Saludos() & "Garantias.jpg"
         notificar = "Este es un instructivo para dar a conocer el cómo debe cuidar sus lentes (armazón y lunas).<br>"
         Dim src As New LinkedResource(laimagen, "image/jpeg")
@@ -385,7 +384,6 @@ Partial Public Class FrmOrdenCcaja
     ''' Sends the progressive-lens instructions in the same layout as Mailgarantia.
     ''' </summary>
     Private Sub Mailprogresivos()
-        Dim adjunto As String = String.Empty
         ' The inline image is "Progresivo.jpg" and the attachment is "Progresivos.jpg", so both
         ' files must exist under the Saludos() prefix.
         Dim laimagen As String = "" & Saludos() & "Progresivo.jpg"

@@ -302,8 +302,7 @@ Partial Public Class FrmOrdenPresu
             If letra = ":" Then Exit For
             tratado = tratado & letra
         Next
-        codigo = tratado.Trim
-        Return codigo
+        Return tratado.Trim
     End Function
     Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click
         elimardatosateriores()

@@ -465,7 +465,6 @@ Partial Public Class FrmOrdenTrabajo
             ' The full default cell is painted first so the icon is drawn on top of it.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
 
-            Dim cell As DataGridViewCell = DtgvProductos.Rows(e.RowIndex).Cells("Column1")
             Dim icono As New Icon(iconosi)
 
             e.Graphics.DrawIcon(icono, e.CellBounds.Left + 3, e.CellBounds.Top + 3)
