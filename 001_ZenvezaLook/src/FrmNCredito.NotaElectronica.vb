@@ -235,7 +235,7 @@ Partial Public Class FrmNCredito
                             .AddWithValue("@productovalor", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows(numfila).Cells(6).Value))))
                             .AddWithValue("@productocantidad", cantirepeat)
                         ElseIf conficantidad > cantirepeat Then
-                            .AddWithValue("@productovalor", Puntos(Decimal.Parse(costoconfir / conficantidad)))
+                            .AddWithValue("@productovalor", Puntos(costoconfir / conficantidad))
                             .AddWithValue("@productocantidad", conficantidad)
                         End If
                         If capcatecrt.Trim() <> "CERTIFICADO" Then
@@ -289,7 +289,7 @@ Partial Public Class FrmNCredito
                             .AddWithValue("@detallevvalor", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows(numfila).Cells(6).Value))))
                         ElseIf conficantidad > cantirepeat Then
                             .AddWithValue("@detallevcantidad", conficantidad)
-                            .AddWithValue("@detallevvalor", Puntos(Decimal.Parse(costoconfir) / conficantidad))
+                            .AddWithValue("@detallevvalor", Puntos(costoconfir / conficantidad))
                         End If
                         .AddWithValue("@detallevestado", "act")
 
@@ -302,7 +302,7 @@ Partial Public Class FrmNCredito
                         If conficantidad = cantirepeat Then
                             .AddWithValue("@detallevtotal", Puntos(Decimal.Parse(Trim(DtgvDetalle.Rows(numfila).Cells(6).Value)) * cantirepeat))
                         ElseIf conficantidad > cantirepeat Then
-                            .AddWithValue("@detallevtotal", Puntos(Decimal.Parse(costoconfir)))
+                            .AddWithValue("@detallevtotal", Puntos(costoconfir))
                         End If
 
                         .AddWithValue("@detallevdescuentoporc", "0.00")

@@ -267,7 +267,7 @@ Partial Public Class FrmOrdenCcaja
         ' overwritten before this method returns.
         TxtSaldo.Text = Normalizar(captotis)
         ' Exit stays disabled while any amount is counted as received.
-        If Decimal.Parse(pagototal) > 0 Then
+        If pagototal > 0 Then
             BtnSalir.Enabled = False
             Exit Sub
         End If

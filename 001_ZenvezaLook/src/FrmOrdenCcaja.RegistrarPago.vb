@@ -78,7 +78,7 @@ Partial Public Class FrmOrdenCcaja
                     ' The stored ordabono is the previous total plus the amount applied now. For
                     ' example, 50 already paid plus 40 applied stores 90.
                     totrecibe = totrecibe + totabonos
-                    newabonos = Puntos(CStr(Decimal.Parse(CStr(totrecibe))))
+                    newabonos = Puntos(totrecibe)
                     textcmpabo = "UPDATE dbo.tbdsOrdTrabajo SET ordabono=@ordabono WHERE ordnum=@ordnum"
                     cmdcmpabo = Nothing
                     cmdcmpabo = New SqlCommand(textcmpabo, mainframe)
@@ -87,7 +87,7 @@ Partial Public Class FrmOrdenCcaja
                     cmdcmpabo.ExecuteNonQuery()
                     ' ordsaldo is overwritten with the balance worked out from the grid value, not
                     ' reduced from the stored saldo.
-                    newabonos = Puntos(CStr(Decimal.Parse(CStr(nuevosaldo))))
+                    newabonos = Puntos(nuevosaldo)
                     textcmpabo = "UPDATE dbo.tbdsOrdTrabajo SET ordsaldo=@ordsaldo WHERE ordnum=@ordnum"
                     cmdcmpabo = Nothing
                     cmdcmpabo = New SqlCommand(textcmpabo, mainframe)

@@ -103,33 +103,33 @@ Partial Public Class FrmOrdenPresu
         If lado.Trim = "DERECHO" Then
 
             If newesf > 0 Then
-                RxfodEsf.Text = "+" & Puntos(Normalizar(Decimal.Parse(CStr(newesf))))
+                RxfodEsf.Text = "+" & Puntos(Normalizar(newesf))
 
             ElseIf newesf < 0 Then
-                RxfodEsf.Text = Puntos(Normalizar(Decimal.Parse(CStr(newesf))))
+                RxfodEsf.Text = Puntos(Normalizar(newesf))
 
             ElseIf newesf = 0 Then
                 RxfodEsf.Text = "+0.00"
 
             End If
 
-            RxfodCyl.Text = Puntos(Normalizar(Decimal.Parse(CStr(newcyl))))
+            RxfodCyl.Text = Puntos(Normalizar(newcyl))
             RxfodEje.Text = neweje & "°"
 
         ElseIf lado.Trim = "IZQUIERDO" Then
 
             If newesf > 0 Then
-                RxfoiEsf.Text = "+" & Puntos(Normalizar(Decimal.Parse(CStr(newesf))))
+                RxfoiEsf.Text = "+" & Puntos(Normalizar(newesf))
 
             ElseIf newesf < 0 Then
-                RxfoiEsf.Text = Puntos(Normalizar(Decimal.Parse(CStr(newesf))))
+                RxfoiEsf.Text = Puntos(Normalizar(newesf))
 
             ElseIf newesf = 0 Then
                 RxfoiEsf.Text = "+0.00"
 
             End If
 
-            RxfoiCyl.Text = Puntos(Normalizar(Decimal.Parse(CStr(newcyl))))
+            RxfoiCyl.Text = Puntos(Normalizar(newcyl))
             RxfoiEje.Text = neweje & "°"
 
         End If

@@ -50,7 +50,7 @@ Public Class FrmOrdenRetaler
             ' AllowUserToAddRows is False, so RowCount counts only data rows. With zero rows there
             ' is nothing to remind, and the close is deferred with BeginInvoke so the handler and
             ' its Finally block finish first.
-            alerta = DtgvOrden.RowCount.ToString
+            alerta = DtgvOrden.RowCount
             If alerta = 0 Then
                 Me.BeginInvoke(New MethodInvoker(AddressOf CloseIt))
             End If

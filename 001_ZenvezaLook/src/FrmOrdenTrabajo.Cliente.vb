@@ -55,23 +55,23 @@ Partial Public Class FrmOrdenTrabajo
             'Escribiendo nuevos cambios
             If newesf > 0.0 Then
                 ' Positive spheres get an explicit "+", and a zero sphere is written as "+0.00".
-                RxfodEsf.Text = "+" + Puntos(Normalizar(CStr(Decimal.Parse(CStr(newesf)))))
+                RxfodEsf.Text = "+" + Puntos(Normalizar(newesf))
             ElseIf newesf < 0.0 Then
-                RxfodEsf.Text = Puntos(Normalizar(CStr(Decimal.Parse(CStr(newesf)))))
+                RxfodEsf.Text = Puntos(Normalizar(newesf))
             ElseIf newesf = 0.0 Then
                 RxfodEsf.Text = "+0.00"
             End If
-            RxfodCyl.Text = Puntos(Normalizar(CStr(Decimal.Parse(CStr(newcyl)))))
+            RxfodCyl.Text = Puntos(Normalizar(newcyl))
             RxfodEje.Text = neweje & "°"
         ElseIf lado.Trim = "IZQUIERDO" Then
             If newesf > 0.0 Then
-                RxfoiEsf.Text = "+" + Puntos(Normalizar(CStr(Decimal.Parse(CStr(newesf)))))
+                RxfoiEsf.Text = "+" + Puntos(Normalizar(newesf))
             ElseIf newesf < 0.0 Then
-                RxfoiEsf.Text = Puntos(Normalizar(CStr(Decimal.Parse(CStr(newesf)))))
+                RxfoiEsf.Text = Puntos(Normalizar(newesf))
             ElseIf newesf = 0.0 Then
                 RxfoiEsf.Text = "+0.00"
             End If
-            RxfoiCyl.Text = Puntos(Normalizar(CStr(Decimal.Parse(CStr(newcyl)))))
+            RxfoiCyl.Text = Puntos(Normalizar(newcyl))
             RxfoiEje.Text = neweje & "°"
         End If
     End Sub

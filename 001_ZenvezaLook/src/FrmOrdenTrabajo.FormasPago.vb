@@ -13,15 +13,15 @@ Partial Public Class FrmOrdenTrabajo
     Private Sub Descontar()
         Try
             Call Wikonex()
-            ' Each value is parsed from its stored form. A value that is not a valid decimal
-            ' throws here, and the Catch shows the message before any update runs.
-            newcantigrilla = Puntos(Normalizaro(Decimal.Parse(cantigrilla)))
-            newprecmay = Puntos(Normalizaro(Decimal.Parse(precnewgrilla)))
-            newdesto = Puntos(Normalizaro(Decimal.Parse(descugrilla)))
-            newprecios = Puntos(Normalizaro(Decimal.Parse(newprecio)))
-            newtotals = Puntos(Normalizaro(Decimal.Parse(newtotal)))
-            newsubtos = Puntos(Normalizaro(Decimal.Parse(newsubto)))
-            newdescus = Puntos(Normalizaro(Decimal.Parse(newdescu)))
+            ' Each value is written with two decimals and a point as the separator, so 34 gives
+            ' "34.00".
+            newcantigrilla = Puntos(Normalizaro(cantigrilla))
+            newprecmay = Puntos(Normalizaro(precnewgrilla))
+            newdesto = Puntos(Normalizaro(descugrilla))
+            newprecios = Puntos(Normalizaro(newprecio))
+            newtotals = Puntos(Normalizaro(newtotal))
+            newsubtos = Puntos(Normalizaro(newsubto))
+            newdescus = Puntos(Normalizaro(newdescu))
             ' The row is matched on quantity as well as category, code and user. If the grid
             ' quantity differs from the stored vtmpcanti, no row is updated. Every stored row that
             ' matches all four values gets the same new prices.
@@ -121,13 +121,13 @@ Partial Public Class FrmOrdenTrabajo
                     lectorauxiliar.Close()
                     ' Worked example: a price of 40,00 at 0,15 gives a discount of 6,00 per unit
                     ' and a new unit price of 34,00. A quantity of 2 then gives a total of 68,00.
-                    descugrilla = CDec(Normalizar(Decimal.Parse(precnewgrilla * porcemprev)))
+                    descugrilla = CDec(Normalizar(precnewgrilla * porcemprev))
                     newprecio = precnewgrilla - descugrilla
-                    newtotal = Decimal.Parse(newprecio * cantigrilla)
+                    newtotal = newprecio * cantigrilla
                     ' Subtotal and discount are both divided by porcevaliva. The subtotal comes
                     ' from the line total, not from the unit price.
-                    newsubto = CDec(Normalizar(Decimal.Parse(newtotal / porcevaliva)))
-                    newdescu = CDec(Normalizar(Decimal.Parse(descugrilla / porcevaliva)))
+                    newsubto = CDec(Normalizar(newtotal / porcevaliva))
+                    newdescu = CDec(Normalizar(descugrilla / porcevaliva))
                     Descontar()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)

@@ -546,7 +546,7 @@ Partial Public Class FrmOrdenTrabajo
             vertotalbase = Decimal.Parse(TxtSubto.Text.Trim())
             '---ESTAS LINEAS DE CODIGO GARANTIZAN EL VALOR TOTAL ORIGINAL
             If veritemsdet < vertotalbase Then
-                veritemsdet = Decimal.Parse(DtgvProductos.Rows(0).Cells(8).Value) + Decimal.Parse(0.01)
+                veritemsdet = Decimal.Parse(DtgvProductos.Rows(0).Cells(8).Value) + 0.01D
                 capcodeprodus = DtgvProductos.Rows(0).Cells(4).Value
                 capcodelado = Me.DtgvProductos.Rows(0).Cells(15).Value
                 textauxiliar = String.Empty
@@ -554,20 +554,20 @@ Partial Public Class FrmOrdenTrabajo
                 textauxiliar = "UPDATE dbo.tbdsVtaTemp SET vtmptotal=@vtmptotal WHERE vtmpcode=@vtmpcode AND vtmplado=@vtmplado"
                 cmdauxiliar = Nothing
                 cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
-                cmdauxiliar.Parameters.AddWithValue("@vtmptotal", Puntos(Decimal.Parse(veritemsdet)))
+                cmdauxiliar.Parameters.AddWithValue("@vtmptotal", Puntos(veritemsdet))
                 cmdauxiliar.Parameters.AddWithValue("@vtmpcode", capcodeprodus.Trim)
                 cmdauxiliar.Parameters.AddWithValue("@vtmplado", capcodelado.Trim)
                 cmdauxiliar.ExecuteNonQuery()
 
             ElseIf veritemsdet > vertotalbase Then
-                veritemsdet = Decimal.Parse(DtgvProductos.Rows(0).Cells(8).Value) - Decimal.Parse(0.01)
+                veritemsdet = Decimal.Parse(DtgvProductos.Rows(0).Cells(8).Value) - 0.01D
                 capcodeprodus = DtgvProductos.Rows(0).Cells(4).Value
                 capcodelado = Me.DtgvProductos.Rows(0).Cells(15).Value
                 textauxiliar = String.Empty
                 textauxiliar = "UPDATE dbo.tbdsVtaTemp SET vtmptotal=@vtmptotal WHERE vtmpcode=@vtmpcode AND vtmplado=@vtmplado"
                 cmdauxiliar = Nothing
                 cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
-                cmdauxiliar.Parameters.AddWithValue("@vtmptotal", Puntos(Decimal.Parse(veritemsdet)))
+                cmdauxiliar.Parameters.AddWithValue("@vtmptotal", Puntos(veritemsdet))
                 cmdauxiliar.Parameters.AddWithValue("@vtmpcode", capcodeprodus.Trim)
                 cmdauxiliar.Parameters.AddWithValue("@vtmplado", capcodelado.Trim)
                 cmdauxiliar.ExecuteNonQuery()
