@@ -297,7 +297,7 @@ Partial Public Class FrmOrdenTrabajo
         subtotales = CDec(Normalizar(CDec(TxtSubto.Text.Trim)))
         valorbase = subtotales
         TxtBase.Clear()
-        TxtBase.Text = Normalizar(CDec(valorbase))
+        TxtBase.Text = Normalizar(valorbase)
         ' The first row's category decides IVA for the whole order. When the base is "0,00",
         ' capcategocrt keeps whatever value it had before.
         If Not TxtBase.Text.Trim = "0,00" Then
@@ -307,16 +307,16 @@ Partial Public Class FrmOrdenTrabajo
         If capcategocrt <> "CERTIFICADO" Then
             ' porcevaliva is a multiplier that includes the base. With a factor of 1.15, a base of
             ' 100,00 gives an IVA of 15,00.
-            valoriva = CDec(valorbase * (porcevaliva - 1))
+            valoriva = valorbase * (porcevaliva - 1)
         Else
             valoriva = 0D
         End If
         TxtIva.Clear()
-        TxtIva.Text = Normalizar(CDec(valoriva))
+        TxtIva.Text = Normalizar(valoriva)
         totales = valorbase + valoriva
 
         TxtTotal.Clear()
-        TxtTotal.Text = Normalizar(CDec(totales))
+        TxtTotal.Text = Normalizar(totales)
     End Sub
     Private Sub Decimalitos()
         ' TxtTotal must contain a comma decimal part. Otherwise decimalito(1) does not exist.
@@ -345,7 +345,7 @@ Partial Public Class FrmOrdenTrabajo
         ' Payments are not deducted here, so the whole total shows as still owed (FALTAN),
         ' negative and in red.
         totales = CDec(TxtTotal.Text.Trim)
-        TxtDiferencia.Text = FormatNumber(CDec(totales * -1), 2)
+        TxtDiferencia.Text = FormatNumber(totales * -1, 2)
         TxtDiferencia.ForeColor = Color.Red
         Label28.ForeColor = Color.Red
         Label28.Text = "FALTAN :"
