@@ -26,7 +26,7 @@ Public Class FrmGarantia
     End Sub
     Private Sub TxtPaciente_TextChanged(sender As Object, e As EventArgs) Handles TxtPaciente.TextChanged
         ' Search is allowed only with non-blank text.
-        If (TxtPaciente.Text.Trim) <> String.Empty Then
+        If TxtPaciente.Text.Trim <> String.Empty Then
             BtnBuscar.Enabled = True
         Else
             BtnBuscar.Enabled = False

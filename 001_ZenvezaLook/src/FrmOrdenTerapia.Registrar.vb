@@ -14,7 +14,7 @@ Partial Public Class FrmOrdenTerapia
         ' Registration runs only when the chosen date falls on a different day than today. Both
         ' sides are formatted as yyyy-MM-dd, so the time of day never matters, and a same-day date
         ' goes to Fecterapia instead.
-        If Format((DtpFecha.Value), "yyyy-MM-dd") = Format((Now), "yyyy-MM-dd") Then
+        If Format(DtpFecha.Value, "yyyy-MM-dd") = Format(Now, "yyyy-MM-dd") Then
             Fecterapia()
 
         Else
@@ -279,7 +279,7 @@ Partial Public Class FrmOrdenTerapia
             caphistera = String.Empty
             LstTercasa.Items.Clear()
             ' The therapy code is the first 8 characters of the list item.
-            caphistera = (Mid(LstTera.SelectedItem.ToString, 1, 8))
+            caphistera = Mid(LstTera.SelectedItem.ToString, 1, 8)
             If Not caphistera.Trim = String.Empty Then
                 Try
                     Wikonex()

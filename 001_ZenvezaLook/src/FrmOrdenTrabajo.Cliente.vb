@@ -38,7 +38,7 @@ Partial Public Class FrmOrdenTrabajo
         ' The last character of the axis text, normally "°", is removed before the number is read.
         ' The axis text must therefore end in exactly one such character and hold at least two
         ' characters.
-        neweje = CDec(Mid(eje.Trim, 1, (neweje) - 1))
+        neweje = CDec(Mid(eje.Trim, 1, neweje - 1))
 
         ' The axis turns by 90: for example, 30 becomes 120, 150 becomes 60, 0 becomes 90, 180
         ' becomes 90 and 90 becomes 0.

@@ -421,7 +421,7 @@ Partial Public Class FrmOrdenTrabajo
             ' Only a work order above 50 asks for authorization. For a sale or certificate above
             ' 50, none of the three branches runs, so autoriza and estaodt keep whatever was last
             ' set, while BtnRegistrar is still enabled below.
-            If (valporce) > 50 And OptOrden.Checked = True Then
+            If valporce > 50 And OptOrden.Checked = True Then
                 LblPorce.ForeColor = Color.Red
                 ChkAutorizado.Enabled = True
                 LblEntrega.Visible = False
