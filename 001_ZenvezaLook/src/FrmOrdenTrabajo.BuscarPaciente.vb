@@ -253,7 +253,7 @@ Partial Public Class FrmOrdenTrabajo
             ' warning appears.
             If (diactu <= diacum Or diactu >= diacum) And mesactu = mescum Then
                 MsgBox("EL PACIENTE " + TxtPaciente.Text.Trim() + vbNewLine +
-                       "SE ENCUENTRA EN EL MES DE CUMPLEAÑOS", 64 + 0, Titulos() & " - Informa")
+                       "SE ENCUENTRA EN EL MES DE CUMPLEAÑOS", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Titulos() & " - Informa")
                 ' Set only in the birthday month; otherwise descumple keeps its previous value.
                 descumple = 10
             End If
