@@ -94,7 +94,7 @@ Partial Public Class FrmNCredito
     Dim totfacv As Decimal
     Dim loginombres As Integer
     ''' <summary>
-    ''' Every name in this list and the next two is String, because they share the one trailing As.
+    ''' Every name in this list and the next two is String, because each list ends in As String.
     ''' </summary>
     Dim capcodepacyele, firmaelectro, keyfirma, logotipo As String
     Dim factuxml, plantimail, facfirmaxml, valixsd, facautori, facrecha, facride As String

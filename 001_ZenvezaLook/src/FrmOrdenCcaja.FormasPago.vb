@@ -177,7 +177,7 @@ Partial Public Class FrmOrdenCcaja
         If ChkEfectivo.Checked = True Then
             Inicializa()
             TxtEfectivo.ReadOnly = False
-            ' Abs keeps the proposed cash amount positive whichever sign TxtDifiere carries.
+            ' Abs keeps the proposed cash amount positive whichever sign TxtDiferencia carries.
             ' Example: -30,00 proposes 30,00.
             TxtEfectivo.Text = Normalizar(Math.Abs(Decimal.Parse(TxtDiferencia.Text.Trim)))
             TxtEfectivo.Focus()

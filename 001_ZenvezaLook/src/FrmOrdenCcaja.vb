@@ -53,8 +53,8 @@ Partial Public Class FrmOrdenCcaja
     Friend WithEvents TxtMail As TextBox
 
     ''' <summary>
-    ''' Class-level Dim is Private in Visual Basic, so this state is per form instance and not
-    ''' shared between open cashier windows.
+    ''' Class-level Dim is Private in Visual Basic. These fields are not Shared, so this state is per
+    ''' form instance and not shared between open cashier windows.
     ''' </summary>
     Dim odtcmpadp As New SqlDataAdapter
     Dim caporden As SqlParameter

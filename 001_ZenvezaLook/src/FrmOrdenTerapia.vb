@@ -111,9 +111,8 @@ Partial Public Class FrmOrdenTerapia
     ''' </summary>
     Private texterapia As String
     ''' <summary>
-    ''' One command object serves the form for its whole life, so its text and parameters carry over
-    ''' from one use to the next. Parameters added on each use pile up unless the collection is
-    ''' cleared first.
+    ''' Each use replaces this field with a new command, so no text or parameters carry over from
+    ''' one use to the next.
     ''' </summary>
     Dim cmdterapia As New SqlCommand
     ''' <summary>
@@ -127,9 +126,8 @@ Partial Public Class FrmOrdenTerapia
     Private imageBuffer As Byte()
     ''' <summary>
     ''' If a picture is built from this stream with Image.FromStream, GDI+ keeps reading from it, so
-    ''' the stream must stay open and unchanged while that image is shown. The one stream lasts as
-    ''' long as the form, so before new bytes are written its position and length must go back to 0,
-    ''' or the old bytes remain after the new ones.
+    ''' the stream must stay open and unchanged while that image is shown. Each new picture gets a
+    ''' new stream, after the previous image and stream are disposed.
     ''' </summary>
     Dim ms As New MemoryStream
     Private textbusima As String

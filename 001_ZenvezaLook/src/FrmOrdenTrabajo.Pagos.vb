@@ -446,7 +446,7 @@ Partial Public Class FrmOrdenTrabajo
             BtnRegistrar.Enabled = True
         End If
     End Sub
-    'OPCION PARA AUTORIZAR DESCUENTOS CUANDO EL DESCUENTO SOBRE PASA EL 50% Y SOLO LO REALIZA EL MEDICO Y JEFE DE INVENTARIOS
+    'OPCION PARA AUTORIZAR LA ORDEN CUANDO EL SALDO PENDIENTE SOBREPASA EL 50% Y SOLO LO REALIZA EL MEDICO Y JEFE DE INVENTARIOS
     Private Sub ChkAutorizado_Click(sender As Object, e As EventArgs) Handles ChkAutorizado.Click
         If ChkAutorizado.Checked = True Then
             Label68.Enabled = True

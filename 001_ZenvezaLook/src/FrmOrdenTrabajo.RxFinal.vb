@@ -441,7 +441,7 @@ Partial Public Class FrmOrdenTrabajo
             OptArmS.Enabled = True
             GroupBox8.Enabled = False
             GroupBox10.Enabled = True
-            ' Only this path enables GroupBox17 and BtnProductos.
+            ' Of the vision options, only this one enables GroupBox17 and BtnProductos.
             BtnProductos.Enabled = True
         End If
         If OptMla.Checked = False Then
