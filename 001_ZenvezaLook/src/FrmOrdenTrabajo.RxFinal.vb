@@ -44,7 +44,7 @@ Partial Public Class FrmOrdenTrabajo
             End If
         End If
     End Sub
-    Private Sub RfoiAv_GotFocus(sender As Object, e As EventArgs) Handles RxfoiAv.GotFocus, RxfoiAv.Click
+    Private Sub RxfoiAv_GotFocus(sender As Object, e As EventArgs) Handles RxfoiAv.GotFocus, RxfoiAv.Click
         RxfoiAv.SelectionStart = 0
         RxfoiAv.SelectionLength = RxfoiAv.TextLength
     End Sub
