@@ -119,12 +119,12 @@ Public Class FrmTurnos
             ' becomes 26 and the column 36.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
             Dim celdata = DtgvPacientes.Rows(e.RowIndex).Cells("Atendido")
-            Dim cealias As New System.Drawing.Icon(iconosi)
-            e.Graphics.DrawIcon(cealias, e.CellBounds.Left + 3,
+            Dim icono As New System.Drawing.Icon(iconosi)
+            e.Graphics.DrawIcon(icono, e.CellBounds.Left + 3,
                                 e.CellBounds.Top + 3)
-            DtgvPacientes.Rows(e.RowIndex).Height = cealias.Height + 10
-            DtgvPacientes.Columns(e.ColumnIndex).Width = cealias.Width + 20
-            cealias.Dispose()
+            DtgvPacientes.Rows(e.RowIndex).Height = icono.Height + 10
+            DtgvPacientes.Columns(e.ColumnIndex).Width = icono.Width + 20
+            icono.Dispose()
             ' Without this, default painting would draw over the icon.
             e.Handled = True
 
