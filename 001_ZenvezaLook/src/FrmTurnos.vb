@@ -118,7 +118,6 @@ Public Class FrmTurnos
             ' The button is painted first and the icon drawn over it. With a 16 px icon the row
             ' becomes 26 and the column 36.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
-            Dim celdata = DtgvPacientes.Rows(e.RowIndex).Cells("Atendido")
             Dim icono As New System.Drawing.Icon(iconosi)
             e.Graphics.DrawIcon(icono, e.CellBounds.Left + 3,
                                 e.CellBounds.Top + 3)
