@@ -7,7 +7,7 @@ Public Class MdiInicio
     ' - Comandos
     Dim cmdimages As New SqlCommand
     ' - Variables
-    Dim images, verfal, finium As String
+    Dim images, verfal, genero As String
     Dim cmdcargo As SqlCommand
     Dim lectorcargo As SqlDataReader
     Dim cargousr As String
@@ -64,7 +64,7 @@ Public Class MdiInicio
                     'Devolver Resultados
                     images = obtenerFoto.Value.ToString()
                     medium = obtenerNomis.Value.ToString()
-                    finium = obtenerGenero.Value.ToString()
+                    genero = obtenerGenero.Value.ToString()
                     ' A non-empty photo name means the code exists, so the password box opens and
                     ' the photo is loaded from pathfotosemploy plus the name plus ".jpg".
                     If images.Trim <> String.Empty Then
@@ -153,9 +153,9 @@ Public Class MdiInicio
             ' The welcome shows only when a role was found, and only for the gender values
             ' Femenino or Masculino.
             If cargousr.Trim <> String.Empty Then
-                If finium.Trim() = "Femenino" Then
+                If genero.Trim() = "Femenino" Then
                     MsgBox("Bienvenida al Sistema " & medium.Trim(), MsgBoxStyle.Information, Titulos() & " - Informa")
-                ElseIf finium.Trim() = "Masculino" Then
+                ElseIf genero.Trim() = "Masculino" Then
                     MsgBox("Bienvenido al Sistema " & medium.Trim(), MsgBoxStyle.Information, Titulos() & " - Informa")
                 End If
                 'Limpieza de Cajas de Texto
@@ -271,9 +271,9 @@ Public Class MdiInicio
 
             If cargousr.Trim() = "Administrador" Then
                 MdiPrincipal.BackgroundImage = Image.FromFile(Raiz() & "ADMIN.jpg")
-            ElseIf (cargousr.Trim() <> "Administrador" And finium.Trim() = "Femenino") Then
+            ElseIf (cargousr.Trim() <> "Administrador" And genero.Trim() = "Femenino") Then
                 MdiPrincipal.BackgroundImage = Image.FromFile(Raiz() & "ADMIN.jpg")
-            ElseIf cargousr.Trim() <> "Administrador" And finium.Trim() = "Masculino" Then
+            ElseIf cargousr.Trim() <> "Administrador" And genero.Trim() = "Masculino" Then
                 MdiPrincipal.BackgroundImage = Image.FromFile(Raiz() & "ADMIN.jpg")
             Else
                 MdiPrincipal.BackgroundImage = Image.FromFile(Raiz() & "ADMIN.jpg")
