@@ -12,11 +12,11 @@ Module mdlBuscador
     Public Function Buscacitys() As AutoCompleteStringCollection
         citytable.Clear()
         If Ciudades() Is Nothing Then Return New AutoCompleteStringCollection
-        Dim listaprovee As New AutoCompleteStringCollection
+        Dim listaciudades As New AutoCompleteStringCollection
         For Each rows As DataRow In citytable.Rows
-            listaprovee.Add(Convert.ToString(rows.Item("ecuciu")))
+            listaciudades.Add(Convert.ToString(rows.Item("ecuciu")))
         Next
-        Return listaprovee
+        Return listaciudades
     End Function
     ''' <summary>
     ''' On failure this shows the error and returns Nothing instead of a table, so callers must
