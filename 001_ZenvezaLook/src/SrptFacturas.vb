@@ -7,7 +7,7 @@ Public Class SrptFacturas
     Private cmdfactura As New SqlCommand
     Private lectorfactu As SqlDataReader
 
-    Private tipobuscar As String
+    Private ordenelegida As String
     Private keysri As String
     Private facadp As SqlDataAdapter = New SqlDataAdapter
     Private actadp As SqlDataAdapter = New SqlDataAdapter
@@ -180,12 +180,12 @@ Public Class SrptFacturas
 
     Private Sub DtgvLista_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DtgvLista.CellClick
         If e.RowIndex > -1 Then
-            tipobuscar = String.Empty
+            ordenelegida = String.Empty
             ' Column 0 of the order list holds the work order number used in the following
             ' queries.
-            tipobuscar = DtgvLista.Rows(e.RowIndex).Cells(0).Value
+            ordenelegida = DtgvLista.Rows(e.RowIndex).Cells(0).Value
             textauxiliar = String.Empty
-            TxtDocum.Text = tipobuscar.Trim
+            TxtDocum.Text = ordenelegida.Trim
             Try
                 'aqui carga la información'
                 Call Wikonex()
@@ -196,7 +196,7 @@ Public Class SrptFacturas
                 actset.Clear()
                 actset.Tables.Clear()
                 actadp = New SqlDataAdapter(textauxiliar, mainframe)
-                actadp.SelectCommand.Parameters.AddWithValue("@orden", tipobuscar.Trim)
+                actadp.SelectCommand.Parameters.AddWithValue("@orden", ordenelegida.Trim)
                 actadp.Fill(actset)
                 acttable.Table = actset.Tables(0)
                 DtgvDetalle.DataSource = acttable
