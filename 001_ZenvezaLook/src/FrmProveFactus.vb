@@ -46,7 +46,7 @@ Public Class FrmProveFactus
     Private newsaldo As String
     Private capfactu As String
     Private newabono As String
-    Private capprove As String
+    Private facturaelegida As String
     Private tipopago As String
     Private capbanco As String
     '-------------
@@ -352,7 +352,7 @@ Public Class FrmProveFactus
         DtgvDetalle.DataSource = Nothing
         ' capfila is the clicked row, and its invoice number selects the order lines shown below.
         capfila = e.RowIndex
-        capprove = CStr(Me.DtgvFacturas.Rows(capfila).Cells(0).Value)
+        facturaelegida = CStr(Me.DtgvFacturas.Rows(capfila).Cells(0).Value)
         '----------------
         '*MUESTRA DETALLE
         '----------------
@@ -367,7 +367,7 @@ Public Class FrmProveFactus
         ' sltprove is matched against the whole combo text, name and code together, not against
         ' capcodepro.
         adpdetalle.SelectCommand.Parameters.AddWithValue("@sltprove", CmbProve.Text.Trim)
-        adpdetalle.SelectCommand.Parameters.AddWithValue("@sltfactu", capprove.Trim)
+        adpdetalle.SelectCommand.Parameters.AddWithValue("@sltfactu", facturaelegida.Trim)
         adpdetalle.Fill(setdetalle)
         tabledetalle = setdetalle.Tables(0)
         Me.DtgvDetalle.DataSource = tabledetalle
