@@ -8,7 +8,7 @@ Public Class FrmProdArmDesto
     REM ********************  SECCION  DE DECLARACION DE VARIABLES LOCALES
     Dim textarmadesto As String
     Dim cmdarmdesto As New SqlClient.SqlCommand
-    Dim lectoramrdesto As SqlClient.SqlDataReader
+    Dim lectorarmdesto As SqlClient.SqlDataReader
     Dim porce As Integer
     Dim valprec As Decimal
     Dim valnprec As Decimal
@@ -92,12 +92,12 @@ Public Class FrmProdArmDesto
                 cmdarmdesto = New SqlClient.SqlCommand(textarmadesto, mainframe)
                 cmdarmdesto.Parameters.AddWithValue("@prdcode", TxtArmcod.Text.Trim)
                 REM ****************  CAPSULA LECTORA
-                lectoramrdesto = cmdarmdesto.ExecuteReader
-                While lectoramrdesto.Read
-                    capcode = lectoramrdesto.Item("prdcoded")
+                lectorarmdesto = cmdarmdesto.ExecuteReader
+                While lectorarmdesto.Read
+                    capcode = lectorarmdesto.Item("prdcoded")
                 End While
-                REM ************** CIERRRE DEL LECTORAMRDESTO
-                lectoramrdesto.Close()
+                REM ************** CIERRRE DEL LECTORARMDESTO
+                lectorarmdesto.Close()
                 REM ***********  CONTROL SI YA SE APLICO EL DESCUENTO
                 If capcode <> String.Empty And OptDesto.Checked = True Then
                     REM ***********  MENSAJE DE CODIGO YA FUE INGRESADO EN EXCEPCION
@@ -125,16 +125,16 @@ Public Class FrmProdArmDesto
                     cmdarmdesto = New SqlClient.SqlCommand(textarmadesto, mainframe)
                     cmdarmdesto.Parameters.AddWithValue("@prdcode", TxtArmcod.Text.Trim)
                     REM ****************  CAPSULA LECTORA
-                    lectoramrdesto = cmdarmdesto.ExecuteReader
-                    While lectoramrdesto.Read
-                        TxtModel.Text = lectoramrdesto.Item("prdmode")
-                        TxtMarca.Text = lectoramrdesto.Item("prdmar")
-                        TxtMater.Text = lectoramrdesto.Item("prdmater")
+                    lectorarmdesto = cmdarmdesto.ExecuteReader
+                    While lectorarmdesto.Read
+                        TxtModel.Text = lectorarmdesto.Item("prdmode")
+                        TxtMarca.Text = lectorarmdesto.Item("prdmar")
+                        TxtMater.Text = lectorarmdesto.Item("prdmater")
                         ' With no matching row, these boxes stay empty.
-                        TxtGrupo.Text = lectoramrdesto.Item("prdgrupo")
+                        TxtGrupo.Text = lectorarmdesto.Item("prdgrupo")
                     End While
-                    REM ************** CIERRRE DEL LECTORAMRDESTO
-                    lectoramrdesto.Close()
+                    REM ************** CIERRRE DEL LECTORARMDESTO
+                    lectorarmdesto.Close()
 
                     REM *****      LIMPIEZA DE HISTORIAL DE SEARCH
                     textarmadesto = String.Empty
@@ -147,14 +147,14 @@ Public Class FrmProdArmDesto
                     cmdarmdesto = New SqlClient.SqlCommand(textarmadesto, mainframe)
                     cmdarmdesto.Parameters.AddWithValue("@prdcode", TxtArmcod.Text.Trim)
                     REM ****************  CAPSULA LECTORA
-                    lectoramrdesto = cmdarmdesto.ExecuteReader
-                    While lectoramrdesto.Read
+                    lectorarmdesto = cmdarmdesto.ExecuteReader
+                    While lectorarmdesto.Read
                         ' The stored sale price has no tax; 1.12 adds it for display. Example:
                         ' 100,00 becomes 112,00. If several rows match, the last one read wins.
-                        TxtPrecio.Text = Normalizar(lectoramrdesto.Item("prdvpreven") * 1.12)
+                        TxtPrecio.Text = Normalizar(lectorarmdesto.Item("prdvpreven") * 1.12)
                     End While
-                    REM ************** CIERRRE DEL LECTORAMRDESTO
-                    lectoramrdesto.Close()
+                    REM ************** CIERRRE DEL LECTORARMDESTO
+                    lectorarmdesto.Close()
 
                     REM ******************  VALIDA SI EL PRECIO DE VENTA NO ES 0.00
                     If TxtPrecio.Text.Trim <> "0,00" Then
