@@ -145,8 +145,8 @@ Public Class FrmReimprime
         ' Leftover XML from an earlier print is removed so no report picks up another order's
         ' data.
         Dim filesx As String() = Directory.GetFiles(Filesxml())
-        For Each missx As String In filesx
-            File.Delete(missx)
+        For Each archivo As String In filesx
+            File.Delete(archivo)
         Next
         Try
             Wikonex()
@@ -230,8 +230,8 @@ Public Class FrmReimprime
         End Try
 
         Dim filesxz As String() = Directory.GetFiles(Filesxml())
-        For Each missx As String In filesxz
-            File.Delete(missx)
+        For Each archivo As String In filesxz
+            File.Delete(archivo)
         Next
         BtnSalir.Enabled = True
         ' This runs outside the Try, so it happens even when printing failed.

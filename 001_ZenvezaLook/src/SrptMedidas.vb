@@ -50,9 +50,9 @@ Public Class SrptMedidas
     ''' </summary>
     Private Sub BtnRevisar_Click(sender As Object, e As EventArgs) Handles BtnRevisar.Click
         'ANTES DE LISTAR BORRAR TODOS LAS CONSULTAS Y CUALQUIER ARCHIVO QUE HAYA DE ANTES
-        Dim filesperformance As String() = IO.Directory.GetFiles(Filesxml())
-        For Each archivoperformance As String In filesperformance
-            IO.File.Delete(archivoperformance)
+        Dim archivosprevios As String() = IO.Directory.GetFiles(Filesxml())
+        For Each archivo As String In archivosprevios
+            IO.File.Delete(archivo)
         Next
         'Buscar todo el examen
         textexamen = String.Empty
@@ -117,9 +117,9 @@ Public Class SrptMedidas
         rptiExaConsulta.CrystalReportViewer1.RefreshReport()
         rptiExaConsulta.ShowDialog()
         'ANTES DE LISTAR BORRAR TODOS LAS CONSULTAS Y CUALQUIER ARCHIVO QUE HAYA DE ANTES
-        Dim filesperfor As String() = IO.Directory.GetFiles(Filesxml())
-        For Each archivoperfor As String In filesperfor
-            IO.File.Delete(archivoperfor)
+        Dim archivosrestantes As String() = IO.Directory.GetFiles(Filesxml())
+        For Each archivo As String In archivosrestantes
+            IO.File.Delete(archivo)
         Next
     End Sub
 
