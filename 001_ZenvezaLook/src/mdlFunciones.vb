@@ -419,10 +419,8 @@ Module mdlFunciones
 #End Region
 #Region "Varios"
     Public Function Keyuser(ByVal keyus As String) As String
-        Dim dato As String = String.Empty
         ' The size of 15 caps the returned value at 15 characters.
         Dim retorno As New SqlParameter("@caplog", SqlDbType.VarChar, 15)
-        Dim result As String = String.Empty
         Try
             Wikonex()
             cmdempresa = Nothing
@@ -434,7 +432,7 @@ Module mdlFunciones
             cmdempresa.ExecuteNonQuery()
             ' The value is read before Finally closes the connection. A NULL output becomes an
             ' empty string, and on failure the caller gets "False".
-            Return retorno.Value.ToString.Trim.Trim
+            Return retorno.Value.ToString.Trim
         Catch exc As Exception
             MessageBox.Show(exc.Message)
             Return False
