@@ -703,7 +703,6 @@ Public Class FrmProdLentecon
         ProductosB("L. CONTACTO", TxtLenccode.Text.Trim, TxtLencdiseno.Text.Trim, CmbLencmarca.Text.Trim, CmbLenccolor.Text.Trim, CmbLentipo.Text.Trim, findprove.Trim, TxtEsflma.Text.Trim, TxtEsflmi.Text.Trim, TxtCylma.Text.Trim, TxtCylmi.Text.Trim, TxtAddlma.Text.Trim, TxtAddlmi.Text.Trim, TxtCaja.Text.Trim)
         Costosystock("L. CONTACTO", "-", CmbLencmarca.Text.Trim, TxtLenccode.Text.Trim, "0", "0", "0", "0", "0", preventa.Trim, prevmini.Trim, 1, "Principal")
 
-        Dim grabar As New SqlCommand
         Dim otrolente As Integer
         Try
             Wikonex()
