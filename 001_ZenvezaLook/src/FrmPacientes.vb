@@ -75,7 +75,7 @@ Partial Public Class FrmPacientes
         topeanio = 1930
         ' Newest year first, down to and including 1930: if the current year is Y, the list holds
         ' Y − 1929 entries.
-        While anios >= 1930
+        While anios >= topeanio
             CmbAnio.Items.Add(anios)
             anios -= 1
         End While
