@@ -373,12 +373,12 @@ Public Class SrptCierre
 
             ' Columns 17 to 22 are hidden but still read below to fill the deposit fields and
             ' LblNumcie.
-            .Columns(17).Visible = 0
-            .Columns(18).Visible = 0
-            .Columns(19).Visible = 0
-            .Columns(20).Visible = 0
-            .Columns(21).Visible = 0
-            .Columns(22).Visible = 0
+            .Columns(17).Visible = False
+            .Columns(18).Visible = False
+            .Columns(19).Visible = False
+            .Columns(20).Visible = False
+            .Columns(21).Visible = False
+            .Columns(22).Visible = False
 
             .Columns(0).Width = 63
             .Columns(1).Width = 73
