@@ -39,17 +39,17 @@ Partial Public Class FrmProdLenMody
                     ' The Object-to-String conversion throws InvalidCastException on a DBNull
                     ' column. The Catch below reports it, and the remaining boxes stay
                     ' empty.
-                    TxtEsflmi.Text = (lectorcondi("medesflmi"))
-                    TxtEsflma.Text = (lectorcondi("medesflma"))
-                    TxtEscylmi.Text = (lectorcondi("medesfcylmi"))
-                    TxtEscylma.Text = (lectorcondi("medesfcylma"))
-                    TxtCylmi.Text = (lectorcondi("medcylmi"))
-                    TxtCylma.Text = (lectorcondi("medcylma"))
-                    TxtAddlmi.Text = (lectorcondi("medaddlmi"))
-                    TxtAddlma.Text = (lectorcondi("medaddlma"))
-                    TxtTlmi.Text = (lectorcondi("medtlmi"))
-                    TxtTlma.Text = (lectorcondi("medtlma"))
-                    TxtPrisma.Text = (lectorcondi("medpris"))
+                    TxtEsflmi.Text = lectorcondi("medesflmi")
+                    TxtEsflma.Text = lectorcondi("medesflma")
+                    TxtEscylmi.Text = lectorcondi("medesfcylmi")
+                    TxtEscylma.Text = lectorcondi("medesfcylma")
+                    TxtCylmi.Text = lectorcondi("medcylmi")
+                    TxtCylma.Text = lectorcondi("medcylma")
+                    TxtAddlmi.Text = lectorcondi("medaddlmi")
+                    TxtAddlma.Text = lectorcondi("medaddlma")
+                    TxtTlmi.Text = lectorcondi("medtlmi")
+                    TxtTlma.Text = lectorcondi("medtlma")
+                    TxtPrisma.Text = lectorcondi("medpris")
                 End While
                 ' This reader must be closed before the second ExecuteReader on the same
                 ' connection. Without multiple active result sets, ADO.NET throws
@@ -71,9 +71,9 @@ Partial Public Class FrmProdLenMody
                     ' cost of 100 with porcevaliva at 1.19 gives 119 before Normalizar. CStr and
                     ' Decimal.Parse both use the current culture, so the decimal separator
                     ' round-trips consistently.
-                    TxtCosto.Text = Normalizar(Decimal.Parse(CStr((lectorcondi("valcosto")) * porcevaliva)))
-                    TxtVenta.Text = Normalizar(Decimal.Parse(CStr((lectorcondi("valprecio")) * porcevaliva)))
-                    TxtMini.Text = Normalizar(Decimal.Parse(CStr((lectorcondi("valmini")) * porcevaliva)))
+                    TxtCosto.Text = Normalizar(Decimal.Parse(CStr(lectorcondi("valcosto") * porcevaliva)))
+                    TxtVenta.Text = Normalizar(Decimal.Parse(CStr(lectorcondi("valprecio") * porcevaliva)))
+                    TxtMini.Text = Normalizar(Decimal.Parse(CStr(lectorcondi("valmini") * porcevaliva)))
                 End While
                 lectorcondi.Close()
             Catch ex As Exception

@@ -233,8 +233,8 @@ Public Class FrmProdServicios
         ' Prices are stored without VAT: gross / (1 + porceiva / 100). With porceiva = 18, 118,00
         ' / 1,18 = 100,00. Decimal.Parse uses the current culture, so the comma in these fields is
         ' read as the decimal separator only under a comma-decimal culture.
-        prevensiva = Normalizar((((Decimal.Parse(TxtSerpre.Text.Trim) / (1 + (porceiva / 100))))))
-        prevminsiva = Normalizar((((Decimal.Parse(TxtSermini.Text.Trim) / (1 + (porceiva / 100))))))
+        prevensiva = Normalizar(Decimal.Parse(TxtSerpre.Text.Trim) / (1 + porceiva / 100))
+        prevminsiva = Normalizar(Decimal.Parse(TxtSermini.Text.Trim) / (1 + porceiva / 100))
         preventa = 0
         prevmini = 0
         preventa = Puntos(Decimal.Parse(prevensiva))
@@ -244,7 +244,7 @@ Public Class FrmProdServicios
         Ingresos()
         ' Nuevo runs either way. Only Yes re-enables the group for another entry. After No, the
         ' fields stay locked and only Salir is useful.
-        response = (MsgBox("¿DESEA INGRESAR OTRO PRODUCTO?", vbYesNo, Titulos() & " - PREGUNTA"))
+        response = MsgBox("¿DESEA INGRESAR OTRO PRODUCTO?", vbYesNo, Titulos() & " - PREGUNTA")
         If response = vbYes Then
             Nuevo()
             GroupBox6.Enabled = True
