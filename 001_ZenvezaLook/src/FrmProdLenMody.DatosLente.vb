@@ -11,7 +11,7 @@ Partial Public Class FrmProdLenMody
     Private Sub TxtCode_TextChanged(sender As Object, e As EventArgs) Handles TxtCode.TextChanged
         If TxtCode.Text.Trim <> String.Empty Then
             Try
-                ' Wikconex is called before the commands are built on mainframe, and every exit
+                ' Wikonex is called before the commands are built on mainframe, and every exit
                 ' path ends with Wikclose.
                 Call Wikonex()
                 textcondicion = String.Empty

@@ -116,7 +116,7 @@ Public Class SrptMedidas
         rptiExaConsulta.Refresh()
         rptiExaConsulta.CrystalReportViewer1.RefreshReport()
         rptiExaConsulta.ShowDialog()
-        'ANTES DE LISTAR BORRAR TODOS LAS CONSULTAS Y CUALQUIER ARCHIVO QUE HAYA DE ANTES
+        'DESPUES DEL REPORTE BORRAR LOS ARCHIVOS QUE QUEDARON
         Dim archivosrestantes As String() = IO.Directory.GetFiles(Filesxml())
         For Each archivo As String In archivosrestantes
             IO.File.Delete(archivo)

@@ -441,8 +441,8 @@ Public Class SrptProveedor
             TxtTelefb.ReadOnly = True
             TxtCelu.ReadOnly = True
             Modificado()
-            ' textprovee still holds the single-supplier query from the last row click. It must be
-            ' reset to the alias list here, because Buscar runs whatever textprovee holds.
+            ' textprovee now holds the UPDATE above. It must be reset to the alias list here,
+            ' because Buscar runs whatever textprovee holds.
             textprovee = "SELECT prvali FROM dbo.tbdsProvee ORDER BY prvali"
             Buscar()
             BtnSalir.Enabled = True
