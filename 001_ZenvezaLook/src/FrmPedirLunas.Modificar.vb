@@ -389,8 +389,8 @@ Partial Public Class FrmPedirLunas
         Else
             If e.KeyChar = Chr(13) Then
                 e.Handled = True
-                ' Enter moves through the measurements in a fixed order, starting with the
-                ' right-eye fields and then the left.
+                ' Enter moves through the measurements in a fixed order: both right nasal
+                ' distances, both left ones, then the right heights and the left heights.
                 TxtNasceder.Focus()
             End If
         End If
