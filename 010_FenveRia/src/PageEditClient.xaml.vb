@@ -232,7 +232,7 @@ Partial Public Class PageEditClient
         Dim Dbf As New WelraNex.NSFile
         Call Dbf.OpenFile(NameOfMyTable, Direc)
         Dbf.Filter("")
-        Call Dbf.Filter("\2\" & ReferenCeTOEdiT)
+        Call Dbf.Filter("\2\" & ReferenceToEdit)
         Dbf.MoveFirst()
         If Dbf.RecordCount > 0 Then Dbf.Delete(-1)
         Call Dbf.AddNew()
