@@ -76,19 +76,19 @@ Public Class PageAddEvent
 
     Public Sub BuscaFoto()
 
-        Dim choefe As New Microsoft.Win32.OpenFileDialog
-        choefe.DefaultExt = "*.bmp;*.gif;*.png;*.tif;*.jpg"
-        choefe.Filter = "Ficheros Imagen|*.bmp;*.gif;*.png;*.tif;*.jpg"
-        Dim result? As Boolean = choefe.ShowDialog()
+        Dim dlg As New Microsoft.Win32.OpenFileDialog
+        dlg.DefaultExt = "*.bmp;*.gif;*.png;*.tif;*.jpg"
+        dlg.Filter = "Ficheros Imagen|*.bmp;*.gif;*.png;*.tif;*.jpg"
+        Dim result? As Boolean = dlg.ShowDialog()
 
         ' result is Nothing or False when the dialog is cancelled, so cancelling also clears a
         ' photo chosen earlier.
         If result = True Then
             Dim ruta As String
-            ruta = choefe.FileName
+            ruta = dlg.FileName
             Dim bitImage As New BitmapImage()
             bitImage.BeginInit()
-            bitImage.UriSource = New Uri(choefe.FileName)
+            bitImage.UriSource = New Uri(dlg.FileName)
             bitImage.EndInit()
             TextImage.Text = ruta
             img.Background = New ImageBrush(bitImage)
