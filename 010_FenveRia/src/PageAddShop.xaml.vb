@@ -110,10 +110,10 @@ Public Class PageAddShop
 
         Select Case LCase(sender.name)
             Case "textreference"
-                Dim ppp As String = sender.text
+                Dim Referencia As String = sender.text
                 ' A reference already in the file is rejected: the box is cleared and refocused so
                 ' another can be typed.
-                If DatosBasMovil.IsOkReference(ppp) Then
+                If DatosBasMovil.IsOkReference(Referencia) Then
                     Await MessageBox("Atención", "Existe ya ese documento", 0)
                     sender.text = ""
                     sender.Focus()
