@@ -442,7 +442,7 @@ Public Class Principal
     FileARTIC.OpenFile(z_LKModulo.Direc & "\artic" & z_LKModulo.Comun & ".nsd", z_LKModulo.Direc)
     Fileges10.OpenFile(z_LKModulo.Direc & "\ges10" & z_LKModulo.Comun & ".nsd", z_LKModulo.Direc)
 
-    'Leer el fichero DANONECONECTA.xml
+    'Leer el fichero TelvovikConecta.xml
     RutaArchivo = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FolderSaveXML")
     FTPname = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPname")
     FTPpath = XML_Modul.XML_Read(z_LKModulo.Direc & "\TelvovikConecta.xml", "GBSetup", "FTPpath")
