@@ -130,8 +130,8 @@ Public Class Principal
         Dim g As Graphics = e.Graphics
         Dim myPen As New Pen(semiTransBrush, 3)
 
-        g.DrawLine(myPen, 0, 0 + CInt(Me.Height - 3), 0 + CInt(Me.Width - 3), 0 + CInt(Me.Height - 3))
-        g.DrawLine(myPen, 0 + CInt(Me.Width - 3), 0, 0 + CInt(Me.Width - 3), 0 + CInt(Me.Height - 3))
+        g.DrawLine(myPen, 0, 0 + (Me.Height - 3), 0 + (Me.Width - 3), 0 + (Me.Height - 3))
+        g.DrawLine(myPen, 0 + (Me.Width - 3), 0, 0 + (Me.Width - 3), 0 + (Me.Height - 3))
 
 
     End Sub
