@@ -156,7 +156,7 @@ Public Class PageEditNotice
     Public Async Function MessageBox(Title As String, Message As String, TipoMSG As Integer) As Task
         Dim settings As New MetroDialogSettings()
         Dim settings2 As New MetroDialogSettings()
-        Dim win = TryCast(Window.GetWindow(CType(Me, DependencyObject)), MetroWindow)
+        Dim win = TryCast(Window.GetWindow(Me), MetroWindow)
         Dim res As MessageDialogResult
         Dim res2 As MessageDialogResult
 
