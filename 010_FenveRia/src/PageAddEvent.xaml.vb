@@ -109,7 +109,7 @@ Public Class PageAddEvent
 
         ' Keeps only the last character of the key name, so "D5" and "NumPad5" both give "5", and
         ' "A" gives "A".
-        Dim vletra As String = Trim(Right((KeyConverter.ConvertToString(e.Key)), 1))
+        Dim vletra As String = Trim(Right(KeyConverter.ConvertToString(e.Key), 1))
 
         Select Case LCase(sender.name)
             Case "textfrom", "textto"
