@@ -29,8 +29,7 @@ Module CodeBar
             End If
         End If
         MyFileConfig.CloseDB()
-        Dim PathD As String = (DatosBasMovil.Direc)
-        Dim Ruta As String = (PathD & "\" & FuenteC39)
+        Dim Ruta As String = DatosBasMovil.Direc & "\" & FuenteC39
         ' An empty code stops here, before the font is loaded or anything is drawn.
         If CodigoToGenerate.ToString = String.Empty Then
             pic.Dispose()
