@@ -17,7 +17,7 @@ Public Class PageAddEvent
         Me.TextReference.Focus()
     End Sub
 
-    Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
+    Private Sub PageAddEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
 
         Dim moveFocus As UIElement
 

@@ -7,11 +7,11 @@ Imports MahApps.Metro.Controls
 Imports MahApps.Metro.Controls.Dialogs
 
 Public Class PageAddShop
-    Private Sub PageAddEvent_Initialized(sender As Object, e As EventArgs) Handles Me.Initialized
+    Private Sub PageAddShop_Initialized(sender As Object, e As EventArgs) Handles Me.Initialized
         TextReference.Focus()
     End Sub
 
-    Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
+    Private Sub PageAddShop_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
         Dim elementWithFocus As UIElement = TryCast(e.OriginalSource, UIElement)
 
         If elementWithFocus Is Nothing Then

@@ -11,7 +11,7 @@ Imports MahApps.Metro
 ''' that record and returns to the previous page.
 ''' </summary>
 Public Class PageEditNotice
-    Private Sub PageEditEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+    Private Sub PageEditNotice_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         CargarDatos()
     End Sub
 
@@ -19,7 +19,7 @@ Public Class PageEditNotice
     ''' Escape leaves the page. Enter and Down move to the next control, and Up moves focus upward,
     ''' so the form can be filled in from the keyboard.
     ''' </summary>
-    Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs) Handles Me.PreviewKeyDown
+    Private Sub PageEditNotice_PreviewKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs) Handles Me.PreviewKeyDown
         Dim element As UIElement = TryCast(e.OriginalSource, UIElement)
         If element Is Nothing Then Return
         If e.Key = Key.Escape Then SalirFrame()

@@ -4,10 +4,10 @@ Imports MahApps.Metro.Controls.Dialogs
 Partial Public Class PageEditShop
     Inherits Page
 
-    Private Sub PageEditEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+    Private Sub PageEditShop_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         CargarDatos()
     End Sub
-    Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
+    Private Sub PageEditShop_PreviewKeyDown(sender As Object, e As KeyEventArgs) Handles Me.PreviewKeyDown
         Dim element As UIElement = TryCast(e.OriginalSource, UIElement)
         ' Keys from sources that are not UIElements are ignored, Escape included.
         If element Is Nothing Then

@@ -42,7 +42,7 @@ Public Class PageInfoShop
         OrderSearch.ItemsSource = Tiendas.AsDataView()
     End Sub
 
-    Private Sub PageInfoEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+    Private Sub PageInfoShop_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         LoadEvents()
     End Sub
     Public Sub GotoEditShop()

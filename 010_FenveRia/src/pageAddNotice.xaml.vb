@@ -16,7 +16,7 @@ Inherits System.Windows.Controls.Page
         InitializeComponent()
     End Sub
 
-    Private Sub PageAddEvent_Initialized(sender As Object, e As System.EventArgs) Handles Me.Initialized
+    Private Sub PageAddNotice_Initialized(sender As Object, e As System.EventArgs) Handles Me.Initialized
         TextReference.Focus()
     End Sub
 
@@ -24,7 +24,7 @@ Inherits System.Windows.Controls.Page
     ''' Preview runs before the focused control, so Enter and the arrow keys move between fields
     ''' instead of reaching the text boxes.
     ''' </summary>
-    Private Sub PageEditEvent_PreviewKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs) Handles Me.PreviewKeyDown
+    Private Sub PageAddNotice_PreviewKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs) Handles Me.PreviewKeyDown
         Dim FocusElement = TryCast(e.OriginalSource, UIElement)
         If FocusElement IsNot Nothing Then
             If e.Key = Key.Escape Then SalirFrame()

@@ -63,7 +63,7 @@ Public Class PageInfoNotice
     ''' <summary>
     ''' Cargar el evento
     ''' </summary>
-    Private Sub PageInfoEvent_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+    Private Sub PageInfoNotice_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         Call LoadEvents()
     End Sub
     ''' <summary>
