@@ -23,8 +23,8 @@ Public Class Principal
     End Sub
 
     ''' <summary>
-    ''' The form has no border or control box, so a left-button drag on it is passed to the system
-    ''' to move the window. The capture is released before the message is sent.
+    ''' The form has no border or control box, so a left-button drag on it moves the window:
+    ''' z_LKModulo.SendMessage makes it follow the mouse until the button is let go.
     ''' </summary>
     Private Sub moverForm()
 

@@ -26,9 +26,9 @@ Public Class Principal
   End Sub
   Private Sub moverForm()
     Call z_LKModulo.ReleaseCapture()
-    ' WM_SYSCOMMAND with MOUSE_MOVE starts the system move loop, so the user can drag this
-    ' borderless form from anywhere on its surface. ReleaseCapture must come first, or the form
-    ' keeps the mouse and the move does not start.
+    ' WM_SYSCOMMAND with MOUSE_MOVE makes z_LKModulo move this borderless form with the mouse
+    ' until the left button is let go, so the user can drag it from anywhere on its surface.
+    ' ReleaseCapture there does nothing.
     Call z_LKModulo.SendMessage(Me.Handle, z_LKModulo.WM_SYSCOMMAND, z_LKModulo.MOUSE_MOVE, 0)
   End Sub
   Private Sub Principal_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

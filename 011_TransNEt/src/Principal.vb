@@ -252,7 +252,7 @@ Public Class Principal
     Private Sub moverForm()
         Call ReleaseCapture()
         ' The form has no border, so a drag sends WM_SYSCOMMAND with a move code to let the window
-        ' follow the mouse. The mouse capture is released first so the window gets the drag.
+        ' follow the mouse. z_LKModulo does the move itself; its ReleaseCapture does nothing.
         Call SendMessage(Me.Handle, WM_SYSCOMMAND, MOUSE_MOVE, 0)
     End Sub
 
