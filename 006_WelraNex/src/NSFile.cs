@@ -19,7 +19,7 @@ namespace WelraNex
     /// </summary>
     [ComEventInterface(typeof(__NSFile), typeof(__NSFile_EventProvider))]
     [ComVisible(false)]
-    [TypeLibType((short)16)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface __NSFile_Event
     {
         event __NSFile_ProgressEventHandler Progress;

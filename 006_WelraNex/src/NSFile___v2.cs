@@ -4,11 +4,11 @@ namespace WelraNex
 {
 
     /// <summary>
-    /// TypeLibType value 16 is the dual-interface flag, so members can be reached through the
+    /// With no InterfaceType attribute it is dual, so members can be reached through the
     /// vtable or by dispatch ID. Member order in this interface is the vtable order; reordering,
     /// inserting or removing members shifts every later slot and breaks calls into the component.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)16)]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.GuidAttribute("9DDB3972-3DD6-4980-8CBD-C077C5996FAF")]
     [System.Runtime.InteropServices.ComImport()]
     public interface NSFile___v2

@@ -5,11 +5,11 @@ namespace WelraNex
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// COM import of the engine's file object; callers reach it only through this interface, and
-    /// TypeLibType 0x10 marks it dispatch-capable, so members are matched by DispId rather than by
-    /// vtable slot order.
+    /// COM import of the engine's file object; callers reach it only through this interface. With
+    /// no InterfaceType attribute it is dual, so members are matched by vtable slot order as well
+    /// as by DispId.
     /// </summary>
-    [Guid("7AC9C9D0-D860-4CBF-BFA0-D3E3E6EFF5D1"), ComImport, TypeLibType((short) 0x10)]
+    [Guid("7AC9C9D0-D860-4CBF-BFA0-D3E3E6EFF5D1"), ComImport, TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface NSFile___v3
     {
         /// <summary>

@@ -5,10 +5,10 @@ namespace WelraNex
     using System.Runtime.CompilerServices;
 
     /// <summary>
-    /// TypeLibType 16 is the dual-interface flag, so members may be bound by vtable order or by
+    /// With no InterfaceType attribute it is dual, so members may be bound by vtable order or by
     /// DispId; members must stay in their declared order or vtable calls land on the wrong method.
     /// </summary>
-    [TypeLibType(((short)(16)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [Guid("BF181E30-3679-40BF-89F6-7EED3421A5F4")]
     [ComImport()]
     public interface NSFile___v4
