@@ -92,7 +92,7 @@ namespace WelraNex
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
         [return: MarshalAs(UnmanagedType.Struct)]
-        public virtual extern object get_KField([In, Out] ref short FieldNo, [In, Out, Optional(), DefaultParameterValue(((short)(0)))] ref short Offset);
+        public virtual extern object get_KField([In, Out] ref short FieldNo, [In, Out, Optional(), DefaultParameterValue((short)0)] ref short Offset);
         
         /// <summary>
         /// The value to store comes last, after the index arguments, following the COM property-put
@@ -101,7 +101,7 @@ namespace WelraNex
         [DispIdAttribute(1745027097)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        public virtual extern void set_KField([In, Out] ref short FieldNo, [In, Out, Optional(), DefaultParameterValue(((short)(0)))] ref short Offset, [In, Out, MarshalAs(UnmanagedType.Struct)] ref object p2);
+        public virtual extern void set_KField([In, Out] ref short FieldNo, [In, Out, Optional(), DefaultParameterValue((short)0)] ref short Offset, [In, Out, MarshalAs(UnmanagedType.Struct)] ref object p2);
         
         [DispIdAttribute(1610809452)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]

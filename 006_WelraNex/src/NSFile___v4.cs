@@ -118,12 +118,12 @@ namespace WelraNex
         [SpecialName]
         [DispId(1745027097)]
         [return: MarshalAs(UnmanagedType.Struct)]
-        object get_KField([In, Out] ref short FieldNo, [Optional] [In, Out, DefaultParameterValue(((short)(0)))] ref short Offset);
+        object get_KField([In, Out] ref short FieldNo, [Optional] [In, Out, DefaultParameterValue((short)0)] ref short Offset);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
         [DispId(1745027097)]
-        void set_KField([In, Out] ref short FieldNo, [Optional] [In, Out, DefaultParameterValue(((short)(0)))] ref short Offset, [In, Out, MarshalAs(UnmanagedType.Struct)] ref object p2);
+        void set_KField([In, Out] ref short FieldNo, [Optional] [In, Out, DefaultParameterValue((short)0)] ref short Offset, [In, Out, MarshalAs(UnmanagedType.Struct)] ref object p2);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(1610809452)]
