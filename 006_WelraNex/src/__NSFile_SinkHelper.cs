@@ -19,11 +19,11 @@ namespace WelraNex
         /// Does nothing when no handler is attached, so a sink with no subscribers can stay
         /// connected.
         /// </summary>
-        public void Progress(ref int a)
+        public void Progress(ref int Percentage)
         {
             if ((this.m_ProgressDelegate != null))
             {
-                this.m_ProgressDelegate(ref a);
+                this.m_ProgressDelegate(ref Percentage);
             }
         }
         
