@@ -127,15 +127,15 @@ namespace TorreVio.Pages
                     obj = "codigo";
                     value = codigo;
                     fent.set_Fields(obj, value);
-                    value = "precio";
-                    obj = precio;
-                    fent.set_Fields(value, obj);
+                    obj = "precio";
+                    value = precio;
+                    fent.set_Fields(obj, value);
                     obj = "año";
                     value = ano;
                     fent.set_Fields(obj, value);
-                    value = "semana";
-                    obj = semanastr;
-                    fent.set_Fields(value, obj);
+                    obj = "semana";
+                    value = semanastr;
+                    fent.set_Fields(obj, value);
                     fent.Update();
                 }
             }
@@ -197,11 +197,9 @@ namespace TorreVio.Pages
             var dir = JalviRen.GB.Direc;
             fentLk.OpenFile(ref file, ref dir);
             //Objects Copla:
-            // The variable names are swapped here, but the argument order matches the other calls:
-            // file path first, folder second.
-            dir = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
-            file = JalviRen.GB.Direc;
-            fentCopla.OpenFile(ref dir, ref file);
+            file = JalviRen.GB.Direc + @"\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
+            dir = JalviRen.GB.Direc;
+            fentCopla.OpenFile(ref file, ref dir);
             fentCopla.Filter("");
             fentLk.Filter("");
 

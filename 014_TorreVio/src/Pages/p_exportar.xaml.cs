@@ -143,13 +143,12 @@ namespace TorreVio.Pages
 
             string path = JalviRen.GB.Direc + "\\corag" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             string pathp = JalviRen.GB.Direc;
-            // OpenFile takes the table file first and its folder second, both by ref. path and
-            // pathp are reused between calls with their roles swapped.
+            // OpenFile takes the table file first and its folder second, both by ref.
             db2.OpenFile(ref path, ref pathp);
 
-            pathp = JalviRen.GB.Direc + "\\ges10" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
-            path = JalviRen.GB.Direc;
-            db1.OpenFile(ref pathp, ref path);
+            path = JalviRen.GB.Direc + "\\ges10" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
+            pathp = JalviRen.GB.Direc;
+            db1.OpenFile(ref path, ref pathp);
 
             path = JalviRen.GB.Direc + "\\artic" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             pathp = JalviRen.GB.Direc;
