@@ -92,22 +92,19 @@ namespace LKgUtil {
             string active = regEdit.Read_Registry("Active");
             // Same fixed offset as in LocalizaEmpresa: "Active" must be at least 7 characters long
             // or this throws.
-            string etiqUN = active.Substring(5, 2);
-            return etiqUN;
+            return active.Substring(5, 2);
         }
         
         public string GetDataFolder()
         {
             JalviRen.RegEdit regEdit = new JalviRen.RegEdit();
-            string dataDir = regEdit.Read_Registry("DATOS_DIR");
-            return dataDir;
+            return regEdit.Read_Registry("DATOS_DIR");
         }
         
         public string GetExeFolder()
         {
             JalviRen.RegEdit regEdit = new JalviRen.RegEdit();
-            string exeDir = regEdit.Read_Registry("Exe_Dir");
-            return exeDir;
+            return regEdit.Read_Registry("Exe_Dir");
         }
         
         public string GetRegistryNumber()
@@ -120,8 +117,7 @@ namespace LKgUtil {
         public string GetERPVersion()
         {
             JalviRen.RegEdit regEdit = new JalviRen.RegEdit();
-            string version = regEdit.Read_Registry("VersionParche");
-            return version;
+            return regEdit.Read_Registry("VersionParche");
         }
 
         public string GetTokenERPVersion()
