@@ -16,7 +16,7 @@ namespace RepartosNet {
         
         public static string _namem = string.Empty;
         
-        public static int _doit = ((int)(0));
+        public static int _doit = 0;
         
         /// <summary>
         /// Gets or sets the message error.
