@@ -28,10 +28,10 @@ namespace Autorize
             string Comun = "";
             string DirecEx = "";
             string iNombre = "";
-            NSGUTIL.Util conjobb = new NSGUTIL.Util();
+            NSGUTIL.Util util = new NSGUTIL.Util();
             Int16 optw = 0;
 
-            conjobb.LocalizaEMpresa(ref optw, ref DirecSis, ref DirecEx, ref Comun, ref iNombre);
+            util.LocalizaEMpresa(ref optw, ref DirecSis, ref DirecEx, ref Comun, ref iNombre);
             JalviRen.GB.Direc = DirecSis;
             JalviRen.GB.Comun = Comun;
             JalviRen.GB.Namem = iNombre;
@@ -76,71 +76,71 @@ namespace Autorize
 
         private void InsertAutorizados()
         {
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sArchivoDB;
             string sCaminoDB;
 
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
-            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
-            conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
+            fichero.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            fichero.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
-            iRecordCount = conjobb.RecordCount;
+            iRecordCount = fichero.RecordCount;
 
             if (iRecordCount > 0L)
             {
-                conjobb.Edit();
+                fichero.Edit();
             }
             else
             {
-                conjobb.AddNew();
+                fichero.AddNew();
             }
-            conjobb.set_Fields("codigo cliente", JalviRen.GBPR.CodigoCliente);
-            conjobb.set_Fields("codigo autorizado", clCodigo.Text);
-            conjobb.set_Fields("nombre", clNombre.Text);
-            conjobb.set_Fields("nif", clNif.Text);
-            conjobb.set_Fields("direccion", clDireccion.Text);
-            conjobb.set_Fields("poblacion", clPoblacion.Text);
-            conjobb.set_Fields("provincia", clProvincia.Text);
-            conjobb.set_Fields("pais", clPais.Text);
-            conjobb.set_Fields("c.postal", clCPostal.Text);
-            conjobb.set_Fields("telefonos", clTelefonos.Text);
-            conjobb.set_Fields("email", clEmail.Text);
-            conjobb.set_Fields("ropo", clROPO.Text);
-            conjobb.set_Fields("ropo vto", clROPOvto.Text);
-            conjobb.set_Fields("observaciones", clObs.Text);
-            conjobb.set_Fields("codigo pais", clCodPai.Text);
-            conjobb.set_Fields("codigo provincia", clCodPro.Text);
-            conjobb.set_Fields("codigo poblacion", clCodPob.Text);
-            conjobb.Update();
-            conjobb.CloseDB();
+            fichero.set_Fields("codigo cliente", JalviRen.GBPR.CodigoCliente);
+            fichero.set_Fields("codigo autorizado", clCodigo.Text);
+            fichero.set_Fields("nombre", clNombre.Text);
+            fichero.set_Fields("nif", clNif.Text);
+            fichero.set_Fields("direccion", clDireccion.Text);
+            fichero.set_Fields("poblacion", clPoblacion.Text);
+            fichero.set_Fields("provincia", clProvincia.Text);
+            fichero.set_Fields("pais", clPais.Text);
+            fichero.set_Fields("c.postal", clCPostal.Text);
+            fichero.set_Fields("telefonos", clTelefonos.Text);
+            fichero.set_Fields("email", clEmail.Text);
+            fichero.set_Fields("ropo", clROPO.Text);
+            fichero.set_Fields("ropo vto", clROPOvto.Text);
+            fichero.set_Fields("observaciones", clObs.Text);
+            fichero.set_Fields("codigo pais", clCodPai.Text);
+            fichero.set_Fields("codigo provincia", clCodPro.Text);
+            fichero.set_Fields("codigo poblacion", clCodPob.Text);
+            fichero.Update();
+            fichero.CloseDB();
         }
 
         private void DeleteAutorizados()
         {
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sArchivoDB;
             string sCaminoDB;
 
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
-            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
-            conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
+            fichero.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            fichero.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
-            iRecordCount = conjobb.RecordCount;
+            iRecordCount = fichero.RecordCount;
 
             if (iRecordCount > 0L)
             {
-                conjobb.Delete(-1);
+                fichero.Delete(-1);
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
         }
 
         private void GetAutorizados()
         {
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sArchivoDB;
             string sCaminoDB;
@@ -148,36 +148,36 @@ namespace Autorize
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
 
-            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
-            conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
+            fichero.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            fichero.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
-            iRecordCount = conjobb.RecordCount;
+            iRecordCount = fichero.RecordCount;
             if (iRecordCount > 0L)
             {
-                clCodigo.Text = Strings.Trim(conjobb.get_Fields("codigo autorizado"));
-                clNombre.Text = Strings.Trim(conjobb.get_Fields("nombre"));
-                clNif.Text = Strings.Trim(conjobb.get_Fields("nif"));
-                clROPO.Text = Strings.Trim(conjobb.get_Fields("ropo"));
-                clROPOvto.Text = Strings.Trim(conjobb.get_Fields("ropo vto"));
-                clDireccion.Text = Strings.Trim(conjobb.get_Fields("direccion"));
-                clPoblacion.Text = Strings.Trim(conjobb.get_Fields("poblacion"));
-                clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
-                clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
-                clCPostal.Text = Strings.Trim(conjobb.get_Fields("c.postal"));
-                clTelefonos.Text = Strings.Trim(conjobb.get_Fields("telefonos"));
-                clEmail.Text = Strings.Trim(conjobb.get_Fields("email"));
-                clObs.Text = Strings.Trim(conjobb.get_Fields("observaciones"));
-                clCodPai.Text = Strings.Trim(conjobb.get_Fields("codigo pais"));
-                clCodPro.Text = Strings.Trim(conjobb.get_Fields("codigo provincia"));
-                clCodPob.Text = Strings.Trim(conjobb.get_Fields("codigo poblacion"));
+                clCodigo.Text = Strings.Trim(fichero.get_Fields("codigo autorizado"));
+                clNombre.Text = Strings.Trim(fichero.get_Fields("nombre"));
+                clNif.Text = Strings.Trim(fichero.get_Fields("nif"));
+                clROPO.Text = Strings.Trim(fichero.get_Fields("ropo"));
+                clROPOvto.Text = Strings.Trim(fichero.get_Fields("ropo vto"));
+                clDireccion.Text = Strings.Trim(fichero.get_Fields("direccion"));
+                clPoblacion.Text = Strings.Trim(fichero.get_Fields("poblacion"));
+                clProvincia.Text = Strings.Trim(fichero.get_Fields("provincia"));
+                clPais.Text = Strings.Trim(fichero.get_Fields("pais"));
+                clCPostal.Text = Strings.Trim(fichero.get_Fields("c.postal"));
+                clTelefonos.Text = Strings.Trim(fichero.get_Fields("telefonos"));
+                clEmail.Text = Strings.Trim(fichero.get_Fields("email"));
+                clObs.Text = Strings.Trim(fichero.get_Fields("observaciones"));
+                clCodPai.Text = Strings.Trim(fichero.get_Fields("codigo pais"));
+                clCodPro.Text = Strings.Trim(fichero.get_Fields("codigo provincia"));
+                clCodPob.Text = Strings.Trim(fichero.get_Fields("codigo poblacion"));
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
         }
 
         private Boolean IfTengoAutorizados()
         {
             Boolean sTengo = false;
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sArchivoDB;
             string sCaminoDB;
@@ -185,15 +185,15 @@ namespace Autorize
             sArchivoDB = JalviRen.GB.Direc + @"\autor" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             sCaminoDB = JalviRen.GB.Direc;
 
-            conjobb.OpenFile(ref sArchivoDB, ref sCaminoDB);
-            conjobb.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
+            fichero.OpenFile(ref sArchivoDB, ref sCaminoDB);
+            fichero.Filter("codigo cliente = " + JalviRen.GBPR.CodigoCliente + " and codigo autorizado = " + clCodigo.Text);
             long iRecordCount;
-            iRecordCount = conjobb.RecordCount;
+            iRecordCount = fichero.RecordCount;
             if (iRecordCount > 0L)
             {
                 sTengo = true;
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
             return sTengo;
         }
 
@@ -302,46 +302,46 @@ namespace Autorize
             int itoPais1 = 0;
             string[,] aPais = new string[350, 2];
 
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
-            conjobb.Filter("");
-            conjobb.MoveFirst();
-            conjobb.Sort("pais");
-            conjobb.MoveFirst();
+            fichero.OpenFile(ref sCaminoDB, ref sDirectorio);
+            fichero.Filter("");
+            fichero.MoveFirst();
+            fichero.Sort("pais");
+            fichero.MoveFirst();
             string location = "";
-            while (!conjobb.Eof)
+            while (!fichero.Eof)
             {
-                if (Strings.InStr(location, Strings.Trim(conjobb.get_Fields("codigo pais iso2")) + ".") > 0) { }
+                if (Strings.InStr(location, Strings.Trim(fichero.get_Fields("codigo pais iso2")) + ".") > 0) { }
                 else
                 {
                     itoPais1++;
-                    aPais[itoPais1, 0] = Strings.Trim(conjobb.get_Fields("codigo pais iso2"));
-                    aPais[itoPais1, 1] = Strings.Trim(conjobb.get_Fields("pais"));
+                    aPais[itoPais1, 0] = Strings.Trim(fichero.get_Fields("codigo pais iso2"));
+                    aPais[itoPais1, 1] = Strings.Trim(fichero.get_Fields("pais"));
                     location = location + Strings.Trim(aPais[itoPais1, 0]) + ".";
                 }
-                conjobb.MoveNext();
+                fichero.MoveNext();
             }
-            NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
+            NSGUTIL.Util util = new NSGUTIL.Util();
             
             string location2;
             string ctResul = "";
             System.Array matriz = aPais;
-            location2 = conjobb3.WindowsMatrix(ref matriz, ref ctResul);
+            location2 = util.WindowsMatrix(ref matriz, ref ctResul);
             if (location2.Length > 0)
             {
                 clCodPai.Text = location2;
             }
-            conjobb.Filter("codigo pais iso2 = '" + location2 + "'");
-            if (conjobb.RecordCount > 0)
+            fichero.Filter("codigo pais iso2 = '" + location2 + "'");
+            if (fichero.RecordCount > 0)
             {
-                clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
+                clPais.Text = Strings.Trim(fichero.get_Fields("pais"));
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
 
 
         }
@@ -351,48 +351,48 @@ namespace Autorize
             int itoProvincia1 = 0;
             string[,] aProvincia = new string[100, 2];
 
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
-            conjobb.Filter("codigo pais iso2 = 'ES'");
-            conjobb.MoveFirst();
-            conjobb.Sort("provincia");
-            conjobb.MoveFirst();
+            fichero.OpenFile(ref sCaminoDB, ref sDirectorio);
+            fichero.Filter("codigo pais iso2 = 'ES'");
+            fichero.MoveFirst();
+            fichero.Sort("provincia");
+            fichero.MoveFirst();
             string location = "";
-            while (!conjobb.Eof)
+            while (!fichero.Eof)
             {
-                if (Strings.InStr(location, Strings.Trim(conjobb.get_Fields("codigo provincia")) + ".") > 0) { }
+                if (Strings.InStr(location, Strings.Trim(fichero.get_Fields("codigo provincia")) + ".") > 0) { }
                 else
                 {
                     itoProvincia1++;
-                    aProvincia[itoProvincia1, 0] = Strings.Trim(conjobb.get_Fields("codigo provincia"));
-                    aProvincia[itoProvincia1, 1] = Strings.Trim(conjobb.get_Fields("provincia"));
+                    aProvincia[itoProvincia1, 0] = Strings.Trim(fichero.get_Fields("codigo provincia"));
+                    aProvincia[itoProvincia1, 1] = Strings.Trim(fichero.get_Fields("provincia"));
                     location = location + Strings.Trim(aProvincia[itoProvincia1, 0]) + ".";
                 }
-                conjobb.MoveNext();
+                fichero.MoveNext();
             }
-            NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
+            NSGUTIL.Util util = new NSGUTIL.Util();
 
             string location2;
             string ctResul = "";
             System.Array matriz = aProvincia;
-            location2 = conjobb3.WindowsMatrix(ref matriz, ref ctResul);
+            location2 = util.WindowsMatrix(ref matriz, ref ctResul);
             if (location2.Length > 0)
             {
-                conjobb.Filter("codigo provincia = " + location2);
-                if (conjobb.RecordCount > 0)
+                fichero.Filter("codigo provincia = " + location2);
+                if (fichero.RecordCount > 0)
                 {
-                    clCodPai.Text = Strings.Trim(conjobb.get_Fields("codigo pais iso2"));
-                    clCodPro.Text = Strings.Trim(conjobb.get_Fields("codigo provincia"));
-                    clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
-                    clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
+                    clCodPai.Text = Strings.Trim(fichero.get_Fields("codigo pais iso2"));
+                    clCodPro.Text = Strings.Trim(fichero.get_Fields("codigo provincia"));
+                    clProvincia.Text = Strings.Trim(fichero.get_Fields("provincia"));
+                    clPais.Text = Strings.Trim(fichero.get_Fields("pais"));
                 }
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
 
 
         }
@@ -401,57 +401,57 @@ namespace Autorize
         {
             int itoPoblacion1 = 0;
 
-            WelraNex.NSFile conjobb = new WelraNex.NSFile();
+            WelraNex.NSFile fichero = new WelraNex.NSFile();
 
             string sCaminoDB;
             string sDirectorio = JalviRen.GB.Direc;
 
             sCaminoDB = JalviRen.GB.Direc + @"\mundo00.nsd";
-            conjobb.OpenFile(ref sCaminoDB, ref sDirectorio);
+            fichero.OpenFile(ref sCaminoDB, ref sDirectorio);
             if (clCodPro.Text.Trim().Length > 0)
             {
-                conjobb.Filter("codigo pais iso2 = 'ES' and codigo provincia = " + clCodPro.Text);
-                conjobb.MoveFirst();
-                conjobb.Sort("municipio");
-                conjobb.MoveFirst();
+                fichero.Filter("codigo pais iso2 = 'ES' and codigo provincia = " + clCodPro.Text);
+                fichero.MoveFirst();
+                fichero.Sort("municipio");
+                fichero.MoveFirst();
             }
             if (string.IsNullOrEmpty(Strings.Trim(clCodPro.Text)) | string.IsNullOrEmpty(Strings.Trim(clCodPro.Text)))
             {
-                conjobb.Filter("codigo pais iso2 = 'ES'");
-                conjobb.MoveFirst();
-                conjobb.Sort("provincia+municipio");
-                conjobb.MoveFirst();
+                fichero.Filter("codigo pais iso2 = 'ES'");
+                fichero.MoveFirst();
+                fichero.Sort("provincia+municipio");
+                fichero.MoveFirst();
             }
-            string[,] aPoblacion = new string[(conjobb.RecordCount) + 1, 3];
+            string[,] aPoblacion = new string[(fichero.RecordCount) + 1, 3];
             string location = "";
-            while (!conjobb.Eof)
+            while (!fichero.Eof)
             {
                 itoPoblacion1++;
-                aPoblacion[itoPoblacion1, 0] = Strings.Trim(conjobb.get_Fields("codigo provincia")) + "." + Strings.Trim(conjobb.get_Fields("codigo municipio"));
-                aPoblacion[itoPoblacion1, 1] = Strings.Trim(conjobb.get_Fields("provincia"));
-                aPoblacion[itoPoblacion1, 2] = Strings.Trim(conjobb.get_Fields("municipio"));
-                conjobb.MoveNext();
+                aPoblacion[itoPoblacion1, 0] = Strings.Trim(fichero.get_Fields("codigo provincia")) + "." + Strings.Trim(fichero.get_Fields("codigo municipio"));
+                aPoblacion[itoPoblacion1, 1] = Strings.Trim(fichero.get_Fields("provincia"));
+                aPoblacion[itoPoblacion1, 2] = Strings.Trim(fichero.get_Fields("municipio"));
+                fichero.MoveNext();
             }
-            NSGUTIL.Util conjobb3 = new NSGUTIL.Util();
+            NSGUTIL.Util util = new NSGUTIL.Util();
 
             string location2;
             System.Array matriz = aPoblacion;
-            location2 = conjobb3.WindowsMatrix(ref matriz, ref location);
+            location2 = util.WindowsMatrix(ref matriz, ref location);
             if (location2.Length > 0)
             {
                 string[] row = location2.Split(new Char[] { '.' });
                 clCodPro.Text = row[0];
                 clCodPob.Text = row[1];
                 clCodPai.Text = "ES";
-                conjobb.Filter("codigo pais iso2='ES' and codigo provincia = "+row[0]+" and codigo municipio = "+row[1]);
-                if (conjobb.RecordCount >0)
+                fichero.Filter("codigo pais iso2='ES' and codigo provincia = "+row[0]+" and codigo municipio = "+row[1]);
+                if (fichero.RecordCount >0)
                 {
-                    clPais.Text = Strings.Trim(conjobb.get_Fields("pais"));
-                    clPoblacion.Text = Strings.Trim(conjobb.get_Fields("municipio"));
-                    clProvincia.Text = Strings.Trim(conjobb.get_Fields("provincia"));
+                    clPais.Text = Strings.Trim(fichero.get_Fields("pais"));
+                    clPoblacion.Text = Strings.Trim(fichero.get_Fields("municipio"));
+                    clProvincia.Text = Strings.Trim(fichero.get_Fields("provincia"));
                 }
             }
-            conjobb.CloseDB();
+            fichero.CloseDB();
 
 
         }
