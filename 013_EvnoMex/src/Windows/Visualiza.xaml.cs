@@ -29,7 +29,7 @@ namespace EvnoMex.Windows
             WelraNex.NSFile lfile = new WelraNex.NSFile();
             string vvar = JalviRen.GB.Direc + "\\litus" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             string dir = JalviRen.GB.Direc;
-            lfile.OpenFile(ref (vvar), ref (dir));
+            lfile.OpenFile(ref vvar, ref dir);
             lfile.Filter("");
             lfile.MoveFirst();
             while (!(lfile.Eof))

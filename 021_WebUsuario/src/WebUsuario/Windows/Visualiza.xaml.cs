@@ -25,7 +25,7 @@ namespace WebUsuario.Windows
             WelraNex.NSFile lfile = new WelraNex.NSFile();
             string vvar = JalviRen.GB.Direc + "\\webus" + JalviRen.GB.Comun + JalviRen.GB.DBformat;
             string dir = JalviRen.GB.Direc;
-            lfile.OpenFile(ref (vvar), ref (dir));
+            lfile.OpenFile(ref vvar, ref dir);
             lfile.Filter("");
             lfile.MoveFirst();
             while (!(lfile.Eof))
