@@ -116,7 +116,7 @@ namespace TorreVio.Windows
 		{
 			TextBox CTextbox = sender as TextBox;
 			int tipo = 0, longitud = 0;
-			switch (CTextbox.Name.ToLower() ?? "")
+			switch (CTextbox.Name.ToLower())
 			{
 				case "clsemana":
 					{
@@ -238,7 +238,7 @@ namespace TorreVio.Windows
 		private void Cl_TextChanged(object sender, TextChangedEventArgs e)
 		{
 			TextBox txt = (TextBox)sender;
-			switch (txt.Name.Trim().ToLower() ?? "")
+			switch (txt.Name.Trim().ToLower())
 			{
 				case "clsemana":
 					{
