@@ -118,7 +118,7 @@ static class TSql
             if (i == t.Count || (depth == 0 && t[i].Kind == K.Sym && t[i].Text == ";"))
             {
                 if (t.Skip(start).Take(i - start).Any(x => x.Kind != K.Ws))
-                    list.Add(new X(t, start, i).Statement());
+                    list.Add(new Translator(t, start, i).Statement());
                 start = i + 1;
             }
         }
@@ -126,7 +126,7 @@ static class TSql
     }
 
     // One statement [a, b) of the token list.
-    class X(List<Tok> t, int a, int b)
+    class Translator(List<Tok> t, int a, int b)
     {
         readonly Stmt st = new();
 
