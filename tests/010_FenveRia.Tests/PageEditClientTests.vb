@@ -69,7 +69,7 @@ Public Class PageEditClientTests
 
     <Fact>
     Public Sub ActivatingWithoutConfigurationIsRefused()
-        Dim dir As String = Empresa("43", 25)
+        Empresa("43", 25)
         Tabla("cfm0101.nsd", "empresa:K1" & vbTab & "serie cuenta")
         Dim p = Abrir()
 
