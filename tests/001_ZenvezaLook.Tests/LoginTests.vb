@@ -146,7 +146,7 @@ Public Class LoginTests
                                    items.AddRange(p.ToolStrip.Items.OfType(Of ToolStripButton)())
                                    items.Remove(p.SalirToolStripMenuItem)
                                    items.Remove(p.ReiniciarToolStripMenuItem)
-                                   ' FrmOrdenTerapia has no layout yet (Pendientes.vb); its Load takes the MDI area down.
+                                   ' FrmOrdenTerapia, which this button opens, is left out here; TrabajoTests opens it from this button.
                                    items.Remove(p.ToolStripButton11)
                                    For Each item As ToolStripItem In items
                                        For Each hijo As Form In p.MdiChildren
