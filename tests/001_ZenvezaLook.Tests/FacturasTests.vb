@@ -26,6 +26,17 @@ Public Class FacturasTests
         Return f
     End Function
 
+    Private Shared Function NotaDe(p As MdiPrincipal, paciente As String) As FrmNCredito
+        p.ToolStripMenuItem30.PerformClick()
+        Dim n As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+        n.TxtPass.Text = "ven2024"
+        Entorno.Teclear(n.TxtPass, ChrW(13))
+        n.TxtPaciente.Text = paciente
+        n.BtnPaciente.PerformClick()
+        Ventas.Celda(n.DtgvLista, 0, 0)
+        Return n
+    End Function
+
     <Fact>
     Public Sub PaidOrderIsInvoicedMailedStoredAndItsPdfShown()
         Ventas.Limpiar()
@@ -119,13 +130,7 @@ Public Class FacturasTests
         Dim nota As Integer = CInt(Entorno.Sql("SELECT xncred FROM dbo.tbdsCadenas"))
         Dim antes As Integer = Ventas.Correos().Count
         Ventas.EnPrincipal(Sub(p)
-                               p.ToolStripMenuItem30.PerformClick()
-                               Dim f As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
-                               f.TxtPass.Text = "ven2024"
-                               Entorno.Teclear(f.TxtPass, ChrW(13))
-                               f.TxtPaciente.Text = "PEREZ ANA / PC:99042"
-                               f.BtnPaciente.PerformClick()
-                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Dim f As FrmNCredito = NotaDe(p, "PEREZ ANA / PC:99042")
                                Assert.Equal("FACTURADO EN: 001-002-000099042", f.lblCondi.Text)
                                Entorno.Respuesta = DialogResult.Yes
                                f.BtnFacElec.PerformClick()
@@ -153,13 +158,7 @@ Public Class FacturasTests
         Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
                     "VALUES ('001-002-000099044',99044,CURRENT_DATE,'PC:99044','ODT:99044','PEREZ ANA / PC:99044','1710034065','CALLE 1','0999999999','-','EFECTIVO','PRUEBAVEN','-','-','-','-','-','-')")
         Ventas.EnPrincipal(Sub(p)
-                               p.ToolStripMenuItem30.PerformClick()
-                               Dim f As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
-                               f.TxtPass.Text = "ven2024"
-                               Entorno.Teclear(f.TxtPass, ChrW(13))
-                               f.TxtPaciente.Text = "PEREZ ANA / PC:99044"
-                               f.BtnPaciente.PerformClick()
-                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               Dim f As FrmNCredito = NotaDe(p, "PEREZ ANA / PC:99044")
                                Entorno.Respuesta = DialogResult.No
                                f.BtnFacElec.PerformClick()
                                Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
@@ -186,13 +185,7 @@ Public Class FacturasTests
                                f.BtnFacElec.PerformClick()
                                Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
                                Entorno.Mensajes.Clear()
-                               p.ToolStripMenuItem30.PerformClick()
-                               Dim n As FrmNCredito = p.MdiChildren.OfType(Of FrmNCredito)().Single()
-                               n.TxtPass.Text = "ven2024"
-                               Entorno.Teclear(n.TxtPass, ChrW(13))
-                               n.TxtPaciente.Text = "PEREZ ANA / PC:99043"
-                               n.BtnPaciente.PerformClick()
-                               Ventas.Celda(n.DtgvLista, 0, 0)
+                               Dim n As FrmNCredito = NotaDe(p, "PEREZ ANA / PC:99043")
                                n.BtnFacElec.PerformClick()
                                Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
                                For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()

@@ -270,6 +270,19 @@ Public Class LentesTests
         Assert.Null(Catalogo.Fila("SELECT sltnumord FROM dbo.tbdsSolicitud WHERE sltnumord='ODT:97002'"))
     End Sub
 
+    ' Opens the lens requests on the order numero, chosen for the centring-device supplier with the seller's key.
+    Private Shared Function PedidoElens(p As MdiPrincipal, numero As String) As FrmPedirLunas
+        p.ToolStripMenuItem8.PerformClick()
+        Dim f As FrmPedirLunas = p.MdiChildren.OfType(Of FrmPedirLunas)().Single()
+        f.TxtOrden.Text = numero
+        f.BtnBuscar.PerformClick()
+        f.CmbProve.SelectedItem = "ELENS T12 / PR.19824"
+        f.TxtRepre.Text = "ANA"
+        f.TxtPass.Text = "ven2024"
+        Entorno.Teclear(f.TxtPass, ChrW(13))
+        Return f
+    End Function
+
     <Fact>
     Public Sub CentringDeviceFileFillsTheMeasuresOfTheOrder()
         Lentes.Limpiar()
@@ -282,14 +295,7 @@ Public Class LentesTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.ToolStripMenuItem8.PerformClick()
-                                   Dim f As FrmPedirLunas = p.MdiChildren.OfType(Of FrmPedirLunas)().Single()
-                                   f.TxtOrden.Text = "97003"
-                                   f.BtnBuscar.PerformClick()
-                                   f.CmbProve.SelectedItem = "ELENS T12 / PR.19824"
-                                   f.TxtRepre.Text = "ANA"
-                                   f.TxtPass.Text = "ven2024"
-                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   Dim f As FrmPedirLunas = PedidoElens(p, "97003")
                                    f.BtnEspejo.PerformClick()
                                    Assert.Equal("31.5", f.TxtNasleder.Text)
                                    Assert.Equal("32.0", f.TxtNasleizq.Text)
@@ -315,14 +321,7 @@ Public Class LentesTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.ToolStripMenuItem8.PerformClick()
-                                   Dim f As FrmPedirLunas = p.MdiChildren.OfType(Of FrmPedirLunas)().Single()
-                                   f.TxtOrden.Text = "97010"
-                                   f.BtnBuscar.PerformClick()
-                                   f.CmbProve.SelectedItem = "ELENS T12 / PR.19824"
-                                   f.TxtRepre.Text = "ANA"
-                                   f.TxtPass.Text = "ven2024"
-                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   Dim f As FrmPedirLunas = PedidoElens(p, "97010")
                                    f.BtnEspejo.PerformClick()
                                    Assert.Single(Entorno.Mensajes)
                                    Assert.Equal("CARGAR DATOS", f.BtnEspejo.Text)

@@ -541,6 +541,16 @@ Public Class ProductosTests
         Assert.Equal("1", Catalogo.Fila("SELECT count(*) FROM dbo.tbdsProductos WHERE prdcode='T12SV2'"))
     End Sub
 
+    ' Opens the kardex on its transfer tab with the frame codigo looked up.
+    Private Shared Function Transferencia(p As MdiPrincipal, codigo As String) As FrmKardex
+        p.ToolStripMenuItem32.PerformClick()
+        Dim f As FrmKardex = p.MdiChildren.OfType(Of FrmKardex)().Single()
+        f.TbcTablero.SelectTab(1)
+        f.TxtTcodigo.Text = codigo
+        f.BtnTcodigo.PerformClick()
+        Return f
+    End Function
+
     <Fact>
     Public Sub FrameTransferMovesOneUnitBetweenBranchesWithBothKardexLines()
         Catalogo.Limpiar()
@@ -548,11 +558,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.ToolStripMenuItem32.PerformClick()
-                                   Dim f As FrmKardex = p.MdiChildren.OfType(Of FrmKardex)().Single()
-                                   f.TbcTablero.SelectTab(1)
-                                   f.TxtTcodigo.Text = "Z-T12012"
-                                   f.BtnTcodigo.PerformClick()
+                                   Dim f As FrmKardex = Transferencia(p, "Z-T12012")
                                    Assert.Equal("Principal", f.CmbTdsalida.Text)
                                    Assert.Equal("Sucursal", f.CmbTingresa.Text)
                                    Entorno.Respuesta = DialogResult.Yes
@@ -574,11 +580,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.ToolStripMenuItem32.PerformClick()
-                                   Dim f As FrmKardex = p.MdiChildren.OfType(Of FrmKardex)().Single()
-                                   f.TbcTablero.SelectTab(1)
-                                   f.TxtTcodigo.Text = "Z-T12014"
-                                   f.BtnTcodigo.PerformClick()
+                                   Dim f As FrmKardex = Transferencia(p, "Z-T12014")
                                    Entorno.Respuesta = DialogResult.Yes
                                    f.BtnTtransferir.PerformClick()
                                    Assert.Contains("LA TRANSFERENCIA SE HA REALIZADO SATISFACTORIAMENTE", Entorno.Mensajes)
@@ -596,11 +598,7 @@ Public Class ProductosTests
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
                                Try
-                                   p.ToolStripMenuItem32.PerformClick()
-                                   Dim f As FrmKardex = p.MdiChildren.OfType(Of FrmKardex)().Single()
-                                   f.TbcTablero.SelectTab(1)
-                                   f.TxtTcodigo.Text = "Z-T12013"
-                                   f.BtnTcodigo.PerformClick()
+                                   Dim f As FrmKardex = Transferencia(p, "Z-T12013")
                                    Entorno.Respuesta = DialogResult.Yes
                                    f.BtnTtransferir.PerformClick()
                                    Assert.Contains("ERROR: LA CANTIDAD INGRESADA ES MAYOR AL STOCK ACTUAL", Entorno.Mensajes)
