@@ -6,6 +6,8 @@ using JalviRen;
 using TorreVio.Pages;
 using Xunit;
 
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace TorreVio.Tests
 {
     /// <summary>
