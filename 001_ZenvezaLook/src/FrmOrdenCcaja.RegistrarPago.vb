@@ -55,13 +55,15 @@ Partial Public Class FrmOrdenCcaja
                     End With
                     ' The payment is spent on ticked orders in grid order. For example, with 100
                     ' received and orders of 60 and 70, the first is fully paid (saldo 0, recibo
-                    ' drops to 40). The second gets 40 applied and keeps a saldo of 30.
+                    ' drops to 40). The second gets 40 applied and keeps a saldo of 30, and recibo
+                    ' drops to 0 for any later order.
                     If recibo >= valorder Then
                         recibo -= valorder
                         nuevosaldo = 0
                     Else
                         nuevosaldo = valorder - recibo
                         valorder = recibo
+                        recibo = 0
                     End If
                     textcmpabo = String.Empty
                     textcmpabo = "SELECT ordnum, ordabono FROM dbo.tbdsOrdTrabajo WHERE ordnum=@ordnum"

@@ -182,6 +182,37 @@ Public Class CajaTests
         Assert.Equal("1|40.00", Ventas.Fila("SELECT count(*), sum(tdetpgvalor) FROM dbo.tbdsOrdDetPag WHERE tdetpgusr='PRUEBAVEN' AND tdetpgformpag='TRANSFERENCIA'"))
     End Sub
 
+    <Fact>
+    Public Sub PaymentThatRunsOutInTheSecondOfThreeOrdersLeavesTheThirdUnpaid()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99006", "1710034065", "PEREZ ANA", "-")
+        For Each orden As String In {"ODT:99006", "ODT:99007", "ODT:99008"}
+            Ventas.Orden(orden, "PC:99006", "1710034065", 120D, 20D, "SOLICITAR")
+        Next
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenCaja.PerformClick()
+                               Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtFindPatient.Text = "PEREZ ANA / PC:99006"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               For Each fila As DataGridViewRow In f.DtgvOrdenes.Rows
+                                   fila.Cells("Column1").Value = True
+                               Next
+                               f.BtnCargadat.PerformClick()
+                               Assert.Equal("300,00", f.TxtValodt.Text)
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "150,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               f.BtnPagar.PerformClick()
+                           End Sub)
+        Assert.Equal("120.00|0.00", Ventas.Fila("SELECT ordabono, ordsaldo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99006'"))
+        Assert.Equal("70.00|50.00", Ventas.Fila("SELECT ordabono, ordsaldo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99007'"))
+        Assert.Equal("20.00|100.00", Ventas.Fila("SELECT ordabono, ordsaldo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99008'"))
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
