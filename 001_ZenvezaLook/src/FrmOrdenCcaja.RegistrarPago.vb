@@ -153,11 +153,12 @@ Partial Public Class FrmOrdenCcaja
                             cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
                             cmdauxiliar.Parameters.AddWithValue("@odtdetord", LblOrden.Text.Trim)
                             lectorauxiliar = cmdauxiliar.ExecuteReader
-                            ' Takes the first LENTES detail row. An order with no such row throws
-                            ' here. The first 11 characters are compared, which is the exact
-                            ' length of "PROGRESIVOS".
-                            lectorauxiliar.Read()
-                            tipolente = Mid(CStr(lectorauxiliar("odtdetdescrip")), 1, 11)
+                            ' Takes the first LENTES detail row. An order with no such row keeps
+                            ' tipolente empty. The first 11 characters are compared, which is the
+                            ' exact length of "PROGRESIVOS".
+                            If lectorauxiliar.Read() Then
+                                tipolente = Mid(CStr(lectorauxiliar("odtdetdescrip")), 1, 11)
+                            End If
                             lectorauxiliar.Close()
                             If tipolente.Trim = "PROGRESIVOS" Then
                                 ymailprogresivos = 1

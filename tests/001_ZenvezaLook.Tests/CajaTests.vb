@@ -213,6 +213,23 @@ Public Class CajaTests
         Assert.Equal("20.00|100.00", Ventas.Fila("SELECT ordabono, ordsaldo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99008'"))
     End Sub
 
+    <Fact>
+    Public Sub FullPaymentOfAFinishedOrderWithoutLensesIsRecordedWithItsReceipt()
+        Ventas.Limpiar()
+        Ventas.Detalle("ODT:99011", "ARMAZONES", "Z9911", "ARMAZON PRUEBA", 1, 100D, "ARMAZON")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenCcaja = CajaCargada(p, "99011")
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "100,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               f.BtnPagar.PerformClick()
+                               Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                           End Sub)
+        Assert.Equal("CANCELADO|ENTREGADO|0.00", Ventas.Fila("SELECT ordcondi, ordestado, ordsaldo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99011'"))
+        Assert.Equal("100.00", Ventas.Fila("SELECT cmpabo FROM dbo.tbdsCmpCaja WHERE cmpodt='ODT:99011'"))
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
