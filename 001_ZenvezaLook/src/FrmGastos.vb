@@ -148,7 +148,7 @@ Public Class FrmGastos
                         GroupBox1.Enabled = False
                         TxtUsr.Clear()
                         TxtUsr.Focus()
-
+                        Exit Sub
                     End If
 
                     Try

@@ -230,6 +230,28 @@ Public Class CajaTests
         Assert.Equal("100.00", Ventas.Fila("SELECT cmpabo FROM dbo.tbdsCmpCaja WHERE cmpodt='ODT:99011'"))
     End Sub
 
+    <Fact>
+    Public Sub SalesOnlyAccountIsRefusedTheExpenseEvenWithPaymentOrdersToday()
+        Ventas.Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'")
+        Entorno.Sql("INSERT INTO dbo.tbdsUsuarios (usremp,usrswt,usraut) VALUES ('VENTASUNO',@a,0)", mdlRutinas.Encriptar("vtauno2024"))
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdPagoGen (pgodtacrom,pgodtusr,pgodtnum,pgodtfec,pgforpag,pgtotal) VALUES ('ODT','VENTASUNO','ODT:99009',CURRENT_DATE,'EFECTIVO',40)")
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripButton8.PerformClick()
+                                   Dim f As FrmGastos = p.MdiChildren.OfType(Of FrmGastos)().Single()
+                                   f.TxtUsr.Text = "vtauno2024"
+                                   Entorno.Teclear(f.TxtUsr, ChrW(13))
+                                   Assert.Contains("CLAVE DE ACCESO NO REGISTRADA O EMPLEADO NO REGISTRADO", Entorno.Mensajes)
+                                   Assert.DoesNotContain(Entorno.Mensajes, Function(m) m.StartsWith("DISPONIBLE PARA REALIZAR EL GASTO"))
+                                   Assert.False(f.GroupBox1.Enabled)
+                               End Sub)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsOrdPagoGen WHERE pgodtusr='VENTASUNO'")
+            Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'")
+        End Try
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
