@@ -451,10 +451,10 @@ Partial Public Class FrmOrdenTrabajo
             ' newdescu here holds the discounted unit price, not the discount.
             newdescu = precgrilla - descugrilla
             ' At the original price, a discount down to the minimum price (TxtPremeno) is allowed.
-            ' Going lower needs the key that FrmAutorizar leaves in autorizarkey.
+            ' Going lower needs a registered user's key, which FrmAutorizar leaves in autorizarkey.
             If newdescu < premingrilla Then
                 FrmAutorizar.ShowDialog()
-                If autorizarkey = "todolove" Then
+                If Keyuser(Encriptar(autorizarkey)) <> String.Empty Then
                     newprecio = CDec(Normalizaro(precnewgrilla - descugrilla))
                     TxtTotacambi.Text = Normalizaro(newprecio)
                 Else

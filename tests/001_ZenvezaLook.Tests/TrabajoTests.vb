@@ -187,7 +187,7 @@ Public Class TrabajoTests
         Dim orden As String = Nothing
         Ventas.EnPrincipal(Sub(p)
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99081", "Z9981")
-                               Descontar(f, "25,00", "todolove")
+                               Descontar(f, "25,00", "adm2024")
                                Assert.Equal(39.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
                                orden = PagarEnEfectivo(f)
                            End Sub)
@@ -202,6 +202,8 @@ Public Class TrabajoTests
                                Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99082", "Z9982")
                                Descontar(f, "25,00", "clave1")
                                Assert.Contains("ERROR: LAS CLAVES NO COINCIDEN", Entorno.Mensajes)
+                               Assert.Equal(64.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
+                               Descontar(f, "25,00", "todolove")
                                Assert.Equal(64.4D, CDec(f.DtgvProductos.Rows(0).Cells(8).Value))
                                Descontar(f, "10,00", "-")
                                Assert.DoesNotContain("ventana FrmAutorizar", Entorno.Mensajes)
