@@ -341,13 +341,23 @@ Partial Public Class FrmOrdenCcaja
             If Len(TxtKeyauthorized.Text.Trim) >= 5 Then
                 TxtKeyauthorized.Text = Encriptar(TxtKeyauthorized.Text.Trim)
                 LblUsrautor.Text = Keyuser(TxtKeyauthorized.Text.Trim)
-                LblEntrega.Visible = True
-                autoriza = LblUsrautor.Text.Trim
-                LblEntrega.Text = Format(Newdate(LblOrden.Text.Trim, Now), "Long Date")
-                LblEstado.Text = "SOLICITAR ORDEN"
-                If LblEstado.Text.Trim <> "ORDEN PENDIENTE DE SOLICITAR" Then
-                    estaodt = "SOLICITAR"
-                    LblEstado.Text = String.Empty
+                ' An empty name from Keyuser means the key was not accepted. The order stays NO
+                ' SOLICITAR and the box is cleared for another try.
+                If LblUsrautor.Text.Trim <> String.Empty Then
+                    LblEntrega.Visible = True
+                    autoriza = LblUsrautor.Text.Trim
+                    LblEntrega.Text = Format(Newdate(LblOrden.Text.Trim, Now), "Long Date")
+                    LblEstado.Text = "SOLICITAR ORDEN"
+                    If LblEstado.Text.Trim <> "ORDEN PENDIENTE DE SOLICITAR" Then
+                        estaodt = "SOLICITAR"
+                        LblEstado.Text = String.Empty
+                    End If
+                Else
+                    estaodt = "NO SOLICITAR"
+                    LblEntrega.Visible = False
+                    LblEntrega.Text = String.Empty
+                    TxtKeyauthorized.Clear()
+                    TxtKeyauthorized.Focus()
                 End If
             End If
         End If

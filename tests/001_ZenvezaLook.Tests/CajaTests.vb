@@ -252,6 +252,37 @@ Public Class CajaTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AuthorizationOfALargeBalanceTakesOnlyARegisteredKey()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99010", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99010", "PC:99010", "1710034065", 120D, 20D, "NO SOLICITAR")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenCaja.PerformClick()
+                               Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.TxtFindOdt.Text = "99010"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                               f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+                               f.BtnCargadat.PerformClick()
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "10,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.True(f.ChkAutorizado.Enabled)
+                               Ventas.Pulsar(f.ChkAutorizado)
+                               f.TxtKeyauthorized.Text = "nadie2024"
+                               Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
+                               Assert.Equal(String.Empty, f.LblEntrega.Text)
+                               f.TxtKeyauthorized.Text = "adm2024"
+                               Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
+                               Assert.Equal("PRUEBAADM", f.LblUsrautor.Text)
+                               Assert.NotEqual(String.Empty, f.LblEntrega.Text)
+                           End Sub)
+    End Sub
+
     ''' <summary>Only the closing supervisor (seed user MGTORRES01, key cierre2024) may close; rows of today's closing are removed first.</summary>
     Private Shared Sub PrepararCierre()
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum IN (SELECT cienum FROM dbo.tbdsCierrePrin WHERE ciefec=CURRENT_DATE)")
