@@ -378,11 +378,10 @@ Public Class FrmOrdenAnular
     End Sub
     Private Sub BtnAutor_Click(sender As Object, e As EventArgs) Handles BtnAutor.Click
         BtnAutor.Enabled = False
-        ' The box text is replaced by its encrypted form before Keyuser looks it up. An empty
-        ' result means no matching employee.
-        TxtAutor.Text = Encriptar(TxtAutor.Text.Trim())
+        ' Keyuser looks up the encrypted form of the key while the box keeps the typed key. An
+        ' empty result means no matching employee.
         capcode = String.Empty
-        capcode = Keyuser(TxtAutor.Text.Trim())
+        capcode = Keyuser(Encriptar(TxtAutor.Text.Trim()))
         capfecha = Format(Now, "yyyy/MM/dd")
         ' hh is the 12-hour clock with no AM/PM marker, so 14:30 and 02:30 are both sent as
         ' "02:30". The date uses slashes, unlike the dash format used for the receipt search.

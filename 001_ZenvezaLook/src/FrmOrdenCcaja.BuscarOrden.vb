@@ -132,11 +132,10 @@ Partial Public Class FrmOrdenCcaja
             ' and the box keeps its text.
             If Len(TxtPass.Text.Trim) >= 5 Then
 
-                ' cappass must take the plain text before the next line overwrites TxtPass with
-                ' its encrypted form. Keyuser then looks up the user by the encrypted text.
+                ' cappass keeps the plain text. Keyuser looks up the user by the encrypted text
+                ' while the box keeps the typed key, so Enter again looks up the same key.
                 cappass = TxtPass.Text.Trim
-                TxtPass.Text = Encriptar(TxtPass.Text.Trim)
-                capcode = Keyuser(TxtPass.Text.Trim)
+                capcode = Keyuser(Encriptar(TxtPass.Text.Trim))
                 If capcode <> String.Empty Then
                     dataemploy = Dataemployers(capcode)
                     LblEmployer.Text = dataemploy(0)

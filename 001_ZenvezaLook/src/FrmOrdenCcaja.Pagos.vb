@@ -336,11 +336,10 @@ Partial Public Class FrmOrdenCcaja
     Private Sub TxtKeyauthorized_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtKeyauthorized.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
-            ' Keys shorter than five characters do nothing. The box is overwritten with the
-            ' Encriptar form, and Keyuser receives that form. autoriza keeps the name it returns.
+            ' Keys shorter than five characters do nothing. Keyuser receives the Encriptar form
+            ' while the box keeps the typed key. autoriza keeps the name it returns.
             If Len(TxtKeyauthorized.Text.Trim) >= 5 Then
-                TxtKeyauthorized.Text = Encriptar(TxtKeyauthorized.Text.Trim)
-                LblUsrautor.Text = Keyuser(TxtKeyauthorized.Text.Trim)
+                LblUsrautor.Text = Keyuser(Encriptar(TxtKeyauthorized.Text.Trim))
                 ' An empty name from Keyuser means the key was not accepted. The order stays NO
                 ' SOLICITAR and the box is cleared for another try.
                 If LblUsrautor.Text.Trim <> String.Empty Then

@@ -114,12 +114,10 @@ Partial Public Class FrmOrdenTrabajo
             ' Marking the key handled keeps the Enter key from being processed by the text box.
             e.Handled = True
 
-            ' The box is overwritten with the encrypted text, and Keyuser looks the key up in that
-            ' form. Pressing Enter again would encrypt the already encrypted value.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim)
-
+            ' Keyuser looks the key up in its encrypted form while the box keeps the typed key,
+            ' so pressing Enter again looks up the same key.
             capcode = String.Empty
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(Encriptar(TxtPass.Text.Trim))
 
             If capcode.Trim <> String.Empty Then
 

@@ -472,10 +472,8 @@ Partial Public Class FrmOrdenTrabajo
             e.Handled = True
             ' Keys shorter than five characters after trimming are ignored on Enter.
             If Len(TxtKeyauthorized.Text.Trim) >= 5 Then
-                ' From here the box holds the Encriptar result rather than the typed key, and that
-                ' result is what Keyuser receives.
-                TxtKeyauthorized.Text = Encriptar(TxtKeyauthorized.Text.Trim)
-                LblUsrautor.Text = Keyuser(TxtKeyauthorized.Text.Trim)
+                ' Keyuser receives the Encriptar result while the box keeps the typed key.
+                LblUsrautor.Text = Keyuser(Encriptar(TxtKeyauthorized.Text.Trim))
                 ' An empty name from Keyuser means the key was not accepted. Delivery stays
                 ' blocked and the box is cleared for another try.
                 If LblUsrautor.Text.Trim <> String.Empty Then

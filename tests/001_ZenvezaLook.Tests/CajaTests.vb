@@ -262,6 +262,8 @@ Public Class CajaTests
                                Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
                                f.TxtPass.Text = "ven2024"
                                Entorno.Teclear(f.TxtPass, ChrW(13))
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               Assert.Equal("PRUEBAVEN", f.TxtUsuario.Text)
                                f.TxtFindOdt.Text = "99010"
                                f.BtnOdt.PerformClick()
                                Ventas.Celda(f.DtgvOrdenes, 1, 0)
@@ -277,6 +279,7 @@ Public Class CajaTests
                                Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
                                Assert.Equal(String.Empty, f.LblEntrega.Text)
                                f.TxtKeyauthorized.Text = "adm2024"
+                               Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
                                Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
                                Assert.Equal("PRUEBAADM", f.LblUsrautor.Text)
                                Assert.NotEqual(String.Empty, f.LblEntrega.Text)

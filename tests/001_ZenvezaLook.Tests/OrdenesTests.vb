@@ -140,6 +140,7 @@ Public Class OrdenesTests
                                f.TxtAutor.Text = "adm2024"
                                f.BtnAutor.PerformClick()
                                Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Assert.Equal("adm2024", f.TxtAutor.Text)
                            End Sub)
         Assert.Equal("ANULADO|PRUEBAADM", Ventas.Fila("SELECT ordtrabajo, ordnusr FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99017'"))
         Assert.Equal("5", Ventas.Fila("SELECT prdscanti FROM dbo.tbdsProdStock WHERE prdscode='Z9901'"))

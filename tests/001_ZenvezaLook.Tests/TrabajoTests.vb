@@ -350,6 +350,27 @@ Public Class TrabajoTests
     End Sub
 
     <Fact>
+    Public Sub SellerKeyAndAuthorizerKeyHoldOnASecondEnter()
+        PacienteConExamen("PC:99089", "Z9989")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99089", "Z9989")
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               Assert.Equal("PRUEBAVEN", f.TxtUsuario.Text)
+                               Ventas.Pulsar(f.ChkEfectivo)
+                               f.TxtEfectivo.ReadOnly = False
+                               f.TxtEfectivo.Text = "10,00"
+                               Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                               Assert.True(f.ChkAutorizado.Enabled)
+                               Ventas.Pulsar(f.ChkAutorizado)
+                               f.TxtKeyauthorized.Text = "adm2024"
+                               Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
+                               Entorno.Teclear(f.TxtKeyauthorized, ChrW(13))
+                               Assert.Equal("PRUEBAADM", f.LblUsrautor.Text)
+                               Ventas.Presionar(f.BtnSalir)
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChequeAboveTheOrderTotalIsRefusedAndNotRecorded()
         PacienteConExamen("PC:99086", "Z9986")
         Ventas.EnPrincipal(Sub(p)
