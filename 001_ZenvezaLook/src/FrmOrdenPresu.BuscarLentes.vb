@@ -62,8 +62,9 @@ Partial Public Class FrmOrdenPresu
                             If foindgeneral.Trim <> String.Empty Then
                                 ' " AND " goes only between two non-empty pieces, so the result
                                 ' never starts with or repeats the joiner. With material
-                                ' "lenmater='A'" and index "lenindi='B'" picked and nothing else,
-                                ' the result is "lenmater='A' AND lenindi='B'".
+                                ' "lenmater=@Ftextmater" and index "lenindi=@Ftextindice" picked and
+                                ' nothing else, the result is "lenmater=@Ftextmater AND
+                                ' lenindi=@Ftextindice".
                                 foindgeneral = foindgeneral.Trim & " AND " & fextmater.Trim
                             Else
                                 foindgeneral = fextmater.Trim
@@ -408,10 +409,11 @@ Partial Public Class FrmOrdenPresu
         ' Blank text clears the condition, so Buscando leaves this field out of the search.
         If CmbMater.Text.Trim <> String.Empty Then
             Ftextmater.Clear()
-            ' The value is wrapped in single quotes, and any quote inside it is doubled so the
-            ' value stays one SQL literal. A pick of "A'B" gives lenmater='A''B'. The other pick
-            ' handlers build their conditions the same way.
-            Ftextmater.Text = "lenmater='" & CmbMater.Text.Trim.Replace("'", "''") & "'"
+            ' The value is kept in the box's Tag and the condition names the parameter
+            ' @Ftextmater, which Llenarmedidas fills from that Tag, so a pick of "A'B" is matched
+            ' as it is. The other pick handlers build their conditions the same way.
+            Ftextmater.Tag = CmbMater.Text.Trim
+            Ftextmater.Text = "lenmater=@Ftextmater"
             ' Clearing the colour A selection means a new material never keeps a colour A picked
             ' under the old one.
             CmbColA.SelectedIndex = -1
@@ -431,7 +433,8 @@ Partial Public Class FrmOrdenPresu
             If CmbSubdise.Items.Count = 0 AndAlso CmbProve.Items.Count = 0 Then
                 Cargacombos()
             End If
-            Ftextcolora.Text = "lencolorA='" & CmbColA.Text.Trim.Replace("'", "''") & "'"
+            Ftextcolora.Tag = CmbColA.Text.Trim
+            Ftextcolora.Text = "lencolorA=@Ftextcolora"
         Else
             Ftextcolora.Clear()
         End If
@@ -440,7 +443,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbProA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbProA.SelectedIndexChanged
         If CmbProA.Text.Trim <> String.Empty Then
             Ftextprota.Clear()
-            Ftextprota.Text = "lenprotA='" & CmbProA.Text.Trim.Replace("'", "''") & "'"
+            Ftextprota.Tag = CmbProA.Text.Trim
+            Ftextprota.Text = "lenprotA=@Ftextprota"
         Else
             Ftextprota.Clear()
         End If
@@ -449,8 +453,9 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbIndice_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbIndice.SelectedIndexChanged
         If CmbIndice.Text.Trim <> String.Empty Then
             Ftextindice.Clear()
-            ' Index values are compared as quoted text, matching the values loaded into the list.
-            Ftextindice.Text = "lenindi='" & CmbIndice.Text.Trim.Replace("'", "''") & "'"
+            ' Index values are compared as text, matching the values loaded into the list.
+            Ftextindice.Tag = CmbIndice.Text.Trim
+            Ftextindice.Text = "lenindi=@Ftextindice"
         Else
             Ftextindice.Clear()
         End If
@@ -459,7 +464,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbSubdise_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbSubdise.SelectedIndexChanged
         If CmbSubdise.Text.Trim <> String.Empty Then
             Ftextsubdise.Clear()
-            Ftextsubdise.Text = "lensubdi='" & CmbSubdise.Text.Trim.Replace("'", "''") & "'"
+            Ftextsubdise.Tag = CmbSubdise.Text.Trim
+            Ftextsubdise.Text = "lensubdi=@Ftextsubdise"
         Else
             Ftextsubdise.Clear()
         End If
@@ -468,7 +474,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbTipo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbTipo.SelectedIndexChanged
         If CmbTipo.Text.Trim <> String.Empty Then
             Ftexttipo.Clear()
-            Ftexttipo.Text = "lentipo='" & CmbTipo.Text.Trim.Replace("'", "''") & "'"
+            Ftexttipo.Tag = CmbTipo.Text.Trim
+            Ftexttipo.Text = "lentipo=@Ftexttipo"
         Else
             Ftexttipo.Clear()
         End If
@@ -477,7 +484,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbClase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbClase.SelectedIndexChanged
         If CmbClase.Text.Trim <> String.Empty Then
             Ftextclase.Clear()
-            Ftextclase.Text = "lenclase='" & CmbClase.Text.Trim.Replace("'", "''") & "'"
+            Ftextclase.Tag = CmbClase.Text.Trim
+            Ftextclase.Text = "lenclase=@Ftextclase"
         Else
             Ftextclase.Clear()
         End If
@@ -486,7 +494,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbColB_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbColB.SelectedIndexChanged
         If CmbColB.Text.Trim <> String.Empty Then
             Ftextcolorb.Clear()
-            Ftextcolorb.Text = "lencolorB='" & CmbColB.Text.Trim.Replace("'", "''") & "'"
+            Ftextcolorb.Tag = CmbColB.Text.Trim
+            Ftextcolorb.Text = "lencolorB=@Ftextcolorb"
         Else
             Ftextcolorb.Clear()
         End If
@@ -495,7 +504,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbColC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbColC.SelectedIndexChanged
         If CmbColC.Text.Trim <> String.Empty Then
             Ftextcolorc.Clear()
-            Ftextcolorc.Text = "lencolorC='" & CmbColC.Text.Trim.Replace("'", "''") & "'"
+            Ftextcolorc.Tag = CmbColC.Text.Trim
+            Ftextcolorc.Text = "lencolorC=@Ftextcolorc"
         Else
             Ftextcolorc.Clear()
         End If
@@ -507,7 +517,8 @@ Partial Public Class FrmOrdenPresu
             ' CmbAltu filters on column lenaltud while CmbAltus filters on lenaltu. The two height
             ' pick lists are loaded from those same columns, so each pick matches the list it came
             ' from.
-            Ftextaltu.Text = "lenaltud='" & CmbAltu.Text.Trim.Replace("'", "''") & "'"
+            Ftextaltu.Tag = CmbAltu.Text.Trim
+            Ftextaltu.Text = "lenaltud=@Ftextaltu"
         Else
             Ftextaltu.Clear()
         End If
@@ -516,7 +527,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbAltus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbAltus.SelectedIndexChanged
         If CmbAltus.Text.Trim <> String.Empty Then
             Ftextaltus.Clear()
-            Ftextaltus.Text = "lenaltu='" & CmbAltus.Text.Trim.Replace("'", "''") & "'"
+            Ftextaltus.Tag = CmbAltus.Text.Trim
+            Ftextaltus.Text = "lenaltu=@Ftextaltus"
         Else
             Ftextaltus.Clear()
         End If
@@ -526,7 +538,8 @@ Partial Public Class FrmOrdenPresu
         ' Only a non-blank diameter becomes a condition. Blank text clears it.
         If CmbDiame.Text.Trim <> String.Empty Then
             Ftextdiame.Clear()
-            Ftextdiame.Text = "lendiame='" & CmbDiame.Text.Trim.Replace("'", "''") & "'"
+            Ftextdiame.Tag = CmbDiame.Text.Trim
+            Ftextdiame.Text = "lendiame=@Ftextdiame"
         Else
             Ftextdiame.Clear()
         End If
@@ -537,7 +550,8 @@ Partial Public Class FrmOrdenPresu
             Ftextprove.Clear()
             ' The supplier condition compares lenprov with the supplier name taken from the
             ' supplier table.
-            Ftextprove.Text = "lenprov='" & CmbProve.Text.Trim.Replace("'", "''") & "'"
+            Ftextprove.Tag = CmbProve.Text.Trim
+            Ftextprove.Text = "lenprov=@Ftextprove"
         Else
             Ftextprove.Clear()
         End If

@@ -256,11 +256,14 @@ Partial Public Class FrmOrdenPresu
                 DtgvTipos.DataSource = Nothing
                 textlentes = String.Empty
 
-                textlentes = "SELECT * FROM dbo.tbdsVentaLente WHERE " & TxtBuscar.Text.Trim & "And lenvende=@vendedor"
+                textlentes = "SELECT * FROM dbo.tbdsVentaLente WHERE " & TxtBuscar.Text.Trim & " And lenvende=@vendedor"
 
                 nomprodadp = Nothing
                 nomprodadp = New SqlDataAdapter(textlentes, mainframe)
                 nomprodadp.SelectCommand.Parameters.AddWithValue("@vendedor", TxtUsrp.Text.Trim)
+                For Each filtro As TextBox In {Ftextdise, Ftextmater, Ftextcolora, Ftextprota, Ftextindice, Ftextsubdise, Ftextclase, Ftextcolorb, Ftextprotb, Ftextprove, Ftexttipo, Ftextcolorc, Ftextcondi, Ftextmarca, Ftextnombre, Ftextaltu, Ftextaltus, Ftextdiame}
+                    If filtro.Text.Trim <> String.Empty Then nomprodadp.SelectCommand.Parameters.AddWithValue("@" & filtro.Name, filtro.Tag)
+                Next
                 nomprodtable = New DataTable
                 nomprodadp.Fill(nomprodtable)
 
@@ -282,7 +285,8 @@ Partial Public Class FrmOrdenPresu
 
             Grilla()
 
-            Ftextdise.Text = "lendise='" & CmbDise.Text.Trim & "'"
+            Ftextdise.Tag = CmbDise.Text.Trim
+            Ftextdise.Text = "lendise=@Ftextdise"
 
             Buscando()
         End If

@@ -18,7 +18,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbProB_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbProB.SelectedIndexChanged
         If Not CmbProB.Text.Trim = String.Empty Then
             Ftextprotb.Clear()
-            Ftextprotb.Text = "lenprotB='" + CmbProB.Text.Trim + "'"
+            Ftextprotb.Tag = CmbProB.Text.Trim
+            Ftextprotb.Text = "lenprotB=@Ftextprotb"
         Else
             Ftextprotb.Clear()
         End If
@@ -26,7 +27,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbCon_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbCon.SelectedIndexChanged
         If Not CmbCon.Text.Trim = String.Empty Then
             Ftextcondi.Clear()
-            Ftextcondi.Text = "lencondi='" + CmbCon.Text.Trim + "'"
+            Ftextcondi.Tag = CmbCon.Text.Trim
+            Ftextcondi.Text = "lencondi=@Ftextcondi"
         Else
             Ftextcondi.Clear()
         End If
@@ -35,7 +37,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbMarca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbMarca.SelectedIndexChanged
         If Not CmbMarca.Text.Trim = String.Empty Then
             Ftextmarca.Clear()
-            Ftextmarca.Text = "lenmarkA='" + CmbMarca.Text.Trim + "'"
+            Ftextmarca.Tag = CmbMarca.Text.Trim
+            Ftextmarca.Text = "lenmarkA=@Ftextmarca"
         Else
             Ftextmarca.Clear()
         End If
@@ -43,7 +46,8 @@ Partial Public Class FrmOrdenPresu
     Private Sub CmbNombre_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbNombre.SelectedIndexChanged
         If Not CmbNombre.Text.Trim = String.Empty Then
             Ftextnombre.Clear()
-            Ftextnombre.Text = "lennombre='" + CmbNombre.Text.Trim + "'"
+            Ftextnombre.Tag = CmbNombre.Text.Trim
+            Ftextnombre.Text = "lennombre=@Ftextnombre"
         Else
             Ftextnombre.Clear()
         End If

@@ -260,4 +260,32 @@ Public Class OrdenesTests
         Assert.Equal("Visión Cercana|LLEGADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'"))
         Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99022'"))
     End Sub
+    ''' <summary>Opens the budget from the toolbar and logs the seller in with Enter in the key box.</summary>
+    Private Shared Function AbrirPresupuesto(p As MdiPrincipal) As FrmOrdenPresu
+        Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
+        p.ToolStripButton9.PerformClick()
+        Dim b As FrmOrdenPresu = p.MdiChildren.OfType(Of FrmOrdenPresu)().Single()
+        b.TxtPass.Text = "ven2024"
+        Entorno.Teclear(b.TxtPass, ChrW(13))
+        Return b
+    End Function
+
+    <Fact>
+    Public Sub BudgetLensFilterFindsABrandWithAnApostrophe()
+        Ventas.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsProduLentes (lenid,lencate,lencode,lenprov,lendise,lensubdi,lentipo,lencondi,lenmarkA,lennombre,lenmater,lenclase,lencolorA,lencolorB,lencolorC,lenprotA,lenprotB,lenestate,lenindi) " &
+                    "VALUES (99903,'LENTES','ZL9903','PR.30001','MONOFOCALES','TERMINADO','STOCK','0','O''NEILL','ZLENTE PRUEBA','POLICARBONATO','-','BLANCO','-','-','ANTIREFLEJO','-','ACTIVO','1.59')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenMed (medcode,medesflmi,medesflma,medesfcylmi,medesfcylma,medcylmi,medcylma,medaddlmi,medaddlma,medtlmi,medtlma,medpris) VALUES ('ZL9903','-','-','-','-','-','-','-','-','-','-','-')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenValo (valcode,valcosto,valprecio,valmini,valaux) VALUES ('ZL9903',10,40,30,'-')")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim b As FrmOrdenPresu = AbrirPresupuesto(p)
+                               Ventas.Pulsar(b.OptVlejos)
+                               b.RxfodEsf.Text = "-1.25" : b.RxfodCyl.Text = "-0.50" : b.RxfodEje.Text = "180°"
+                               Ventas.Presionar(b.BtnLenteDer)
+                               b.CmbMarca.SelectedItem = "O'NEILL"
+                               Assert.Equal({"ZL9903"}, b.DtgvTipos.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(16).Value).Trim()))
+                               b.Close()
+                           End Sub)
+    End Sub
+
 End Class
