@@ -264,11 +264,10 @@ Partial Public Class FrmOrdenPresu
     Private Sub TxtPass_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPass.KeyPress
         If e.KeyChar = ChrW(Keys.Return) Then
             e.Handled = True
-            ' The typed password is replaced by its encrypted form before the lookup, so the box
-            ' never keeps the plain text.
-            TxtPass.Text = Encriptar(TxtPass.Text.Trim())
+            ' Keyuser looks up the encrypted form of the typed password while the box keeps the
+            ' typed text, so Enter again looks up the same password.
             capcode = String.Empty
-            capcode = Keyuser(TxtPass.Text.Trim)
+            capcode = Keyuser(Encriptar(TxtPass.Text.Trim()))
             ' Keyuser returns an empty string when no employee matches the encrypted password.
             If capcode <> String.Empty Then
                 dataemploy = Dataemployers(capcode)

@@ -288,4 +288,16 @@ Public Class OrdenesTests
                            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SecondEnterInTheBudgetKeyBoxKeepsTheSellerSignedIn()
+        Ventas.Limpiar()
+        Ventas.EnPrincipal(Sub(p)
+                               Dim b As FrmOrdenPresu = AbrirPresupuesto(p)
+                               Entorno.Teclear(b.TxtPass, ChrW(13))
+                               Assert.Equal("PRUEBAVEN", b.TxtUsrp.Text)
+                               Assert.True(b.OptVlejos.Enabled)
+                               Assert.DoesNotContain("CLAVE DE ACCESO NO REGISTRADA O EMPLEADO NO REGISTRADO", Entorno.Mensajes)
+                               b.Close()
+                           End Sub)
+    End Sub
 End Class
