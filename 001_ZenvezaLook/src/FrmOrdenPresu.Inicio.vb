@@ -41,8 +41,10 @@ Partial Public Class FrmOrdenPresu
                 RxfodBasep.Text = mpodbasep.Trim
                 RxfAdd.Text = mpadd.Trim
                 TxtLender.Text = recomlender.Trim
-                ' The recommended lens for each eye is fetched only when reclpacy is set.
+                ' The recommended lens for each eye is fetched only when reclpacy is set. Its
+                ' extras box is cleared first, so each activation lists the extras once.
                 If reclpacy.Trim <> String.Empty Then
+                    TxtAdider.Clear()
                     Lentercomendadox(reclpacy.Trim, reclhisto.Trim, "Derecho", tipmedi.Trim)
                 End If
                 RxfoiEsf.Text = mpoiesf.Trim
@@ -56,6 +58,7 @@ Partial Public Class FrmOrdenPresu
                 RxfAdd1.Text = mpadd.Trim
                 TxtLenIzq.Text = recomlenizq.Trim
                 If reclpacy.Trim <> String.Empty Then
+                    TxtAdiizq.Clear()
                     Lentercomendadox(reclpacy.Trim, reclhisto.Trim, "Izquierdo", tipmedi.Trim)
                 End If
                 Try

@@ -300,4 +300,27 @@ Public Class OrdenesTests
                                b.Close()
                            End Sub)
     End Sub
+    <Fact>
+    Public Sub RecommendedExtrasAreListedOnceWhenTheBudgetIsActivatedAgain()
+        TrabajoTests.PacienteConExamen("PC:99086", "Z9986")
+        Entorno.Sql("DELETE FROM dbo.tbdsLenteRecA WHERE ltrlacodepa='PC:99086'")
+        Entorno.Sql("INSERT INTO dbo.tbdsLenteRecA (ltrlacodepa,ltrlanhisto,ltrlavista,ltrlaojo,ltrlacode) VALUES ('PC:99086','1','Visión Lejana','Derecho','ZA01')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenAdi (adscat,adscode,adsprod) VALUES ('ADICIONALES','ZA01','TINTE PRUEBA')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdCostos (prdvcate,prdvmarca,prdvgrupo,prdvcode,prdvpreven,prdvpremin) VALUES ('ADICIONALES','-','-','ZA01',5,5)")
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   Dim f As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99086", "Z9986")
+                                   Ventas.Presionar(f.BtnProductos)
+                                   Dim b As FrmOrdenPresu = p.MdiChildren.OfType(Of FrmOrdenPresu)().Single()
+                                   f.Activate()
+                                   b.Activate()
+                                   Assert.Equal("ZA01:TINTE PRUEBA*", b.TxtAdider.Text)
+                                   b.Close()
+                               End Sub)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsLenteRecA WHERE ltrlacodepa='PC:99086'")
+            Entorno.Sql("DELETE FROM dbo.tbdsProLenAdi WHERE adscode='ZA01'")
+            Entorno.Sql("DELETE FROM dbo.tbdsProdCostos WHERE prdvcode='ZA01'")
+        End Try
+    End Sub
 End Class
