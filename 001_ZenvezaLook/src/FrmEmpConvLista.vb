@@ -703,12 +703,13 @@ Public Class FrmEmpConvLista
                 capapel = DtgvEmpleados.Rows(numfila).Cells(2).Value
                 Try
                     Wikonex()
-                    ' The row is matched by nmcced alone, not by company code, so the same
-                    ' identification on another company's roster changes too.
-                    textemploy = "UPDATE dbo.tbdsEmpConNom SET nmcest='ELIMINADO' WHERE nmcced=@ced"
+                    ' The row is matched by identification and by its company code (Cells(1)), so
+                    ' the same identification on another company's roster is left as it is.
+                    textemploy = "UPDATE dbo.tbdsEmpConNom SET nmcest='ELIMINADO' WHERE nmcced=@ced AND nmccod=@cod"
                     cmdemploy = Nothing
                     cmdemploy = New SqlCommand(textemploy, mainframe)
                     cmdemploy.Parameters.AddWithValue("@ced", capapel)
+                    cmdemploy.Parameters.AddWithValue("@cod", DtgvEmpleados.Rows(numfila).Cells(1).Value)
                     cmdemploy.ExecuteNonQuery()
 
                 Catch ex As Exception
@@ -760,8 +761,8 @@ Public Class FrmEmpConvLista
 
     End Sub
     ''' <summary>
-    ''' Same loop as BtnElimina_Click, but it sets BLOQUEADO. It also matches only by nmcced, and it
-    ''' also reloads ACTIVO rows only.
+    ''' Same loop as BtnElimina_Click, but it sets BLOQUEADO. It also matches by nmcced and the row's
+    ''' company code, and it also reloads ACTIVO rows only.
     ''' </summary>
     Private Sub BtnEstado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnEstado.Click
 
@@ -773,10 +774,11 @@ Public Class FrmEmpConvLista
                 capapel = DtgvEmpleados.Rows(numfila).Cells(2).Value
                 Try
                     Wikonex()
-                    textemploy = "UPDATE dbo.tbdsEmpConNom SET nmcest='BLOQUEADO' WHERE nmcced=@ced"
+                    textemploy = "UPDATE dbo.tbdsEmpConNom SET nmcest='BLOQUEADO' WHERE nmcced=@ced AND nmccod=@cod"
                     cmdemploy = Nothing
                     cmdemploy = New SqlCommand(textemploy, mainframe)
                     cmdemploy.Parameters.AddWithValue("@ced", capapel)
+                    cmdemploy.Parameters.AddWithValue("@cod", DtgvEmpleados.Rows(numfila).Cells(1).Value)
                     cmdemploy.ExecuteNonQuery()
 
                 Catch ex As Exception

@@ -547,6 +547,34 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub RemovingOrBlockingAnAgreementEmployeeLeavesTheSameIdentificationOnAnotherCompany()
+        Personal.Limpiar()
+        For Each empresa As String In {"UNO", "DOS"}
+            Entorno.Sql("INSERT INTO dbo.tbdsEmpCon (ecvruc, ecvcod, ecvemp, ecvconta, ecvdir, ecvtlfa, ecvtlfc, ecvciu, ecvpro, ecvreg, ecvmail) " &
+                        "VALUES ('1790012344001', @a, @b, 'ANA', 'CALLE 1', '-', '-', 'PUYO', 'PASTAZA', 'ORIENTE', '-')", "EM:" & empresa, "ZNOMINA " & empresa)
+            Entorno.Sql("INSERT INTO dbo.tbdsEmpConNom (nmccod, nmcced, nmcapel, nmcnom, nmcval, nmcest) VALUES (@a, '1750000291', 'ZNOMINA DIAZ', 'EVA', 0, 'ACTIVO')", "EM:" & empresa)
+        Next
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem29.PerformClick()
+                                   Dim l As FrmEmpConvLista = p.MdiChildren.OfType(Of FrmEmpConvLista)().Single()
+                                   l.CmbEmpresas.SelectedItem = "ZNOMINA UNO"
+                                   l.TxtFinder.Text = "ZNOMINA D"
+                                   l.DtgvEmpleados.Rows(0).Cells("Column1").Value = True
+                                   l.BtnEstado.PerformClick()
+                                   Assert.Equal("BLOQUEADO|ACTIVO", Personal.Fila("SELECT string_agg(nmcest, '|' ORDER BY nmccod DESC) FROM dbo.tbdsEmpConNom WHERE nmcced='1750000291'"))
+                                   l.TxtFinder.Text = "ZNOMINA DI"
+                                   l.DtgvEmpleados.Rows(0).Cells("Column1").Value = True
+                                   l.BtnElimina.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("ELIMINADO|ACTIVO", Personal.Fila("SELECT string_agg(nmcest, '|' ORDER BY nmccod DESC) FROM dbo.tbdsEmpConNom WHERE nmcced='1750000291'"))
+    End Sub
+
+    <Fact>
     Public Sub AgreementCompanyWithNoStaffOpensWithAnEmptyList()
         Personal.Limpiar()
         Entorno.Sql("INSERT INTO dbo.tbdsEmpCon (ecvruc, ecvcod, ecvemp, ecvconta, ecvdir, ecvtlfa, ecvtlfc, ecvciu, ecvpro, ecvreg, ecvmail) " &
