@@ -3,10 +3,13 @@ Public Class FrmFirmasySellos
 
     Dim fotoiden As String
     ReadOnly ftsinstala As OpenFileDialog = New OpenFileDialog
+    Dim cargado As Boolean
 
     Private Sub FrmFirmasySellos_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        ' Activated fires each time the form regains focus, not only once, and each time both
-        ' boxes get the FirSel.jpg placeholder.
+        ' Activated fires each time the form regains focus, for instance when a file dialog
+        ' closes, but both boxes get the FirSel.jpg placeholder on the first activation only.
+        If cargado Then Exit Sub
+        cargado = True
         PtbFirma.Image = Image.FromFile(pathfotosemploy.Trim & "FirSel.jpg")
         PtbSello.Image = Image.FromFile(pathfotosemploy.Trim & "FirSel.jpg")
         PtbFirma.SizeMode = PictureBoxSizeMode.StretchImage
