@@ -554,10 +554,6 @@ Public Class FrmEmpConvenio
    End Sub
    '-----------------------------------------------------------------------------------------------------------------
    Private Sub BtnEmpresa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEmpresa.Click
-      ' grpEmpresa stays disabled on every path out of this sub. Only Nuevo enables it again.
-      BtnEmpresa.Enabled = False
-      grpEmpresa.Enabled = False
-
       If TxtEmpresa.Text.Trim Is String.Empty Then
          Blanco()
          Exit Sub
@@ -574,6 +570,10 @@ Public Class FrmEmpConvenio
          Blanco()
          Exit Sub
       End If
+      ' A blank field leaves the company entry open to be completed. Once all are filled,
+      ' grpEmpresa stays disabled on every path out of this sub. Only Nuevo enables it again.
+      BtnEmpresa.Enabled = False
+      grpEmpresa.Enabled = False
 
       ' Optional fields are saved as "-" rather than as an empty string.
       If TxtTelef.Text.Trim Is String.Empty Then

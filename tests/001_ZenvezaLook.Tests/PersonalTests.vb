@@ -578,6 +578,36 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub AgreementCompanySavedWithABlankAddressCanBeCompletedAndSaved()
+        Personal.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem28.PerformClick()
+                                   Dim f As FrmEmpConvenio = p.MdiChildren.OfType(Of FrmEmpConvenio)().Single()
+                                   f.TxtEmpresa.Text = "ZNOMINA VACIA"
+                                   Entorno.Teclear(f.TxtEmpresa, ChrW(13))
+                                   f.TxtRuc.Text = "1790012352"
+                                   f.TxtContacto.Text = "PEDRO ZNOMINA"
+                                   f.TxtCiudad.Text = "PUYO"
+                                   Entorno.Teclear(f.TxtDircli, ChrW(13))
+                                   f.ChkExaVal.Checked = True
+                                   f.TxtExaVal.Text = "10"
+                                   f.BtnEmpresa.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   Assert.True(f.grpEmpresa.Enabled)
+                                   Assert.True(f.BtnEmpresa.Enabled)
+                                   f.TxtDircli.Text = "AV. ALBERDI"
+                                   f.BtnEmpresa.PerformClick()
+                                   Assert.StartsWith("EM:", f.TxtCodigo.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("AV. ALBERDI", Personal.Fila("SELECT ecvdir FROM dbo.tbdsEmpCon WHERE ecvemp='ZNOMINA VACIA'"))
+    End Sub
+
+    <Fact>
     Public Sub RemovingOrBlockingAnAgreementEmployeeLeavesTheSameIdentificationOnAnotherCompany()
         Personal.Limpiar()
         For Each empresa As String In {"UNO", "DOS"}
