@@ -264,8 +264,8 @@ Partial Public Class FrmFactura
         Try
             Wikonex()
             textfactura = String.Empty
-            TxtRuc.Clear()
             TxtDire.Clear()
+            TxtRuc.Clear()
             TxtTelef.Clear()
             TxtMail.Clear()
             optpacynew = 0

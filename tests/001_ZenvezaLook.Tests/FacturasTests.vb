@@ -120,6 +120,18 @@ Public Class FacturasTests
         Assert.Equal({"Z9944|2.00|25.00|50.00", "Z9945|2.00|30.00|60.00"}, lineas)
     End Sub
     <Fact>
+    Public Sub CustomerLookedUpAgainOnALoadedOrderKeepsItsData()
+        Ventas.Limpiar()
+        OrdenPagada("ODT:99045", "PC:99045", "-")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmFactura = Facturar(p, "99045")
+                               Assert.Equal("PEREZ ANA / PC:99045", f.TxtNombres.Text)
+                               f.BtnNomfactu.PerformClick()
+                               Assert.Equal({"PEREZ ANA / PC:99045", "1710034065", "CALLE 1"}, {f.TxtNombres.Text, f.TxtRuc.Text, f.TxtDire.Text})
+                               Assert.True(f.BtnFacElec.Enabled)
+                           End Sub)
+    End Sub
+    <Fact>
     Public Sub CreditNoteOnAnInvoicedOrderIsAuthorizedMailedAndNumberedOnItsOwnCounter()
         Ventas.Limpiar()
         Ventas.Servicios()
