@@ -132,6 +132,35 @@ Public Class FacturasTests
                            End Sub)
     End Sub
     <Fact>
+    Public Sub InvoiceAndCreditNoteScreensWithoutCompanyDataShowTheErrorOnceWhenActivatedAfterTheBox()
+        Entorno.Sql("DROP TABLE IF EXISTS dbo.zfactura_company")
+        Entorno.Sql("CREATE TABLE dbo.zfactura_company AS SELECT * FROM dbo.tbdsCompany")
+        Try
+            Entorno.Sql("DELETE FROM dbo.tbdsCompany")
+            Dim avisos As New List(Of Integer)
+            ' Closing the error box activates the screen again (Windows does; Mono's box does not).
+            Dim activar As Reflection.MethodInfo = GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Ventas.EnPrincipal(Sub(p)
+                                   Entorno.Mensajes.Clear()
+                                   p.ToolStripMenuItem5.PerformClick()
+                                   Dim f As Form = p.MdiChildren.OfType(Of FrmFactura)().Single()
+                                   activar.Invoke(f, New Object() {EventArgs.Empty})
+                                   avisos.Add(Entorno.Mensajes.Count)
+                                   f.Close()
+                                   Entorno.Mensajes.Clear()
+                                   p.ToolStripMenuItem30.PerformClick()
+                                   f = p.MdiChildren.OfType(Of FrmNCredito)().Single()
+                                   activar.Invoke(f, New Object() {EventArgs.Empty})
+                                   avisos.Add(Entorno.Mensajes.Count)
+                               End Sub)
+            Assert.Equal({1, 1}, avisos)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsCompany")
+            Entorno.Sql("INSERT INTO dbo.tbdsCompany SELECT * FROM dbo.zfactura_company")
+            Entorno.Sql("DROP TABLE dbo.zfactura_company")
+        End Try
+    End Sub
+    <Fact>
     Public Sub CreditNoteOnAnInvoicedOrderIsAuthorizedMailedAndNumberedOnItsOwnCounter()
         Ventas.Limpiar()
         Ventas.Servicios()
