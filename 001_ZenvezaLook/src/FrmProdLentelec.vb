@@ -2,7 +2,10 @@ Imports System.Data.Sql
 Imports System.Data.SqlClient
 Public Class FrmProdLentelec
     Private optlocal As String
+    Private cargado As Boolean
     Private Sub FrmProdLentelec_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If cargado Then Exit Sub
+        cargado = True
         Try
             Wikonex()
             textprovee = "SELECT prvemp FROM dbo.tbdsProvee ORDER BY prvemp"

@@ -181,6 +181,25 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub ReadingGlassesScreenActivatedAgainListsEachSupplierAndBrandOnce()
+        Catalogo.Limpiar()
+        Catalogo.Proveedor("PR.19814", "T12 LECTORES")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdDetalle (prdcate,prdcode,prdnombre) VALUES ('LLT','MRK','T12 FOSTER')")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuLlectura.PerformClick()
+                                   Dim f As FrmProdLentelec = p.MdiChildren.OfType(Of FrmProdLentelec)().Single()
+                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Assert.Equal(1, f.CmbLenlprove.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 LECTORES"))
+                                   Assert.Equal(1, f.CmbLenlmarca.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 FOSTER"))
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SparePartIsRegisteredWithThePriceTypedAndOneInStock()
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
