@@ -147,6 +147,25 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub ClickOnAColumnHeadingOfTheLensGridPicksNoLens()
+        Lentes.Limpiar()
+        Lentes.Lente("T12.L.4", "T12 LENTE CINCO", "18", 40D)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem17.PerformClick()
+                                   Dim f As FrmProdLenMody = p.MdiChildren.OfType(Of FrmProdLenMody)().Single()
+                                   f.CmbNombre.SelectedItem = "T12 LENTE CINCO"
+                                   ' Windows' grid raises CellClick with row -1 for a heading; Mono's raises none, so the handler is called as Windows' grid calls it.
+                                   f.GetType().GetMethod("DtgvTipos_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.DtgvTipos, New DataGridViewCellEventArgs(0, -1)})
+                                   Assert.Equal(String.Empty, f.TxtCode.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WarehouseListsAndFindsLensesAndTheRestockReportShowsTheShortfall()
         Lentes.Limpiar()
         Entorno.Sql("INSERT INTO dbo.tbdsProLenBode (bdgprot,bdgesf,bdgcyl,bdgstock,bdglimite) VALUES ('SMART BLUE','+12.12','-12.12',2,6),('ANTIREFLEJO','+12.12','-12.12',0,6)")
