@@ -412,4 +412,26 @@ Public Class TrabajoTests
                                Ventas.Presionar(f.BtnSalir)
                            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TherapyScreenWithoutItsCounterShowsTheErrorOnlyOnceWhenActivatedAgain()
+        Ventas.Limpiar()
+        Entorno.Sql("DROP TABLE IF EXISTS dbo.t12cadenas")
+        Entorno.Sql("SELECT * INTO dbo.t12cadenas FROM dbo.tbdsCadenas")
+        Entorno.Sql("DELETE FROM dbo.tbdsCadenas")
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripButton11.PerformClick()
+                                   Dim f As FrmOrdenTerapia = p.MdiChildren.OfType(Of FrmOrdenTerapia)().Single()
+                                   Dim mensajes As Integer = Entorno.Mensajes.Count
+                                   Assert.NotEqual(0, mensajes)
+                                   ' Closing the error box activates the screen again (Windows does; Mono's box does not).
+                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Assert.Equal(mensajes, Entorno.Mensajes.Count)
+                               End Sub)
+        Finally
+            Entorno.Sql("INSERT INTO dbo.tbdsCadenas SELECT * FROM dbo.t12cadenas")
+            Entorno.Sql("DROP TABLE dbo.t12cadenas")
+        End Try
+    End Sub
 End Class
