@@ -94,6 +94,33 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub SizingGroupOpensForCutLensesWhenTheConditionIsChangedAfterTheName()
+        Lentes.Limpiar()
+        Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenCat (lenctg,sglctg) VALUES ('T12 DISENO','pdso')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenMrk (nommrk,sglmrk) VALUES ('T12 VISTA','mrkA')")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem16.PerformClick()
+                                   Dim f As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
+                                   f.CmbProve.SelectedItem = "T12 LABORATORIO"
+                                   f.CmbDiseno.SelectedItem = "T12 DISENO"
+                                   f.CmbCondi.SelectedItem = "TERMINADOS"
+                                   f.CmbMarcaA.SelectedItem = "T12 VISTA"
+                                   f.TxtNombre.Text = "T12 LENTE TALLA"
+                                   Assert.False(f.grpTalla.Enabled)
+                                   f.CmbCondi.SelectedItem = "TALLADOS"
+                                   Assert.True(f.grpTalla.Enabled)
+                                   f.CmbCondi.SelectedItem = "TERMINADOS"
+                                   Assert.False(f.grpTalla.Enabled)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LensFoundByHeightIsEditedWithNetPrices()
         Lentes.Limpiar()
         Lentes.Lente("T12.L.1", "T12 LENTE DOS", "18", 40D)
