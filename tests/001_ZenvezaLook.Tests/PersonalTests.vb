@@ -377,6 +377,8 @@ Public Class PersonalTests
                                    f.BtnFirma.PerformClick()
                                    Entorno.Archivo = "znomsello.png"
                                    f.BtnSello.PerformClick()
+                                   ' The file dialog closing activates the screen again.
+                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
                                    f.BtnRegistrar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
                                Finally
@@ -386,37 +388,6 @@ Public Class PersonalTests
         Assert.Equal("DRA. ELSA ZNOMINA|OPTOMETRA", Personal.Fila("SELECT rfsNomi, rfsTitu FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA03'"))
         Assert.Equal(Color.Blue.ToArgb(), Personal.ColorDe("SELECT rfsSigna FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA03'").ToArgb())
         Assert.Equal(Color.Lime.ToArgb(), Personal.ColorDe("SELECT rfsPrint FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA03'").ToArgb())
-    End Sub
-
-    <Fact>
-    Public Sub SignatureAndStampPickedStayWhenTheScreenIsActivatedAgain()
-        Personal.Limpiar()
-        Personal.Empleado("ONOMINA04", "1750000272", "ZNOMINA LUNA", "RITA", "Optómetra", 800D, "NO", "NO", "NO", "clv272")
-        Personal.Imagen("C:/Brirovan Team/CalroTec/ResourceBox/Imagenes/znomfirma.png", Color.Blue)
-        Personal.Imagen("C:/Brirovan Team/CalroTec/ResourceBox/Imagenes/znomsello.png", Color.Lime)
-        Entorno.Preparar()
-        Entorno.EnPantalla(Sub()
-                               Dim p As MdiPrincipal = Personal.Principal()
-                               Try
-                                   p.ToolStripMenuItem21.PerformClick()
-                                   Dim f As FrmFirmasySellos = p.MdiChildren.OfType(Of FrmFirmasySellos)().Single()
-                                   f.TxtPaciente.Text = "clv272"
-                                   Entorno.Teclear(f.TxtPaciente, ChrW(13))
-                                   f.TxtTitulo.Text = "OPTOMETRA"
-                                   Entorno.Archivo = "znomfirma.png"
-                                   f.BtnFirma.PerformClick()
-                                   Entorno.Archivo = "znomsello.png"
-                                   f.BtnSello.PerformClick()
-                                   ' The file dialog closing activates the screen again.
-                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-                                   f.BtnRegistrar.PerformClick()
-                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
-                               Finally
-                                   p.Dispose()
-                               End Try
-                           End Sub)
-        Assert.Equal(Color.Blue.ToArgb(), Personal.ColorDe("SELECT rfsSigna FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA04'").ToArgb())
-        Assert.Equal(Color.Lime.ToArgb(), Personal.ColorDe("SELECT rfsPrint FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA04'").ToArgb())
     End Sub
 
     <Fact>
