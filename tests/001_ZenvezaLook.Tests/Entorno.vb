@@ -194,6 +194,11 @@ Public Class Entorno
             Invoke(caja, New Object() {New KeyPressEventArgs(tecla)})
     End Sub
 
+    ''' <summary>Raises Activated on a screen as Windows does when a message box or file dialog over it closes (Mono's do not).</summary>
+    Public Shared Sub Activar(pantalla As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pantalla, New Object() {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Types into the box with the focus as the keyboard does: what is pending runs first, then each character
     ''' reaches the box as WM_CHAR (KeyPress, then the box inserts it at the caret unless handled) and what that posts
     ''' runs before the next key.</summary>

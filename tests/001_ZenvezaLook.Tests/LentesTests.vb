@@ -84,7 +84,7 @@ Public Class LentesTests
                                    p.ToolStripMenuItem16.PerformClick()
                                    Dim f As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
                                    f.CmbProve.SelectedItem = "T12 LABORATORIO"
-                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Entorno.Activar(f)
                                    Assert.Equal(1, f.CmbProve.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 LABORATORIO"))
                                    Assert.Equal("T12 LABORATORIO", f.CmbProve.Text)
                                Finally

@@ -378,7 +378,7 @@ Public Class PersonalTests
                                    Entorno.Archivo = "znomsello.png"
                                    f.BtnSello.PerformClick()
                                    ' The file dialog closing activates the screen again.
-                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Entorno.Activar(f)
                                    f.BtnRegistrar.PerformClick()
                                    Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
                                Finally

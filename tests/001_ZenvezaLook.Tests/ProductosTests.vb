@@ -190,7 +190,7 @@ Public Class ProductosTests
                                Try
                                    p.MnuLlectura.PerformClick()
                                    Dim f As FrmProdLentelec = p.MdiChildren.OfType(Of FrmProdLentelec)().Single()
-                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Entorno.Activar(f)
                                    Assert.Equal(1, f.CmbLenlprove.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 LECTORES"))
                                    Assert.Equal(1, f.CmbLenlmarca.Items.Cast(Of Object).Count(Function(o) CStr(o) = "T12 FOSTER"))
                                Finally

@@ -426,7 +426,7 @@ Public Class TrabajoTests
                                    Dim mensajes As Integer = Entorno.Mensajes.Count
                                    Assert.NotEqual(0, mensajes)
                                    ' Closing the error box activates the screen again (Windows does; Mono's box does not).
-                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+                                   Entorno.Activar(f)
                                    Assert.Equal(mensajes, Entorno.Mensajes.Count)
                                End Sub)
         Finally
