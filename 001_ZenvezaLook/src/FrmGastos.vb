@@ -494,14 +494,6 @@ Public Class FrmGastos
     End Sub
 
     Private Sub BtnRegistra_Click(sender As Object, e As EventArgs) Handles BtnRegistra.Click
-        ' Everything is disabled before saving so the same expense cannot be sent twice; after the
-        ' save only Nuevo and Salir come back.
-        BtnRegistra.Enabled = False
-        BtnNuevo.Enabled = False
-        BtnSalir.Enabled = False
-        GroupBox1.Enabled = False
-        GroupBox2.Enabled = False
-
         'implementamos las reglas de validacion para evitar ingresar documentos vacios o haya omision de datos
         If lblUsuario.Text.Trim Is String.Empty Then
             Call MdlMessage.Blanco()
@@ -550,6 +542,15 @@ Public Class FrmGastos
                 Exit Sub
 
             End If
+
+            ' Everything is disabled once the checks above have passed, so a refused entry can be
+            ' corrected and the same expense cannot be sent twice; after the save only Nuevo and
+            ' Salir come back.
+            BtnRegistra.Enabled = False
+            BtnNuevo.Enabled = False
+            BtnSalir.Enabled = False
+            GroupBox1.Enabled = False
+            GroupBox2.Enabled = False
 
             'Eliminamos los datos de la cadena de conexion si tiene contenido
             cmdgastos = Nothing

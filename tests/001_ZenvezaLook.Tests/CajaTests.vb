@@ -34,6 +34,31 @@ Public Class CajaTests
     End Sub
 
     <Fact>
+    Public Sub ExpenseAboveTheDayBalanceIsRefusedAndCanBeLoweredAndSaved()
+        Ventas.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdPagoGen (pgodtacrom,pgodtusr,pgodtnum,pgodtfec,pgforpag,pgtotal) VALUES ('ODT',@a,'ODT:99001',CURRENT_DATE,'EFECTIVO',40)", "PRUEBAVEN")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton8.PerformClick()
+                               Dim f As FrmGastos = p.MdiChildren.OfType(Of FrmGastos)().Single()
+                               f.TxtUsr.Text = "ven2024"
+                               Entorno.Teclear(f.TxtUsr, ChrW(13))
+                               Ventas.Pulsar(f.OptSistema)
+                               f.CmbItems.SelectedIndex = 0
+                               f.TxtItems.Text = "TONER"
+                               f.TxtSubto.Text = "50,00"
+                               Entorno.Teclear(f.TxtSubto, ChrW(13))
+                               f.BtnRegistra.PerformClick()
+                               Assert.Contains(Entorno.Mensajes, Function(m) m.StartsWith("VALOR PARA REALIZAR EL GASTO EXCEDE SU DISPONIBILIDAD"))
+                               Assert.True(f.GroupBox2.Enabled AndAlso f.BtnNuevo.Enabled AndAlso f.BtnSalir.Enabled)
+                               f.TxtSubto.Text = "30,00"
+                               Entorno.Teclear(f.TxtSubto, ChrW(13))
+                               Assert.True(f.BtnRegistra.Enabled)
+                               f.BtnRegistra.PerformClick()
+                           End Sub)
+        Assert.Equal("30.00", Ventas.Fila("SELECT gsttotal FROM dbo.tbdsGastos WHERE gstusr='PRUEBAVEN' AND gstdescrip='TONER'"))
+    End Sub
+
+    <Fact>
     Public Sub FullCashPaymentClosesTheOrderAndMailsTheWarranty()
         Ventas.Limpiar()
         Ventas.Paciente("PC:99001", "1710034065", "PEREZ ANA", "ana.perez@localhost")
