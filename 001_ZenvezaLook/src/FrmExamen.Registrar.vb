@@ -10,8 +10,7 @@ Partial Public Class FrmExamen
     ''' </summary>
     Private Sub BtnRegistrar_Click(sender As Object, e As EventArgs) Handles BtnRegistrar.Click
         ' The button is disabled first so a second click cannot start another save of the same
-        ' exam. Nothing in this method enables it again, whether the save succeeds, returns early
-        ' or fails.
+        ' exam. Only a failed save enables it again, so the save can be retried.
         BtnRegistrar.Enabled = False
         ' Saving goes ahead only when the diagnosis box is checked. Otherwise Nodiagnostico is
         ' called and the handler returns before Wikonex and outside the Try, so no Finally runs
@@ -20,8 +19,8 @@ Partial Public Class FrmExamen
             Call Nodiagnostico()
             Exit Sub
         Else
-            ' Both stay disabled for the rest of the method. Only the return for an empty
-            ' TxtProxima re-enables tablero.
+            ' Both stay disabled while the exam is saved. The return for an empty TxtProxima
+            ' re-enables tablero, and a failed save re-enables both.
             grpdats.Enabled = False
             tablero.Enabled = False
             Try
@@ -1036,9 +1035,12 @@ Partial Public Class FrmExamen
                 Me.Close()
 
             Catch ex As Exception
-                ' Only the message is shown. Rows and the counter written before the failure stay
-                ' in the database, and the button, grpdats and tablero remain disabled.
+                ' Rows and the counter written before the failure stay in the database. The
+                ' button, grpdats and tablero come back so the exam can be saved again.
                 MessageBox.Show(ex.Message)
+                BtnRegistrar.Enabled = True
+                grpdats.Enabled = True
+                tablero.Enabled = True
                 Call Wikclose()
             Finally
                 ' IsDBNull is True only for DBNull.Value, so for a connection field this test

@@ -343,6 +343,33 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub ExamWhoseSaveFailsStaysOpenToBeSavedAgain()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97015", "1750000666", "PRUEBAPAC CANO", "LIDIA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97015")
+                                   Clinica.Medir(x)
+                                   Ventas.Pulsar(x.ChkDiagnos)
+                                   Ventas.Pulsar(x.OptSeis)
+                                   x.tablero.SelectTab(x.BtnRegistrar.Parent)
+                                   ' The patient's history counter is gone, as when another desk merges the patient meanwhile.
+                                   Entorno.Sql("DELETE FROM dbo.tbdsHistonum WHERE codpaciente='PC:97015'")
+                                   x.BtnRegistrar.PerformClick()
+                                   Assert.DoesNotContain("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                                   Assert.True(x.BtnRegistrar.Enabled AndAlso x.grpdats.Enabled AndAlso x.tablero.Enabled)
+                                   Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97015','1')")
+                                   x.BtnRegistrar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("VISION BORROSA", Ventas.Fila("SELECT exampc FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97015' AND exanumisto='HS:0001'"))
+    End Sub
+
+    <Fact>
     Public Sub PatientIsUpdatedFromTheExam()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97012", "1750000444", "PRUEBAPAC MENA", "RAUL")
