@@ -57,13 +57,11 @@ Public Class FrmFirmasySellos
         ftsinstala.InitialDirectory = Mainpathimg() : ftsinstala.Filter = "(*.png)|*.png"
         ftsinstala.Title = "Fotos de Firma"
         If (ftsinstala.ShowDialog() = DialogResult.OK) Then
-            ' Drops the folder, then everything from the first dot, e.g. C:\img\ana.firma.png
-            ' gives "ana". The picture is then read from Mainpathimg() under that name, so the
-            ' file must be in that folder.
-            fotoiden = ftsinstala.FileName.Remove(0, ftsinstala.FileName.LastIndexOf("\") + 1)
-            fotoiden = fotoiden.Substring(0, fotoiden.IndexOf("."))
+            ' The picture is read from the file picked, in whichever folder and with whatever
+            ' dots in its name, e.g. C:\img\ana.firma.png.
+            fotoiden = ftsinstala.FileName
             valfir = 1
-            PtbFirma.Image = Image.FromFile(Mainpathimg() & fotoiden.Trim & ".png")
+            PtbFirma.Image = Image.FromFile(fotoiden)
             PtbFirma.SizeMode = PictureBoxSizeMode.StretchImage
         Else
             valfir = 0
@@ -83,10 +81,9 @@ Public Class FrmFirmasySellos
         ftsinstala.InitialDirectory = Mainpathimg() : ftsinstala.Filter = "(*.png)|*.png"
         ftsinstala.Title = "Fotos de Sello"
         If (ftsinstala.ShowDialog() = DialogResult.OK) Then
-            fotoiden = ftsinstala.FileName.Remove(0, ftsinstala.FileName.LastIndexOf("\") + 1)
-            fotoiden = fotoiden.Substring(0, fotoiden.IndexOf("."))
+            fotoiden = ftsinstala.FileName
             valsel = 1
-            PtbSello.Image = Image.FromFile(Mainpathimg() & fotoiden.Trim & ".png")
+            PtbSello.Image = Image.FromFile(fotoiden)
             PtbSello.SizeMode = PictureBoxSizeMode.StretchImage
         Else
             valsel = 0

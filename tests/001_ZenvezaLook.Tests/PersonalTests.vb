@@ -391,6 +391,37 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub SignatureAndStampFromAnotherFolderWithDotsInTheirNamesAreTheFilesPicked()
+        Personal.Limpiar()
+        Personal.Empleado("ONOMINA03", "1750000271", "ZNOMINA CRUZ", "ELSA", "Optómetra", 800D, "NO", "NO", "NO", "clv271")
+        Dim firma As String = Personal.Imagen("znom.firma.v2.png", Color.Blue)
+        Dim sello As String = Personal.Imagen("znom.sello.v2.png", Color.Lime)
+        Entorno.Preparar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem21.PerformClick()
+                                   Dim f As FrmFirmasySellos = p.MdiChildren.OfType(Of FrmFirmasySellos)().Single()
+                                   f.TxtPaciente.Text = "clv271"
+                                   Entorno.Teclear(f.TxtPaciente, ChrW(13))
+                                   f.TxtUsuario.Text = "DRA. ELSA ZNOMINA"
+                                   f.TxtTitulo.Text = "OPTOMETRA"
+                                   Entorno.Archivo = firma
+                                   f.BtnFirma.PerformClick()
+                                   Entorno.Archivo = sello
+                                   f.BtnSello.PerformClick()
+                                   Entorno.Activar(f)
+                                   f.BtnRegistrar.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal(Color.Blue.ToArgb(), Personal.ColorDe("SELECT rfsSigna FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA03'").ToArgb())
+        Assert.Equal(Color.Lime.ToArgb(), Personal.ColorDe("SELECT rfsPrint FROM dbo.tbdsSignaPrint WHERE rfsUsr='ONOMINA03'").ToArgb())
+    End Sub
+
+    <Fact>
     Public Sub CompanyDataAndSignatureAreRegisteredOnceAndThenShownLocked()
         Dim firma As String = Personal.Imagen("znomempresa.png", Color.Blue)
         Entorno.Sql("DROP TABLE IF EXISTS dbo.znomina_company")
