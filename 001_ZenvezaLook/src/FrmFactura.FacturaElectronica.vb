@@ -206,6 +206,8 @@ Partial Public Class FrmFactura
                     ' Assigning 1 stores "1" in the string. Only its being non-empty matters
                     ' later.
                     newruccli = 1
+                Else
+                    newruccli = String.Empty
                 End If
             End If
             cmdelectro = New SqlCommand("sp_electrocomp", mainframe)

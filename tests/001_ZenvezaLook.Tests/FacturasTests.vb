@@ -120,6 +120,23 @@ Public Class FacturasTests
         Assert.Equal({"Z9944|2.00|25.00|50.00", "Z9945|2.00|30.00|60.00"}, lineas)
     End Sub
     <Fact>
+    Public Sub InvoiceToAnotherRucLeavesThePatientsOwnIdAsItWas()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        OrdenPagada("ODT:99046", "PC:99046", "-")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmFactura = Facturar(p, "99046")
+                               f.TxtRuc.Text = "1790012344001"
+                               Entorno.Respuesta = DialogResult.Yes
+                               f.BtnFacElec.PerformClick()
+                               Assert.Contains("EL DOCUMENTO ELECTRONICO HA SIDO REALIZADO", Entorno.Mensajes)
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        Assert.Equal("1710034065", Ventas.Fila("SELECT pctced FROM dbo.tbdsPacientes WHERE pctcod='PC:99046'"))
+    End Sub
+    <Fact>
     Public Sub CustomerLookedUpAgainOnALoadedOrderKeepsItsData()
         Ventas.Limpiar()
         OrdenPagada("ODT:99045", "PC:99045", "-")
