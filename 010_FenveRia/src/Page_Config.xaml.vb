@@ -158,12 +158,12 @@ Public Class PageConfig
         Dim NSD As WelraNex.NSFile
         Dim filterProd As String = ""
         Dim contProd As Long = 0
-        ' This overwrites the shared table name that CargaConfig and GrabaConfig also open, so
-        ' after a regeneration they use this accounts file.
-        DatosBasMovil.NameOfMyTable = DatosBasMovil.Direc & "\clapp" & DatosBasMovil.CoMun & ".nsd"
+        ' The accounts file is kept apart from the shared table name, which CargaConfig and
+        ' GrabaConfig still need for the configuration file.
+        Dim TablaCuentas As String = DatosBasMovil.Direc & "\clapp" & DatosBasMovil.CoMun & ".nsd"
 
         NSD = New WelraNex.NSFile
-        NSD.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
+        NSD.OpenFile(TablaCuentas, DatosBasMovil.Direc)
         NSD.Filter("")
         NSD.MoveFirst()
         Do While Not NSD.Eof

@@ -1,6 +1,6 @@
-' Test double of the WPF and MahApps.Metro types that 010's modules and PageEditClient use (WPF
-' does not load under Mono), and of the part of PageEditClient that the XAML compiler generates:
-' its named controls and their Handles wiring. The Metro dialog notes each message and answers
+' Test double of the WPF and MahApps.Metro types that 010's modules, PageEditClient and PageConfig
+' use (WPF does not load under Mono), and of the part of those pages that the XAML compiler
+' generates: their named controls and their Handles wiring. The Metro dialog notes each message and answers
 ' with Respuesta.
 Imports System.Windows.Controls
 
@@ -25,6 +25,7 @@ Namespace Global.System.Windows
         Public Property Opacity As Double = 1
         Public Property IsEnabled As Boolean = True
         Public Event Loaded As RoutedEventHandler
+        Public Event Initialized As EventHandler
         Public Event PreviewKeyDown As Input.KeyEventHandler
 
         Public Function Focus() As Boolean
@@ -114,6 +115,12 @@ Namespace Global.System.Windows.Controls
         Public Property Content As Object
     End Class
 
+    Public Class ListBox
+        Inherits FrameworkElement
+        Public ReadOnly Property Items As New List(Of Object)
+        Public ReadOnly Property SelectedItems As New List(Of Object)
+    End Class
+
     Public Class Button
         Inherits FrameworkElement
         Public Event Click As RoutedEventHandler
@@ -194,4 +201,24 @@ Partial Public Class PageEditClient
     Friend WithEvents TextPassword As New PasswordBox
     Friend WithEvents lblclv As New Label
     Friend WithEvents OptActiveUser As New MahApps.Metro.Controls.ToggleSwitch
+End Class
+
+Partial Public Class PageConfig
+    Inherits Page
+
+    Friend WithEvents ButtonUpdateConfig As New Button
+    Friend WithEvents ButtonCancelConfig As New Button
+    Friend WithEvents TextPathImages As New TextBox
+    Friend WithEvents TextNewCounter As New TextBox
+    Friend WithEvents TextNewTemplate As New TextBox
+    Friend WithEvents BotonCodeBar As New Button
+    Friend WithEvents LblProcesoCodigoBarras As New Label
+    Friend WithEvents listEmp As New ListBox
+    Friend WithEvents ClEmailCorreo As New TextBox
+    Friend WithEvents ClEmailPassWord As New PasswordBox
+    Friend WithEvents ClEmailUsuario As New TextBox
+    Friend WithEvents ClEmailPuerto As New TextBox
+    Friend WithEvents ClEmailSMTP As New TextBox
+    Friend WithEvents ClEmailNotif As New TextBox
+    Friend WithEvents OptActiveSSL As New MahApps.Metro.Controls.ToggleSwitch
 End Class
