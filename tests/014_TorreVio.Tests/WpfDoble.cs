@@ -1,8 +1,8 @@
-// Test double of the WPF types that 014's Exportar page (and JalviRen's GB.cs) use, since WPF
-// does not load under Mono; and of the part of Exportar that the XAML compiler generates: its
-// named controls and the Click wiring of p_exportar.xaml. Informe and Msg only note that they
-// were shown. Mono's System.Data.DataSetExtensions throws on AsDataView, so the table's own view
-// stands for it.
+// Test double of the WPF types that 014's Exportar and Precios pages (and JalviRen's GB.cs) use,
+// since WPF does not load under Mono; and of the part of those pages that the XAML compiler
+// generates: their named controls and the event wiring of p_exportar.xaml and P_Precios.xaml
+// that the tests use. Informe, Visualiza and Msg only note that they were shown. Mono's
+// System.Data.DataSetExtensions throws on AsDataView, so the table's own view stands for it.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -63,7 +63,7 @@ namespace System.Windows.Controls
 {
     public class Control : FrameworkElement { }
     public class Page : FrameworkElement { }
-    public class TextBlock : FrameworkElement { }
+    public class TextBlock : FrameworkElement { public string Text { get; set; } = ""; }
     public class TextChangedEventArgs : RoutedEventArgs { }
     public class SelectionChangedEventArgs : RoutedEventArgs { }
 
@@ -80,7 +80,21 @@ namespace System.Windows.Controls
         public void PerformClick() { Click?.Invoke(this, new RoutedEventArgs { OriginalSource = this }); }
     }
 
-    public class Calendar : Control { public List<DateTime> SelectedDates { get; } = new List<DateTime>(); }
+    /// <summary>Setting another SelectedDate raises SelectedDatesChanged, as a WPF Calendar does.</summary>
+    public class Calendar : Control
+    {
+        private DateTime? seleccion;
+        public List<DateTime> SelectedDates { get; } = new List<DateTime>();
+        public DateTime? DisplayDateStart { get; set; }
+        public DateTime? DisplayDateEnd { get; set; }
+        public DateTime DisplayDate { get; set; }
+        public event EventHandler<SelectionChangedEventArgs> SelectedDatesChanged;
+        public DateTime? SelectedDate
+        {
+            get { return seleccion; }
+            set { if (value == seleccion) return; seleccion = value; SelectedDatesChanged?.Invoke(this, new SelectionChangedEventArgs()); }
+        }
+    }
 
     public class DataGridCellInfo { public object Item { get; set; } }
 
@@ -108,6 +122,7 @@ namespace WebUsuario
 namespace TorreVio.Windows
 {
     public class Informe : System.Windows.Window { }
+    public class Visualiza : System.Windows.Window { }
 }
 
 namespace TorreVio.Pages
@@ -127,5 +142,28 @@ namespace TorreVio.Pages
         {
             foreach (var b in new[] { BotBuscar, BotExportar, Botver, Botcancelar }) b.Click += Bot_Click;
         }
+    }
+}
+
+namespace TorreVio.Pages
+{
+    using System.Windows.Controls;
+
+    public partial class Precios : Page
+    {
+        internal Button Botborrar = new Button { Name = "Botborrar" };
+        internal Button BotEditar = new Button { Name = "BotEditar" };
+        internal Button BotImprimir = new Button { Name = "BotImprimir" };
+        internal Calendar calendarPVP = new Calendar();
+        internal TextBox clSemana = new TextBox { Name = "clSemana" };
+        internal DataGrid grPrecios = new DataGrid();
+
+        public void InitializeComponent()
+        {
+            calendarPVP.SelectedDatesChanged += Calendar_SelectedDatesChanged;
+        }
+
+        /// <summary>The page's Loaded (Page_Loaded in P_Precios.xaml).</summary>
+        public void Cargar() { Page_Loaded(this, new System.Windows.RoutedEventArgs()); }
     }
 }

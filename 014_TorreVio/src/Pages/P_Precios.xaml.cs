@@ -22,6 +22,7 @@ namespace TorreVio.Pages
         private List<TextBlock> m_ListTextBlock = new List<TextBlock>();
         private int m_lastmgrid = 0;
         private string miSemana = "";
+        private string miAno = "";
         private int yearOld = DateTime.Now.Year - 1;
         private int yearNew = DateTime.Now.Year + 1;
         public Precios()
@@ -86,16 +87,17 @@ namespace TorreVio.Pages
                 semana = 0;
                 semanaD = 0;
             }
-            // miSemana holds the week the grid was last loaded for, so prices go to the week they
-            // were loaded from, not to the week now typed. It is "" until the first load finishes,
-            // and Convert.ToInt32("") throws, so nothing is saved before that.
+            // miSemana and miAno hold the week and year the grid was last loaded for, so prices go
+            // to the week they were loaded from, not to the week now typed or the date now chosen.
+            // miSemana is "" until the first load finishes, and Convert.ToInt32("") throws, so
+            // nothing is saved before that.
             if (semana == 0)
             {
                 return;
             }
-            // The year is stored as two digits: a selected date in 2025 gives año "25", and week 7
-            // gives semana "07".
-            var ano = calendarPVP.SelectedDate.Value.ToString("yy");
+            // The year is stored as two digits: a week loaded for a date in 2025 gives año "25", and
+            // week 7 gives semana "07".
+            var ano = this.miAno;
             var semanastr = semana.ToString("D2");
 
             NSFile fent = new NSFile();
@@ -149,6 +151,7 @@ namespace TorreVio.Pages
             try
             {
                 var value = calendar.SelectedDate.Value.ToString("yy");
+                this.miAno = value;
                 var semana = Strings.Trim(this.clSemana.Text);
                 NSFile fent = new NSFile();
                 var file = GB.Direc + @"\arpvs" + GB.Comun + GB.DBformat;

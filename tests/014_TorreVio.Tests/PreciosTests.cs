@@ -1,0 +1,47 @@
+using System;
+using System.Data;
+using System.IO;
+using System.Linq;
+using JalviRen;
+using TorreVio.Pages;
+using Xunit;
+
+namespace TorreVio.Tests
+{
+    /// <summary>The weekly prices through the Precios page's own code: a week's prices are saved when another date is chosen.</summary>
+    public class PreciosTests
+    {
+        [Fact]
+        public void PricesOfTheLastWeekOfAYearAreSavedUnderThatYearWhenADateOfTheNextIsChosen()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), "torrevio-" + Guid.NewGuid().ToString("N"));
+            Directory.CreateDirectory(dir);
+            GB.Direc = dir;
+            GB.Comun = "01";
+            new IniFile(dir + "\\ConfigLormevo01.ini").Write("codzalterio0", "PIN1");
+            // the last week of the first year, the same week of the next year and a week of January
+            var fin = new DateTime(DateTime.Now.Year - 1, 12, 26);
+            var enero = new DateTime(fin.Year + 1, 1, 9);
+            string yy1 = fin.ToString("yy"), yy2 = enero.ToString("yy");
+            string ultima = GBpr.GetSemanadelYear(fin.Day, fin.Month, fin.Year).ToString("D2");
+            string semanaEnero = GBpr.GetSemanadelYear(enero.Day, enero.Month, enero.Year).ToString("D2");
+            File.WriteAllText(Path.Combine(dir, "arpvs01.nsd"), "codigo\taño\tsemana\tprecio:N\n" +
+                "PIN1\t" + yy2 + "\t" + ultima + "\t30\n" +
+                "PIN1\t" + yy1 + "\t" + ultima + "\t10\n" +
+                "PIN1\t" + yy2 + "\t" + semanaEnero + "\t20\n");
+            File.WriteAllText(Path.Combine(dir, "artic01.nsd"), "codigo del articulo:K1\tdescripcion\nPIN1\tPiña\n");
+            var p = new Precios();
+            p.Cargar();
+
+            p.calendarPVP.SelectedDate = fin;
+            var fila = p.grPrecios.ItemsSource.Cast<DataRowView>().First();
+            fila.Row["precio"] = "11";
+            p.calendarPVP.SelectedDate = enero;
+
+            var precios = File.ReadAllLines(Path.Combine(dir, "arpvs01.nsd")).Skip(1).Select(l => l.Split('\t'))
+                .Where(c => c[2] == ultima).ToDictionary(c => c[1], c => c[3]);
+            Assert.Equal("11", precios[yy1]);
+            Assert.Equal("30", precios[yy2]);
+        }
+    }
+}
