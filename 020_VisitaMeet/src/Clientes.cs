@@ -367,7 +367,7 @@ namespace VisitaMeet
             try
             {
 
-                using (System.IO.StreamWriter writecpseleccionado = new System.IO.StreamWriter(JalviRen.GB.Direc + "\\tmp\\"))
+                using (System.IO.StreamWriter writecpseleccionado = new System.IO.StreamWriter(JalviRen.GB.Direc + "\\tmp\\" + JalviRen.GBPR.FicheroCodigoAutorizado))
                 {
                     writecpseleccionado.Write(clCodigo.Text);
                 }

@@ -195,6 +195,19 @@ namespace VisitaMeet.Tests
             Assert.Equal(antes, File.ReadAllText(Path.Combine(dir, Ges)));
         }
 
+        /// <summary>As Autorize does, the chosen code goes to the caller's file under tmp (the Autorizar button has no caller here).</summary>
+        [Fact]
+        public void TheSelectedCodeIsWrittenToTheCallersFileUnderTmp()
+        {
+            string dir = Datos();
+            JalviRen.GBPR.FicheroCodigoAutorizado = "elegido.txt";
+            var c = Busca("4300000007");
+
+            typeof(Clientes).GetMethod("GrabarCodigoSeleccionado", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(c, null);
+
+            Assert.Equal("4300000007", File.ReadAllText(Path.Combine(dir, "tmp", "elegido.txt")));
+        }
+
         [Fact]
         public void BuscarListsTheClientAccountsByNameAndLoadsTheChosenOne()
         {
