@@ -8,7 +8,10 @@ using Xunit;
 
 namespace TorreVio.Tests
 {
-    /// <summary>The weekly prices through the Precios page's own code: a week's prices are saved when another date is chosen.</summary>
+    /// <summary>
+    /// The weekly prices through the Precios page's own code: the prices of the week shown, saved
+    /// to that week when another date is chosen.
+    /// </summary>
     public class PreciosTests
     {
         [Fact]
@@ -42,6 +45,30 @@ namespace TorreVio.Tests
                 .Where(c => c[2] == ultima).ToDictionary(c => c[1], c => c[3]);
             Assert.Equal("11", precios[yy1]);
             Assert.Equal("30", precios[yy2]);
+        }
+
+        [Fact]
+        public void OpeningThePageShowsThePricesOfTheWeekShownAndChoosingAnotherDateKeepsThem()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), "torrevio-" + Guid.NewGuid().ToString("N"));
+            Directory.CreateDirectory(dir);
+            GB.Direc = dir;
+            GB.Comun = "01";
+            new IniFile(dir + "\\ConfigLormevo01.ini").Write("codzalterio0", "PIN1");
+            // the page opens on the date three days back
+            var abierta = DateTime.Now.Date.AddDays(-3);
+            string yy = abierta.ToString("yy"), semana = GBpr.GetSemanadelYear(abierta.Day, abierta.Month, abierta.Year).ToString("D2");
+            File.WriteAllText(Path.Combine(dir, "arpvs01.nsd"), "codigo\taño\tsemana\tprecio:N\n" +
+                "PIN1\t00\t01\t10\n" +
+                "PIN1\t" + yy + "\t" + semana + "\t30\n");
+            File.WriteAllText(Path.Combine(dir, "artic01.nsd"), "codigo del articulo:K1\tdescripcion\nPIN1\tPiña\n");
+            var p = new Precios();
+            p.Cargar();
+            Assert.Equal("30", p.grPrecios.ItemsSource.Cast<DataRowView>().First().Row["precio"]);
+
+            p.calendarPVP.SelectedDate = abierta.AddDays(-14);
+
+            Assert.Contains("PIN1\t" + yy + "\t" + semana + "\t30", File.ReadAllLines(Path.Combine(dir, "arpvs01.nsd")));
         }
     }
 }

@@ -224,9 +224,9 @@ namespace TorreVio.Pages
                     {
                         row1.Row["descripcion"] = "";
                     }
-                    // This filter uses the code only, with no year or week, so these prices stay
-                    // shown until a week is chosen.
-                    fentLk.Filter("codigo=" + codigo);
+                    // The prices are those of the week the grid was loaded for (miAno, miSemana),
+                    // the week SetGrabarPrecios saves them to when another date is chosen.
+                    fentLk.Filter("codigo=" + codigo + " and año = " + this.miAno + " and semana = " + this.miSemana);
                     if (fentLk.RecordCount > 0)
                     {
                         object value = "precio";
