@@ -70,5 +70,29 @@ namespace TorreVio.Tests
 
             Assert.Contains("PIN1\t" + yy + "\t" + semana + "\t30", File.ReadAllLines(Path.Combine(dir, "arpvs01.nsd")));
         }
+
+        [Fact]
+        public void ALastDayOfDecemberInWeekOneShowsThePricesOfTheWeekOneItBelongsTo()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), "torrevio-" + Guid.NewGuid().ToString("N"));
+            Directory.CreateDirectory(dir);
+            GB.Direc = dir;
+            GB.Comun = "01";
+            new IniFile(dir + "\\ConfigLormevo01.ini").Write("codzalterio0", "PIN1");
+            // e.g. 29/12/2025, a Monday, in week 1 of 2026
+            var diciembre = Enumerable.Range(DateTime.Now.Year - 1, 2).SelectMany(y => Enumerable.Range(29, 3).Select(d => new DateTime(y, 12, d)))
+                .First(f => GBpr.GetSemanadelYear(f.Day, f.Month, f.Year) == 1);
+            File.WriteAllText(Path.Combine(dir, "arpvs01.nsd"), "codigo\taño\tsemana\tprecio:N\n" +
+                "PIN1\t" + diciembre.ToString("yy") + "\t01\t10\n" +
+                "PIN1\t" + diciembre.AddYears(1).ToString("yy") + "\t01\t40\n");
+            File.WriteAllText(Path.Combine(dir, "artic01.nsd"), "codigo del articulo:K1\tdescripcion\nPIN1\tPiña\n");
+            var p = new Precios();
+            p.Cargar();
+
+            p.calendarPVP.SelectedDate = diciembre;
+
+            Assert.Equal("01", p.clSemana.Text);
+            Assert.Equal("40", p.grPrecios.ItemsSource.Cast<DataRowView>().First().Row["precio"]);
+        }
     }
 }

@@ -95,8 +95,8 @@ namespace TorreVio.Pages
             {
                 return;
             }
-            // The year is stored as two digits: a week loaded for a date in 2025 gives año "25", and
-            // week 7 gives semana "07".
+            // The year is stored as two digits: a week of 2025 gives año "25", and week 7 gives
+            // semana "07".
             var ano = this.miAno;
             var semanastr = semana.ToString("D2");
 
@@ -150,7 +150,10 @@ namespace TorreVio.Pages
             SetBuscaSemanaxFecha(calendar);
             try
             {
-                var value = calendar.SelectedDate.Value.ToString("yy");
+                // The year is that of the week's Thursday, as for the week number, so 29/12/2025
+                // (week 1 of 2026) gives "26".
+                var fecha = calendar.SelectedDate.Value;
+                var value = fecha.AddDays(4 - (fecha.DayOfWeek == DayOfWeek.Sunday ? 7 : (int)fecha.DayOfWeek)).ToString("yy");
                 this.miAno = value;
                 var semana = Strings.Trim(this.clSemana.Text);
                 NSFile fent = new NSFile();
