@@ -148,8 +148,8 @@ Public Class PageEditEvent
                 '//////////////////////////////////////////////////////////////////////////
                 'si escribe una referencia ya existente,borra el contenido del text
                 '//////////////////////////////////////////////////////////////////////////
-
-                If IsOkReference(sender.Text) Then
+                ' The reference of the event being edited is its own, not another's, so it stays.
+                If Trim(sender.Text) <> Trim(ReferenceToEdit) AndAlso IsOkReference(sender.Text) Then
 
                     sender.text = ""
 

@@ -85,7 +85,8 @@ Public Class PageEditNotice
     Private Sub Text_LostFocus(sender As Object, e As RoutedEventArgs)
         Select Case LCase(sender.name)
             Case "textreference"
-                If DatosBasMovil.IsOkReference(sender.Text) Then
+                ' The reference of the notice being edited is its own, not another's, so it stays.
+                If Trim(sender.Text) <> Trim(DatosBasMovil.ReferenceToEdit) AndAlso DatosBasMovil.IsOkReference(sender.Text) Then
                     sender.text = ""
                 End If
         End Select

@@ -88,7 +88,8 @@ Partial Public Class PageEditShop
     End Sub
     Private Sub Text_LostFocus(ByVal sender As Object, ByVal e As RoutedEventArgs)
         Select Case LCase(sender.name)
-            Case "textreference" : If DatosBasMovil.IsOkReference(sender.Text) Then sender.text = ""
+            ' The reference of the shop being edited is its own, not another's, so it stays.
+            Case "textreference" : If Trim(sender.Text) <> Trim(DatosBasMovil.ReferenceToEdit) AndAlso DatosBasMovil.IsOkReference(sender.Text) Then sender.text = ""
         End Select
     End Sub
     Public Sub DesdeFechaText_keypress(ByVal sender As Object, ByVal e As KeyEventArgs)

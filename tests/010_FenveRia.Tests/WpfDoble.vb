@@ -1,6 +1,6 @@
-' Test double of the WPF and MahApps.Metro types that 010's modules, PageEditClient and PageConfig
-' use (WPF does not load under Mono), and of the part of those pages that the XAML compiler
-' generates: their named controls and their Handles wiring. The Metro dialog notes each message and answers
+' Test double of the WPF and MahApps.Metro types that 010's modules, PageEditClient, PageConfig
+' and PageEditEvent use (WPF does not load under Mono), and of the part of those pages that the
+' XAML compiler generates: their named controls and their event wiring. The Metro dialog notes each message and answers
 ' with Respuesta.
 Imports System.Windows.Controls
 
@@ -93,16 +93,40 @@ Namespace Global.System.Windows.Controls
         Inherits RoutedEventArgs
     End Class
 
+    Public Delegate Sub TextChangedEventHandler(sender As Object, e As TextChangedEventArgs)
+
     Public Class Page
         Inherits FrameworkElement
         Public ReadOnly Property NavigationService As New Navigation.NavigationService
     End Class
 
+    ''' <summary>Setting another Text raises TextChanged, as a WPF TextBox does.</summary>
     Public Class TextBox
         Inherits FrameworkElement
-        Public Property Text As String = ""
+        Private texto As String = ""
         Public Property SelectionStart As Integer
         Public Event KeyDown As Input.KeyEventHandler
+        Public Event TextChanged As TextChangedEventHandler
+        Public Event LostFocus As RoutedEventHandler
+        Public Property Text As String
+            Get
+                Return texto
+            End Get
+            Set(value As String)
+                If value = texto Then Exit Property
+                texto = value
+                RaiseEvent TextChanged(Me, New TextChangedEventArgs)
+            End Set
+        End Property
+
+        Public Sub PierdeFoco()
+            RaiseEvent LostFocus(Me, New RoutedEventArgs With {.OriginalSource = Me})
+        End Sub
+    End Class
+
+    Public Class Border
+        Inherits FrameworkElement
+        Public Property Background As Object
     End Class
 
     Public Class PasswordBox
@@ -127,6 +151,45 @@ Namespace Global.System.Windows.Controls
         Public Sub PerformClick()
             RaiseEvent Click(Me, New RoutedEventArgs)
         End Sub
+    End Class
+End Namespace
+
+Namespace Global.System.Windows.Media
+    Public Class ImageSource
+    End Class
+
+    Public Class ImageBrush
+        Public Sub New(imagen As ImageSource)
+        End Sub
+    End Class
+
+    Public Class BrushConverter
+        Public Function ConvertFrom(valor As Object) As Object
+            Return valor
+        End Function
+    End Class
+End Namespace
+
+Namespace Global.System.Windows.Media.Imaging
+    Public Class BitmapImage
+        Inherits ImageSource
+        Public Property UriSource As Uri
+        Public Sub BeginInit()
+        End Sub
+        Public Sub EndInit()
+        End Sub
+    End Class
+End Namespace
+
+Namespace Global.Microsoft.Win32
+    ''' <summary>Answers as a cancelled dialog.</summary>
+    Public Class OpenFileDialog
+        Public Property DefaultExt As String
+        Public Property Filter As String
+        Public Property FileName As String = ""
+        Public Function ShowDialog() As Boolean?
+            Return False
+        End Function
     End Class
 End Namespace
 
@@ -221,4 +284,31 @@ Partial Public Class PageConfig
     Friend WithEvents ClEmailSMTP As New TextBox
     Friend WithEvents ClEmailNotif As New TextBox
     Friend WithEvents OptActiveSSL As New MahApps.Metro.Controls.ToggleSwitch
+End Class
+
+Partial Public Class PageEditEvent
+    Inherits Page
+
+    Friend WithEvents ButtonUpdateEvent As New Button
+    Friend WithEvents ButtonCancelEvent As New Button
+    Friend WithEvents Img As New Border
+    Friend WithEvents ButtonUpdateImageEvent As New Button
+    Friend WithEvents TextReference As New TextBox With {.Name = "TextReference"}
+    Friend WithEvents TextName As New TextBox With {.Name = "TextName"}
+    Friend WithEvents TextImage As New TextBox With {.Name = "TextImage"}
+    Friend WithEvents TextFrom As New TextBox With {.Name = "TextFrom"}
+    Friend WithEvents TextTo As New TextBox With {.Name = "TextTo"}
+    Friend WithEvents TextAdress As New TextBox With {.Name = "TextAdress"}
+    Friend WithEvents TextProvince As New TextBox With {.Name = "TextProvince"}
+    Friend WithEvents TextCity As New TextBox With {.Name = "TextCity"}
+    Friend WithEvents TextIsland As New TextBox With {.Name = "TextIsland"}
+    Friend WithEvents TextHour As New TextBox With {.Name = "TextHour"}
+    Friend WithEvents TextMapX As New TextBox With {.Name = "TextMapX"}
+    Friend WithEvents TextComment As New TextBox With {.Name = "TextComment"}
+
+    ''' <summary>The events PageEditEvent.xaml wires by attribute (the buttons' Click handlers take no arguments).</summary>
+    Public Sub InitializeComponent()
+        AddHandler TextReference.LostFocus, AddressOf Text_LostFocus
+        AddHandler ButtonUpdateEvent.Click, Sub(o, e) BottonSave()
+    End Sub
 End Class
