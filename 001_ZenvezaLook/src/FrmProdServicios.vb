@@ -200,32 +200,39 @@ Public Class FrmProdServicios
 
     Private Sub BtnSeraceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSeraceptar.Click
         ' The button and the group are disabled before any check, so a second click cannot save
-        ' the same entry twice.
+        ' the same entry twice. A failed check enables the group again so the entry can be
+        ' corrected; Registrar comes back with Enter on the minimum price.
         BtnSeraceptar.Enabled = False
         GroupBox6.Enabled = False
         If TxtServcode.Text.Trim Is String.Empty Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         If TxtServnom.Text.Trim Is String.Empty Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         If TxtSerpre.Text.Trim Is String.Empty Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         ' Zero is caught only by the exact text "0,00" that the reset handlers and Nuevo write.
         If TxtSerpre.Text = "0,00" Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         If TxtSermini.Text.Trim Is String.Empty Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         If TxtSermini.Text = "0,00" Then
             Blanco()
+            GroupBox6.Enabled = True
             Exit Sub
         End If
         prevensiva = 0

@@ -297,6 +297,33 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub ServiceLeftAtAZeroPriceCanBeCorrectedAndRegistered()
+        Catalogo.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.MnuServicios.PerformClick()
+                                   Dim f As FrmProdServicios = p.MdiChildren.OfType(Of FrmProdServicios)().Single()
+                                   f.TxtServcode.Text = "T12SV3"
+                                   Entorno.Teclear(f.TxtServcode, ChrW(13))
+                                   f.TxtServnom.Text = "LIMPIEZA ULTRASONICA"
+                                   f.TxtSermini.Text = "22,40"
+                                   Entorno.Teclear(f.TxtSermini, ChrW(13))
+                                   f.BtnSeraceptar.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   Assert.True(f.GroupBox6.Enabled)
+                                   f.TxtSerpre.Text = "33,60"
+                                   Entorno.Teclear(f.TxtSerpre, ChrW(13))
+                                   Entorno.Teclear(f.TxtSermini, ChrW(13))
+                                   f.BtnSeraceptar.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("30.00|20.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12SV3'"))
+    End Sub
+
+    <Fact>
     Public Sub OtherProductIsStockedInTheChosenBranch()
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
