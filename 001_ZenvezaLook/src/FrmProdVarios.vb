@@ -190,29 +190,37 @@ Public Class FrmProdVarios
 
     Private Sub BtnVaraceptar_Click(sender As Object, e As EventArgs) Handles BtnVaraceptar.Click
         ' The button and detail group are disabled before validation, so a second click cannot
-        ' register the product twice. They are enabled again only when the user answers Yes below.
+        ' register the product twice. A failed check enables the group again so the entry can be
+        ' corrected; Registrar comes back with Enter on the minimum price. After a save only Yes
+        ' below enables the group again.
         BtnVaraceptar.Enabled = False
         GroupBox8.Enabled = False
         If TxtVarcode.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         End If
         If TxtVarnom.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         End If
         If TxtVarprec.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         ElseIf TxtVarprec.Text = "0,00" Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         End If
         If TxtVarmini.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         ElseIf TxtVarmini.Text = "0,00" Then
             Blanco()
+            GroupBox8.Enabled = True
             Exit Sub
         End If
 

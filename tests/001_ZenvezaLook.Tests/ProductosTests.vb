@@ -351,6 +351,36 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub OtherProductLeftWithoutNameCanBeCorrectedAndRegistered()
+        Catalogo.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.mnuVarios.PerformClick()
+                                   Dim f As FrmProdVarios = p.MdiChildren.OfType(Of FrmProdVarios)().Single()
+                                   f.OptPrin.Checked = True
+                                   f.TxtVarcode.Text = "T12VR2"
+                                   Entorno.Teclear(f.TxtVarcode, ChrW(13))
+                                   f.TxtCantidad.Text = "10"
+                                   f.TxtVarprec.Text = "5,60"
+                                   Entorno.Teclear(f.TxtVarprec, ChrW(13))
+                                   f.TxtVarmini.Text = "4,48"
+                                   Entorno.Teclear(f.TxtVarmini, ChrW(13))
+                                   f.BtnVaraceptar.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   Assert.True(f.GroupBox8.Enabled)
+                                   f.TxtVarnom.Text = "ESTUCHE BLANDO"
+                                   Entorno.Teclear(f.TxtVarmini, ChrW(13))
+                                   f.BtnVaraceptar.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("VARIOS|ESTUCHE BLANDO", Catalogo.Fila("SELECT prdcate, prdnomdis FROM dbo.tbdsProductos WHERE prdcode='T12VR2'"))
+        Assert.Equal("5.00|4.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12VR2'"))
+    End Sub
+
+    <Fact>
     Public Sub FrameDiscountShowsThePriceWithVatAndStoresTheNetDiscountedPrice()
         Catalogo.Limpiar()
         Catalogo.Armazon("Z-T12003", "T12 RAYO", "Z", 100D, 1, "Principal")
