@@ -246,9 +246,10 @@ Public Class FrmReimprime
             usuario = Trim(CStr(DtgvOrdenes.Rows(capfila).Cells(4).Value))
 
             BtnPrinter.Enabled = True
-            ' Only after a search by order number is the box empty; filling it here sets codipacy
-            ' for the lens exam query.
-            If TxtPaciente.Text.Trim Is String.Empty Then
+            ' After a search by order number the patient comes from the clicked row, also when the
+            ' box still shows the patient of an earlier order; filling it here sets codipacy for the
+            ' lens exam query.
+            If TxtOrden.Text.Trim <> String.Empty Then
                 TxtPaciente.Text = Trim(CStr(DtgvOrdenes.Rows(capfila).Cells(1).Value)) & " " & Trim(CStr(DtgvOrdenes.Rows(capfila).Cells(0).Value))
                 codipacy = Trim(CStr(DtgvOrdenes.Rows(capfila).Cells(0).Value))
             End If

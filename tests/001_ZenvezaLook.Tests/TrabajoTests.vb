@@ -325,6 +325,34 @@ Public Class TrabajoTests
         Assert.Equal("Z9985", CStr(tablas("dbo.tbdsOrdTrabajo1").Rows(0)("odtdetcode")).Trim())
     End Sub
     <Fact>
+    Public Sub WorkOrderReprintOfASecondPatientShowsThatPatientsLensExam()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99087", "1710034065", "PEREZ ANA", "-")
+        Ventas.Paciente("PC:99091", "1750000281", "LOPEZ EVA", "-")
+        Ventas.Orden("ODT:99087", "PC:99087", "1710034065", 115D, 50D, "SOLICITAR")
+        Ventas.Orden("ODT:99091", "PC:99091", "1750000281", 115D, 50D, "SOLICITAR")
+        Entorno.Sql("DELETE FROM dbo.tbdsExaLentecon WHERE ktmcodpaci IN ('PC:99087','PC:99091')")
+        Entorno.Sql("INSERT INTO dbo.tbdsExaLentecon (ktmcodpaci,ktmnumisto) VALUES ('PC:99087','1'), ('PC:99091','1')")
+        Dim tablas As Dictionary(Of String, DataTable) = Nothing
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.ToolStripMenuItem14.PerformClick()
+                                   Dim f As FrmReimprime = p.MdiChildren.OfType(Of FrmReimprime)().Single()
+                                   f.TxtOrden.Text = "99087"
+                                   f.BtnOdt.PerformClick()
+                                   Ventas.Celda(f.DtgvOrdenes, 2, 0)
+                                   f.TxtOrden.Text = "99091"
+                                   f.BtnOdt.PerformClick()
+                                   Ventas.Celda(f.DtgvOrdenes, 2, 0)
+                                   tablas = Ventas.Informe("rptiOrdendeTrabajo", Sub() Ventas.Presionar(f.BtnPrinter))
+                               End Sub)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsExaLentecon WHERE ktmcodpaci IN ('PC:99087','PC:99091')")
+        End Try
+        Assert.Equal("ODT:99091", CStr(tablas("dbo.tbdsOrdTrabajo").Rows(0)("ordnum")))
+        Assert.Equal("PC:99091", CStr(tablas("dbo.tbdsOrdTrabajo4").Rows.Cast(Of DataRow)().Single()("ktmcodpaci")).Trim())
+    End Sub
+    <Fact>
     Public Sub SharedSalesAccountIsRefusedWithoutStayingSignedIn()
         Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='VENTASUNO'")
         Entorno.Sql("DELETE FROM dbo.tbdsEmpresa WHERE emplog='VENTASUNO'")
