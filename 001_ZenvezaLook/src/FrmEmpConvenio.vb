@@ -780,12 +780,13 @@ Public Class FrmEmpConvenio
       End If
       '------------------------------------------------------------------
       If TxtValor.Text.Trim Is String.Empty Then TxtValor.Text = "0,00"
-      ' Decimal.Parse follows the current culture, so "12,50" reads as 12.50 only where the comma
-      ' is the decimal separator. Text it cannot parse throws here, outside the Try below.
-      sqlvalorbuy = Puntos(Decimal.Parse(TxtValor.Text.Trim))
       '------------------------------------------------------------------
       grpNomina.Enabled = False
       Try
+         ' Decimal.Parse follows the current culture, so "12,50" reads as 12.50 only where the
+         ' comma is the decimal separator. Text it cannot parse goes to the Catch like a failed
+         ' save, and nothing is stored.
+         sqlvalorbuy = Puntos(Decimal.Parse(TxtValor.Text.Trim))
          Wikonex()
          cmdemploy = Nothing
          cmdemploy = New SqlClient.SqlCommand("sp_empconnom", mainframe)

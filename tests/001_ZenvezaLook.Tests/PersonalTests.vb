@@ -610,6 +610,41 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub AgreementEmployeeWithAnAmountOfTwoSeparatorsIsNotSavedAndDoesNotFail()
+        Personal.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem28.PerformClick()
+                                   Dim f As FrmEmpConvenio = p.MdiChildren.OfType(Of FrmEmpConvenio)().Single()
+                                   f.TxtEmpresa.Text = "ZNOMINA MONTO"
+                                   Entorno.Teclear(f.TxtEmpresa, ChrW(13))
+                                   f.TxtRuc.Text = "1790012344"
+                                   f.TxtContacto.Text = "PEDRO ZNOMINA"
+                                   f.TxtCiudad.Text = "PUYO"
+                                   f.TxtDircli.Text = "AV. ALBERDI"
+                                   Entorno.Teclear(f.TxtDircli, ChrW(13))
+                                   f.ChkExaVal.Checked = True
+                                   f.TxtExaVal.Text = "10"
+                                   f.BtnEmpresa.PerformClick()
+                                   f.TxtCedcli.Text = "1750000281"
+                                   Entorno.Teclear(f.TxtCedcli, ChrW(13))
+                                   f.TxtApelcli.Text = "ZNOMINA ALBA"
+                                   f.TxtNomcli.Text = "JOSE"
+                                   f.TxtValor.Text = "12,50"
+                                   Entorno.Teclear(f.TxtValor, ChrW(13))
+                                   f.TxtValor.Text = "12,5,0"
+                                   Entorno.Mensajes.Clear()
+                                   f.BtnNomina.PerformClick()
+                                   Assert.DoesNotContain("LOS DATOS HAN SIDO INGRESADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Null(Personal.Fila("SELECT nmcapel FROM dbo.tbdsEmpConNom WHERE nmcced='1750000281'"))
+    End Sub
+
+    <Fact>
     Public Sub RemovingOrBlockingAnAgreementEmployeeLeavesTheSameIdentificationOnAnotherCompany()
         Personal.Limpiar()
         For Each empresa As String In {"UNO", "DOS"}
