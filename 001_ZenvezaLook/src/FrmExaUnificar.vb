@@ -135,6 +135,11 @@ Public Class FrmExaUnificar
     Private Sub BtnUnificar_Click(sender As Object, e As EventArgs) Handles BtnUnificar.Click
         BtnUnificar.Enabled = False
         Dim filasecu As DataGridViewRow
+        ' The same patient as main and repeated would be merged into itself and then deleted.
+        If TxtCodesecu.Text.Trim() = TxtCodeprin.Text.Trim() Then
+            Valormal()
+            Exit Sub
+        End If
 
         unificar = MsgBox("! ADVERTENCIA ¡" & vbCrLf & vbCrLf &
                           "El proceso de unificación de la información de pacientes ES IRREVERSIBLE, una vez realizada la unificación, NO se podrá cambiar a su estado anterior." & vbCrLf & vbCrLf &

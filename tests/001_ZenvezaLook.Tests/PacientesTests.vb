@@ -648,6 +648,34 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub MergeOfAPatientWithItselfKeepsThePatientAndItsExams()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97005", "1710034065", "TAPIA", "ROSA")
+        Clinica.Examen("PC:97005", "HS:0001", New Date(2024, 1, 15))
+        Entorno.Sql("INSERT INTO dbo.tbdsHistonum (codpaciente, numhistoria) VALUES ('PC:97005', 2)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.ToolStripMenuItem15.PerformClick()
+                                   Dim f As FrmExaUnificar = p.MdiChildren.OfType(Of FrmExaUnificar)().Single()
+                                   f.TxtPaciprin.Text = "TAPIA ROSA / PC:97005"
+                                   f.BtnPrin.PerformClick()
+                                   f.TxtPacisecu.Text = "TAPIA ROSA / PC:97005"
+                                   f.BtnSecu.PerformClick()
+                                   Entorno.Respuesta = DialogResult.Yes
+                                   f.BtnUnificar.PerformClick()
+                                   Assert.Contains("LOS VALORES ESTAN INCOHERENTES", Entorno.Mensajes)
+                                   Assert.DoesNotContain("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("PC:97005", Ventas.Fila("SELECT pctcod FROM dbo.tbdsPacientes WHERE pctcod='PC:97005'"))
+        Assert.Equal("2", Ventas.Fila("SELECT numhistoria FROM dbo.tbdsHistonum WHERE codpaciente='PC:97005'"))
+        Assert.Equal("HS:0001", Ventas.Fila("SELECT string_agg(exanumisto, '|') FROM dbo.tbdsExaGeneral WHERE exacodpaci='PC:97005'"))
+    End Sub
+
+    <Fact>
     Public Sub PatientsReportListsAndPrintsThePatients()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97003", "1750000999", "AAAPRUEBA", "JOSE")
