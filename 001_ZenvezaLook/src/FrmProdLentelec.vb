@@ -289,39 +289,49 @@ Public Class FrmProdLentelec
         End If
     End Sub
     Private Sub BtnLenlaceptar_Click(sender As Object, e As EventArgs) Handles BtnLenlaceptar.Click
+        ' A failed check enables the group again so the entry can be corrected; Registrar comes
+        ' back with Enter on the minimum price.
         BtnLenlaceptar.Enabled = False
         GroupBox3.Enabled = False
         If TxtLenlcode.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If TxtLenldise.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If CmbLenlmarca.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If CmbLenlprove.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If TxtLenlprecio.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         ' The check compares the exact default text, so a price must differ from "0,00" to pass.
         If TxtLenlprecio.Text = "0,00" Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If TxtLenlmini.Text.Trim = String.Empty Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         If TxtLenlmini.Text = "0,00" Then
             Blanco()
+            GroupBox3.Enabled = True
             Exit Sub
         End If
         prevensiva = 0

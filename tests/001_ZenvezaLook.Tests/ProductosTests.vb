@@ -162,13 +162,17 @@ Public Class ProductosTests
                                    f.OptPrin.Checked = True
                                    f.TxtLenlcode.Text = "T12LL1"
                                    Entorno.Teclear(f.TxtLenlcode, ChrW(13))
-                                   f.TxtLenldise.Text = "LECTOR +2.00"
                                    f.CmbLenlmarca.SelectedItem = "T12 FOSTER"
                                    f.CmbLenlprove.SelectedItem = "T12 LECTORES"
                                    f.TxtCantidad.Text = "4"
                                    f.TxtLenlprecio.Text = "22,40"
                                    Entorno.Teclear(f.TxtLenlprecio, ChrW(13))
                                    f.TxtLenlmini.Text = "11,20"
+                                   Entorno.Teclear(f.TxtLenlmini, ChrW(13))
+                                   f.BtnLenlaceptar.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   Assert.True(f.GroupBox3.Enabled)
+                                   f.TxtLenldise.Text = "LECTOR +2.00"
                                    Entorno.Teclear(f.TxtLenlmini, ChrW(13))
                                    f.BtnLenlaceptar.PerformClick()
                                Finally
