@@ -260,6 +260,29 @@ Public Class OrdenesTests
         Assert.Equal("Visión Cercana|LLEGADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'"))
         Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99022'"))
     End Sub
+    <Fact>
+    Public Sub VoidingAFinishedNearVisionOrderKeepsItsLensesForReuse()
+        Ventas.Limpiar()
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99023'")
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdMedidas WHERE odtmednum='ODT:99023'")
+        Ventas.Paciente("PC:99023", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99023", "PC:99023", "1710034065", 60D, 60D, "TERMINADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdMedidas (odtmednum,odtmedtipo,odtmedrxfodesf,odtmedrxfodcyl,odtmedrxfodesfc,odtmedrxfodcylc,odtmedrxfodeje,odtmedrxfoiesf,odtmedrxfoicyl,odtmedrxfoiesfc,odtmedrxfoicylc,odtmedrxfoieje) " &
+                    "VALUES ('ODT:99023','Visión Cercana','-0.50','-0.50','+1.50','-0.50','90°','-0.25','-','+1.75','-','-')")
+        Ventas.EnPrincipal(Sub(p)
+                               p.MnuOrdenAnula.PerformClick()
+                               Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
+                               Ventas.Pulsar(f.OptAnular)
+                               f.TxtOdt.Text = "99023"
+                               f.BtnOdt.PerformClick()
+                               Ventas.Celda(f.DtgvLista, 0, 0)
+                               f.BtnAnular.PerformClick()
+                               f.TxtAutor.Text = "adm2024"
+                               f.BtnAutor.PerformClick()
+                           End Sub)
+        Assert.Equal("Visión Cercana|TERMINADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99023'"))
+        Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99023'"))
+    End Sub
     ''' <summary>Opens the budget from the toolbar and logs the seller in with Enter in the key box.</summary>
     Private Shared Function AbrirPresupuesto(p As MdiPrincipal) As FrmOrdenPresu
         Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
