@@ -346,4 +346,23 @@ Public Class OrdenesTests
             Entorno.Sql("DELETE FROM dbo.tbdsProdCostos WHERE prdvcode='ZA01'")
         End Try
     End Sub
+    <Fact>
+    Public Sub QuoteOfTheLastOrdersLensAndExtraKeepsItsPriceWhenTheBudgetIsActivatedAgain()
+        TrabajoTests.PacienteConExamen("PC:99087", "Z9987")
+        Ventas.Orden("ODT:99087", "PC:99087", "1710034065", 50.4D, 50.4D, "ENTREGADO", condicion:="CANCELADO")
+        Ventas.Detalle("ODT:99087", "LENTES", "ZL9904", "ZLENTE PRUEBA", 1, 44.8D, "ZLENTE PRUEBA")
+        Ventas.Detalle("ODT:99087", "ADICIONALES", "Z990", "TINTE PRUEBA", 1, 5.6D, "TINTE PRUEBA")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenValo (valcode,valcosto,valprecio,valmini,valaux) VALUES ('ZL9904',10,40,30,'-')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdCostos (prdvcate,prdvmarca,prdvgrupo,prdvcode,prdvpreven,prdvpremin) VALUES ('ADICIONALES','-','-','Z990',5,5)")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenTrabajo = TrabajoTests.NuevaOrden(p, "PC:99087", "Z9987")
+                               Ventas.Presionar(f.BtnProductos)
+                               Dim b As FrmOrdenPresu = p.MdiChildren.OfType(Of FrmOrdenPresu)().Single()
+                               Assert.Equal("50,40", b.LblPre1.Text)
+                               Entorno.Activar(b)
+                               Assert.Equal("Z990:TINTE PRUEBA*", b.TxtCad1.Text)
+                               Assert.Equal("50,40", b.LblPre1.Text)
+                               b.Close()
+                           End Sub)
+    End Sub
 End Class
