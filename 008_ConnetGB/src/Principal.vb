@@ -253,8 +253,9 @@ Public Class Principal
                 Barra.Value = ii
                 RegArti.Filter("\1\" & RegAlba.KField(2, 0))
                 ' CodArticulos collects every written article code followed by "||", so each product
-                ' is written at most once per run.
-                If InStr(CodArticulos, RegAlba.KField(2, 0) + "||") = 0 Then
+                ' is written at most once per run. The search puts "||" before the code as well, so
+                ' only a whole code matches, not the tail of a longer one.
+                If InStr("||" & CodArticulos, "||" & RegAlba.KField(2, 0) + "||") = 0 Then
                     If RegArti.RecordCount > 0 Then
                         RegArti.MoveFirst()
                         If RegArti.KField(15, 0) = CodPro Then
@@ -477,7 +478,7 @@ Public Class Principal
             Barra.Value = ii
 
             RegArti.Filter("\1\" & RegAlba.KField(2, 0))
-            If InStr(CodArticulos, RegAlba.KField(2, 0) + "||") = 0 Then
+            If InStr("||" & CodArticulos, "||" & RegAlba.KField(2, 0) + "||") = 0 Then
                 If RegArti.RecordCount > 0 Then
                     RegArti.MoveFirst()
                     LineasAlbar = RegAlba.KField(2, 0) + Sep + Trim(RegArti.KField(2, 0)) + Sep
