@@ -247,8 +247,9 @@ Public Class Principal
         FileARTIC.Filter("\1\" & Fileapunt.KField(2, 0))
 
         ' CodigosEscritos collects codes written so far, each followed by "||". An article
-        ' already in the list is not written again.
-        If InStr(CodigosEscritos, Fileapunt.KField(2, 0) + "||") = 0 Then
+        ' already in the list is not written again; "||" before the code as well makes only a
+        ' whole code match, not the tail of a longer one.
+        If InStr("||" & CodigosEscritos, "||" & Fileapunt.KField(2, 0) + "||") = 0 Then
           If FileARTIC.RecordCount > 0 Then
             FileARTIC.MoveFirst()
             If FileARTIC.KField(15, 0) = CodigoProveedor Then
