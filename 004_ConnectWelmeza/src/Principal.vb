@@ -279,9 +279,9 @@ Public Class Principal
                 Dbarts.Filter("\1\" & DbFRAS.KField(2, 0))
 
                 ' CodigosEscritos collects "code||" entries so that each product is written once. The
-                ' test is a substring search, so a code is also treated as already written when it
-                ' matches the tail of a longer code already listed.
-                If InStr(CodigosEscritos, DbFRAS.KField(2, 0) + "||") = 0 Then
+                ' search puts "||" before the code as well, so only a whole code matches, not the
+                ' tail of a longer code already listed.
+                If InStr("||" & CodigosEscritos, "||" & DbFRAS.KField(2, 0) + "||") = 0 Then
 
                     If Dbarts.RecordCount > 0 Then
 

@@ -98,6 +98,18 @@ Public Class ExportaTests
     End Sub
 
     <Fact>
+    Public Sub UnCodigoQueAcabaOtroYaEscritoTambienSeEscribe()
+        ' Two more lines on F0002: article AB01, then B01, the tail of its code.
+        Dim apunt As String = Path.Combine(Dir, "apunt01.nsd"), artic As String = Path.Combine(Dir, "artic01.nsd")
+        Dim linea As String = File.ReadAllLines(apunt)(3), ficha As String = File.ReadAllLines(artic)(2)
+        File.AppendAllLines(apunt, {linea.Replace("A002", "AB01"), linea.Replace("A002", "B01")})
+        File.AppendAllLines(artic, {ficha.Replace("A002", "AB01"), ficha.Replace("A002", "B01")})
+        Dim salida As String = Transfiere(True)
+        Dim productos As String() = File.ReadAllLines(Path.Combine(salida, "ProductosDistribuidor." & Format(Date.Today, "dd-MM-yyyy") & ".txt"))
+        Assert.Equal({"A001", "A002", "AB01", "B01"}, productos.Select(Function(x) Columnas(x)(0)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ConfiguracionGuardaLasClavesDelFichero()
         Dim f As Principal = Abre(Of Principal)()
         Responde(Sub(c)
