@@ -452,8 +452,9 @@ Public Class Principal
                     If Acumula Then
 
                         ' ClientesEscritos keeps each customer to one output line. The match is a
-                        ' substring search on "code|", just like CodigosEscritos above.
-                        If InStr(ClientesEscritos, DbLast.KField(1, 0).ToString & "|") = 0 Then
+                        ' search for "|code|", just like CodigosEscritos above, so only a whole code
+                        ' matches.
+                        If InStr("|" & ClientesEscritos, "|" & DbLast.KField(1, 0).ToString & "|") = 0 Then
                             objStreamWriter14.WriteLine(Codx)
                         End If
                         ClientesEscritos = ClientesEscritos + DbLast.KField(1, 0) + "|"

@@ -373,9 +373,10 @@ Public Class Principal
                         RegAlba.MoveNext()
                     Loop
                     ' A customer is written only if at least one of their invoice lines belonged
-                    ' to the supplier. CodClienteFinal keeps each customer to one line per run.
+                    ' to the supplier. CodClienteFinal keeps each customer to one line per run;
+                    ' "|" before the code as well makes only a whole code match.
                     If HayAl Then
-                        If InStr(CodClienteFinal, RegFactura.KField(1, 0).ToString & "|") = 0 Then
+                        If InStr("|" & CodClienteFinal, "|" & RegFactura.KField(1, 0).ToString & "|") = 0 Then
                             Var_StfClientesFinal.WriteLine(LineasAlbar)
                         End If
                         CodClienteFinal = CodClienteFinal + RegFactura.KField(1, 0) + "|"

@@ -380,9 +380,9 @@ Public Class Principal
 
           ' The customer line is written only if at least one line of this delivery note matched
           ' CodigoProveedor. ClientesEscritos holds customer codes ending in "|", so each customer
-          ' appears once per file.
+          ' appears once per file; "|" before the code as well makes only a whole code match.
           If HayLineas = True Then
-            If InStr(ClientesEscritos, Filealbar.KField(1, 0).ToString & "|") = 0 Then
+            If InStr("|" & ClientesEscritos, "|" & Filealbar.KField(1, 0).ToString & "|") = 0 Then
               SWINMU.WriteLine(Cadena)
             End If
             ClientesEscritos = ClientesEscritos + Filealbar.KField(1, 0) + "|"

@@ -83,6 +83,25 @@ Public Class ExportaTests
     End Sub
 
     <Fact>
+    Public Sub UnClienteQueAcabaOtroYaEscritoTambienSeEscribe()
+        ' Invoice F0006 of customer 10002 (01/03/24, an A002 line) before F0003 of customer 0002,
+        ' the tail of its code.
+        Dim albar As New List(Of String)(File.ReadAllLines(Path.Combine(Dir, "albar01.nsd")))
+        Dim c As String() = albar(2).Split(ControlChars.Tab)
+        c(0) = "10002" : c(3) = "0006"
+        albar.Insert(3, String.Join(ControlChars.Tab, c))
+        File.WriteAllLines(Path.Combine(Dir, "albar01.nsd"), albar)
+        c = File.ReadAllLines(Path.Combine(Dir, "apunt01.nsd"))(3).Split(ControlChars.Tab)
+        c(4) = "0006" : c(7) = "10002"
+        File.AppendAllLines(Path.Combine(Dir, "apunt01.nsd"), {String.Join(ControlChars.Tab, c)})
+        c = File.ReadAllLines(Path.Combine(Dir, "ges1001.nsd"))(2).Split(ControlChars.Tab)
+        c(0) = "10002"
+        File.AppendAllLines(Path.Combine(Dir, "ges1001.nsd"), {String.Join(ControlChars.Tab, c)})
+        Transfiere(True)
+        Assert.Equal({"0001", "10002", "0002"}, Fichero("ClientesFinalesDistribuidor").Select(Function(x) x(0)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ConfiguracionGuardaLasClavesDelFichero()
         Dim f As Principal = Abre(Of Principal)()
         Responde(Sub(c)
