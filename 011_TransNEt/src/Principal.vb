@@ -57,8 +57,10 @@ Public Class Principal
         If opcion = vbNo Then Exit Sub
         Dim Dato As String = Cl(01).Text
         Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        Trans.Filter("codigo = " & Dato)
-        If Trans.RecordCount > 0 Then Trans.Delete(-1)
+        ' The index form "\1\" takes the typed code as a value only, never as filter syntax; an
+        ' empty code would match every record there, so it deletes nothing.
+        Trans.Filter("\1\" & Dato)
+        If Trans.RecordCount > 0 And Trim(Dato) <> "" Then Trans.Delete(-1)
         Limpiar_Fichas()
         Cl(1).Focus()
     End Sub
@@ -177,11 +179,11 @@ Public Class Principal
 
         DatoABuscar = Cl(01).Text
         Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        Trans.Filter("codigo = " & DatoABuscar)
+        Trans.Filter("\1\" & DatoABuscar)
 
         ' An unknown code leaves the typed fields as they are, so saving afterwards creates a new
-        ' record.
-        If Trans.RecordCount = 0 Then
+        ' record. An empty code, which the index filter matches on every record, loads nothing.
+        If Trans.RecordCount = 0 Or Trim(DatoABuscar) = "" Then
             Trans.CloseDB()
             Exit Sub
         End If
@@ -209,7 +211,7 @@ Public Class Principal
 
         DatoABuscar = Cl(01).Text
         Trans.OpenFile(Direc & "\trans" & Comun & ".nsd", Direc)
-        Trans.Filter("codigo = " & DatoABuscar)
+        Trans.Filter("\1\" & DatoABuscar)
 
         ' Saving replaces the whole record: any record with this code is deleted first, then a new
         ' one is added.

@@ -79,4 +79,22 @@ Public Class FichaTests
         Assert.Equal({"1"}, Tabla().Select(Function(r) r(0)).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub BorrarUnCodigoQueNoExisteOVacioNoBorraNada()
+        Dim f As Principal
+        For Each codigo As String In {"2 and 3", ""}
+            f = Abre(Of Principal)()
+            Caja(f, 1).Text = codigo
+            Contesta(DialogResult.Yes)
+            Control(Of Button)(f, "Bot_Borrar").PerformClick()
+        Next
+        ' Leaving an empty code box loads no carrier.
+        Caja(f, 1).Focus()
+        Caja(f, 2).Focus()
+        Application.DoEvents()
+        Assert.Equal("", Caja(f, 2).Text)
+        f.Close()
+        Assert.Equal({"1", "2"}, Tabla().Select(Function(r) r(0)).ToArray())
+    End Sub
+
 End Class
