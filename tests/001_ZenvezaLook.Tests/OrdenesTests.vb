@@ -237,51 +237,30 @@ Public Class OrdenesTests
         Assert.Equal("1|2", Ventas.Fila("SELECT krdegr, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GAREGR- " & orden))
         Assert.Equal("Z9960|1|5", Ventas.Fila("SELECT krdcode, krding, krdtotal FROM dbo.tbdsKardex WHERE krddocu=@a", "GARING- " & orden))
     End Sub
-    <Fact>
-    Public Sub VoidingAnArrivedNearVisionOrderKeepsItsLensesForReuse()
+    <Theory>
+    <InlineData("LLEGADO", "99022")>
+    <InlineData("TERMINADO", "99023")>
+    Public Sub VoidingAnArrivedOrFinishedNearVisionOrderKeepsItsLensesForReuse(estado As String, numero As String)
         Ventas.Limpiar()
-        Entorno.Sql("DELETE FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'")
-        Entorno.Sql("DELETE FROM dbo.tbdsOrdMedidas WHERE odtmednum='ODT:99022'")
-        Ventas.Paciente("PC:99022", "1710034065", "PEREZ ANA", "-")
-        Ventas.Orden("ODT:99022", "PC:99022", "1710034065", 60D, 60D, "LLEGADO")
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:" & numero & "'")
+        Entorno.Sql("DELETE FROM dbo.tbdsOrdMedidas WHERE odtmednum='ODT:" & numero & "'")
+        Ventas.Paciente("PC:" & numero, "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:" & numero, "PC:" & numero, "1710034065", 60D, 60D, estado)
         Entorno.Sql("INSERT INTO dbo.tbdsOrdMedidas (odtmednum,odtmedtipo,odtmedrxfodesf,odtmedrxfodcyl,odtmedrxfodesfc,odtmedrxfodcylc,odtmedrxfodeje,odtmedrxfoiesf,odtmedrxfoicyl,odtmedrxfoiesfc,odtmedrxfoicylc,odtmedrxfoieje) " &
-                    "VALUES ('ODT:99022','Visión Cercana','-0.50','-0.50','+1.50','-0.50','90°','-0.25','-','+1.75','-','-')")
+                    "VALUES ('ODT:" & numero & "','Visión Cercana','-0.50','-0.50','+1.50','-0.50','90°','-0.25','-','+1.75','-','-')")
         Ventas.EnPrincipal(Sub(p)
                                p.MnuOrdenAnula.PerformClick()
                                Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
                                Ventas.Pulsar(f.OptAnular)
-                               f.TxtOdt.Text = "99022"
+                               f.TxtOdt.Text = numero
                                f.BtnOdt.PerformClick()
                                Ventas.Celda(f.DtgvLista, 0, 0)
                                f.BtnAnular.PerformClick()
                                f.TxtAutor.Text = "adm2024"
                                f.BtnAutor.PerformClick()
                            End Sub)
-        Assert.Equal("Visión Cercana|LLEGADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99022'"))
-        Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99022'"))
-    End Sub
-    <Fact>
-    Public Sub VoidingAFinishedNearVisionOrderKeepsItsLensesForReuse()
-        Ventas.Limpiar()
-        Entorno.Sql("DELETE FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99023'")
-        Entorno.Sql("DELETE FROM dbo.tbdsOrdMedidas WHERE odtmednum='ODT:99023'")
-        Ventas.Paciente("PC:99023", "1710034065", "PEREZ ANA", "-")
-        Ventas.Orden("ODT:99023", "PC:99023", "1710034065", 60D, 60D, "TERMINADO")
-        Entorno.Sql("INSERT INTO dbo.tbdsOrdMedidas (odtmednum,odtmedtipo,odtmedrxfodesf,odtmedrxfodcyl,odtmedrxfodesfc,odtmedrxfodcylc,odtmedrxfodeje,odtmedrxfoiesf,odtmedrxfoicyl,odtmedrxfoiesfc,odtmedrxfoicylc,odtmedrxfoieje) " &
-                    "VALUES ('ODT:99023','Visión Cercana','-0.50','-0.50','+1.50','-0.50','90°','-0.25','-','+1.75','-','-')")
-        Ventas.EnPrincipal(Sub(p)
-                               p.MnuOrdenAnula.PerformClick()
-                               Dim f As FrmOrdenAnular = p.MdiChildren.OfType(Of FrmOrdenAnular)().Single()
-                               Ventas.Pulsar(f.OptAnular)
-                               f.TxtOdt.Text = "99023"
-                               f.BtnOdt.PerformClick()
-                               Ventas.Celda(f.DtgvLista, 0, 0)
-                               f.BtnAnular.PerformClick()
-                               f.TxtAutor.Text = "adm2024"
-                               f.BtnAutor.PerformClick()
-                           End Sub)
-        Assert.Equal("Visión Cercana|TERMINADO|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt='ODT:99023'"))
-        Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum='ODT:99023'"))
+        Assert.Equal("Visión Cercana|" & estado & "|+1.50|-0.50|+1.75", Ventas.Fila("SELECT ltertipo, lterestado, lteresfd, ltercyld, lteresfi FROM dbo.tbdsOrdLenAnulados WHERE lterodt=@a", "ODT:" & numero))
+        Assert.Equal("ANULADO", Ventas.Fila("SELECT ordtrabajo FROM dbo.tbdsOrdTrabajo WHERE ordnum=@a", "ODT:" & numero))
     End Sub
     ''' <summary>Opens the budget from the toolbar and logs the seller in with Enter in the key box.</summary>
     Private Shared Function AbrirPresupuesto(p As MdiPrincipal) As FrmOrdenPresu
