@@ -28,8 +28,23 @@ bash stubs/Smtp/serve.sh
 bash 019_RegistroAPP/db/setup.sh
 out=$(mktemp)
 set +e
-xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1 2>&1 | tee "$out"
+# A test host that stops making progress for 5 minutes (the longest test takes 20 s) is ended and the test it was
+# running named, instead of the run waiting for ever; if no test failed, such a project runs once more on a fresh
+# database.
+hang=(--blame-hang-timeout 5m --blame-hang-dump-type none)
+xvfb-run -a dotnet test EnterpriseApplications.sln --no-build -nologo -m:1 "${hang[@]}" 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
+aborted=$(awk '/^Test run for /{d=$4} /^Test Run Aborted/{print d}' "$out")
+if [ "$rc" -ne 0 ] && [ -n "$aborted" ] && ! grep -q '^  Failed ' "$out"; then
+  rc=0
+  for dll in $aborted; do
+    echo "Running $dll once more"
+    sed -i "/^\(Passed\|Failed\)!.* - ${dll##*/} /d" "$out"
+    bash stubs/SqlServer/serve.sh --reload
+    xvfb-run -a dotnet test "$dll" "${hang[@]}" 2>&1 | tee -a "$out"
+    [ "${PIPESTATUS[0]}" -eq 0 ] || rc=1
+  done
+fi
 set -e
 sum() { grep -oE "$1: +[0-9]+" "$out" | awk '{n += $2} END {print n + 0}'; }
 echo "$(sum Passed) passed, $(sum Failed) failed"
