@@ -23,6 +23,7 @@ Namespace WelraNex
         Sub MoveLast()
         Sub MovePrevious()
         ReadOnly Property Eof As Boolean
+        ReadOnly Property Bof As Boolean
         ReadOnly Property RecordCount As Integer
         ReadOnly Property FieldCount As Short
         Sub AddNew()

@@ -92,13 +92,19 @@ Namespace WelraNex
         End Sub
 
         Public Sub MovePrevious() Implements _NSFile.MovePrevious
-            ' Before the first record is Eof too, so a MoveLast ... MovePrevious loop ends.
+            ' Before the first record is Bof, as the engine declares it apart from Eof.
             If Pos >= 0 Then Mover(Pos - 1)
         End Sub
 
         Public ReadOnly Property Eof As Boolean Implements _NSFile.Eof
             Get
-                Return Pos < 0 OrElse Pos >= Vista.Count
+                Return Pos >= Vista.Count OrElse Vista.Count = 0
+            End Get
+        End Property
+
+        Public ReadOnly Property Bof As Boolean Implements _NSFile.Bof
+            Get
+                Return Pos < 0 OrElse Vista.Count = 0
             End Get
         End Property
 
@@ -124,7 +130,7 @@ Namespace WelraNex
         End Sub
 
         Public Sub Edit() Implements _NSFile.Edit
-            If Eof Then Throw New InvalidOperationException("No hay registro actual en " & Ruta)
+            If Eof OrElse Bof Then Throw New InvalidOperationException("No hay registro actual en " & Ruta)
             Editado = Vista(Pos)
             Buffer = CType(Filas(Editado).Clone(), String())
             Nuevo = False
@@ -158,7 +164,7 @@ Namespace WelraNex
             If BookMark > 0 Then
                 n = BookMark - 1
             Else
-                If Eof Then Exit Sub
+                If Eof OrElse Bof Then Exit Sub
                 n = Vista(Pos)
             End If
             Dim vista0 As New List(Of Integer)(Vista)
@@ -209,7 +215,7 @@ Namespace WelraNex
         ''' <summary>The current record's number in the file (1 = first); set it to move there.</summary>
         Public Property BookMark As Integer Implements NSFile.BookMark
             Get
-                If Eof Then Return 0
+                If Eof OrElse Bof Then Return 0
                 Return Vista(Pos) + 1
             End Get
             Set(value As Integer)
@@ -362,7 +368,7 @@ Namespace WelraNex
 
         Private Function Actual() As String()
             If Buffer IsNot Nothing Then Return Buffer
-            If Not Eof Then Return Filas(Vista(Pos))
+            If Not (Eof OrElse Bof) Then Return Filas(Vista(Pos))
             ' Past either end the fields read empty.
             Dim r(Nombres.Count - 1) As String
             For i As Integer = 0 To r.Length - 1

@@ -1,7 +1,7 @@
-// Test double of the WPF types that 014's Exportar and Precios pages (and JalviRen's GB.cs) use,
+// Test double of the WPF types that 014's Exportar, Precios and Cortes pages (and JalviRen's GB.cs) use,
 // since WPF does not load under Mono; and of the part of those pages that the XAML compiler
 // generates: their named controls and the event wiring of p_exportar.xaml and P_Precios.xaml
-// that the tests use. Informe, Visualiza and Msg only note that they were shown. Mono's
+// that the tests use. Informe, Visualiza, EditCorte and Msg only note that they were shown. Mono's
 // System.Data.DataSetExtensions throws on AsDataView, so the table's own view stands for it.
 using System;
 using System.Collections;
@@ -25,7 +25,9 @@ namespace System.Windows
     public class RoutedEventArgs : EventArgs { public object OriginalSource { get; set; } }
     public delegate void RoutedEventHandler(object sender, RoutedEventArgs e);
 
-    public class FrameworkElement
+    public class UIElement { }
+
+    public class FrameworkElement : UIElement
     {
         public string Name { get; set; } = "";
         public double Opacity { get; set; } = 1;
@@ -55,6 +57,7 @@ namespace System.Windows.Input
     public enum FocusNavigationDirection { Next, Previous, Up, Down }
     public class TraversalRequest { public TraversalRequest(FocusNavigationDirection d) { } }
     public class KeyEventArgs : RoutedEventArgs { public Key Key { get; set; } public bool Handled { get; set; } }
+    public class MouseButtonEventArgs : RoutedEventArgs { }
     public class KeyConverter { public string ConvertToString(Key k) { return k.ToString(); } }
     public static class Keyboard { public static bool IsKeyDown(Key k) { return false; } }
 }
@@ -64,11 +67,15 @@ namespace System.Windows.Controls
     public class Control : FrameworkElement { }
     public class Page : FrameworkElement { }
     public class TextBlock : FrameworkElement { public string Text { get; set; } = ""; }
+    public class Label : Control { public object Content { get; set; } }
+    public class Grid : FrameworkElement { public List<UIElement> Children { get; } = new List<UIElement>(); }
     public class TextChangedEventArgs : RoutedEventArgs { }
     public class SelectionChangedEventArgs : RoutedEventArgs { }
 
     public class TextBox : Control
     {
+        public event RoutedEventHandler LostFocus;
+        public void RaiseLostFocus() { LostFocus?.Invoke(this, new RoutedEventArgs { OriginalSource = this }); }
         public string Text { get; set; } = "";
         public int SelectionStart { get; set; }
         public int SelectionLength { get; set; }
@@ -123,6 +130,12 @@ namespace TorreVio.Windows
 {
     public class Informe : System.Windows.Window { }
     public class Visualiza : System.Windows.Window { }
+    public class EditCorte : System.Windows.Window { }
+}
+
+namespace System.Windows.Controls.Primitives
+{
+    public class Popup : FrameworkElement { }
 }
 
 namespace TorreVio.Pages
@@ -165,5 +178,29 @@ namespace TorreVio.Pages
 
         /// <summary>The page's Loaded (Page_Loaded in P_Precios.xaml).</summary>
         public void Cargar() { Page_Loaded(this, new System.Windows.RoutedEventArgs()); }
+    }
+}
+
+namespace TorreVio.Pages
+{
+    using System.Windows.Controls;
+
+    public partial class Cortes : Page
+    {
+        internal Button BotActualizar = new Button { Name = "BotActualizar" };
+        internal Button BotVer = new Button { Name = "BotVer" };
+        internal Button BotImprimir = new Button { Name = "BotImprimir" };
+        internal Button Botborrar = new Button { Name = "Botborrar" };
+        internal Button Botcancelar = new Button { Name = "Botcancelar" };
+        internal Grid panel1 = new Grid();
+        internal Label lblNombre = new Label();
+        internal TextBox clCosechero = new TextBox { Name = "clCosechero" };
+        internal DataGrid GrCodAlternativos = new DataGrid();
+
+        public void InitializeComponent()
+        {
+            panel1.Children.Add(clCosechero);
+            clCosechero.LostFocus += Cl_LostFocus;
+        }
     }
 }

@@ -64,7 +64,7 @@ namespace TorreVio.Pages
 
             var i = 0;
 
-            while (!(rutCortesGenerales.Eof))
+            while (!(rutCortesGenerales.Eof) && !(rutCortesGenerales.Bof))
             {
                 i++;
                 // The counter reaches 500 on the 500th pass and breaks before that voucher is
@@ -177,7 +177,7 @@ namespace TorreVio.Pages
 
             var i = 0;
 
-            while (!(rutCortesGenerales.Eof))
+            while (!(rutCortesGenerales.Eof) && !(rutCortesGenerales.Bof))
             {
                 i++;
                 if (i == 500)
