@@ -509,10 +509,10 @@ Public Class FrmRoles
         textrol = String.Empty
         setroles.Clear()
         ' Literalsql doubles single quotes so the values stay inside their SQL literals. The batch
-        ' returns three result sets: the slip joined to the employee, the company, and this user's
-        ' tbdsEmpresa row.
+        ' returns three result sets: the slip of this user, month and year (the Year(Now) that
+        ' sp_roles stored) joined to the employee, the company, and this user's tbdsEmpresa row.
         textrol = "SELECT * FROM dbo.tbdsRoles a INNER JOIN dbo.tbdsEmpleados b ON a.rolusr = b.trbusr WHERE a.rolusr = '" & Literalsql(TxtUsr.Text.Trim) &
-                "' AND a.rolmes='" & Literalsql(TxtMes.Text.Trim) & "'; SELECT * FROM dbo.tbdsCompany ; SELECT * FROM dbo.tbdsEmpresa WHERE emplog= '" & Literalsql(TxtUsr.Text.Trim) & "';"
+                "' AND a.rolmes='" & Literalsql(TxtMes.Text.Trim) & "' AND a.rolanio=" & Year(Now) & "; SELECT * FROM dbo.tbdsCompany ; SELECT * FROM dbo.tbdsEmpresa WHERE emplog= '" & Literalsql(TxtUsr.Text.Trim) & "';"
         If Findroles(textrol) = True Then
             'EXISTE ALGUN DATO EN LA FECHA QUE SE PIDE
             If setroles.Tables("dbo.tbdsRoles").Rows.Count = 0 Then

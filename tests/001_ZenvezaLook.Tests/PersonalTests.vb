@@ -185,6 +185,30 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub PayrollSlipPrintsOnlyThisYearsSlipWhenTheMonthHasOneFromAnEarlierYear()
+        Personal.Limpiar()
+        Personal.Empleado("PNOMINA03", "1750000233", "ZNOMINA SOTO", "RUTH", "Vendedor", 500D, "NO", "NO", "NO", "clv233")
+        Dim informe As Dictionary(Of String, DataTable) = Nothing
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem20.PerformClick()
+                                   Dim f As FrmRoles = p.MdiChildren.OfType(Of FrmRoles)().Single()
+                                   Entorno.Sql("INSERT INTO dbo.tbdsRoles (rolusr, rolmes, rolanio, roltot) VALUES ('PNOMINA03', @a, @b, 123.45)",
+                                               UCase(MonthName(Today.AddMonths(-1).Month)), Today.Year - 1)
+                                   Personal.Elegir(f.CmbEmploy, "ZNOMINA SOTO RUTH - 1750000233")
+                                   Assert.Empty(Entorno.Mensajes)
+                                   Entorno.EnVentana = Sub(v) informe = Personal.Tablas(v)
+                                   f.BtnPrinter.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal(1, informe("dbo.tbdsRoles").Rows.Count)
+        Assert.Equal("452.75", Convert.ToString(informe("dbo.tbdsRoles").Rows(0)("roltot"), Globalization.CultureInfo.InvariantCulture))
+    End Sub
+
+    <Fact>
     Public Sub AdvanceIsRequestedWithTheEmployeeKeyAndListedWithItsTotals()
         Personal.Limpiar()
         Personal.Empleado("ANOMINA02", "1750000241", "ZNOMINA SOL", "LUIS", "Vendedor", 500D, "NO", "NO", "NO", "clv241")
