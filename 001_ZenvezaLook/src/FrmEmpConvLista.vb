@@ -106,8 +106,24 @@ Public Class FrmEmpConvLista
                 cmdempresa.Parameters.AddWithValue("@emp", CmbEmpresas.Text.Trim)
                 lectorempresa = cmdempresa.ExecuteReader
 
-                ' Only categories that have a row for this company are touched. The others keep
-                ' their current check state and text.
+                ' Every category starts unticked at 0, so one without a row for this company does
+                ' not keep the previous company's check and percentage.
+                ChkArmaLen.Checked = False
+                TxtArmaLen.Text = "0"
+                ChkArma.Checked = False
+                TxtArma.Text = "0"
+                ChkExaVal.Checked = False
+                TxtExaVal.Text = "0"
+                ChkGafa.Checked = False
+                TxtGafa.Text = "0"
+                ChkLcon.Checked = False
+                TxtLCon.Text = "0"
+                ChkLen.Checked = False
+                TxtLen.Text = "0"
+                ChkRepu.Checked = False
+                TxtRepu.Text = "0"
+                ChkTera.Checked = False
+                TxtTera.Text = "0"
                 While lectorempresa.Read
                     capcates = lectorempresa("ecppro")
                     ' capporce is Integer, so a fractional ecpprc is rounded on assignment with

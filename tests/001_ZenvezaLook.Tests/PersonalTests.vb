@@ -697,6 +697,29 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub AgreementCompanyChosenAfterOneWithMoreDiscountsShowsOnlyItsOwn()
+        Personal.Limpiar()
+        For Each empresa As String In {"UNO", "DOS"}
+            Entorno.Sql("INSERT INTO dbo.tbdsEmpCon (ecvruc, ecvcod, ecvemp, ecvconta, ecvdir, ecvtlfa, ecvtlfc, ecvciu, ecvpro, ecvreg, ecvmail) " &
+                        "VALUES ('1790012344001', @a, @b, 'ANA', 'CALLE 1', '-', '-', 'PUYO', 'PASTAZA', 'ORIENTE', '-')", "EM:" & empresa, "ZNOMINA " & empresa)
+        Next
+        Entorno.Sql("INSERT INTO dbo.tbdsEmpConProd (ecpemp, ecppro, ecpprc) VALUES ('ZNOMINA UNO', 'EXAMEN', 10), ('ZNOMINA UNO', 'LENTES', 15), ('ZNOMINA DOS', 'EXAMEN', 5)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem29.PerformClick()
+                                   Dim l As FrmEmpConvLista = p.MdiChildren.OfType(Of FrmEmpConvLista)().Single()
+                                   l.CmbEmpresas.SelectedItem = "ZNOMINA UNO"
+                                   l.CmbEmpresas.SelectedItem = "ZNOMINA DOS"
+                                   Assert.Equal({"5", "0"}, {l.TxtExaVal.Text, l.TxtLen.Text})
+                                   Assert.False(l.ChkLen.Checked)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AgreementCompanyWithNoStaffOpensWithAnEmptyList()
         Personal.Limpiar()
         Entorno.Sql("INSERT INTO dbo.tbdsEmpCon (ecvruc, ecvcod, ecvemp, ecvconta, ecvdir, ecvtlfa, ecvtlfc, ecvciu, ecvpro, ecvreg, ecvmail) " &
