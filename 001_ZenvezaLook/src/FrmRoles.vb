@@ -173,10 +173,12 @@ Public Class FrmRoles
                 While lectoremploy.Read
                     findusr = lectoremploy("rolusr")
                 End While
-                ' A slip already saved for this user, month and current year stops the load here.
+                ' A slip already saved for this user, month and current year stops the load here,
+                ' with printing off so an earlier employee's load cannot save a second slip.
                 ' Exit Sub inside Try still runs Finally, so the connection gets closed.
                 If findusr.Trim <> String.Empty Then
                     Duplirol()
+                    BtnPrinter.Enabled = False
                     Exit Sub
                 Else
                     lectoremploy.Close()

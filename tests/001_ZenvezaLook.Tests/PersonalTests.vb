@@ -209,6 +209,28 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub PayrollOfAnEmployeeWhoseSlipIsDoneCannotBePrintedAfterAnotherEmployeeWasLoaded()
+        Personal.Limpiar()
+        Personal.Empleado("PNOMINA06", "1750000236", "ZNOMINA ZAMBRANO", "IVAN", "Vendedor", 500D, "NO", "NO", "NO", "clv236")
+        Personal.Empleado("PNOMINA07", "1750000237", "ZNOMINA ZURITA", "NORA", "Vendedor", 500D, "NO", "NO", "NO", "clv237")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem20.PerformClick()
+                                   Dim f As FrmRoles = p.MdiChildren.OfType(Of FrmRoles)().Single()
+                                   Entorno.Sql("INSERT INTO dbo.tbdsRoles (rolusr, rolmes, rolanio, roltot) VALUES ('PNOMINA07', @a, @b, 452.75)",
+                                               UCase(MonthName(Today.AddMonths(-1).Month)), Today.Year)
+                                   Personal.Elegir(f.CmbEmploy, "ZNOMINA ZAMBRANO IVAN - 1750000236")
+                                   Personal.Elegir(f.CmbEmploy, "ZNOMINA ZURITA NORA - 1750000237")
+                                   Assert.Contains("EL ROL DEL TRABAJADOR YA FUE REALIZADO", Entorno.Mensajes)
+                                   Assert.False(f.BtnPrinter.Enabled)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AdvanceIsRequestedWithTheEmployeeKeyAndListedWithItsTotals()
         Personal.Limpiar()
         Personal.Empleado("ANOMINA02", "1750000241", "ZNOMINA SOL", "LUIS", "Vendedor", 500D, "NO", "NO", "NO", "clv241")
