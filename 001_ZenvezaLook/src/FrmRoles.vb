@@ -191,9 +191,10 @@ Public Class FrmRoles
                     cmdemploy.Parameters.AddWithValue("@desde", rangomes1)
                     cmdemploy.Parameters.AddWithValue("@hasta", rangomes2)
                     lectoremploy = cmdemploy.ExecuteReader
+                    ' Starts at 0,00 for each employee, also one chosen without Nuevo, so an
+                    ' earlier employee's advances are not added. TxtCompra below does the same.
+                    TxtAdel.Text = "0,00"
                     While lectoremploy.Read
-                        ' Adds to whatever TxtAdel already holds, so it has to start at 0,00 for
-                        ' each employee; Nuevo resets it. TxtCompra below follows the same rule.
                         TxtAdel.Text = Decimal.Parse(TxtAdel.Text.Trim) + lectoremploy("adltotal")
                     End While
                     lectoremploy.Close()
@@ -206,6 +207,7 @@ Public Class FrmRoles
                     cmdemploy.Parameters.AddWithValue("@desde", rangomes1)
                     cmdemploy.Parameters.AddWithValue("@hasta", rangomes2)
                     lectoremploy = cmdemploy.ExecuteReader
+                    TxtCompra.Text = "0,00"
                     While lectoremploy.Read
                         TxtCompra.Text = Decimal.Parse(TxtCompra.Text.Trim) + lectoremploy("buyvalpag")
                     End While
@@ -718,7 +720,7 @@ Public Class FrmRoles
     '****** NUEVO CALCULO DE ROLES
     '---------------------------------
     Private Sub Nuevo()
-        ' Resets every amount to 0,00, which the accumulating loads on selection depend on.
+        ' Resets every amount to 0,00.
         TxtSueldo.Text = "0,00"
         TxtDCua.Text = "0,00"
         TxtDter.Text = "0,00"

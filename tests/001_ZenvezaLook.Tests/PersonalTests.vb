@@ -209,6 +209,30 @@ Public Class PersonalTests
     End Sub
 
     <Fact>
+    Public Sub PayrollOfASecondEmployeeChosenWithoutNewCountsOnlyTheirAdvancesAndPurchases()
+        Personal.Limpiar()
+        Personal.Empleado("PNOMINA04", "1750000234", "ZNOMINA VERA", "LUZ", "Vendedor", 500D, "NO", "NO", "NO", "clv234")
+        Personal.Empleado("PNOMINA05", "1750000235", "ZNOMINA YEPEZ", "OMAR", "Vendedor", 500D, "NO", "NO", "NO", "clv235")
+        Dim mes As Date = Today.AddMonths(-1)
+        Dim enmes As New Date(mes.Year, mes.Month, 10)
+        Personal.Adelanto("PNOMINA04", enmes, "ADELANTO", 50D)
+        Personal.Compra("PNOMINA04", enmes, "FAC-5", "UN MES", 30D, 1, 0, 30D, 30D)
+        Personal.Adelanto("PNOMINA05", enmes, "ADELANTO", 20D)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Personal.Principal()
+                               Try
+                                   p.ToolStripMenuItem20.PerformClick()
+                                   Dim f As FrmRoles = p.MdiChildren.OfType(Of FrmRoles)().Single()
+                                   Personal.Elegir(f.CmbEmploy, "ZNOMINA VERA LUZ - 1750000234")
+                                   Personal.Elegir(f.CmbEmploy, "ZNOMINA YEPEZ OMAR - 1750000235")
+                                   Assert.Equal({"20,00", "0,00"}, {f.TxtAdel.Text, f.TxtCompra.Text})
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PayrollOfAnEmployeeWhoseSlipIsDoneCannotBePrintedAfterAnotherEmployeeWasLoaded()
         Personal.Limpiar()
         Personal.Empleado("PNOMINA06", "1750000236", "ZNOMINA ZAMBRANO", "IVAN", "Vendedor", 500D, "NO", "NO", "NO", "clv236")
