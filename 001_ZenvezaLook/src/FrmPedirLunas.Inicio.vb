@@ -13,9 +13,9 @@ Partial Public Class FrmPedirLunas
             DtgvOrden.DataSource = Nothing
             ordenset.Clear()
             ordenset.Tables.Clear()
-            fecanio = Now.Year
-            ' Gives 22 May of this year, e.g. 2024/05/22. Before that date the BETWEEN range is
-            ' empty and no orders are listed.
+            fecanio = If(Now.Date < New Date(Now.Year, 5, 22), Now.Year - 1, Now.Year)
+            ' Gives the last 22 May up to today, e.g. 2024/05/22 from 22 May 2024 to 21 May 2025,
+            ' so the BETWEEN range always reaches today.
             fechactual = CStr(fecanio) & "/05/22"
             textordent = String.Empty
             ' DISTINCT is over order and supplier together, so an order whose lenses come from two

@@ -281,6 +281,24 @@ Public Class LentesTests
     End Sub
 
     <Fact>
+    Public Sub OrderOfTodayWaitingForItsLensesIsListedWhenTheRequestScreenOpens()
+        Lentes.Limpiar()
+        Lentes.Orden("ODT:97011", "PC:97011")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem8.PerformClick()
+                                   Dim f As FrmPedirLunas = p.MdiChildren.OfType(Of FrmPedirLunas)().Single()
+                                   Entorno.Activar(f)
+                                   ' From 1 January to 21 May the list began on 22 May of the year, after today.
+                                   Assert.Contains(f.DtgvOrden.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "ODT:97011")
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RequestIsMovedToAnotherSupplierAndThenCancelled()
         Lentes.Limpiar()
         Catalogo.Proveedor("PR.19822", "T12 PRIMERO")
