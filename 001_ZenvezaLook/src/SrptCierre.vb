@@ -256,7 +256,7 @@ Public Class SrptCierre
                               FROM dbo.tbdsCierrePrin c, dbo.tbdsCierrePerso p
                               INNER JOIN dbo.tbdsCierreConcil r 
                               ON r.ciecnum=p.ciepnum
-                              WHERE p.ciepusr=r.ciecusr AND c.cienum=p.ciepnum"
+                              WHERE YEAR(ciefec)=@anio AND p.ciepusr=r.ciecusr AND c.cienum=p.ciepnum"
             ElseIf OptMes.Checked = True And OptVende.Checked = True Then
                 textcierre = String.Empty
                 pmes = Meses(Me.CmbMes.Text.Trim)
@@ -274,7 +274,7 @@ Public Class SrptCierre
                               FROM dbo.tbdsCierrePrin c, dbo.tbdsCierrePerso p
                               INNER JOIN dbo.tbdsCierreConcil r 
                               ON r.ciecnum=p.ciepnum
-                              WHERE p.ciepusr=r.ciecusr AND c.cienum=p.ciepnum AND p.ciepusr=@usr"
+                              WHERE YEAR(ciefec)=@anio AND p.ciepusr=r.ciecusr AND c.cienum=p.ciepnum AND p.ciepusr=@usr"
             ElseIf OptMes.Checked = True And OptVendedor.Checked = True Then
                 textcierre = String.Empty
                 ' In the month and date branches for one seller, this single user code is replaced

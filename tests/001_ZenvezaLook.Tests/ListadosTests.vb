@@ -65,6 +65,51 @@ Public Class ListadosTests
         Entorno.Sql("DELETE FROM dbo.tbdsCierrePrin WHERE EXTRACT(YEAR FROM ciefec)=2019")
     End Sub
 
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub YearOfClosingsListsOnlyThatYearsClosings(unVendedor As Boolean)
+        SinCierres()
+        Cierre(99011, New Date(2019, 3, 1))
+        Cierre(99012, New Date(2020, 3, 1))
+        Dim filas As New List(Of String)
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem1.PerformClick()
+                               Dim f As SrptCierre = p.MdiChildren.OfType(Of SrptCierre)().Single()
+                               f.DudAnio.Text = "2019"
+                               Ventas.Pulsar(f.OptTotalano)
+                               Vendedor(f, unVendedor)
+                               f.BtnCargadat.PerformClick()
+                               filas.AddRange(f.DtgvDetalles.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                           End Sub)
+        SinCierres()
+        Assert.Contains("99011", filas)
+        Assert.DoesNotContain("99012", filas)
+    End Sub
+
+    ''' <summary>A closing of PRUEBAVEN on that date, in the three closing tables.</summary>
+    Private Shared Sub Cierre(numero As Integer, fecha As Date)
+        Entorno.Sql("INSERT INTO dbo.tbdsCierrePrin (cienum,ciefec,ciehora,cieingre,cieegre,cieusr,ciedep,ciedepfec,ciedepval,ciedepobs) " &
+                    "VALUES (@a,@b,'18:00',100,30,'MGTORRES01','-','-',0,'-')", numero, fecha)
+        Entorno.Sql("INSERT INTO dbo.tbdsCierrePerso (ciepnum,ciepusr,ciepodt,ciepcmp,ciepvdt,ciepcrt,ciepgst,ciepadel,ciepfalta,ciepsobra,ciepobs) " &
+                    "VALUES (@a,'PRUEBAVEN',100,0,0,0,30,0,0,0,'-')", numero)
+        Entorno.Sql("INSERT INTO dbo.tbdsCierreConcil (ciecnum,ciecusr,ciecefe,ciecche,ciectar,ciectra,cieclote,cieclotem) " &
+                    "VALUES (@a,'PRUEBAVEN',100,0,0,0,'-','-')", numero)
+    End Sub
+
+    Private Shared Sub SinCierres()
+        Entorno.Sql("DELETE FROM dbo.tbdsCierrePrin WHERE cienum BETWEEN 99011 AND 99013")
+        Entorno.Sql("DELETE FROM dbo.tbdsCierrePerso WHERE ciepnum BETWEEN 99011 AND 99013")
+        Entorno.Sql("DELETE FROM dbo.tbdsCierreConcil WHERE ciecnum BETWEEN 99011 AND 99013")
+    End Sub
+
+    ''' <summary>All sellers, or the test seller PRUEBAVEN chosen in the list.</summary>
+    Private Shared Sub Vendedor(f As SrptCierre, uno As Boolean)
+        If Not uno Then Return
+        Ventas.Pulsar(f.OptVendedor)
+        Personal.Elegir(f.CmbEmploy, "PRUEBA JUAN / 0990000013")
+    End Sub
+
     <Fact>
     Public Sub InvoicesAreFoundByDatesAndByNumber()
         Ventas.Limpiar()
