@@ -292,9 +292,9 @@ Public Class SrptCierre
                               WHERE MONTH(ciefec)=@mes AND YEAR(ciefec)=@anio AND p.ciepusr=r.ciecusr AND c.cienum=p.ciepnum AND p.ciepusr=@usr"
             ElseIf OptFeccie.Checked = True And OptVende.Checked = True Then
                 textcierre = String.Empty
-                ' CStr formats the picker value with the current culture and includes the time of
-                ' day. SQL Server converts this string when comparing it with ciefec.
-                pfecha = CStr(Me.DtpFecha.Value)
+                ' Only the picker's day is sent, as yyyy-MM-dd, so neither the time of day nor the
+                ' culture's date format reaches the comparison with ciefec.
+                pfecha = Format(Me.DtpFecha.Value, "yyyy-MM-dd")
                 textcierre = "SELECT p.ciepnum, c.ciefec,  p.ciepusr, p.ciepodt, p.ciepcmp, p.ciepvdt, p.ciepcrt, p.ciepgst,
 	                                 r.ciecefe, r.ciecche, r.ciectar, r.ciectra, r.cieclote, p.ciepadel, p.ciepfalta, p.ciepsobra, p.ciepobs, c.cieusr, c.ciedep, c.ciedepfec, c.ciedepval, c.ciedepobs, c.cienum
                               FROM dbo.tbdsCierrePrin c, dbo.tbdsCierrePerso p
@@ -305,7 +305,7 @@ Public Class SrptCierre
                 If codeven.Trim = "AMTORRES1" Then
                     codeven = "AMTORRES01"
                 End If
-                pfecha = CStr(Me.DtpFecha.Value)
+                pfecha = Format(Me.DtpFecha.Value, "yyyy-MM-dd")
                 pusr = codeven.Trim
                 textcierre = "SELECT p.ciepnum, c.ciefec,  p.ciepusr, p.ciepodt, p.ciepcmp, p.ciepvdt, p.ciepcrt, p.ciepgst,
 	                                 r.ciecefe, r.ciecche, r.ciectar, r.ciectra, r.cieclote, p.ciepadel, p.ciepfalta, p.ciepsobra, p.ciepobs, c.cieusr, c.ciedep, c.ciedepfec, c.ciedepval, c.ciedepobs, c.cienum
@@ -615,7 +615,7 @@ Public Class SrptCierre
             rangosg = "gstfecha BETWEEN @desde AND @hasta ORDER BY gstdoc"
         ElseIf OptFeccie.Checked = True Then
             ' capfecha is set only in this branch and is later sent as @fecha.
-            capfecha = Me.DtpFecha.Value
+            capfecha = Format(Me.DtpFecha.Value, "yyyy-MM-dd")
             rangos = "d.tdetpgfecha=@fecha ORDER BY d.tdetpgdocu"
             rangosg = "gstfecha=@fecha ORDER BY gstdoc"
         End If
