@@ -295,6 +295,7 @@ Public Class SrptCierre
                 ' Only the picker's day is sent, as yyyy-MM-dd, so neither the time of day nor the
                 ' culture's date format reaches the comparison with ciefec.
                 pfecha = Format(Me.DtpFecha.Value, "yyyy-MM-dd")
+                Me.DudAnio.Text = Me.DtpFecha.Value.Year
                 textcierre = "SELECT p.ciepnum, c.ciefec,  p.ciepusr, p.ciepodt, p.ciepcmp, p.ciepvdt, p.ciepcrt, p.ciepgst,
 	                                 r.ciecefe, r.ciecche, r.ciectar, r.ciectra, r.cieclote, p.ciepadel, p.ciepfalta, p.ciepsobra, p.ciepobs, c.cieusr, c.ciedep, c.ciedepfec, c.ciedepval, c.ciedepobs, c.cienum
                               FROM dbo.tbdsCierrePrin c, dbo.tbdsCierrePerso p
@@ -306,6 +307,7 @@ Public Class SrptCierre
                     codeven = "AMTORRES01"
                 End If
                 pfecha = Format(Me.DtpFecha.Value, "yyyy-MM-dd")
+                Me.DudAnio.Text = Me.DtpFecha.Value.Year
                 pusr = codeven.Trim
                 textcierre = "SELECT p.ciepnum, c.ciefec,  p.ciepusr, p.ciepodt, p.ciepcmp, p.ciepvdt, p.ciepcrt, p.ciepgst,
 	                                 r.ciecefe, r.ciecche, r.ciectar, r.ciectra, r.cieclote, p.ciepadel, p.ciepfalta, p.ciepsobra, p.ciepobs, c.cieusr, c.ciedep, c.ciedepfec, c.ciedepval, c.ciedepobs, c.cienum

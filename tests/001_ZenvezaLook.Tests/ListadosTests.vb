@@ -87,6 +87,27 @@ Public Class ListadosTests
         Assert.DoesNotContain("99012", filas)
     End Sub
 
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub ClosingsOfADayPickedInAnotherYearAreListed(unVendedor As Boolean)
+        SinCierres()
+        Cierre(99013, New Date(2019, 3, 14))
+        Dim filas As New List(Of String)
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripMenuItem1.PerformClick()
+                               Dim f As SrptCierre = p.MdiChildren.OfType(Of SrptCierre)().Single()
+                               Ventas.Pulsar(f.OptTotalano)
+                               Ventas.Pulsar(f.OptFeccie)
+                               f.DtpFecha.Value = New Date(2019, 3, 14, 10, 30, 0)
+                               Vendedor(f, unVendedor)
+                               f.BtnCargadat.PerformClick()
+                               filas.AddRange(f.DtgvDetalles.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                           End Sub)
+        SinCierres()
+        Assert.Equal({"99013"}, filas)
+    End Sub
+
     ''' <summary>A closing of PRUEBAVEN on that date, in the three closing tables.</summary>
     Private Shared Sub Cierre(numero As Integer, fecha As Date)
         Entorno.Sql("INSERT INTO dbo.tbdsCierrePrin (cienum,ciefec,ciehora,cieingre,cieegre,cieusr,ciedep,ciedepfec,ciedepval,ciedepobs) " &
