@@ -105,8 +105,8 @@ Partial Public Class FrmOrdenTrabajo
     End Sub
 
     Private Sub OptVca_Click(sender As Object, e As EventArgs) Handles OptVca.Click
-        ' Runs only while the near-vision box is checked and the recommendation label is empty,
-        ' "-", near, or far and near.
+        ' The near values are worked out only while the near-vision box is checked and the
+        ' recommendation label is empty, "-", near, or far and near.
         If OptVca.Checked = True And (LblTipvis.Text.Trim = "Rec.: Visión Cercana" Or LblTipvis.Text.Trim = "Rec.: Lejana y Cercana" Or LblTipvis.Text.Trim = "Rec.: -" Or LblTipvis.Text.Trim = String.Empty) Then
             If LblTipvis.Text.Trim Is String.Empty Or LblTipvis.Text.Trim = "Rec.: -" Or LblTipvis.Text.Trim = "Rec.: Visión Cercana" Then
                 tipmedi = "Visión Cercana"
@@ -139,6 +139,10 @@ Partial Public Class FrmOrdenTrabajo
                 Transformar("IZQUIERDO", RxfoiEsf.Text.Trim, RxfoiCyl.Text.Trim, RxfoiEje.Text.Trim)
             End If
 
+            ' The far spheres are kept so that unchecking the box puts them back.
+            esflejosod = RxfodEsf.Text
+            esflejosoi = RxfoiEsf.Text
+
             'Ojo derecho
             capvalesf = Decimal.Parse(Puntos2(RxfodEsf.Text.Trim))
             capvaladd = Decimal.Parse(Puntos2(RxfAdd.Text.Trim))
@@ -152,8 +156,7 @@ Partial Public Class FrmOrdenTrabajo
                 capsigesf = Puntos(Normalizar(CStr(capvalesf)))
             End If
 
-            ' The sphere box now holds the near value, and each time this branch runs it adds the
-            ' addition to whatever the box holds.
+            ' The sphere box now holds the near value until the box is unchecked.
             RxfodEsf.Text = capsigesf
 
             'Ojo izquierdo
@@ -178,6 +181,12 @@ Partial Public Class FrmOrdenTrabajo
             OptArmS.Enabled = True
             GroupBox8.Enabled = False
             GroupBox10.Enabled = True
+        Else
+            If OptVca.Checked = False And esflejosod <> String.Empty Then
+                RxfodEsf.Text = esflejosod
+                RxfoiEsf.Text = esflejosoi
+            End If
+            esflejosod = String.Empty
         End If
     End Sub
 

@@ -58,6 +58,8 @@ Partial Public Class FrmOrdenTrabajo
     Private newesf As Decimal
     Private newcyl As Decimal
     Private neweje As Decimal
+    Private esflejosod As String
+    Private esflejosoi As String
 
     ''' <summary>
     ''' ReadOnly fields can be assigned only in their declaration or in a constructor of this class,

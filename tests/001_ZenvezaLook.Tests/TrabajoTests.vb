@@ -442,6 +442,29 @@ Public Class TrabajoTests
     End Sub
 
     <Fact>
+    Public Sub NearVisionCheckedAgainAddsTheAdditionToTheFarSphereOnlyOnce()
+        PacienteConExamen("PC:99092", "Z9992")
+        Entorno.Sql("UPDATE dbo.tbdsExaGeneral SET exatpvis='Visión Cercana' WHERE exacodpaci='PC:99092'")
+        Entorno.Sql("UPDATE dbo.tbdsExaRxFi SET rxfadd='+2.00' WHERE rxfcodpaci='PC:99092'")
+        Ventas.EnPrincipal(Sub(p)
+                               Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
+                               p.ToolStripButton2.PerformClick()
+                               Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
+                               f.TxtPass.Text = "ven2024"
+                               Entorno.Teclear(f.TxtPass, ChrW(13))
+                               f.optPrin.Checked = True
+                               Ventas.Pulsar(f.OptOrden)
+                               f.TxtPaciente.Text = "PEREZ ANA / PC:99092"
+                               f.BtnPaciente.PerformClick()
+                               Ventas.Pulsar(f.OptVca)
+                               Ventas.Pulsar(f.OptVca)
+                               Ventas.Pulsar(f.OptVca)
+                               Assert.Equal("+0.75|+1.00", f.RxfodEsf.Text & "|" & f.RxfoiEsf.Text)
+                               Ventas.Presionar(f.BtnSalir)
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TherapyScreenWithoutItsCounterShowsTheErrorOnlyOnceWhenActivatedAgain()
         Ventas.Limpiar()
         Entorno.Sql("DROP TABLE IF EXISTS dbo.t12cadenas")
