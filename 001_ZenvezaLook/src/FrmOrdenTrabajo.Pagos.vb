@@ -189,6 +189,7 @@ Partial Public Class FrmOrdenTrabajo
                     valcheques = Nothing
                     valcheques = Decimal.Parse(TxtCheque.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
                     TxtCheque.Text = Normalizar(valcheques)
+                    Call Sumarpagos()
                     TxtPagos.Focus()
                     Exit Sub
                 ElseIf Decimal.Parse(TxtDiferencia.Text.Trim) <= Decimal.Parse(TxtRecibe.Text.Trim) Then
@@ -253,6 +254,7 @@ Partial Public Class FrmOrdenTrabajo
                         valcheques = Nothing
                         valcheques = Decimal.Parse(TxtTarCred.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
                         TxtTarCred.Text = Normalizar(valcheques)
+                        Call Sumarpagos()
                         TxtPagos.Focus()
                         Exit Sub
                     ElseIf Decimal.Parse(TxtDiferencia.Text.Trim) <= Decimal.Parse(TxtRecibe.Text.Trim) Then
@@ -303,6 +305,7 @@ Partial Public Class FrmOrdenTrabajo
                         valcheques = Nothing
                         valcheques = Decimal.Parse(TxtTarDeb.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
                         TxtTarDeb.Text = Normalizar(valcheques)
+                        Call Sumarpagos()
                         TxtPagos.Focus()
                     ElseIf Decimal.Parse(TxtDiferencia.Text.Trim) <= Decimal.Parse(TxtRecibe.Text.Trim) Then
                         If OptOrden.Checked = True Or OptCertificado.Checked = True Or OptVenta.Checked = True Then

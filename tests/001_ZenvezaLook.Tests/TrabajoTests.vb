@@ -417,6 +417,21 @@ Public Class TrabajoTests
     End Sub
 
     <Fact>
+    Public Sub ChequeAboveTheOrderTotalLeavesTheWholeTotalOwed()
+        PacienteConExamen("PC:99093", "Z9993")
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmOrdenTrabajo = NuevaOrden(p, "PC:99093", "Z9993")
+                               Ventas.Pulsar(f.ChkCheque)
+                               f.TxtBancos.Text = "BANCO PICHINCHA"
+                               f.TxtNcheque.Text = "1234"
+                               f.TxtPagos.Text = "100,00"
+                               Ventas.Presionar(f.BtnPagos)
+                               Assert.Equal("0,00|64,40", f.TxtRecibe.Text & "|" & f.TxtSaldo.Text)
+                               Ventas.Presionar(f.BtnSalir)
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CentringFileLoadedTwiceKeepsTheMeasuresOfTheFile()
         PacienteConExamen("PC:99088", "Z9988")
         Entorno.Sql("UPDATE dbo.tbdsExaGeneral SET exatpvis='Multifocal' WHERE exacodpaci='PC:99088'")
