@@ -96,8 +96,10 @@ Public Class FrmProdVarios
     End Sub
 
     Private Sub TxtVarcode_TextChanged(sender As Object, e As EventArgs) Handles TxtVarcode.TextChanged
+        ' Any edit to the code clears and locks the name again until the new code passes the lookup.
+        TxtVarnom.Clear()
+        TxtVarnom.ReadOnly = True
         If TxtVarcode.Text.Trim = String.Empty Then
-            ' Clearing the code locks the name again until a new code passes the lookup.
             TxtVarnom.ReadOnly = True
         End If
     End Sub

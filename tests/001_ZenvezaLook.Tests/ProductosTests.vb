@@ -253,6 +253,28 @@ Public Class ProductosTests
         Assert.Null(Catalogo.Fila("SELECT prdscode FROM dbo.tbdsProdStock WHERE prdscode='T12RP2'"))
     End Sub
 
+    <Theory>
+    <InlineData("mnuVarios", "TxtVarcode", "TxtVarnom")>
+    Public Sub ProductCodeChangedAfterItsLookupEmptiesAndLocksTheNameUntilItIsLookedUpAgain(menu As String, codigo As String, nombre As String)
+        Catalogo.Limpiar()
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   Dim f As Form = Catalogo.Pantalla(p, menu)
+                                   Dim caja As Control = f.Controls.Find(codigo, True).Single()
+                                   Dim nom As TextBox = DirectCast(f.Controls.Find(nombre, True).Single(), TextBox)
+                                   caja.Text = "T12NV1"
+                                   Entorno.Teclear(caja, ChrW(13))
+                                   nom.Text = "NUEVO T12"
+                                   caja.Text = "T12NV2"
+                                   Assert.Equal(String.Empty, nom.Text)
+                                   Assert.True(nom.ReadOnly)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
     <Fact>
     Public Sub FrameAlreadyDiscountedIsRefusedWhenFirstDiscountModeIsChosenAfterIt()
         Catalogo.Limpiar()
@@ -698,6 +720,17 @@ Friend Module Catalogo
         Dim p As New MdiPrincipal()
         p.Show()
         Return p
+    End Function
+
+    ''' <summary>Opens the screen of a menu item by its name; where the screen asks for the branch first, Principal is chosen.</summary>
+    Function Pantalla(p As MdiPrincipal, menu As String) As Form
+        Dim abiertas As Form() = p.MdiChildren
+        DirectCast(GetType(MdiPrincipal).GetProperty(menu, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(p), ToolStripMenuItem).PerformClick()
+        Dim f As Form = p.MdiChildren.Except(abiertas).Single()
+        For Each opcion As RadioButton In f.Controls.Find("OptPrin", True)
+            opcion.Checked = True
+        Next
+        Return f
     End Function
 
     ''' <summary>Deletes every test row (brands, codes and names with "T12", orders ODT:97xxx).</summary>
