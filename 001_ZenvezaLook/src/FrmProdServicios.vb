@@ -74,6 +74,9 @@ Public Class FrmProdServicios
     End Sub
 
     Private Sub TxtServcode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtServcode.TextChanged
+        ' Any edit to the code clears and locks the name again until the new code passes the lookup.
+        TxtServnom.Clear()
+        TxtServnom.ReadOnly = True
         If TxtServcode.Text.Trim Is String.Empty Then
             TxtServnom.ReadOnly = True
         End If
