@@ -123,6 +123,9 @@ Public Class FrmProdLentecon
     End Sub
 
     Private Sub TxtLenccode_TextChanged(sender As Object, e As EventArgs) Handles TxtLenccode.TextChanged
+        ' Any edit to the code clears and locks the design again until the new code passes the lookup.
+        TxtLencdiseno.Clear()
+        TxtLencdiseno.ReadOnly = True
         If TxtLenccode.Text.Trim = String.Empty Then
             TxtLencdiseno.ReadOnly = True
         End If

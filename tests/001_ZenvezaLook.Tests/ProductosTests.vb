@@ -256,6 +256,7 @@ Public Class ProductosTests
     <Theory>
     <InlineData("mnuVarios", "TxtVarcode", "TxtVarnom")>
     <InlineData("MnuServicios", "TxtServcode", "TxtServnom")>
+    <InlineData("MnuLcontacto", "TxtLenccode", "TxtLencdiseno")>
     Public Sub ProductCodeChangedAfterItsLookupEmptiesAndLocksTheNameUntilItIsLookedUpAgain(menu As String, codigo As String, nombre As String)
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
