@@ -100,7 +100,9 @@ Public Class FrmProdLentelec
         End If
     End Sub
     Private Sub TxtLenlcode_TextChanged(sender As Object, e As EventArgs) Handles TxtLenlcode.TextChanged
-        ' Clearing the code locks the design field until a new code passes the lookup.
+        ' Any edit to the code clears and locks the design field until the new code passes the lookup.
+        TxtLenldise.Clear()
+        TxtLenldise.ReadOnly = True
         If TxtLenlcode.Text.Trim = String.Empty Then
             TxtLenldise.ReadOnly = True
         End If

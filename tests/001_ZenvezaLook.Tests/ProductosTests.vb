@@ -257,6 +257,7 @@ Public Class ProductosTests
     <InlineData("mnuVarios", "TxtVarcode", "TxtVarnom")>
     <InlineData("MnuServicios", "TxtServcode", "TxtServnom")>
     <InlineData("MnuLcontacto", "TxtLenccode", "TxtLencdiseno")>
+    <InlineData("MnuLlectura", "TxtLenlcode", "TxtLenldise")>
     Public Sub ProductCodeChangedAfterItsLookupEmptiesAndLocksTheNameUntilItIsLookedUpAgain(menu As String, codigo As String, nombre As String)
         Catalogo.Limpiar()
         Entorno.EnPantalla(Sub()
