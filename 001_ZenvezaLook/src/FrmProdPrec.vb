@@ -332,9 +332,11 @@ Public Class FrmProdPrec
             sqlpremay = Puntos(Normalizar(Double.Parse(TxtPremayn.Text.Trim) / valoriva))
             Try
                 Wikonex()
-                ' A group update only changes ARMAZONES rows with that group code. An individual
-                ' update changes the rows for one product code.
-                If CmbCatega.Text.Trim = "ARMAZONES" And OptGrupo.Checked = True Then
+                ' A group update only changes ARMAZONES rows with that group code. Grupo is offered
+                ' only for ARMAZONES, and the category box is emptied when the screen is activated
+                ' again, so only the option is tested. An individual update changes the rows for
+                ' one product code.
+                If OptGrupo.Checked = True Then
                     textprecios = String.Empty
                     textprecios = "UPDATE dbo.tbdsProdCostos SET prdvpreven=@preven, prdvpremin=@premin WHERE prdvgrupo=@codigo AND prdvcate='ARMAZONES'"
                 End If

@@ -483,6 +483,31 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub PriceChangeByGroupReachesTheGroupAfterTheScreenIsActivatedAgain()
+        Catalogo.Limpiar()
+        Catalogo.Armazon("Y-T12004", "T12 RAYO", "Y", 50D, 1, "Principal")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem23.PerformClick()
+                                   Dim f As FrmProdPrec = p.MdiChildren.OfType(Of FrmProdPrec)().Single()
+                                   f.CmbCatega.SelectedItem = "ARMAZONES"
+                                   f.CmbSubcate.SelectedItem = "GRUPO: Y"
+                                   Catalogo.Pulsar(f.OptGrupo)
+                                   f.TxtPreminn.Text = "44,80"
+                                   Entorno.Teclear(f.TxtPreminn, ChrW(13))
+                                   f.TxtPremayn.Text = "67,20"
+                                   Entorno.Teclear(f.TxtPremayn, ChrW(13))
+                                   Entorno.Activar(f)
+                                   f.BtnCambiar.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("60.00|40.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='Y-T12004'"))
+    End Sub
+
+    <Fact>
     Public Sub BrandMovedToAnotherGroupRenamesItsFramesEverywhereWithTheGroupPrices()
         Catalogo.Limpiar()
         Catalogo.GrupoPrecios("X", 78.4D, 56D)
