@@ -136,8 +136,10 @@ Public Class FrmProdServicios
                 TxtSermini.Focus()
             End If
         End If
-        ' Both '.' and ',' end up as a comma appended to the text. SendKeys only queues its keys,
-        ' so they act after this handler returns.
+        ' A separator typed when the text already holds the comma is dropped. Otherwise both '.'
+        ' and ',' end up as a comma appended to the text. SendKeys only queues its keys, so they
+        ' act after this handler returns.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtSerpre.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtSerpre.Text
             longinum = Len(capnumer)
@@ -179,6 +181,7 @@ Public Class FrmProdServicios
                 BtnSeraceptar.Focus()
             End If
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtSermini.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtSermini.Text
             longinum = Len(capnumer)

@@ -352,6 +352,23 @@ Public Class ProductosTests
         Assert.Equal("30.00|20.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12SV3'"))
     End Sub
 
+    <Theory>
+    <InlineData("MnuServicios", "TxtSerpre")>
+    <InlineData("MnuServicios", "TxtSermini")>
+    Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   Dim caja As Control = Catalogo.Pantalla(p, menu).Controls.Find(precio, True).Single()
+                                   caja.Focus()
+                                   Entorno.Teclear(caja, "12,,5")
+                                   Assert.Equal("12,5", caja.Text)
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
     <Fact>
     Public Sub OtherProductIsStockedInTheChosenBranch()
         Catalogo.Limpiar()
