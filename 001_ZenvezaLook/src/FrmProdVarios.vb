@@ -128,8 +128,10 @@ Public Class FrmProdVarios
             TxtVarprec.Text = Normalizar(TxtVarprec.Text.Trim)
             TxtVarmini.Focus()
         End If
-        ' Both '.' (46) and ',' (44) end up as a comma. Decimal text in this form always uses the
-        ' comma, like its "0,00" defaults.
+        ' Both '.' (46) and ',' (44) end up as a comma, and one typed when the text already holds
+        ' the comma is dropped. Decimal text in this form always uses the comma, like its "0,00"
+        ' defaults.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtVarprec.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtVarprec.Text
             longinum = Len(capnumer)
@@ -169,6 +171,7 @@ Public Class FrmProdVarios
             BtnVaraceptar.Enabled = True
             BtnVaraceptar.Focus()
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtVarmini.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtVarmini.Text
             longinum = Len(capnumer)

@@ -355,6 +355,8 @@ Public Class ProductosTests
     <Theory>
     <InlineData("MnuServicios", "TxtSerpre")>
     <InlineData("MnuServicios", "TxtSermini")>
+    <InlineData("mnuVarios", "TxtVarprec")>
+    <InlineData("mnuVarios", "TxtVarmini")>
     Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
