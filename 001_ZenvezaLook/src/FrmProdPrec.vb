@@ -266,8 +266,9 @@ Public Class FrmProdPrec
             TxtPreminn.Text = Normalizar(TxtPreminn.Text.Trim)
             TxtPremayn.Focus()
         End If
-        ' A typed '.' or ',' always ends up as a comma at the end of the text, matching the "0,00"
-        ' format used on this screen.
+        ' A typed '.' or ',' ends up as a comma at the end of the text, matching the "0,00" format
+        ' used on this screen; one typed when the text already holds the comma is dropped.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtPreminn.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtPreminn.Text
             longinum = Len(capnumer)
@@ -297,6 +298,7 @@ Public Class FrmProdPrec
             ' price box first.
             BtnCambiar.Enabled = True : BtnCambiar.Focus()
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtPremayn.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtPremayn.Text
             longinum = Len(capnumer)

@@ -476,6 +476,29 @@ Public Class ProductosTests
     End Sub
 
     <Fact>
+    Public Sub PriceChangeTypedWithTheSeparatorTwiceStoresTheNetPrice()
+        Catalogo.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsProductos (prdcate,prdgrupo,prdcode,prdnomdis,prdmar,prdmode,prdmater,prdprove) VALUES ('REPUESTOS','-','T12RP2','TORNILLO T12','-','-','-','-')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProdCostos (prdvcate,prdvmarca,prdvgrupo,prdvcode,prdvpreven,prdvpremin) VALUES ('REPUESTOS','-','-','T12RP2',2,1)")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem23.PerformClick()
+                                   Dim f As FrmProdPrec = p.MdiChildren.OfType(Of FrmProdPrec)().Single()
+                                   f.CmbCatega.SelectedItem = "REPUESTOS"
+                                   f.CmbSubcate.SelectedItem = "TORNILLO T12"
+                                   f.TxtPreminn.Focus()
+                                   Entorno.Teclear(f.TxtPreminn, "2,,24" & ChrW(13))
+                                   Entorno.Teclear(f.TxtPremayn, "3,,36" & ChrW(13))
+                                   f.BtnCambiar.PerformClick()
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+        Assert.Equal("3.00|2.00", Catalogo.Fila("SELECT prdvpreven, prdvpremin FROM dbo.tbdsProdCostos WHERE prdvcode='T12RP2'"))
+    End Sub
+
+    <Fact>
     Public Sub PriceChangeByGroupReachesEveryFrameOfTheGroup()
         Catalogo.Limpiar()
         Catalogo.Armazon("Y-T12004", "T12 RAYO", "Y", 50D, 1, "Principal")
