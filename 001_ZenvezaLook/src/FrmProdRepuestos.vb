@@ -146,8 +146,11 @@ Public Class FrmProdRepuestos
 
         End If
 
-        ' A typed '.' or ',' always ends up as a comma at the end of the text. The queued {BKSP}
-        ' and {END} run only after this keystroke is processed.
+        ' A typed '.' or ',' ends up as a comma at the end of the text, and one typed when the text
+        ' already holds the comma is dropped. The queued {BKSP} and {END} run only after this
+        ' keystroke is processed.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(Me.TxtRepprecio.Text, ",") > 0 Then e.KeyChar = ChrW(0)
+
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
 
             capnumer = Me.TxtRepprecio.Text

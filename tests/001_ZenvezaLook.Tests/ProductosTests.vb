@@ -357,6 +357,7 @@ Public Class ProductosTests
     <InlineData("MnuServicios", "TxtSermini")>
     <InlineData("mnuVarios", "TxtVarprec")>
     <InlineData("mnuVarios", "TxtVarmini")>
+    <InlineData("MnuRepuesto", "TxtRepprecio")>
     Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
