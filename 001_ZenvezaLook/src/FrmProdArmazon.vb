@@ -789,7 +789,9 @@ Public Class FrmProdArmazon
         End If
         ' Either separator typed into the price becomes a trailing comma. For example, "12"
         ' followed by "." gives "12,". The queued BKSP and END remove the typed key and put the
-        ' caret back at the end.
+        ' caret back at the end. A separator typed when the text already holds the comma is
+        ' dropped.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtArmprecio.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtArmprecio.Text
             longinum = Len(capnumer)
@@ -838,6 +840,7 @@ Public Class FrmProdArmazon
         End If
         ' This is the same separator handling as the sale price: "5" followed by "," or "." leaves
         ' "5," with the caret at the end.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtArmmini.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtArmmini.Text
             longinum = Len(capnumer)

@@ -358,6 +358,8 @@ Public Class ProductosTests
     <InlineData("mnuVarios", "TxtVarprec")>
     <InlineData("mnuVarios", "TxtVarmini")>
     <InlineData("MnuRepuesto", "TxtRepprecio")>
+    <InlineData("MnuArmazon", "TxtArmprecio")>
+    <InlineData("MnuArmazon", "TxtArmmini")>
     Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
