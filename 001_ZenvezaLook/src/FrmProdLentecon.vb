@@ -377,7 +377,8 @@ Public Class FrmProdLentecon
         ' caret was. For example, "15" becomes "15,". SendKeys only queues the Backspace and End
         ' keystrokes, and they are processed after this handler returns and after the typed key is
         ' inserted. After e.KeyChar = "" above, Asc gives 0, so rejected keys never reach this
-        ' branch.
+        ' branch, nor does a separator typed when the text already holds the comma.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtLencprecio.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtLencprecio.Text
             longinum = Len(capnumer)
@@ -416,6 +417,7 @@ Public Class FrmProdLentecon
             TxtLencmini.Text = Normalizar(TxtLencmini.Text.Trim)
             TxtCaja.Focus()
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtLencmini.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtLencmini.Text
             longinum = Len(capnumer)

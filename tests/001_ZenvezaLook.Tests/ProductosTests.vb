@@ -360,6 +360,8 @@ Public Class ProductosTests
     <InlineData("MnuRepuesto", "TxtRepprecio")>
     <InlineData("MnuArmazon", "TxtArmprecio")>
     <InlineData("MnuArmazon", "TxtArmmini")>
+    <InlineData("MnuLcontacto", "TxtLencprecio")>
+    <InlineData("MnuLcontacto", "TxtLencmini")>
     Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
