@@ -227,6 +227,8 @@ Public Class FrmProdLentelec
                 TxtLenlmini.Focus()
             End If
         End If
+        ' A separator typed when the text already holds the comma is dropped.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtLenlprecio.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             ' Either separator is written as a comma appended to the text. The keystroke is not
             ' marked handled, so it is still inserted, and the queued Backspace removes it. End
@@ -271,6 +273,7 @@ Public Class FrmProdLentelec
                 BtnLenlaceptar.Focus()
             End If
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtLenlmini.Text, ",") > 0 Then e.KeyChar = ""
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtLenlmini.Text
             longinum = Len(capnumer)

@@ -362,6 +362,8 @@ Public Class ProductosTests
     <InlineData("MnuArmazon", "TxtArmmini")>
     <InlineData("MnuLcontacto", "TxtLencprecio")>
     <InlineData("MnuLcontacto", "TxtLencmini")>
+    <InlineData("MnuLlectura", "TxtLenlprecio")>
+    <InlineData("MnuLlectura", "TxtLenlmini")>
     Public Sub PriceTypedWithItsSeparatorTwiceKeepsOneComma(menu As String, precio As String)
         Entorno.EnPantalla(Sub()
                                Dim p As MdiPrincipal = Catalogo.Principal()
