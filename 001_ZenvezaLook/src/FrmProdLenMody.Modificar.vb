@@ -48,9 +48,11 @@ Partial Public Class FrmProdLenMody
             TxtVenta.Focus()
         End If
         ' A typed period and a typed comma are handled the same way: the current text gets a comma
-        ' appended, so these amount boxes always use a comma as the decimal mark. SendKeys only
+        ' appended (unless it already holds one, and then the key is dropped), so these amount
+        ' boxes always use a comma as the decimal mark. SendKeys only
         ' queues the Backspace and End keys. They are processed after this handler returns and the
         ' key itself has reached the box.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtCosto.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtCosto.Text
             longinum = Len(capnumer)
@@ -81,6 +83,7 @@ Partial Public Class FrmProdLenMody
             e.Handled = True
             TxtMini.Focus()
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtVenta.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtVenta.Text
             longinum = Len(capnumer)
@@ -111,6 +114,7 @@ Partial Public Class FrmProdLenMody
             e.Handled = True
             BtnMody.Focus()
         End If
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtMini.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtMini.Text
             longinum = Len(capnumer)

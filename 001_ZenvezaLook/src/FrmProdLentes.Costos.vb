@@ -93,7 +93,9 @@ Partial Public Class FrmProdLentes
         ' This runs after the filter, so a rejected key is already Chr(0) and never matches here.
         ' A '.' or ',' becomes a comma at the end of the text. Setting Text puts the caret at the
         ' start, where the pressed character still lands. The queued Backspace then deletes it,
-        ' and End moves the caret back. For example, "12" plus '.' ends as "12,".
+        ' and End moves the caret back. For example, "12" plus '.' ends as "12,". One typed when the
+        ' text already holds a comma is dropped.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtCosto.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtCosto.Text
             longinum = Len(capnumer)
@@ -144,6 +146,7 @@ Partial Public Class FrmProdLentes
         End If
 
         ' This is the same comma handling as in the cost box.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtVenta.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtVenta.Text
             longinum = Len(capnumer)
@@ -188,6 +191,7 @@ Partial Public Class FrmProdLentes
         End If
 
         ' This is the same comma handling as in the cost box.
+        If (Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44) And InStr(TxtMini.Text, ",") > 0 Then e.KeyChar = Chr(0)
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 44 Then
             capnumer = TxtMini.Text
             longinum = Len(capnumer)

@@ -150,6 +150,45 @@ Public Class LentesTests
         Assert.Equal("8|18", Catalogo.Fila("SELECT lendias, lenaltu FROM dbo.tbdsProduLentes WHERE lencode='T12.L.1'"))
     End Sub
 
+    <Theory>
+    <InlineData("TxtCosto")>
+    <InlineData("TxtVenta")>
+    <InlineData("TxtMini")>
+    Public Sub LensPriceTypedWithItsSeparatorTwiceKeepsOneComma(precio As String)
+        Lentes.Limpiar()
+        Catalogo.Proveedor("PR.19820", "T12 LABORATORIO")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenCat (lenctg,sglctg) VALUES ('T12 DISENO','pdso'),('T12 ORGANICO','mtr')")
+        Entorno.Sql("INSERT INTO dbo.tbdsProLenMrk (nommrk,sglmrk) VALUES ('T12 VISTA','mrkA')")
+        Lentes.Lente("T12.L.5", "T12 LENTE CINCO", "18", 40D)
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Catalogo.Principal()
+                               Try
+                                   p.ToolStripMenuItem16.PerformClick()
+                                   Dim alta As FrmProdLentes = p.MdiChildren.OfType(Of FrmProdLentes)().Single()
+                                   alta.CmbProve.SelectedItem = "T12 LABORATORIO"
+                                   alta.CmbDiseno.SelectedItem = "T12 DISENO"
+                                   alta.CmbCondi.SelectedItem = "TERMINADOS"
+                                   alta.CmbMarcaA.SelectedItem = "T12 VISTA"
+                                   alta.TxtNombre.Text = "T12 LENTE SEIS"
+                                   alta.CmbMaterial.SelectedItem = "T12 ORGANICO"
+                                   p.ToolStripMenuItem17.PerformClick()
+                                   Dim cambio As FrmProdLenMody = p.MdiChildren.OfType(Of FrmProdLenMody)().Single()
+                                   cambio.CmbNombre.SelectedItem = "T12 LENTE CINCO"
+                                   Catalogo.Celda(cambio.DtgvTipos, 0, 0)
+                                   For Each f As Form In {alta, cambio}
+                                       Dim caja As Control = f.Controls.Find(precio, True).Single()
+                                       f.Activate()
+                                       Application.DoEvents()
+                                       caja.Focus()
+                                       Entorno.Teclear(caja, "12,,5")
+                                       Assert.Equal(f.Name & " 12,5", f.Name & " " & caja.Text)
+                                   Next
+                               Finally
+                                   p.Dispose()
+                               End Try
+                           End Sub)
+    End Sub
+
     <Fact>
     Public Sub DeletedLensLeavesNoRangesNorPrices()
         Lentes.Limpiar()
