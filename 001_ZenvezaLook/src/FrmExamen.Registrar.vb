@@ -4,9 +4,9 @@ Partial Public Class FrmExamen
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Saves the whole exam in a fixed order. It raises the patient's history counter, fills blank
-    ''' fields, then calls sp_exageneral, the lens and addition procedures, and the remaining
-    ''' section procedures one after another. Each call commits separately.
+    ''' Saves the whole exam in a fixed order. It reads the patient's history counter, fills blank
+    ''' fields, raises the counter, then calls sp_exageneral, the lens and addition procedures, and
+    ''' the remaining section procedures one after another. Each call commits separately.
     ''' </summary>
     Private Sub BtnRegistrar_Click(sender As Object, e As EventArgs) Handles BtnRegistrar.Click
         ' The button is disabled first so a second click cannot start another save of the same
@@ -51,11 +51,10 @@ Partial Public Class FrmExamen
                 ' TxtHistoria.Text instead.
                 cmdhistory.Parameters.AddWithValue("@numhistoria", numhistory)
                 cmdhistory.Parameters.AddWithValue("@codpaciente", TxtPaciente.Text.Trim)
-                ' The counter is committed here, on its own, before any exam data. There is no
-                ' transaction in this method, so each ExecuteNonQuery commits separately. If a
-                ' later step fails or returns early, the number stays raised and any rows already
-                ' written remain.
-                cmdhistory.ExecuteNonQuery()
+                ' The counter is committed on its own, before any exam data, but only once the
+                ' check on TxtProxima below has passed. There is no transaction in this method, so
+                ' each ExecuteNonQuery commits separately. If a later step fails, the number stays
+                ' raised and any rows already written remain.
 
                 ' Each blank field gets a placeholder that is written back into the textbox
                 ' itself. The form shows "-" or "Normal" afterwards even if the save later fails
@@ -98,8 +97,8 @@ Partial Public Class FrmExamen
                     TxtObser.Text = "-"
                 End If
                 ' tipmedi is a field, not a control, so its placeholder is not shown on the form.
-                ' If it is Nothing, Trim throws, and the save stops in Catch with the counter
-                ' already raised.
+                ' If it is Nothing, Trim throws, and the save stops in Catch before the counter
+                ' is raised.
                 If tipmedi.Trim Is String.Empty Then
                     tipmedi = "-"
                 End If
@@ -122,16 +121,17 @@ Partial Public Class FrmExamen
                     TxtLicod.Text = "-"
                 End If
 
-                ' This check comes after the counter UPDATE and after the placeholders were
-                ' written. Leaving here keeps the raised history number and the filled-in fields,
-                ' but stores no exam row. Exit Sub inside Try still runs the Finally block. On
-                ' this path the method re-enables only tablero; grpdats and the save button stay
-                ' disabled.
+                ' This check comes after the placeholders were written but before the counter
+                ' UPDATE. Leaving here keeps the filled-in fields and the history number as they
+                ' were, and stores no exam row. Exit Sub inside Try still runs the Finally block.
+                ' On this path the method re-enables only tablero; grpdats and the save button
+                ' stay disabled.
                 If TxtProxima.Text.Trim Is String.Empty Then
                     Blanco()
                     tablero.Enabled = True
                     Exit Sub
                 Else
+                    cmdhistory.ExecuteNonQuery()
                     ' sp_exageneral is the first exam write. If it fails, nothing of the exam is
                     ' stored except the raised counter.
                     cmdexamen = Nothing
