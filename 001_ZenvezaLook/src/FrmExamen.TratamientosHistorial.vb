@@ -15,6 +15,9 @@ Partial Public Class FrmExamen
         ElseIf RxfodEsf.Text.Trim <> String.Empty And RxfodCyl.Text.Trim = String.Empty Then
             capesfs = Puntos2(Trim(Mid(RxfodEsf.Text.Trim, 2, 6)))
             capcyls = "0"
+        Else
+            capesfs = "0"
+            capcyls = "0"
         End If
 
         captotrxod = CInt(Double.Parse(capesfs) + Double.Parse(capcyls))

@@ -483,6 +483,26 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub DiagnosisOfAnExamWithTheRightEyeLeftBlankGivesTheTreatment()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97044", "1750000440", "PRUEBAPAC LARA", "ROSA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAOPT", "opt2024")
+                               Try
+                                   Dim x As FrmExamen = Clinica.Examinar(p, "PC:97044")
+                                   x.tablero.SelectTab(Enumerable.Range(0, x.tablero.TabCount).First(Function(i) x.tablero.TabPages(i).Contains(x.RxfoiEsf)))
+                                   x.RxfoiEsf.Text = "-1.00"
+                                   Entorno.Teclear(x.RxfoiEsf, ChrW(13))
+                                   Ventas.Pulsar(x.ChkDiagnos)
+                                   Assert.Equal("Miopía", x.TxtDiagoi.Text)
+                                   Assert.Equal("Uso de corrección óptica en tareas de concentración visual.", x.TxtTrata.Text)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PastExamsAreShownConsultedPrintedAndGetTheirImage()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97004", "1601234568", "VACA", "PEDRO")
