@@ -7,7 +7,6 @@ Partial Public Class FrmPacientes
     Dim cmdanexos As SqlCommand
 
     Private Sub BtnActualiza_Click(sender As Object, e As EventArgs) Handles BtnActualiza.Click
-        Me.BtnActualiza.Enabled = False
         ' Required fields are checked in order. The first blank one shows a message and stops
         ' before anything is saved.
         If Me.TxtCiudad.Text.Trim = String.Empty Then
@@ -61,6 +60,7 @@ Partial Public Class FrmPacientes
         ' The birth date is assembled as year/month/day from the two combos and the stored month
         ' number. For example, 1990, 5 and 12 give "1990/5/12", which CDate converts below.
         Me.TxtFecnac.Text = Me.CmbAnio.Text.Trim + "/" + Me.mesnumer.Trim + "/" + Me.CmbDia.Text.Trim
+        Me.BtnActualiza.Enabled = False
         Try
             Wikonex()
 

@@ -108,6 +108,30 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub PatientUpdateStoppedByABlankFieldIsSavedOnceTheFieldIsFilled()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97041", "1750000416", "PRUEBAPAC LARA", "ROSA")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC LARA ROSA / PC:97041"
+                                   f.BtnBuscar.PerformClick()
+                                   f.TxtDircli.Clear()
+                                   f.BtnActualiza.PerformClick()
+                                   Assert.Contains("EXISTEN CAMPOS VACIOS", Entorno.Mensajes)
+                                   f.TxtDircli.Text = "AV. AMAZONAS"
+                                   f.BtnActualiza.PerformClick()
+                                   Assert.Contains("LOS DATOS HAN SIDO MODIFICADOS SATISFACTORIAMENTE", Entorno.Mensajes)
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("AV. AMAZONAS", Ventas.Fila("SELECT pctdir FROM dbo.tbdsPacientes WHERE pctcod='PC:97041'"))
+    End Sub
+
+    <Fact>
     Public Sub IdAlreadyRegisteredIsRefused()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97009", "1750000777", "PRUEBAPAC SOLIS", "EVA")
