@@ -298,13 +298,13 @@ Partial Public Class FrmPacientes
                 correo = String.Empty
                 If TxtBuscar.Text.Trim <> String.Empty And TxtMail.Text.Trim <> "-" Then
                     Dim posMail As Integer
-                    ' The text before "@" goes to correo, and "@" plus up to 19 more characters
-                    ' goes to dominio for matching against CmbMail items. The loop stops one
+                    ' The text before "@" goes to correo, and "@" with the rest of the text goes
+                    ' to dominio for matching against CmbMail items. The loop stops one
                     ' character short, so an "@" in the last position is never examined.
                     For posMail = 1 To Len(TxtMail.Text.Trim) - 1
                         dominio = Mid(TxtMail.Text.Trim, posMail, 1)
                         If dominio.Trim = "@" Then
-                            dominio = Mid(TxtMail.Text.Trim, posMail, 20)
+                            dominio = Mid(TxtMail.Text.Trim, posMail)
                             Dim idxMail As Integer
                             For idxMail = 0 To (CmbMail.Items.Count - 1)
                                 If dominio = (CmbMail.Items(idxMail)) Then

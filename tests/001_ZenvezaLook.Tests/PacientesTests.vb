@@ -132,6 +132,27 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub PatientMailWithADomainOfMoreThanTwentyCharactersIsKeptWhenThePatientIsUpdated()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97042", "1750000424", "PRUEBAPAC LARA", "ROSA")
+        Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctmail='rosa@correo.universidad.edu.ec' WHERE pctcod='PC:97042'")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC LARA ROSA / PC:97042"
+                                   f.BtnBuscar.PerformClick()
+                                   f.TxtDircli.Text = "AV. AMAZONAS"
+                                   f.BtnActualiza.PerformClick()
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("rosa@correo.universidad.edu.ec|AV. AMAZONAS", Ventas.Fila("SELECT pctmail, pctdir FROM dbo.tbdsPacientes WHERE pctcod='PC:97042'"))
+    End Sub
+
+    <Fact>
     Public Sub IdAlreadyRegisteredIsRefused()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97009", "1750000777", "PRUEBAPAC SOLIS", "EVA")
