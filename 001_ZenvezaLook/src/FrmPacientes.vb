@@ -41,6 +41,9 @@ Partial Public Class FrmPacientes
     Dim anios, topeanio, espacio As Integer
     Dim mesnumer, textcombos, findcedpacy, capnombres As String
     Private Sub FrmPacientes_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' Activated fires every time the form comes to the front, for instance when a message box
+        ' closes, but the domains are loaded on the first activation only, so the chosen one stays.
+        If CmbMail.Items.Count > 0 Then Exit Sub
         Try 'METODO DE CONEXION MAESTRA
             Wikonex()
 
@@ -49,8 +52,7 @@ Partial Public Class FrmPacientes
             cmdauxiliar = New SqlCommand(textauxiliar, mainframe)
             lectorauxiliar = cmdauxiliar.ExecuteReader
 
-            ' Activated fires every time the form comes to the front, so the list is emptied
-            ' first; otherwise each reload would append the domains again.
+            ' The list is emptied first, so a load never appends the domains twice.
             CmbMail.Items.Clear()
             While lectorauxiliar.Read
                 CmbMail.Items.Add(lectorauxiliar.Item("domi"))

@@ -153,6 +153,29 @@ Public Class PacientesTests
     End Sub
 
     <Fact>
+    Public Sub PatientMailDomainIsKeptWhenThePatientScreenIsActivatedAgainBeforeTheUpdate()
+        Clinica.Limpiar()
+        Clinica.Paciente("PC:97043", "1750000432", "PRUEBAPAC LARA", "ROSA")
+        Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctmail='rosa@gmail.com' WHERE pctcod='PC:97043'")
+        Entorno.EnPantalla(Sub()
+                               Dim p As MdiPrincipal = Clinica.Entrar("PRUEBAADM", "adm2024")
+                               Try
+                                   p.NewToolStripButton.PerformClick()
+                                   Dim f As FrmPacientes = p.MdiChildren.OfType(Of FrmPacientes)().Single()
+                                   f.TxtBuscar.Text = "PRUEBAPAC LARA ROSA / PC:97043"
+                                   f.BtnBuscar.PerformClick()
+                                   Assert.Equal("@gmail.com", f.CmbMail.Text)
+                                   Entorno.Activar(f)
+                                   f.TxtDircli.Text = "AV. AMAZONAS"
+                                   f.BtnActualiza.PerformClick()
+                               Finally
+                                   Clinica.Salir()
+                               End Try
+                           End Sub)
+        Assert.Equal("rosa@gmail.com|AV. AMAZONAS", Ventas.Fila("SELECT pctmail, pctdir FROM dbo.tbdsPacientes WHERE pctcod='PC:97043'"))
+    End Sub
+
+    <Fact>
     Public Sub IdAlreadyRegisteredIsRefused()
         Clinica.Limpiar()
         Clinica.Paciente("PC:97009", "1750000777", "PRUEBAPAC SOLIS", "EVA")
