@@ -532,9 +532,8 @@ Public Class FrmGastos
 
             Wikonex()
 
-            ' valgas holds the balance worked out when the access code was entered, and a save
-            ' here does not reduce it. A later expense in the same session is checked against that
-            ' same figure until the code is entered again.
+            ' valgas holds the balance worked out when the access code was entered, less each
+            ' expense saved since, so a later expense after Nuevo is checked against what is left.
             If Decimal.Parse(TxtTotal.Text.Trim) > Decimal.Parse(valgas) Then
 
                 MsgBox("VALOR PARA REALIZAR EL GASTO EXCEDE SU DISPONIBILIDAD" & vbNewLine & vbNewLine & "EL SALDO DISPONIBLE: $ " & valgas, MsgBoxStyle.Critical, Titulos() & " - Informa")
@@ -582,6 +581,7 @@ Public Class FrmGastos
             End With
 
             cmdgastos.ExecuteNonQuery()
+            valgas -= Decimal.Parse(TxtTotal.Text.Trim)
 
             MdlMessage.Ingresos()
 

@@ -59,6 +59,29 @@ Public Class CajaTests
     End Sub
 
     <Fact>
+    Public Sub ExpenseAfterNuevoIsCheckedAgainstTheBalanceLeftByTheOneSaved()
+        Ventas.Limpiar()
+        Entorno.Sql("INSERT INTO dbo.tbdsOrdPagoGen (pgodtacrom,pgodtusr,pgodtnum,pgodtfec,pgforpag,pgtotal) VALUES ('ODT',@a,'ODT:99001',CURRENT_DATE,'EFECTIVO',40)", "PRUEBAVEN")
+        Ventas.EnPrincipal(Sub(p)
+                               p.ToolStripButton8.PerformClick()
+                               Dim f As FrmGastos = p.MdiChildren.OfType(Of FrmGastos)().Single()
+                               f.TxtUsr.Text = "ven2024"
+                               Entorno.Teclear(f.TxtUsr, ChrW(13))
+                               For Each monto As String In {"30,00", "20,00"}
+                                   Ventas.Pulsar(f.OptSistema)
+                                   f.CmbItems.SelectedIndex = 0
+                                   f.TxtItems.Text = "TINTA"
+                                   f.TxtSubto.Text = monto
+                                   Entorno.Teclear(f.TxtSubto, ChrW(13))
+                                   f.BtnRegistra.PerformClick()
+                                   f.BtnNuevo.PerformClick()
+                               Next
+                               Assert.Contains(Entorno.Mensajes, Function(m) m.StartsWith("VALOR PARA REALIZAR EL GASTO EXCEDE SU DISPONIBILIDAD"))
+                           End Sub)
+        Assert.Equal("1|30.00", Ventas.Fila("SELECT count(*), sum(gsttotal) FROM dbo.tbdsGastos WHERE gstusr='PRUEBAVEN' AND gstdescrip='TINTA'"))
+    End Sub
+
+    <Fact>
     Public Sub FullCashPaymentClosesTheOrderAndMailsTheWarranty()
         Ventas.Limpiar()
         Ventas.Paciente("PC:99001", "1710034065", "PEREZ ANA", "ana.perez@localhost")
