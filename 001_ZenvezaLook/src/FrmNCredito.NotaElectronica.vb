@@ -240,7 +240,7 @@ Partial Public Class FrmNCredito
                         End If
                         If capcatecrt.Trim() <> "CERTIFICADO" Then
                             ' Item tax rate is sent as text, and CERTIFICADO items get "0.00".
-                            .AddWithValue("@productoiva", "15.00")
+                            .AddWithValue("@productoiva", "12.00")
                         ElseIf capcatecrt = "CERTIFICADO" Then
                             .AddWithValue("@productoiva", "0.00")
                         End If

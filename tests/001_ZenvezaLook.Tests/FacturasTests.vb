@@ -227,6 +227,27 @@ Public Class FacturasTests
         Assert.Matches("Z9945</codigoInterno>.*?<precioTotalSinImpuesto>40.00<", xml.Replace(vbCr, "").Replace(vbLf, ""))
     End Sub
     <Fact>
+    Public Sub CreditNoteItemsDeclareTheTaxRateItsHeaderIsWorkedOutWith()
+        Ventas.Limpiar()
+        Ventas.Servicios()
+        OrdenPagada("ODT:99047", "PC:99047", "-")
+        Entorno.Sql("INSERT INTO dbo.tbdsFactura (facnum,facnumsec,facfecha,faccode,facorden,facnom,facced,facdir,facfono,facmail,facpago,facusr,facsegu,facnomu,faccedu,facdiru,facfonou,facmailu) " &
+                    "VALUES ('001-002-000099047',99047,CURRENT_DATE,'PC:99047','ODT:99047','PEREZ ANA / PC:99047','1710034065','CALLE 1','0999999999','-','EFECTIVO','PRUEBAVEN','-','-','-','-','-','-')")
+        Dim tasas As String = Nothing
+        Ventas.EnPrincipal(Sub(p)
+                               Dim f As FrmNCredito = NotaDe(p, "PEREZ ANA / PC:99047")
+                               ' Read at the first message box of the issue, before the note's working rows are cleared.
+                               f.BeginInvoke(Sub() tasas = Ventas.Fila("SELECT DISTINCT p.productoiva, round(n.comprobantevivatotalnc * 100 / n.comprobantevsubtotalnc, 2) FROM dbo.Producto p " &
+                                                                        "INNER JOIN dbo.ComprobanteNotaCredito n ON n.comprobantevidnc = p.productocomprobante WHERE p.productocod IN ('Z9940','Z9941')"))
+                               Entorno.Respuesta = DialogResult.No
+                               f.BtnFacElec.PerformClick()
+                               For Each v As FrmFactuVisor In Application.OpenForms.OfType(Of FrmFactuVisor)().ToList()
+                                   v.Dispose()
+                               Next
+                           End Sub)
+        Assert.Equal("12.00|12.00", tasas)
+    End Sub
+    <Fact>
     Public Sub OrderMadeOnTheScreensIsInvoicedAndCreditNotedAsItStands()
         TrabajoTests.PacienteConExamen("PC:99043", "Z9943")
         Entorno.Sql("UPDATE dbo.tbdsPacientes SET pctmail='ana.pantalla@localhost' WHERE pctcod='PC:99043'")
