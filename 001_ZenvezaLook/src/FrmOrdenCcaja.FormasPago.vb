@@ -442,6 +442,10 @@ Partial Public Class FrmOrdenCcaja
                     Detallespagos(acrom.Trim, TxtUsuario.Text.Trim, codipacyc.Trim, "TRANSFERENCIA", "-", CmbTransfer.Text.Trim, "-", TxtNtrans.Text.Trim, "-", "-", "0", TxtTransfer.Text.Trim)
                     TxtTransfer.ReadOnly = True
 
+                ElseIf TxtUsuario.Text.Trim = Nothing Then
+                    Noempleado()
+                    TxtTransfer.Text = "0,00"
+                    Sumarpagos()
                 End If
             End If
             'ACTIVAR EL PUNTO O LA COMA

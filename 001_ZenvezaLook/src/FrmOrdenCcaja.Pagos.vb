@@ -99,6 +99,11 @@ Partial Public Class FrmOrdenCcaja
                 TxtBancos.Visible = True
                 TxtBancos.ReadOnly = False
                 TxtBancos.Focus()
+            Else
+                Call Noempleado()
+                valcheques = Decimal.Parse(TxtCheque.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
+                TxtCheque.Text = Normalizar(valcheques)
+                Call Sumarpagos()
             End If
         End If
         If ChkTarCred.Checked = True Then
@@ -155,6 +160,11 @@ Partial Public Class FrmOrdenCcaja
                     OptData.Enabled = True
                     OptMedia.Enabled = True
                     TxtPagos.ReadOnly = True
+                Else
+                    Call Noempleado()
+                    valcheques = Decimal.Parse(TxtTarCred.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
+                    TxtTarCred.Text = Normalizar(valcheques)
+                    Call Sumarpagos()
                 End If
             End If
         End If
@@ -207,6 +217,11 @@ Partial Public Class FrmOrdenCcaja
                     OptData.Enabled = True
                     OptMedia.Enabled = True
                     TxtPagos.ReadOnly = True
+                Else
+                    Call Noempleado()
+                    valcheques = Decimal.Parse(TxtTarDeb.Text.Trim) - Decimal.Parse(TxtPagos.Text.Trim)
+                    TxtTarDeb.Text = Normalizar(valcheques)
+                    Call Sumarpagos()
                 End If
             End If
         End If

@@ -231,6 +231,58 @@ Public Class CajaTests
     End Sub
 
     <Fact>
+    Public Sub PaymentsTakenWithoutAnEmployeeAreRefusedAndNotCounted()
+        Ventas.Limpiar()
+        Ventas.Paciente("PC:99024", "1710034065", "PEREZ ANA", "-")
+        Ventas.Orden("ODT:99024", "PC:99024", "1710034065", 120D, 20D, "TERMINADO")
+        Entorno.Sql("INSERT INTO dbo.tbdsUsuarios (usremp,usrswt,usraut) VALUES ('PRUEBASIN',@a,0)", mdlRutinas.Encriptar("sin2024"))
+        Try
+            Ventas.EnPrincipal(Sub(p)
+                                   p.MnuOrdenCaja.PerformClick()
+                                   Dim f As FrmOrdenCcaja = p.MdiChildren.OfType(Of FrmOrdenCcaja)().Single()
+                                   f.TxtPass.Text = "sin2024"
+                                   Entorno.Teclear(f.TxtPass, ChrW(13))
+                                   Assert.Equal(String.Empty, f.TxtUsuario.Text)
+                                   f.TxtFindOdt.Text = "99024"
+                                   f.BtnOdt.PerformClick()
+                                   Ventas.Celda(f.DtgvOrdenes, 1, 0)
+                                   f.DtgvOrdenes.Rows(0).Cells("Column1").Value = True
+                                   f.BtnCargadat.PerformClick()
+                                   Ventas.Pulsar(f.ChkEfectivo)
+                                   f.TxtEfectivo.ReadOnly = False
+                                   f.TxtEfectivo.Text = "40,00"
+                                   Entorno.Teclear(f.TxtEfectivo, ChrW(13))
+                                   Assert.Equal("0,00", f.TxtRecibe.Text)
+                                   f.CmbTransfer.SelectedIndex = 0
+                                   f.TxtNtrans.Text = "5566"
+                                   Entorno.Teclear(f.TxtNtrans, ChrW(13))
+                                   f.TxtTransfer.Text = "40,00"
+                                   Entorno.Teclear(f.TxtTransfer, ChrW(13))
+                                   Assert.Equal("0,00", f.TxtRecibe.Text)
+                                   Ventas.Pulsar(f.ChkCheque)
+                                   f.TxtBancos.Text = "BANCO PICHINCHA"
+                                   f.TxtNcheque.Text = "1234"
+                                   f.TxtPagos.Text = "40,00"
+                                   Ventas.Presionar(f.BtnPagos)
+                                   Assert.Equal("0,00", f.TxtRecibe.Text)
+                                   For Each tarjeta As RadioButton In {f.ChkTarCred, f.ChkTarDeb}
+                                       Ventas.Pulsar(tarjeta)
+                                       Ventas.Pulsar(f.OptData)
+                                       f.TxtBancos.Text = "BANCO PICHINCHA"
+                                       f.TxtLote.Text = "12"
+                                       f.TxtVoucher.Text = "34"
+                                       f.TxtPagos.Text = "40,00"
+                                       Ventas.Presionar(f.BtnPagos)
+                                       Assert.Equal("0,00", f.TxtRecibe.Text)
+                                   Next
+                                   Assert.Equal(5, Entorno.Mensajes.FindAll(Function(m) m = "CLAVE DE ACCESO NO REGISTRADA O EMPLEADO NO REGISTRADO").Count)
+                               End Sub)
+        Finally
+            Entorno.Sql("DELETE FROM dbo.tbdsUsuarios WHERE usremp='PRUEBASIN'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PaymentThatRunsOutInTheSecondOfThreeOrdersLeavesTheThirdUnpaid()
         Ventas.Limpiar()
         Ventas.Paciente("PC:99006", "1710034065", "PEREZ ANA", "-")
