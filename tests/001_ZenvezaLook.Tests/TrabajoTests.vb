@@ -117,6 +117,15 @@ Public Class TrabajoTests
 
     ''' <summary>Opens a new work order from the toolbar, logs the seller in and loads the patient and the frame.</summary>
     Friend Shared Function NuevaOrden(p As MdiPrincipal, paciente As String, Optional armazon As String = "Z9980") As FrmOrdenTrabajo
+        Dim f As FrmOrdenTrabajo = OrdenDelPaciente(p, paciente)
+        Ventas.Pulsar(f.OptVla)
+        f.TxtProducto.Text = armazon
+        Entorno.Teclear(f.TxtProducto, ChrW(13))
+        Return f
+    End Function
+
+    ''' <summary>Opens a work order for the patient, as PRUEBAVEN in the main branch.</summary>
+    Friend Shared Function OrdenDelPaciente(p As MdiPrincipal, paciente As String) As FrmOrdenTrabajo
         Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
         p.ToolStripButton2.PerformClick()
         Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
@@ -126,9 +135,6 @@ Public Class TrabajoTests
         Ventas.Pulsar(f.OptOrden)
         f.TxtPaciente.Text = "PEREZ ANA / " & paciente
         f.BtnPaciente.PerformClick()
-        Ventas.Pulsar(f.OptVla)
-        f.TxtProducto.Text = armazon
-        Entorno.Teclear(f.TxtProducto, ChrW(13))
         Return f
     End Function
 
@@ -438,15 +444,7 @@ Public Class TrabajoTests
         IO.Directory.CreateDirectory("C:/PDFs")
         IO.File.WriteAllLines("C:/PDFs/_PC_99088.txt", {"IPD=31.5;32.0", "NPD=30.0;30.5", "SEGDHT=18.2;18.4", "SEGHT=20.0;20.1", "HBOX=52.1;52.3", "VBOX=38.0;38.2", "FED=55.0;55.1"})
         Ventas.EnPrincipal(Sub(p)
-                               Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
-                               p.ToolStripButton2.PerformClick()
-                               Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
-                               f.TxtPass.Text = "ven2024"
-                               Entorno.Teclear(f.TxtPass, ChrW(13))
-                               f.optPrin.Checked = True
-                               Ventas.Pulsar(f.OptOrden)
-                               f.TxtPaciente.Text = "PEREZ ANA / PC:99088"
-                               f.BtnPaciente.PerformClick()
+                               Dim f As FrmOrdenTrabajo = OrdenDelPaciente(p, "PC:99088")
                                Ventas.Pulsar(f.OptMla)
                                Ventas.Presionar(f.BtnCargalente)
                                Ventas.Presionar(f.BtnCargalente)
@@ -462,15 +460,7 @@ Public Class TrabajoTests
         Entorno.Sql("UPDATE dbo.tbdsExaGeneral SET exatpvis='Visión Cercana' WHERE exacodpaci='PC:99092'")
         Entorno.Sql("UPDATE dbo.tbdsExaRxFi SET rxfadd='+2.00' WHERE rxfcodpaci='PC:99092'")
         Ventas.EnPrincipal(Sub(p)
-                               Entorno.Sql("UPDATE dbo.tbdsUsuarios SET usraut=0 WHERE usremp='PRUEBAVEN'")
-                               p.ToolStripButton2.PerformClick()
-                               Dim f As FrmOrdenTrabajo = p.MdiChildren.OfType(Of FrmOrdenTrabajo)().Single()
-                               f.TxtPass.Text = "ven2024"
-                               Entorno.Teclear(f.TxtPass, ChrW(13))
-                               f.optPrin.Checked = True
-                               Ventas.Pulsar(f.OptOrden)
-                               f.TxtPaciente.Text = "PEREZ ANA / PC:99092"
-                               f.BtnPaciente.PerformClick()
+                               Dim f As FrmOrdenTrabajo = OrdenDelPaciente(p, "PC:99092")
                                Ventas.Pulsar(f.OptVca)
                                Ventas.Pulsar(f.OptVca)
                                Ventas.Pulsar(f.OptVca)
