@@ -68,10 +68,10 @@ Public Class PageEditEvent
         rs.Filter("")
 
 
-        rs.Filter("\1\" & TextReference.Text)
+        rs.Filter("\1\" & ReferenceToEdit)
         rs.MoveFirst()
         If rs.RecordCount > 0 Then
-            ' Only the first record matched by the reference is deleted before a new one is added,
+            ' Only the first record matched by the loaded reference is deleted before a new one is added,
             ' so saving replaces the stored record instead of editing it in place.
             rs.Delete()
         End If

@@ -35,15 +35,15 @@ Public Class PageEditNotice
     End Sub
 
     ''' <summary>
-    ''' Saving deletes any record with this reference and then adds a new one. If none matches, it
-    ''' only adds.
+    ''' Saving deletes the record loaded, even when its reference was changed, and then adds a new
+    ''' one. If none matches, it only adds.
     ''' </summary>
     Public Sub BottonSave()
         Dim Rst As New WelraNex.NSFile
         Rst.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
         ' The previous filter is cleared before the reference filter is applied.
         Rst.Filter("")
-        Rst.Filter("\1\" + TextReference.Text)
+        Rst.Filter("\1\" + DatosBasMovil.ReferenceToEdit)
         Rst.MoveFirst()
         If Rst.RecordCount > 0 Then Rst.Delete()
         Rst.AddNew()

@@ -30,14 +30,14 @@ Partial Public Class PageEditShop
         SalirFrame()
     End Sub
     Public Sub BottonSave()
-        ' Saving deletes the record matching the reference now in the box, not the one loaded, and
+        ' Saving deletes the record loaded, even when its reference was changed in the box, and
         ' then adds a fresh record built from every field on the form.
         Dim NS As New WelraNex.NSFile
         NS.OpenFile(DatosBasMovil.NameOfMyTable, DatosBasMovil.Direc)
         NS.Filter("")
-        NS.Filter("\1\" & Me.TextReference.Text)
+        NS.Filter("\1\" & DatosBasMovil.ReferenceToEdit)
         NS.MoveFirst()
-        ' The delete runs only on a match, so a new reference just adds a record.
+        ' The delete runs only on a match, so with no record loaded it just adds one.
         If NS.RecordCount > 0 Then
             NS.Delete()
         End If

@@ -7,7 +7,7 @@ Public Class PageEditEventTests
     Private Const Cabecera As String = "referencia:K1" & vbTab & "titulo" & vbTab & "foto1" & vbTab & "desde fecha" & vbTab & "hasta fecha" & vbTab & "direccion" & vbTab & "provincia" & vbTab & "poblacion" & vbTab & "isla" & vbTab & "horario" & vbTab & "coordenadas" & vbTab & "comentario"
 
     <Fact>
-    Public Sub LeavingTheReferenceBoxClearsAnotherEventsReferenceButKeepsItsOwn()
+    Public Sub LeavingTheReferenceBoxClearsAnotherEventsReferenceButKeepsItsOwnAndSavingReplacesTheLoadedEvent()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "fenveria-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         DatosBasMovil.Direc = dir
@@ -39,6 +39,17 @@ Public Class PageEditEventTests
         Assert.StartsWith("EV2" & vbTab & "Concierto" & vbTab, eventos(1))
         Assert.StartsWith("EV1" & vbTab & "Feria de mayo" & vbTab & vbTab & "01/05/26" & vbTab, eventos(2))
         Assert.True(p.NavigationService.Volvio)
+
+        ' A reference changed before saving replaces the loaded event; it is not left beside the new one.
+        p = New PageEditEvent
+        p.Cargar()
+        p.TextReference.Text = "EV3"
+        p.TextReference.PierdeFoco()
+        p.ButtonUpdateEvent.PerformClick()
+        eventos = File.ReadAllLines(Path.Combine(dir, "event01.nsd"))
+        Assert.Equal(3, eventos.Length)
+        Assert.StartsWith("EV2" & vbTab, eventos(1))
+        Assert.StartsWith("EV3" & vbTab & "Feria de mayo" & vbTab & vbTab & "01/05/26" & vbTab, eventos(2))
     End Sub
 
 End Class

@@ -1,5 +1,5 @@
-' Test double of the WPF and MahApps.Metro types that 010's modules, PageEditClient, PageConfig
-' and PageEditEvent use (WPF does not load under Mono), and of the part of those pages that the
+' Test double of the WPF and MahApps.Metro types that 010's modules, PageEditClient, PageConfig,
+' PageEditEvent, PageEditShop and PageEditNotice use (WPF does not load under Mono), and of the part of those pages that the
 ' XAML compiler generates: their named controls and their event wiring. The Metro dialog notes each message and answers
 ' with Respuesta.
 Imports System.Windows.Controls
@@ -158,7 +158,11 @@ Namespace Global.System.Windows.Media
     Public Class ImageSource
     End Class
 
+    Public Class Brush
+    End Class
+
     Public Class ImageBrush
+        Inherits Brush
         Public Sub New(imagen As ImageSource)
         End Sub
     End Class
@@ -231,15 +235,16 @@ Namespace Global.MahApps.Metro.Controls.Dialogs
         Public Property NegativeButtonText As String
     End Class
 
-    Public Class DialogManager
-        Public Shared ReadOnly Mostrados As New List(Of String)
-        Public Shared Respuesta As MessageDialogResult = MessageDialogResult.Affirmative
+    Public Module DialogManager
+        Public ReadOnly Mostrados As New List(Of String)
+        Public Respuesta As MessageDialogResult = MessageDialogResult.Affirmative
 
-        Public Shared Function ShowMessageAsync(w As MetroWindow, titulo As String, mensaje As String, estilo As MessageDialogStyle, ajustes As MetroDialogSettings) As Task(Of MessageDialogResult)
+        <Runtime.CompilerServices.Extension>
+        Public Function ShowMessageAsync(w As MetroWindow, titulo As String, mensaje As String, estilo As MessageDialogStyle, ajustes As MetroDialogSettings) As Task(Of MessageDialogResult)
             Mostrados.Add(mensaje)
             Return Task.FromResult(Respuesta)
         End Function
-    End Class
+    End Module
 End Namespace
 
 Partial Public Class PageEditClient
@@ -308,6 +313,54 @@ Partial Public Class PageEditEvent
 
     ''' <summary>The events PageEditEvent.xaml wires by attribute (the buttons' Click handlers take no arguments).</summary>
     Public Sub InitializeComponent()
+        AddHandler TextReference.LostFocus, AddressOf Text_LostFocus
+        AddHandler ButtonUpdateEvent.Click, Sub(o, e) BottonSave()
+    End Sub
+End Class
+
+Partial Public Class PageEditShop
+    Inherits Page
+
+    Friend WithEvents ButtonUpdateEvent As New Button
+    Friend WithEvents Img As New Border
+    Friend WithEvents TextReference As New TextBox With {.Name = "TextReference"}
+    Friend WithEvents TextName As New TextBox With {.Name = "TextName"}
+    Friend WithEvents TextImage As New TextBox With {.Name = "TextImage"}
+    Friend WithEvents TextAdress As New TextBox With {.Name = "TextAdress"}
+    Friend WithEvents TextProvince As New TextBox With {.Name = "TextProvince"}
+    Friend WithEvents TextCity As New TextBox With {.Name = "TextCity"}
+    Friend WithEvents TextIsland As New TextBox With {.Name = "TextIsland"}
+    Friend WithEvents TextCountry As New TextBox With {.Name = "TextCountry"}
+    Friend WithEvents Textemail As New TextBox With {.Name = "Textemail"}
+    Friend WithEvents TextPostCode As New TextBox With {.Name = "TextPostCode"}
+    Friend WithEvents TextWeb As New TextBox With {.Name = "TextWeb"}
+    Friend WithEvents TextPhone As New TextBox With {.Name = "TextPhone"}
+    Friend WithEvents TextHour As New TextBox With {.Name = "TextHour"}
+    Friend WithEvents TextMapX As New TextBox With {.Name = "TextMapX"}
+    Friend WithEvents TextComment As New TextBox With {.Name = "TextComment"}
+
+    ''' <summary>The constructor the XAML compiler gives a page without one, with the events PageEditShop.xaml wires by attribute.</summary>
+    Public Sub New()
+        AddHandler TextReference.LostFocus, AddressOf Text_LostFocus
+        AddHandler ButtonUpdateEvent.Click, Sub(o, e) BottonSave()
+    End Sub
+End Class
+
+Partial Public Class PageEditNotice
+    Inherits Page
+
+    Friend WithEvents ButtonUpdateEvent As New Button
+    Friend WithEvents Img As New Border
+    Friend WithEvents TextReference As New TextBox With {.Name = "TextReference"}
+    Friend WithEvents TextName As New TextBox With {.Name = "TextName"}
+    Friend WithEvents TextImage As New TextBox With {.Name = "TextImage"}
+    Friend WithEvents TextDateNotice As New TextBox With {.Name = "TextDateNotice"}
+    Friend WithEvents TextCategory As New TextBox With {.Name = "TextCategory"}
+    Friend WithEvents TextEnlace As New TextBox With {.Name = "TextEnlace"}
+    Friend WithEvents TextComment As New TextBox With {.Name = "TextComment"}
+
+    ''' <summary>The constructor the XAML compiler gives a page without one, with the events PageEditNotice.xaml wires by attribute.</summary>
+    Public Sub New()
         AddHandler TextReference.LostFocus, AddressOf Text_LostFocus
         AddHandler ButtonUpdateEvent.Click, Sub(o, e) BottonSave()
     End Sub
